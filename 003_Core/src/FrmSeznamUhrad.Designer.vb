@@ -1,0 +1,102 @@
+Partial Class FrmSeznamUhrad
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _FrmSeznamUhrad_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmSeznamUhrad_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmSeznamUhrad_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmSeznamUhrad_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents Synaptic_Uhrady_Seznam1 As Core.Synaptic_Uhrady_Seznam
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmSeznamUhrad))
+        Me.Synaptic_Uhrady_Seznam1 = New Core.Synaptic_Uhrady_Seznam
+        Me.UltraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        'Synaptic_Uhrady_Seznam1
+        Me.Synaptic_Uhrady_Seznam1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Synaptic_Uhrady_Seznam1.Location = New System.Drawing.Point(4, 24)
+        Me.Synaptic_Uhrady_Seznam1.Name = "Synaptic_Uhrady_Seznam1"
+        Me.Synaptic_Uhrady_Seznam1.Size = New System.Drawing.Size(746, 418)
+        Me.Synaptic_Uhrady_Seznam1.TabIndex = 0
+        Me.Synaptic_Uhrady_Seznam1.ViewFindBar = True
+        'UltraToolbarsManager1
+        Me.UltraToolbarsManager1.DesignerFlags = 1
+        Me.UltraToolbarsManager1.DockWithinContainer = Me
+        Me.UltraToolbarsManager1.DockWithinContainerBaseType = GetType(System.Windows.Forms.Form)
+        Me.UltraToolbarsManager1.FormDisplayStyle = Infragistics.Win.UltraWinToolbars.FormDisplayStyle.RoundedSizable
+        Me.UltraToolbarsManager1.ShowFullMenusDelay = 500
+        '_FrmSeznamUhrad_Toolbars_Dock_Area_Left
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.InitialResizeAreaExtent = 4
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 24)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.Name = "_FrmSeznamUhrad_Toolbars_Dock_Area_Left"
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(4, 418)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left.ToolbarsManager = Me.UltraToolbarsManager1
+        '_FrmSeznamUhrad_Toolbars_Dock_Area_Right
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.InitialResizeAreaExtent = 4
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(750, 24)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.Name = "_FrmSeznamUhrad_Toolbars_Dock_Area_Right"
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(4, 418)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right.ToolbarsManager = Me.UltraToolbarsManager1
+        '_FrmSeznamUhrad_Toolbars_Dock_Area_Top
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.Name = "_FrmSeznamUhrad_Toolbars_Dock_Area_Top"
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(754, 24)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top.ToolbarsManager = Me.UltraToolbarsManager1
+        '_FrmSeznamUhrad_Toolbars_Dock_Area_Bottom
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.InitialResizeAreaExtent = 4
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 442)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.Name = "_FrmSeznamUhrad_Toolbars_Dock_Area_Bottom"
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(754, 4)
+        Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.UltraToolbarsManager1
+        'FrmSeznamUhrad
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(754, 446)
+        Me.Controls.Add(Me.Synaptic_Uhrady_Seznam1)
+        Me.Controls.Add(Me._FrmSeznamUhrad_Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._FrmSeznamUhrad_Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._FrmSeznamUhrad_Toolbars_Dock_Area_Top)
+        Me.Controls.Add(Me._FrmSeznamUhrad_Toolbars_Dock_Area_Bottom)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "FrmSeznamUhrad"
+        Me.Text = "Seznam úhrad dokladů"
+        CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

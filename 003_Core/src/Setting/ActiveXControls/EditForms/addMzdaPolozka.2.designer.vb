@@ -1,0 +1,75 @@
+Namespace Setting.ActiveXControls.EditForms
+Partial Class addMzdaPolozka
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnOK As Infragistics.Win.Misc.UltraButton
+    Public WithEvents Label5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtNazev As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents BtnStorno As Infragistics.Win.Misc.UltraButton
+    Public WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPopis As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents optPevnyKoeficient As System.Windows.Forms.RadioButton
+    Friend WithEvents optPevnaCastka As System.Windows.Forms.RadioButton
+    Friend WithEvents optCastkaDlePromenne As System.Windows.Forms.RadioButton
+    Friend WithEvents nmKoeficientPevny As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents nmCastkaPevna As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents chkPomerovatPoctemDni As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cboZdrojovaCastka2 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents nmKoeficientPromenna As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents CboOperatorVypocetPromenna As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboPromenna As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboOperator5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboOperator2 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents chkPodminka As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cboPodminka As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboPodminkaNarustObratuObdobi As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents chkPodminkaNarustObratuObdobi As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents nmPodminkaNarustObratuObdobi_Od As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents cboOperator3 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboOperator4 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboZdrojovaCastka4 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents optKoeficientNadrizeny As System.Windows.Forms.RadioButton
+    Friend WithEvents optCastkaNadrizeny As System.Windows.Forms.RadioButton
+    Public WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cboPodminkaRoky As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents chkPodminkaOdpracovanaDoba As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents addMzdaPolozka_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _addMzdaPolozka_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _addMzdaPolozka_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _addMzdaPolozka_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _addMzdaPolozka_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents InboxControlStyler1 As Infragistics.Win.AppStyling.Runtime.InboxControlStyler
+    Public WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cboPodminkaDny As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Public WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cboPodminkaMesice As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Public WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Public WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Public WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Public WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Public WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Public WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmCastkaNadrizenyMax As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents nmCastkaNadrizenyMin As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents nmKoeficientNadrizenyMax As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents nmKoeficientNadrizenyMin As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents cboTypLimituObdobi As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents optAplikaceRocni As System.Windows.Forms.RadioButton
+    Friend WithEvents optAplikaceMesicni As System.Windows.Forms.RadioButton
+    Friend WithEvents cboAplikaceRok_1 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboAplikaceKvartal_1 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents optAplikaceKvartalni As System.Windows.Forms.RadioButton
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents cboAplikaceKvartal_4 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboAplikaceKvartal_3 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cboAplikaceKvartal_2 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Public WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Public WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkPodminkaNarustZiskuObdobi As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cboPodminkaNarustZiskuObdobi As Infragistics.Win.UltraWinEditors.UltraComboEditor
+End Class
+End Namespace

@@ -1,0 +1,372 @@
+Namespace Setting.Forms
+Partial Class SetNSG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkUseImport As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtFTPServer As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtFTPLogin As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtFTPHeslo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtFTPJmenoSouboruProImport As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents btnStorno As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnUlozit As Infragistics.Win.Misc.UltraButton
+    Private Sub InitializeComponent()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Me.chkUseImport = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.txtFTPServer = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.txtFTPLogin = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.txtFTPHeslo = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.txtFTPJmenoSouboruProImport = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.UltraLabel5 = New Infragistics.Win.Misc.UltraLabel
+        Me.UltraLabel6 = New Infragistics.Win.Misc.UltraLabel
+        Me.UltraLabel7 = New Infragistics.Win.Misc.UltraLabel
+        Me.UltraLabel8 = New Infragistics.Win.Misc.UltraLabel
+        Me.btnStorno = New Infragistics.Win.Misc.UltraButton
+        Me.btnUlozit = New Infragistics.Win.Misc.UltraButton
+        Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
+        Me.UltraButton1 = New Infragistics.Win.Misc.UltraButton
+        Me.UltraLabel4 = New Infragistics.Win.Misc.UltraLabel
+        Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
+        Me.cboSourceCodePage = New Infragistics.Win.UltraWinEditors.UltraComboEditor
+        Me.cboTargetCodePage = New Infragistics.Win.UltraWinEditors.UltraComboEditor
+        Me.chkChangeCodePage = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
+        Me.txtDestinationFile = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.chkUnzip = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.btnVyberSoubor = New Infragistics.Win.Misc.UltraButton
+        Me.UltraLabel3 = New Infragistics.Win.Misc.UltraLabel
+        Me.txtFileJmenoSouboruProImport = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.chkDownloadFromPath = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.chkDownloadFromFTP = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        CType(Me.chkUseImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtFTPServer, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtFTPLogin, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtFTPHeslo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtFTPJmenoSouboruProImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraGroupBox1.SuspendLayout()
+        CType(Me.cboSourceCodePage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboTargetCodePage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkChangeCodePage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDestinationFile, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkUnzip, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtFileJmenoSouboruProImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkDownloadFromPath, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkDownloadFromFTP, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'chkUseImport
+        '
+        Me.chkUseImport.Location = New System.Drawing.Point(13, 13)
+        Me.chkUseImport.Name = "chkUseImport"
+        Me.chkUseImport.Size = New System.Drawing.Size(335, 20)
+        Me.chkUseImport.TabIndex = 0
+        Me.chkUseImport.Tag = "<LS:4178#>"
+        Me.chkUseImport.Text = "Používat import stavu skladu firmy NSG"
+        '
+        'txtFTPServer
+        '
+        Me.txtFTPServer.Location = New System.Drawing.Point(175, 49)
+        Me.txtFTPServer.Name = "txtFTPServer"
+        Me.txtFTPServer.Size = New System.Drawing.Size(181, 21)
+        Me.txtFTPServer.TabIndex = 4
+        Me.txtFTPServer.Text = "192.168.1.1"
+        '
+        'txtFTPLogin
+        '
+        Me.txtFTPLogin.Location = New System.Drawing.Point(175, 76)
+        Me.txtFTPLogin.Name = "txtFTPLogin"
+        Me.txtFTPLogin.Size = New System.Drawing.Size(181, 21)
+        Me.txtFTPLogin.TabIndex = 5
+        '
+        'txtFTPHeslo
+        '
+        Me.txtFTPHeslo.Location = New System.Drawing.Point(175, 103)
+        Me.txtFTPHeslo.Name = "txtFTPHeslo"
+        Me.txtFTPHeslo.Size = New System.Drawing.Size(181, 21)
+        Me.txtFTPHeslo.TabIndex = 6
+        '
+        'txtFTPJmenoSouboruProImport
+        '
+        Me.txtFTPJmenoSouboruProImport.Location = New System.Drawing.Point(175, 130)
+        Me.txtFTPJmenoSouboruProImport.Name = "txtFTPJmenoSouboruProImport"
+        Me.txtFTPJmenoSouboruProImport.Size = New System.Drawing.Size(181, 21)
+        Me.txtFTPJmenoSouboruProImport.TabIndex = 7
+        '
+        'UltraLabel5
+        '
+        Me.UltraLabel5.AutoSize = True
+        Me.UltraLabel5.Location = New System.Drawing.Point(103, 56)
+        Me.UltraLabel5.Name = "UltraLabel5"
+        Me.UltraLabel5.Size = New System.Drawing.Size(68, 14)
+        Me.UltraLabel5.TabIndex = 11
+        Me.UltraLabel5.Tag = "<LS:1807#>"
+        Me.UltraLabel5.Text = "FTP Server :"
+        '
+        'UltraLabel6
+        '
+        Me.UltraLabel6.AutoSize = True
+        Me.UltraLabel6.Location = New System.Drawing.Point(41, 80)
+        Me.UltraLabel6.Name = "UltraLabel6"
+        Me.UltraLabel6.Size = New System.Drawing.Size(130, 14)
+        Me.UltraLabel6.TabIndex = 12
+        Me.UltraLabel6.Tag = "<LS:1808#>"
+        Me.UltraLabel6.Text = "FTP Přihlašovací jméno :"
+        '
+        'UltraLabel7
+        '
+        Me.UltraLabel7.AutoSize = True
+        Me.UltraLabel7.Location = New System.Drawing.Point(45, 110)
+        Me.UltraLabel7.Name = "UltraLabel7"
+        Me.UltraLabel7.Size = New System.Drawing.Size(126, 14)
+        Me.UltraLabel7.TabIndex = 13
+        Me.UltraLabel7.Tag = "<LS:1809#>"
+        Me.UltraLabel7.Text = "FTP Přihlašovací heslo :"
+        '
+        'UltraLabel8
+        '
+        Me.UltraLabel8.AutoSize = True
+        Me.UltraLabel8.Location = New System.Drawing.Point(15, 134)
+        Me.UltraLabel8.Name = "UltraLabel8"
+        Me.UltraLabel8.Size = New System.Drawing.Size(156, 14)
+        Me.UltraLabel8.TabIndex = 14
+        Me.UltraLabel8.Tag = "<LS:1810#>"
+        Me.UltraLabel8.Text = "Jméno stahovaného souboru :"
+        '
+        'btnStorno
+        '
+        Me.btnStorno.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance4.Image = My.Resources.Resources.Delete
+        Me.btnStorno.Appearance = Appearance4
+        Me.btnStorno.Location = New System.Drawing.Point(475, 490)
+        Me.btnStorno.Name = "btnStorno"
+        Me.btnStorno.Size = New System.Drawing.Size(75, 23)
+        Me.btnStorno.TabIndex = 15
+        Me.btnStorno.Tag = "<LS:1815#>"
+        Me.btnStorno.Text = "Storno"
+        '
+        'btnUlozit
+        '
+        Me.btnUlozit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance2.Image = My.Resources.Resources.Save
+        Me.btnUlozit.Appearance = Appearance2
+        Me.btnUlozit.Location = New System.Drawing.Point(394, 490)
+        Me.btnUlozit.Name = "btnUlozit"
+        Me.btnUlozit.Size = New System.Drawing.Size(75, 23)
+        Me.btnUlozit.TabIndex = 16
+        Me.btnUlozit.Tag = "<LS:1814#>"
+        Me.btnUlozit.Text = "Uložit"
+        '
+        'UltraGroupBox1
+        '
+        Me.UltraGroupBox1.Controls.Add(Me.UltraButton1)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel4)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel2)
+        Me.UltraGroupBox1.Controls.Add(Me.cboSourceCodePage)
+        Me.UltraGroupBox1.Controls.Add(Me.cboTargetCodePage)
+        Me.UltraGroupBox1.Controls.Add(Me.chkChangeCodePage)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel1)
+        Me.UltraGroupBox1.Controls.Add(Me.txtDestinationFile)
+        Me.UltraGroupBox1.Controls.Add(Me.chkUnzip)
+        Me.UltraGroupBox1.Controls.Add(Me.btnVyberSoubor)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel3)
+        Me.UltraGroupBox1.Controls.Add(Me.txtFileJmenoSouboruProImport)
+        Me.UltraGroupBox1.Controls.Add(Me.chkDownloadFromPath)
+        Me.UltraGroupBox1.Controls.Add(Me.chkDownloadFromFTP)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel5)
+        Me.UltraGroupBox1.Controls.Add(Me.txtFTPServer)
+        Me.UltraGroupBox1.Controls.Add(Me.txtFTPLogin)
+        Me.UltraGroupBox1.Controls.Add(Me.txtFTPHeslo)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel8)
+        Me.UltraGroupBox1.Controls.Add(Me.txtFTPJmenoSouboruProImport)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel7)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel6)
+        Me.UltraGroupBox1.Location = New System.Drawing.Point(12, 39)
+        Me.UltraGroupBox1.Name = "UltraGroupBox1"
+        Me.UltraGroupBox1.Size = New System.Drawing.Size(537, 433)
+        Me.UltraGroupBox1.TabIndex = 19
+        Me.UltraGroupBox1.Tag = "<LS:1805#>"
+        Me.UltraGroupBox1.Text = "Data"
+        '
+        'UltraButton1
+        '
+        Appearance5.Image = My.Resources.Resources.Find_16
+        Me.UltraButton1.Appearance = Appearance5
+        Me.UltraButton1.Location = New System.Drawing.Point(456, 291)
+        Me.UltraButton1.Name = "UltraButton1"
+        Me.UltraButton1.Size = New System.Drawing.Size(75, 23)
+        Me.UltraButton1.TabIndex = 43
+        Me.UltraButton1.Tag = "<LS:1813#>"
+        Me.UltraButton1.Text = "Vyber"
+        '
+        'UltraLabel4
+        '
+        Me.UltraLabel4.AutoSize = True
+        Me.UltraLabel4.Location = New System.Drawing.Point(81, 391)
+        Me.UltraLabel4.Name = "UltraLabel4"
+        Me.UltraLabel4.Size = New System.Drawing.Size(90, 14)
+        Me.UltraLabel4.TabIndex = 42
+        Me.UltraLabel4.Tag = ""
+        Me.UltraLabel4.Text = "Cílové kodování :"
+        '
+        'UltraLabel2
+        '
+        Me.UltraLabel2.AutoSize = True
+        Me.UltraLabel2.Location = New System.Drawing.Point(68, 364)
+        Me.UltraLabel2.Name = "UltraLabel2"
+        Me.UltraLabel2.Size = New System.Drawing.Size(103, 14)
+        Me.UltraLabel2.TabIndex = 41
+        Me.UltraLabel2.Tag = ""
+        Me.UltraLabel2.Text = "Zdrojové kodování :"
+        '
+        'cboSourceCodePage
+        '
+        Me.cboSourceCodePage.DropDownStyle = Infragistics.Win.DropDownStyle.DropDown
+        Me.cboSourceCodePage.Location = New System.Drawing.Point(175, 360)
+        Me.cboSourceCodePage.Name = "cboSourceCodePage"
+        Me.cboSourceCodePage.Size = New System.Drawing.Size(343, 21)
+        Me.cboSourceCodePage.TabIndex = 40
+        '
+        'cboTargetCodePage
+        '
+        Me.cboTargetCodePage.DropDownStyle = Infragistics.Win.DropDownStyle.DropDown
+        Me.cboTargetCodePage.Location = New System.Drawing.Point(175, 387)
+        Me.cboTargetCodePage.Name = "cboTargetCodePage"
+        Me.cboTargetCodePage.Size = New System.Drawing.Size(343, 21)
+        Me.cboTargetCodePage.TabIndex = 39
+        '
+        'chkChangeCodePage
+        '
+        Me.chkChangeCodePage.Location = New System.Drawing.Point(13, 333)
+        Me.chkChangeCodePage.Name = "chkChangeCodePage"
+        Me.chkChangeCodePage.Size = New System.Drawing.Size(223, 20)
+        Me.chkChangeCodePage.TabIndex = 38
+        Me.chkChangeCodePage.Tag = ""
+        Me.chkChangeCodePage.Text = "Provést konverzi kodování souboru na :"
+        '
+        'UltraLabel1
+        '
+        Me.UltraLabel1.AutoSize = True
+        Me.UltraLabel1.Location = New System.Drawing.Point(36, 300)
+        Me.UltraLabel1.Name = "UltraLabel1"
+        Me.UltraLabel1.Size = New System.Drawing.Size(135, 14)
+        Me.UltraLabel1.TabIndex = 37
+        Me.UltraLabel1.Tag = ""
+        Me.UltraLabel1.Text = "Název souboru v archívu :"
+        '
+        'txtDestinationFile
+        '
+        Me.txtDestinationFile.Location = New System.Drawing.Point(175, 296)
+        Me.txtDestinationFile.Name = "txtDestinationFile"
+        Me.txtDestinationFile.Size = New System.Drawing.Size(262, 21)
+        Me.txtDestinationFile.TabIndex = 36
+        '
+        'chkUnzip
+        '
+        Me.chkUnzip.Location = New System.Drawing.Point(15, 261)
+        Me.chkUnzip.Name = "chkUnzip"
+        Me.chkUnzip.Size = New System.Drawing.Size(239, 20)
+        Me.chkUnzip.TabIndex = 35
+        Me.chkUnzip.Tag = ""
+        Me.chkUnzip.Text = "Stahovaný soubor je v kompresi ZIP "
+        '
+        'btnVyberSoubor
+        '
+        Appearance6.Image = My.Resources.Resources.Find_16
+        Me.btnVyberSoubor.Appearance = Appearance6
+        Me.btnVyberSoubor.Location = New System.Drawing.Point(443, 223)
+        Me.btnVyberSoubor.Name = "btnVyberSoubor"
+        Me.btnVyberSoubor.Size = New System.Drawing.Size(75, 23)
+        Me.btnVyberSoubor.TabIndex = 34
+        Me.btnVyberSoubor.Tag = "<LS:1813#>"
+        Me.btnVyberSoubor.Text = "Vyber"
+        '
+        'UltraLabel3
+        '
+        Me.UltraLabel3.AutoSize = True
+        Me.UltraLabel3.Location = New System.Drawing.Point(75, 227)
+        Me.UltraLabel3.Name = "UltraLabel3"
+        Me.UltraLabel3.Size = New System.Drawing.Size(96, 14)
+        Me.UltraLabel3.TabIndex = 33
+        Me.UltraLabel3.Tag = "<LS:1812#>"
+        Me.UltraLabel3.Text = "Soubor k importu :"
+        '
+        'txtFileJmenoSouboruProImport
+        '
+        Me.txtFileJmenoSouboruProImport.Location = New System.Drawing.Point(175, 223)
+        Me.txtFileJmenoSouboruProImport.Name = "txtFileJmenoSouboruProImport"
+        Me.txtFileJmenoSouboruProImport.Size = New System.Drawing.Size(262, 21)
+        Me.txtFileJmenoSouboruProImport.TabIndex = 32
+        Me.txtFileJmenoSouboruProImport.Text = "192.168.1.1"
+        '
+        'chkDownloadFromPath
+        '
+        Me.chkDownloadFromPath.Location = New System.Drawing.Point(15, 188)
+        Me.chkDownloadFromPath.Name = "chkDownloadFromPath"
+        Me.chkDownloadFromPath.Size = New System.Drawing.Size(239, 20)
+        Me.chkDownloadFromPath.TabIndex = 21
+        Me.chkDownloadFromPath.Tag = "<LS:1811#>"
+        Me.chkDownloadFromPath.Text = "Stahovat datový soubor z místního disku"
+        '
+        'chkDownloadFromFTP
+        '
+        Me.chkDownloadFromFTP.Location = New System.Drawing.Point(15, 19)
+        Me.chkDownloadFromFTP.Name = "chkDownloadFromFTP"
+        Me.chkDownloadFromFTP.Size = New System.Drawing.Size(214, 20)
+        Me.chkDownloadFromFTP.TabIndex = 20
+        Me.chkDownloadFromFTP.Tag = "<LS:1806#>"
+        Me.chkDownloadFromFTP.Text = "Stahovat datový soubor přes FTP"
+        '
+        'SetNSG
+        '
+        Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.ClientSize = New System.Drawing.Size(562, 525)
+        Me.Controls.Add(Me.UltraGroupBox1)
+        Me.Controls.Add(Me.btnUlozit)
+        Me.Controls.Add(Me.btnStorno)
+        Me.Controls.Add(Me.chkUseImport)
+        Me.Name = "SetNSG"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Dodavatel NSG"
+        CType(Me.chkUseImport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtFTPServer, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtFTPLogin, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtFTPHeslo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtFTPJmenoSouboruProImport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraGroupBox1.ResumeLayout(False)
+        Me.UltraGroupBox1.PerformLayout()
+        CType(Me.cboSourceCodePage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboTargetCodePage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkChangeCodePage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDestinationFile, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkUnzip, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtFileJmenoSouboruProImport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkDownloadFromPath, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkDownloadFromFTP, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents chkDownloadFromPath As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkDownloadFromFTP As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents btnVyberSoubor As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtFileJmenoSouboruProImport As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtDestinationFile As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkUnzip As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cboTargetCodePage As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents chkChangeCodePage As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cboSourceCodePage As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraButton1 As Infragistics.Win.Misc.UltraButton
+End Class
+End Namespace

@@ -1,0 +1,58 @@
+Public Class ctlProcessManagerRemote
+    Inherits System.Windows.Forms.UserControl
+
+    Sub New()
+        pmanager = NETCore.ThreadProcessing.ProcessManagerHolder.ActiveProcessManager
+        InitializeComponent()
+        ' Add jakékoli inicializace nacházející se po volání InitializeComponent().
+
+    End Sub
+#Region "PROCESS MANAGER"
+    Private WithEvents pmanager As NETCore.ThreadProcessing.ProcessManager
+#End Region
+
+#Region "CONTROLS"
+    ''' <summary>
+    ''' This only asks for a refresh; the rows are built in OnRemoteProcessStateChange.
+    ''' </summary>
+    Sub InitProcessManager()
+        Try
+            pmanager.RefreshRemoteProcesses()
+        Catch
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The whole list is rebuilt on every state change instead of updating existing rows.
+    ''' </summary>
+    Private Sub pmanager_OnRemoteProcessStateChange() Handles pmanager.OnRemoteProcessStateChange
+        Try
+            Me.SuspendLayout()
+            For Each c As Control In Me.Controls.Cast(Of Control)().ToArray()
+                Me.Controls.Remove(c)
+                c.Dispose()
+                c = Nothing
+            Next
+            Me.Controls.Clear()
+            ' RemoteProcess is indexed from 1, and the GUID check shows each GUID only once.
+            For i = 1 To pmanager.CountRemote
+                If Not Me.Controls.ContainsKey(pmanager.RemoteProcess(i).ProcessGUID) Then
+                    Dim gr As New ctlRemoteProcess(pmanager.RemoteProcess(i))
+                    gr.Name = pmanager.RemoteProcess(i).ProcessGUID
+                    Me.Controls.Add(gr)
+                    gr.Dock = DockStyle.Top
+                    gr.SendToBack()
+
+                End If
+            Next
+
+
+            Me.ResumeLayout(True)
+        Catch
+
+        End Try
+    End Sub
+
+#End Region
+End Class

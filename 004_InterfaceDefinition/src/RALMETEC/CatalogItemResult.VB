@@ -1,0 +1,7 @@
+Namespace RALMETEC
+
+    <Serializable()> Public Class CatalogItemResult
+
+    End Class
+
+End Namespace

@@ -1,0 +1,6 @@
+''' <summary>
+''' Dispose and components are declared in the designer half.
+''' </summary>
+Public Class ProjectDashboardControl
+
+End Class
