@@ -304,9 +304,7 @@ ItemOK_BRAND:       End If
 
                 'Filtrovaci kriterium podle priznaku, ze polozka je skladem
                 If FilterOnStockOnly = True Then
-                    ' InStock is used here instead of the five-store threshold in the other
-                    ' overload.
-                    If Not x.CatalogItem.StavySkladu.InStock Then
+                    If Not x.CatalogItem.StavySkladu.IsOnStock(True) Then
                         If iList.Contains(x.ID) Then iList.Remove(x.ID)
                     End If
                 End If
@@ -328,7 +326,7 @@ ItemOK_BRAND:       End If
                 Else
                     ' An item marked HideWhenOutOfStock is removed only if neither own stock nor
                     ' DorvoniaStockState shows stock and it has no partlist groups.
-                    StockOK = x.CatalogItem.StavySkladu.InStock Or x.TecDocItem.DorvoniaStockState > 0
+                    StockOK = x.CatalogItem.StavySkladu.IsOnStock(True) Or x.TecDocItem.DorvoniaStockState > 0
                     If Not StockOK And x.TecDocItem.PartlistGroups.Count = 0 Then
                         iList.Remove(x.ID)
                     End If

@@ -1,0 +1,41 @@
+Imports System.IO
+Imports InterfaceDefinition
+Imports Xunit
+
+Public Class InterfaceDefinitionTests
+    Private Const FixedIV As String = "000102030405060708090A0B0C0D0E0F"
+    Private Const FixedKey As String = "000102030405060708090A0B0C0D0E0F101112131415161718191A1B1C1D1E1F"
+
+    <Fact>
+    Public Sub EncryptedSettingDecryptsBackToTheXml()
+        Dim file = Path.GetTempFileName()
+        CryptoGraphy.EncryptXMLSetting("<Ixleza7><LoginScript ScriptName=""Test"" Data_Server=""127.0.0.1"" /></Ixleza7>", file, FixedKey, FixedIV)
+        Assert.DoesNotContain("LoginScript", System.Text.Encoding.UTF8.GetString(System.IO.File.ReadAllBytes(file)))
+        Dim doc As New Xml.XmlDocument()
+        doc.LoadXml(CryptoGraphy.DecryptXMLSetting(file))
+        Assert.Equal("127.0.0.1", doc.SelectSingleNode("/Ixleza7/LoginScript").Attributes("Data_Server").Value)
+    End Sub
+
+    <Fact>
+    Public Sub FileWrittenWithAnotherKeyDoesNotDecrypt()
+        Dim file = Path.GetTempFileName()
+        CryptoGraphy.EncryptXMLSetting("<a b=""1"" />", file, "FFEEDDCCBBAA99887766554433221100FFEEDDCCBBAA99887766554433221100", FixedIV)
+        Assert.Equal("", CryptoGraphy.DecryptXMLSetting(file))
+    End Sub
+
+    <Fact>
+    Public Sub Web2ConfigurationSaveThenLoadKeepsValues()
+        Dim file = Path.GetTempFileName()
+        Dim cfg = WEB2Configuration.GetDefaultConfiguration
+        cfg.ConnectionString = "Data Source=127.0.0.1;Initial Catalog=WEB"
+        cfg.TecDocLang = "cz"
+        cfg.TecDocCountryPL = True
+        cfg.DistributedPartnerID = 42
+        Web2ConfigurationLoader.Save(cfg, file, FixedKey, FixedIV)
+        Dim back = Web2ConfigurationLoader.Load(file)
+        Assert.Equal("Data Source=127.0.0.1;Initial Catalog=WEB", back.ConnectionString)
+        Assert.Equal("cz", back.TecDocLang)
+        Assert.True(back.TecDocCountryPL)
+        Assert.Equal(42, back.DistributedPartnerID)
+    End Sub
+End Class
