@@ -19,7 +19,7 @@ start_servers() {
   local dir=$1 sqlport=$2 pwsport=$3
   mkdir -p "$dir/sql" "$dir/pws"
   local inits=()
-  for f in db/schema.sql db/seed.sql db/parts/*.sql; do [ -f "$f" ] && inits+=(--init "$f"); done
+  for f in db/schema.sql db/parts/*.sql db/seed.sql; do [ -f "$f" ] && inits+=(--init "$f"); done
   dotnet "$(target_path stubs/SqlServer/SqlServer.vbproj)" --port "$sqlport" --data "$dir/sql" "${inits[@]}" >"$dir/sql.log" 2>&1 &
   SERVER_PIDS+=($!)
   wait_for_line "$dir/sql.log" "ready on" $! || return 1

@@ -83,18 +83,18 @@ Public Class DBConnector
             ' that carries every attribute read below.
             oXMLDoc.LoadXml(CryptoGraphy.DecryptXMLSetting(cScriptFile))
             With GetConnectFile
-                .FileName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("ScriptName").Value
-                .DBServerName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Data_Server").Value
-                .DBDatabaseName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Data_Database").Value
-                .DBUserName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Data_Login").Value
-                .DBUserPwd = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Data_Password").Value
+                .FileName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("ScriptName").Value
+                .DBServerName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Data_Server").Value
+                .DBDatabaseName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Data_Database").Value
+                .DBUserName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Data_Login").Value
+                .DBUserPwd = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Data_Password").Value
                 ' CInt throws on a non-numeric timeout, which ends the reading here.
-                .DBConTimeout = CInt(oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Data_TimeOut").Value)
-                .DBFilesServerName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Files_Server").Value
-                .DBFilesDatabaseName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Files_Database").Value
-                .DBFilesUserName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Files_Login").Value
-                .DBFilesUserPwd = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Files_Password").Value
-                .DBFilesConTimeout = CInt(oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes.Item("Files_TimeOut").Value)
+                .DBConTimeout = CInt(oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Data_TimeOut").Value)
+                .DBFilesServerName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Files_Server").Value
+                .DBFilesDatabaseName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Files_Database").Value
+                .DBFilesUserName = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Files_Login").Value
+                .DBFilesUserPwd = oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Files_Password").Value
+                .DBFilesConTimeout = CInt(oXMLDoc.SelectSingleNode("Ixleza7").SelectSingleNode("LoginScript").Attributes("Files_TimeOut").Value)
             End With
         Catch
             ' Failures are shown and not rethrown. Fields read before the failing attribute stay

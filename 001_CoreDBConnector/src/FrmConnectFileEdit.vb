@@ -73,7 +73,7 @@ Public Class FrmConnectFileEdit
         ' BtnOK has no DialogResult in the designer, so it must be set before Close for
         ' FormClosing to see OK.
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        ' Setting DialogResult closes the modal dialog through FormClosing (no Close: under Mono it would close again, past a cancelled check).
     End Sub
 
     Private Sub BtnStorno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
@@ -92,7 +92,7 @@ Public Class FrmConnectFileEdit
 
         ' This must undo EncryptXMLSetting, and the element and attribute names must match the
         ' ones Ulozit writes.
-        stXMLString = Core.DBConnector.CryptoGraphy.DecryptXMLSetting(file)
+        stXMLString = InterfaceDefinition.CryptoGraphy.DecryptXMLSetting(file)
         doc.LoadXml(stXMLString)
 
         ' Every attribute read here must exist in the file. A missing one makes .Value fail, and
@@ -214,7 +214,7 @@ Public Class FrmConnectFileEdit
         End Select
 
         stXMLString = xmlDoc.InnerXml
-        Core.DBConnector.CryptoGraphy.EncryptXMLSetting(stXMLString, file)
+        InterfaceDefinition.CryptoGraphy.EncryptXMLSetting(stXMLString, file)
 
         Exit Sub
 ErrorHandler:

@@ -136,6 +136,9 @@ Terminator:
                 Case 26
                     CZList = {"Výběr spojení k databázi informačního systému IxleZa. Prosím zvolte soubor s informacemi o připojení...", "Wybór połączenia z bazą danych systemu Ixleza. Proszę wybrać plik z informacjami o połączeniu...", "", "", "", "", "", ""}
                     Return CZList(TranslatorDefaults.LangID)
+                Case 27
+                    CZList = {"Opravdu smazat vybraný přihlašovací skript?", "Czy na pewno usunąć wybrany skrypt logowania?", "", "", "", "", "", ""}
+                    Return CZList(TranslatorDefaults.LangID)
 '----------------------PERSONBASE------------------
                 Case 50 'nový
                     CZList = {"Nový", "Nowy", "", "", "", "", "", ""}

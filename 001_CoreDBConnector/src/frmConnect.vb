@@ -200,7 +200,7 @@ Friend Class frmConnect
     '-------------------------------------------'
     Private Sub BtnOK_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = DialogResult.OK
-        Me.Close()
+        ' Setting DialogResult closes the modal dialog through FormClosing (no Close: under Mono it would close again, past a cancelled check).
     End Sub
     '-------------------------------------------'
     ' ---------------------- Event - Click  ButtonCancel
@@ -252,7 +252,7 @@ Friend Class frmConnect
         ' therefore leaves the dialog shown instead of closing it.
         If ChkAutoConnect.Checked Then
             Me.DialogResult = DialogResult.OK
-            Me.Close()
+            ' Setting DialogResult closes the modal dialog through FormClosing (no Close: under Mono it would close again, past a cancelled check).
         End If
     End Sub
 

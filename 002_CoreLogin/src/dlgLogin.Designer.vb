@@ -46,7 +46,7 @@ Partial Class dlgLogin
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
         Me.InboxControlStyler1 = New Infragistics.Win.AppStyling.Runtime.InboxControlStyler(Me.components)
-        Me.AxCaption1 = New Core.Login.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.UltraFormManager1 = New Infragistics.Win.UltraWinForm.UltraFormManager(Me.components)
         Me.dlgLogin_Fill_Panel = New Infragistics.Win.Misc.UltraPanel
         Me._dlgLogin_UltraFormManager_Dock_Area_Left = New Infragistics.Win.UltraWinForm.UltraFormDockArea
@@ -374,7 +374,7 @@ Partial Class dlgLogin
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents CboRozhrani As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents LblPrihlaseniKartou As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents AxCaption1 As Core.Login.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents InboxControlStyler1 As Infragistics.Win.AppStyling.Runtime.InboxControlStyler

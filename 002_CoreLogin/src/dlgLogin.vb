@@ -53,7 +53,7 @@ Public Class dlgLogin
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        ' Setting DialogResult closes the modal dialog through FormClosing (no Close: under Mono it would close again, past a cancelled check).
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click

@@ -68,6 +68,14 @@ Public Module CryptoGraphy
         oFileStream.Close()
     End Sub
 
+    ''' <summary>
+    ''' Two-argument form used by 001's connection-file editor: encrypts with the fixed key and IV
+    ''' that DecryptXMLSetting uses, so the file decrypts with what wrote it.
+    ''' </summary>
+    Public Sub EncryptXMLSetting(ByVal xmldata As String, ByVal file As String)
+        EncryptXMLSetting(xmldata, file, "000102030405060708090A0B0C0D0E0F101112131415161718191A1B1C1D1E1F", "000102030405060708090A0B0C0D0E0F")
+    End Sub
+
     Public Function DecryptXMLSetting(ByVal File As String) As String
         Try
             Dim crypt As New Chilkat.Crypt2

@@ -1,0 +1,1632 @@
+' Stand-in for Infragistics.Win.UltraWinGrid.UltraGrid (and UltraCombo / UltraDropDown): a
+' DataGridView that binds to DataSource/DataMember (DataTable, DataSet + member, DataView, lists),
+' shows band 0's rows with the layout's column settings, and raises the Infragistics events
+' (InitializeLayout, InitializeRow, AfterSelectChange, DoubleClickRow, ClickCellButton, ...).
+Imports System.Drawing
+
+Namespace Infragistics.Win.UltraWinGrid
+
+#Region "Event arguments"
+    Public Class InitializeLayoutEventArgs
+        Inherits EventArgs
+        Private ReadOnly mLayout As UltraGridLayout
+        Public Sub New(ByVal layout As UltraGridLayout)
+            mLayout = layout
+        End Sub
+        Public ReadOnly Property Layout As UltraGridLayout
+            Get
+                Return mLayout
+            End Get
+        End Property
+    End Class
+
+    Public Class InitializeRowEventArgs
+        Inherits EventArgs
+        Private ReadOnly mRow As UltraGridRow
+        Private ReadOnly mReInitialize As Boolean
+        Public Sub New(ByVal row As UltraGridRow, ByVal reInitialize As Boolean)
+            mRow = row
+            mReInitialize = reInitialize
+        End Sub
+        Public ReadOnly Property Row As UltraGridRow
+            Get
+                Return mRow
+            End Get
+        End Property
+        Public ReadOnly Property ReInitialize As Boolean
+            Get
+                Return mReInitialize
+            End Get
+        End Property
+    End Class
+
+    Public Class InitializeGroupByRowEventArgs
+        Inherits EventArgs
+        Public Property Row As UltraGridGroupByRow
+        Public Property ReInitialize As Boolean
+    End Class
+
+    ''' <summary>A group-by row (the grid stand-in sorts instead of grouping; none are created).</summary>
+    Public Class UltraGridGroupByRow
+        Inherits UltraGridRow
+        Friend Sub New(ByVal grid As UltraGrid, ByVal band As UltraGridBand)
+            MyBase.New(grid, band, Nothing, -1, Nothing)
+        End Sub
+        Public Property Value As Object
+        Public Property Column As UltraGridColumn
+    End Class
+
+    Public Class AfterSelectChangeEventArgs
+        Inherits EventArgs
+        Private ReadOnly mType As Type
+        Public Sub New(ByVal type As Type)
+            mType = type
+        End Sub
+        Public ReadOnly Property Type As Type
+            Get
+                Return mType
+            End Get
+        End Property
+    End Class
+
+    Public Class BeforeSelectChangeEventArgs
+        Inherits CancelEventArgs
+        Public Property Type As Type
+        Public Property NewSelections As Selected
+    End Class
+
+    Public Class RowEventArgs
+        Inherits EventArgs
+        Private ReadOnly mRow As UltraGridRow
+        Public Sub New(ByVal row As UltraGridRow)
+            mRow = row
+        End Sub
+        Public ReadOnly Property Row As UltraGridRow
+            Get
+                Return mRow
+            End Get
+        End Property
+    End Class
+
+    Public Class CancelableRowEventArgs
+        Inherits CancelEventArgs
+        Private ReadOnly mRow As UltraGridRow
+        Public Sub New(ByVal row As UltraGridRow)
+            mRow = row
+        End Sub
+        Public ReadOnly Property Row As UltraGridRow
+            Get
+                Return mRow
+            End Get
+        End Property
+    End Class
+
+    Public Class DoubleClickRowEventArgs
+        Inherits EventArgs
+        Private ReadOnly mRow As UltraGridRow
+        Private ReadOnly mRowArea As Object
+        Public Sub New(ByVal row As UltraGridRow, ByVal rowArea As Object)
+            mRow = row
+            mRowArea = rowArea
+        End Sub
+        Public ReadOnly Property Row As UltraGridRow
+            Get
+                Return mRow
+            End Get
+        End Property
+        Public ReadOnly Property RowArea As Object
+            Get
+                Return mRowArea
+            End Get
+        End Property
+    End Class
+
+    Public Class CellEventArgs
+        Inherits EventArgs
+        Private ReadOnly mCell As UltraGridCell
+        Public Sub New(ByVal cell As UltraGridCell)
+            mCell = cell
+        End Sub
+        Public ReadOnly Property Cell As UltraGridCell
+            Get
+                Return mCell
+            End Get
+        End Property
+    End Class
+
+    Public Class ClickCellEventArgs
+        Inherits CellEventArgs
+        Public Sub New(ByVal cell As UltraGridCell)
+            MyBase.New(cell)
+        End Sub
+    End Class
+
+    Public Class DoubleClickCellEventArgs
+        Inherits CellEventArgs
+        Public Sub New(ByVal cell As UltraGridCell)
+            MyBase.New(cell)
+        End Sub
+    End Class
+
+    Public Class CancelableCellEventArgs
+        Inherits CancelEventArgs
+        Private ReadOnly mCell As UltraGridCell
+        Public Sub New(ByVal cell As UltraGridCell)
+            mCell = cell
+        End Sub
+        Public ReadOnly Property Cell As UltraGridCell
+            Get
+                Return mCell
+            End Get
+        End Property
+    End Class
+
+    Public Class BeforeCellUpdateEventArgs
+        Inherits CancelEventArgs
+        Private ReadOnly mCell As UltraGridCell
+        Private ReadOnly mNewValue As Object
+        Public Sub New(ByVal cell As UltraGridCell, ByVal newValue As Object)
+            mCell = cell
+            mNewValue = newValue
+        End Sub
+        Public ReadOnly Property Cell As UltraGridCell
+            Get
+                Return mCell
+            End Get
+        End Property
+        Public ReadOnly Property NewValue As Object
+            Get
+                Return mNewValue
+            End Get
+        End Property
+    End Class
+
+    Public Class BeforeRowsDeletedEventArgs
+        Inherits CancelEventArgs
+        Private ReadOnly mRows As UltraGridRow()
+        Public Sub New(ByVal rows As UltraGridRow(), ByVal displayPromptMsg As Boolean)
+            mRows = rows
+            Me.DisplayPromptMsg = displayPromptMsg
+        End Sub
+        Public ReadOnly Property Rows As UltraGridRow()
+            Get
+                Return mRows
+            End Get
+        End Property
+        Public Property DisplayPromptMsg As Boolean
+    End Class
+
+    Public Class AfterRowFilterChangedEventArgs
+        Inherits EventArgs
+        Public Property Column As UltraGridColumn
+        Public Property NewColumnFilter As ColumnFilter
+    End Class
+
+    Public Class FilterRowEventArgs
+        Inherits EventArgs
+        Private ReadOnly mRow As UltraGridRow
+        Public Sub New(ByVal row As UltraGridRow, ByVal rowFilteredOut As Boolean)
+            mRow = row
+            Me.RowFilteredOut = rowFilteredOut
+        End Sub
+        Public ReadOnly Property Row As UltraGridRow
+            Get
+                Return mRow
+            End Get
+        End Property
+        Public Property RowFilteredOut As Boolean
+    End Class
+
+    Public Class BandEventArgs
+        Inherits EventArgs
+        Public Property Band As UltraGridBand
+    End Class
+
+    Public Class ErrorEventArgs
+        Inherits EventArgs
+        Public Property ErrorText As String = ""
+        Public Property Cancel As Boolean
+        Public Property Exception As Exception
+    End Class
+
+    Public Delegate Sub InitializeLayoutEventHandler(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs)
+    Public Delegate Sub InitializeRowEventHandler(ByVal sender As Object, ByVal e As InitializeRowEventArgs)
+    Public Delegate Sub AfterSelectChangeEventHandler(ByVal sender As Object, ByVal e As AfterSelectChangeEventArgs)
+#End Region
+
+    ''' <summary>
+    ''' The grid. Band 0 of the bound data is shown by the DataGridView underneath; the layout's
+    ''' columns map onto the DataGridView's columns by key.
+    ''' </summary>
+    Public Class UltraGrid
+        Inherits DataGridView
+        Implements ISupportInitialize
+
+        Private ReadOnly mLayout As UltraGridLayout
+        Private ReadOnly mSelected As Selected
+        Private ReadOnly mScrollRegion As RowScrollRegion
+        Private ReadOnly mMainElement As UltraGridUIElement
+        Private mDataSource As Object
+        Private mDataMember As String = ""
+        Private mRows As RowsCollection
+        Private mList As IList
+        Private mBindingList As IBindingList
+        Private mSource As BindingSource
+        Private mDirty As Boolean
+        Private mSyncPosted As Boolean
+        Private mFiltersDirty As Boolean
+        Private mUpdateDepth As Integer
+        Private mInInitRow As Integer
+        Private mBinding As Boolean
+        Private mLastActiveRow As UltraGridRow
+        Private mApplyingOrder As Boolean
+        Private mMerging As Boolean
+        Private mOldBands As Dictionary(Of String, UltraGridBand)
+        Private mInitializing As Boolean
+        Private mBindAtEndInit As Boolean
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mInitializing = True
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            mInitializing = False
+            If mBindAtEndInit Then
+                mBindAtEndInit = False
+                SetDataBinding(mDataSource, mDataMember)
+            End If
+        End Sub
+
+        Friend ReadOnly Property Initializing As Boolean
+            Get
+                Return mInitializing
+            End Get
+        End Property
+        Private Shared ReadOnly IsMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
+        Public Event InitializeLayout As InitializeLayoutEventHandler
+        Public Event InitializeRow As InitializeRowEventHandler
+        Public Event InitializeGroupByRow(ByVal sender As Object, ByVal e As InitializeGroupByRowEventArgs)
+        Public Event AfterSelectChange As AfterSelectChangeEventHandler
+        Public Event BeforeSelectChange(ByVal sender As Object, ByVal e As BeforeSelectChangeEventArgs)
+        Public Event DoubleClickRow(ByVal sender As Object, ByVal e As DoubleClickRowEventArgs)
+        Public Event DoubleClickCell(ByVal sender As Object, ByVal e As DoubleClickCellEventArgs)
+        Public Event ClickCell(ByVal sender As Object, ByVal e As ClickCellEventArgs)
+        Public Event ClickCellButton(ByVal sender As Object, ByVal e As CellEventArgs)
+        Public Event CellChange(ByVal sender As Object, ByVal e As CellEventArgs)
+        Public Event CellListSelect(ByVal sender As Object, ByVal e As CellEventArgs)
+        Public Event BeforeCellUpdate(ByVal sender As Object, ByVal e As BeforeCellUpdateEventArgs)
+        Public Event AfterCellUpdate(ByVal sender As Object, ByVal e As CellEventArgs)
+        Public Event BeforeCellActivate(ByVal sender As Object, ByVal e As CancelableCellEventArgs)
+        Public Event AfterCellActivate(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event BeforeRowActivate(ByVal sender As Object, ByVal e As RowEventArgs)
+        Public Event AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event BeforeRowUpdate(ByVal sender As Object, ByVal e As CancelableRowEventArgs)
+        Public Event AfterRowUpdate(ByVal sender As Object, ByVal e As RowEventArgs)
+        Public Event AfterRowInsert(ByVal sender As Object, ByVal e As RowEventArgs)
+        Public Event BeforeRowsDeleted(ByVal sender As Object, ByVal e As BeforeRowsDeletedEventArgs)
+        Public Event AfterRowsDeleted(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event BeforeEnterEditMode(ByVal sender As Object, ByVal e As CancelEventArgs)
+        Public Event AfterEnterEditMode(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event BeforeExitEditMode(ByVal sender As Object, ByVal e As CancelEventArgs)
+        Public Event AfterExitEditMode(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event AfterSortChange(ByVal sender As Object, ByVal e As BandEventArgs)
+        Public Event AfterRowFilterChanged(ByVal sender As Object, ByVal e As AfterRowFilterChangedEventArgs)
+        Public Event FilterRow(ByVal sender As Object, ByVal e As FilterRowEventArgs)
+        Public Event [Error](ByVal sender As Object, ByVal e As ErrorEventArgs)
+        Public Event AfterRowExpanded(ByVal sender As Object, ByVal e As RowEventArgs)
+        Public Event AfterRowCollapsed(ByVal sender As Object, ByVal e As RowEventArgs)
+        Public Event BeforeRowExpanded(ByVal sender As Object, ByVal e As CancelableRowEventArgs)
+        Public Event BeforeRowCollapsed(ByVal sender As Object, ByVal e As CancelableRowEventArgs)
+
+        Public Sub New()
+            mLayout = New UltraGridLayout(Me)
+            mSelected = New Selected(Me)
+            mScrollRegion = New RowScrollRegion(Me)
+            mMainElement = New UltraGridUIElement(Me)
+            AutoGenerateColumns = True
+            AllowUserToAddRows = False
+            AllowUserToDeleteRows = False
+            AllowUserToResizeRows = False
+            RowHeadersVisible = False
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            MultiSelect = True
+            BackgroundColor = SystemColors.Window
+        End Sub
+
+#Region "Properties"
+        Public ReadOnly Property DisplayLayout As UltraGridLayout
+            Get
+                Return mLayout
+            End Get
+        End Property
+
+        Public ReadOnly Property Layouts As UltraGridLayout
+            Get
+                Return mLayout
+            End Get
+        End Property
+
+        Public ReadOnly Property Selected As Selected
+            Get
+                Return mSelected
+            End Get
+        End Property
+
+        ''' <summary>The top-level rows (band 0) in the order shown.</summary>
+        Public Shadows ReadOnly Property Rows As RowsCollection
+            Get
+                If mRows Is Nothing Then
+                    Dim b As UltraGridBand = If(mLayout.Bands.Count > 0, mLayout.Bands(0), Nothing)
+                    mRows = New RowsCollection(Me, b, Nothing, Nothing)
+                End If
+                Return mRows
+            End Get
+        End Property
+
+        Friend ReadOnly Property IsBound As Boolean
+            Get
+                Return mList IsNot Nothing
+            End Get
+        End Property
+
+        Public Shadows Property DataSource As Object
+            Get
+                Return mDataSource
+            End Get
+            Set(ByVal value As Object)
+                SetDataBinding(value, mDataMember)
+            End Set
+        End Property
+
+        Public Shadows Property DataMember As String
+            Get
+                Return mDataMember
+            End Get
+            Set(ByVal value As String)
+                SetDataBinding(mDataSource, value)
+            End Set
+        End Property
+
+        Public ReadOnly Property ActiveRowScrollRegion As RowScrollRegion
+            Get
+                Return mScrollRegion
+            End Get
+        End Property
+
+        Friend ReadOnly Property MainUIElement As UltraGridUIElement
+            Get
+                Return mMainElement
+            End Get
+        End Property
+
+        ''' <summary>The row holding the current cell (Nothing when there is none).</summary>
+        Public Property ActiveRow As UltraGridRow
+            Get
+                Dim cc As DataGridViewCell = CurrentCell
+                If cc Is Nothing OrElse cc.RowIndex < 0 OrElse Not IsBound Then Return Nothing
+                If cc.RowIndex >= Rows.Count Then Return Nothing
+                Return Rows(cc.RowIndex)
+            End Get
+            Set(ByVal value As UltraGridRow)
+                If value Is Nothing Then
+                    Try
+                        CurrentCell = Nothing
+                    Catch ex As InvalidOperationException
+                    End Try
+                    Return
+                End If
+                Dim r As DataGridViewRow = value.GridRow
+                If r Is Nothing Then Return
+                Dim col As Integer = FirstVisibleColumnIndex(If(CurrentCell IsNot Nothing, CurrentCell.ColumnIndex, -1))
+                If col < 0 Then Return
+                If Not r.Visible Then Return
+                CurrentCell = r.Cells(col)
+            End Set
+        End Property
+
+        Public Property ActiveCell As UltraGridCell
+            Get
+                Dim cc As DataGridViewCell = CurrentCell
+                If cc Is Nothing Then Return Nothing
+                Return CellFromGrid(cc.RowIndex, cc.ColumnIndex)
+            End Get
+            Set(ByVal value As UltraGridCell)
+                If value Is Nothing Then
+                    CurrentCell = Nothing
+                Else
+                    value.Activate()
+                End If
+            End Set
+        End Property
+
+        Public Property UpdateMode As UpdateMode
+        Public Property StyleSetName As String = ""
+        Public Property StyleLibraryName As String = ""
+        Public Property UseAppStyling As Boolean = True
+        Public Property UseOSThemes As DefaultableBoolean
+        Public Property UseFlatMode As DefaultableBoolean
+        Public Property DrawFilter As IUIElementDrawFilter
+        Public Property CreationFilter As Object
+        Public Property TextRenderingMode As TextRenderingMode
+        Public Property SyncWithCurrencyManager As Boolean = True
+        Public Property ImageList As ImageList
+        Public Property Caption As String = ""
+        Public Property SupportThemes As Boolean = True
+        Public Property UpdateOnEnd As Boolean
+        Public Property ExitEditModeOnLeave As Boolean = True
+
+        ''' <summary>Leaving the grid ends the edit in progress unless ExitEditModeOnLeave is off.</summary>
+        Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+            If ExitEditModeOnLeave AndAlso IsCurrentCellInEditMode Then EndEdit()
+            MyBase.OnLeave(e)
+        End Sub
+
+        ''' <summary>Binds the grid again to its data source (after the data changed shape).</summary>
+        Public Sub DataBind()
+            SetDataBinding(mDataSource, mDataMember)
+        End Sub
+
+        Friend Sub FireRowExpansion(ByVal row As UltraGridRow, ByVal expanded As Boolean)
+            Dim be As New CancelableRowEventArgs(row)
+            If expanded Then RaiseEvent BeforeRowExpanded(Me, be) Else RaiseEvent BeforeRowCollapsed(Me, be)
+            If be.Cancel Then Return
+            If expanded Then RaiseEvent AfterRowExpanded(Me, New RowEventArgs(row)) Else RaiseEvent AfterRowCollapsed(Me, New RowEventArgs(row))
+        End Sub
+
+        ''' <summary>The control the grid draws into (the grid itself).</summary>
+        Protected Overridable ReadOnly Property ControlForGridDisplay As Control
+            Get
+                Return Me
+            End Get
+        End Property
+
+        Public ReadOnly Property IsUpdating As Boolean
+            Get
+                Return mUpdateDepth > 0
+            End Get
+        End Property
+#End Region
+
+#Region "Binding"
+        Public Sub SetDataBinding(ByVal dataSource As Object, ByVal dataMember As String)
+            SetDataBinding(dataSource, dataMember, False)
+        End Sub
+
+        Public Sub SetDataBinding(ByVal dataSource As Object, ByVal dataMember As String, ByVal hideNewColumns As Boolean)
+            SetDataBinding(dataSource, dataMember, hideNewColumns, False)
+        End Sub
+
+        ''' <summary>Binds the grid: builds the bands and columns from the list's properties (keeping
+        ''' the settings of columns already in the layout), raises InitializeLayout, shows the rows
+        ''' and raises InitializeRow for each.</summary>
+        Public Sub SetDataBinding(ByVal dataSource As Object, ByVal dataMember As String, ByVal hideNewColumns As Boolean, ByVal hideNewBands As Boolean)
+            If mInitializing Then
+                ' Inside the designer's BeginInit/EndInit: bound at EndInit, after the bands came in.
+                mDataSource = dataSource
+                mDataMember = If(dataMember, "")
+                mBindAtEndInit = True
+                Return
+            End If
+            If mBindingList IsNot Nothing Then RemoveHandler mBindingList.ListChanged, AddressOf List_ListChanged
+            If mSource IsNot Nothing Then
+                mSource.Dispose()
+                mSource = Nothing
+            End If
+            mDataSource = dataSource
+            mDataMember = If(dataMember, "")
+            mList = Nothing
+            mBindingList = Nothing
+            mRows = Nothing
+            mSelected.Rows.ClearLoose()
+            mBinding = True
+            Try
+                MyBase.DataSource = Nothing
+                If dataSource Is Nothing Then
+                    mLayout.Bands.Clear()
+                    Return
+                End If
+                If BindingContext Is Nothing Then BindingContext = New BindingContext()
+                ' The DataGridView sees the data through a BindingSource, so BeginUpdate can hold
+                ' back the list's changes (a refill of the bound table) until EndUpdate.
+                mSource = New BindingSource(dataSource, mDataMember)
+                mList = mSource.List
+                mBindingList = TryCast(mList, IBindingList)
+                If mUpdateDepth > 0 Then mSource.RaiseListChangedEvents = False
+                BuildBands(hideNewColumns)
+                MyBase.DataSource = mSource
+            Finally
+                mBinding = False
+            End Try
+            MergeGridColumns()
+            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(mLayout))
+            ApplyAllColumns()
+            ApplySort()
+            If mBindingList IsNot Nothing Then AddHandler mBindingList.ListChanged, AddressOf List_ListChanged
+            SyncRows()
+            ApplyFilters()
+            ApplyAutoFit()
+            ClearSelection()
+        End Sub
+
+        Private Sub BuildBands(ByVal hideNewColumns As Boolean)
+            Dim props As PropertyDescriptorCollection = Nothing
+            Dim typed As ITypedList = TryCast(mList, ITypedList)
+            If typed IsNot Nothing Then
+                props = typed.GetItemProperties(Nothing)
+            ElseIf mList IsNot Nothing Then
+                props = ListBindingHelper.GetListItemProperties(mList)
+            End If
+            Dim band0 As UltraGridBand
+            Dim key As String = mDataMember
+            Dim dv As DataView = TryCast(mList, DataView)
+            If dv IsNot Nothing AndAlso dv.Table IsNot Nothing Then key = dv.Table.TableName
+            If mLayout.Bands.Count > 0 Then
+                band0 = mLayout.Bands(0)
+                band0.SetKey(key)
+            Else
+                band0 = New UltraGridBand(key, -1)
+                mLayout.Bands.Append(band0)
+            End If
+            ' Child bands are made again from the data; one that existed (from the designer or an
+            ' earlier binding) keeps its object and settings.
+            mOldBands = New Dictionary(Of String, UltraGridBand)(StringComparer.OrdinalIgnoreCase)
+            For i As Integer = 1 To mLayout.Bands.Count - 1
+                If mLayout.Bands(i).Key IsNot Nothing Then mOldBands(mLayout.Bands(i).Key) = mLayout.Bands(i)
+            Next
+            mLayout.Bands.RemoveFrom(1)
+            FillBand(band0, props, hideNewColumns, 0)
+            mOldBands = Nothing
+        End Sub
+
+        Private Sub FillBand(ByVal band As UltraGridBand, ByVal props As PropertyDescriptorCollection, ByVal hideNewColumns As Boolean, ByVal depth As Integer)
+            Dim keep As New List(Of UltraGridColumn)
+            Dim pos As Integer = 0
+            If props IsNot Nothing Then
+                For Each pd As PropertyDescriptor In props
+                    If GetType(IList).IsAssignableFrom(pd.PropertyType) AndAlso pd.PropertyType IsNot GetType(Byte()) Then
+                        ' A child relation (DataRowView) or a list property: a child band.
+                        If depth < 4 Then
+                            Dim child As UltraGridBand = Nothing
+                            If mOldBands Is Nothing OrElse Not mOldBands.TryGetValue(pd.Name, child) Then child = New UltraGridBand(pd.Name, band.Index)
+                            child.ParentBandIndex = band.Index
+                            mLayout.Bands.Append(child)
+                            Dim childProps As PropertyDescriptorCollection = Nothing
+                            Try
+                                childProps = ListBindingHelper.GetListItemProperties(mDataSource, mDataMember & If(mDataMember = "", "", ".") & pd.Name, Nothing)
+                            Catch ex As Exception
+                                childProps = Nothing
+                            End Try
+                            FillBand(child, childProps, hideNewColumns, depth + 1)
+                        End If
+                        Continue For
+                    End If
+                    Dim c As UltraGridColumn = band.Columns.Find(pd.Name)
+                    If c Is Nothing Then
+                        c = New UltraGridColumn(pd.Name)
+                        c.Header.SetVisiblePositionSilently(band.Columns.Count)
+                        band.Columns.Insert(band.Columns.Count, c)
+                        If hideNewColumns Then c.Hidden = True
+                    End If
+                    c.Descriptor = pd
+                    c.IsUnbound = False
+                    c.Band = band
+                    keep.Add(c)
+                    pos += 1
+                Next
+            End If
+            ' Designer columns that the data does not have go; unbound columns stay.
+            For Each c As UltraGridColumn In band.Columns.List.ToArray()
+                If Not keep.Contains(c) AndAlso Not c.IsUnbound Then band.Columns.RemoveSilently(c)
+            Next
+        End Sub
+
+        ''' <summary>Adds a DataGridView column for each layout column of band 0 the data did not create.</summary>
+        Private Sub MergeGridColumns()
+            If mLayout.Bands.Count = 0 Then Return
+            For Each c As UltraGridColumn In mLayout.Bands(0).Columns
+                If FindGridColumn(c.Key) Is Nothing Then AddGridColumn(c)
+                If c.Style = ColumnStyle.Button OrElse c.Style = ColumnStyle.EditButton OrElse c.Style = ColumnStyle.CheckBox Then RebuildGridColumn(c)
+            Next
+            ' Grid columns of child relations and list properties are not shown in band 0.
+            For Each dc As DataGridViewColumn In MyBase.Columns.Cast(Of DataGridViewColumn)().ToArray()
+                If Not mLayout.Bands(0).Columns.Exists(dc.Name) Then MyBase.Columns.Remove(dc)
+            Next
+        End Sub
+
+        Friend Function FindGridColumn(ByVal key As String) As DataGridViewColumn
+            For Each dc As DataGridViewColumn In MyBase.Columns
+                If String.Equals(dc.Name, key, StringComparison.OrdinalIgnoreCase) Then Return dc
+            Next
+            Return Nothing
+        End Function
+
+        Friend Sub AddGridColumn(ByVal c As UltraGridColumn)
+            If FindGridColumn(c.Key) IsNot Nothing Then Return
+            If Not IsBound AndAlso MyBase.DataSource Is Nothing AndAlso Not c.IsUnbound Then Return
+            Dim dc As DataGridViewColumn = MakeGridColumn(c)
+            MyBase.Columns.Add(dc)
+            ApplyColumn(c)
+            ApplyColumnOrder()
+        End Sub
+
+        Friend Sub RemoveGridColumn(ByVal c As UltraGridColumn)
+            Dim dc As DataGridViewColumn = FindGridColumn(c.Key)
+            If dc IsNot Nothing Then MyBase.Columns.Remove(dc)
+        End Sub
+
+        Private Function MakeGridColumn(ByVal c As UltraGridColumn) As DataGridViewColumn
+            Dim dc As DataGridViewColumn
+            Select Case c.Style
+                Case ColumnStyle.Button, ColumnStyle.EditButton
+                    Dim b As New DataGridViewButtonColumn()
+                    b.UseColumnTextForButtonValue = False
+                    dc = b
+                Case ColumnStyle.CheckBox, ColumnStyle.TriStateCheckBox
+                    dc = New DataGridViewCheckBoxColumn(c.Style = ColumnStyle.TriStateCheckBox)
+                Case Else
+                    If c.DataType Is GetType(Boolean) Then
+                        dc = New DataGridViewCheckBoxColumn()
+                    ElseIf GetType(Image).IsAssignableFrom(c.DataType) Then
+                        dc = New DataGridViewImageColumn()
+                    Else
+                        dc = New DataGridViewTextBoxColumn()
+                    End If
+            End Select
+            dc.Name = c.Key
+            If Not c.IsUnbound Then dc.DataPropertyName = c.Key
+            dc.HeaderText = c.Header.Caption
+            Return dc
+        End Function
+
+        ''' <summary>Replaces the DataGridView column of a layout column (after its Style changed).</summary>
+        Friend Sub RebuildGridColumn(ByVal c As UltraGridColumn)
+            Dim old As DataGridViewColumn = FindGridColumn(c.Key)
+            If old Is Nothing Then Return
+            Dim wantButton As Boolean = (c.Style = ColumnStyle.Button OrElse c.Style = ColumnStyle.EditButton)
+            Dim wantCheck As Boolean = (c.Style = ColumnStyle.CheckBox OrElse c.Style = ColumnStyle.TriStateCheckBox)
+            If wantButton = (TypeOf old Is DataGridViewButtonColumn) AndAlso (Not wantCheck OrElse TypeOf old Is DataGridViewCheckBoxColumn) Then Return
+            Dim idx As Integer = old.Index
+            Dim dc As DataGridViewColumn = MakeGridColumn(c)
+            If Not wantButton AndAlso Not wantCheck Then dc.DataPropertyName = old.DataPropertyName
+            MyBase.Columns.RemoveAt(idx)
+            MyBase.Columns.Insert(idx, dc)
+            ApplyColumn(c)
+        End Sub
+
+        ''' <summary>Brings the rows of band 0 in line with the list and raises InitializeRow for the new ones.</summary>
+        Friend Sub SyncRows()
+            mDirty = False
+            Dim b As UltraGridBand = If(mLayout.Bands.Count > 0, mLayout.Bands(0), Nothing)
+            If mRows Is Nothing OrElse mRows.List IsNot mList Then mRows = New RowsCollection(Me, b, Nothing, mList)
+            Dim created As List(Of UltraGridRow) = mRows.Sync()
+            For Each r As UltraGridRow In created
+                FireInitializeRow(r, False)
+            Next
+            If mFiltersDirty Then
+                mFiltersDirty = False
+                ApplyFilters()
+            End If
+        End Sub
+
+        ''' <summary>True while the row objects lag behind the list (synced on next use).</summary>
+        Friend ReadOnly Property RowsDirty As Boolean
+            Get
+                Return mDirty
+            End Get
+        End Property
+
+        ''' <summary>Notes that the list changed; the rows follow on their next use or, once, after
+        ''' the current message (so a table refilled row by row is synced once).</summary>
+        Private Sub MarkDirty()
+            mDirty = True
+            mFiltersDirty = True
+            If mSyncPosted OrElse mUpdateDepth > 0 OrElse Not IsHandleCreated OrElse InvokeRequired Then Return
+            mSyncPosted = True
+            BeginInvoke(New MethodInvoker(Sub()
+                                              mSyncPosted = False
+                                              If mDirty AndAlso mUpdateDepth = 0 Then SyncRows()
+                                          End Sub))
+        End Sub
+
+        Private Sub List_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            If mBinding Then Return
+            If InvokeRequired OrElse mUpdateDepth > 0 Then
+                ' Filled on another thread or inside BeginUpdate: only note it.
+                mDirty = True
+                mFiltersDirty = True
+                Return
+            End If
+            Select Case e.ListChangedType
+                Case ListChangedType.ItemChanged
+                    If Not mDirty AndAlso mRows IsNot Nothing AndAlso e.NewIndex >= 0 AndAlso e.NewIndex < mList.Count Then
+                        Dim r As UltraGridRow = mRows.FindByItem(mList(e.NewIndex))
+                        If r IsNot Nothing Then FireInitializeRow(r, True)
+                    End If
+                Case ListChangedType.PropertyDescriptorAdded, ListChangedType.PropertyDescriptorDeleted, ListChangedType.PropertyDescriptorChanged
+                    BuildBands(False)
+                    MarkDirty()
+                Case Else
+                    MarkDirty()
+            End Select
+        End Sub
+
+        Friend Sub FireInitializeRow(ByVal row As UltraGridRow, ByVal reInitialize As Boolean)
+            If mInInitRow > 2 Then Return
+            mInInitRow += 1
+            Try
+                RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(row, reInitialize))
+            Finally
+                mInInitRow -= 1
+            End Try
+        End Sub
+
+        Friend Function GridRowAt(ByVal index As Integer) As DataGridViewRow
+            If index < 0 OrElse index >= MyBase.Rows.Count Then Return Nothing
+            Return MyBase.Rows(index)
+        End Function
+
+        Friend Function BaseSelectedRows() As List(Of DataGridViewRow)
+            Dim l As New List(Of DataGridViewRow)
+            For Each r As DataGridViewRow In SelectedRows
+                l.Add(r)
+            Next
+            If l.Count = 0 AndAlso SelectionMode <> DataGridViewSelectionMode.FullRowSelect Then
+                For Each c As DataGridViewCell In SelectedCells
+                    If c.RowIndex >= 0 AndAlso Not l.Contains(c.OwningRow) Then l.Add(c.OwningRow)
+                Next
+            End If
+            Return l
+        End Function
+
+        Friend Function CellFromGrid(ByVal rowIndex As Integer, ByVal columnIndex As Integer) As UltraGridCell
+            If Not IsBound OrElse rowIndex < 0 OrElse columnIndex < 0 OrElse rowIndex >= Rows.Count Then Return Nothing
+            Dim dc As DataGridViewColumn = MyBase.Columns(columnIndex)
+            Dim b As UltraGridBand = mLayout.Bands(0)
+            If Not b.Columns.Exists(dc.Name) Then Return Nothing
+            Return Rows(rowIndex).Cells(dc.Name)
+        End Function
+
+        Private Function FirstVisibleColumnIndex(ByVal preferred As Integer) As Integer
+            If preferred >= 0 AndAlso preferred < MyBase.Columns.Count AndAlso MyBase.Columns(preferred).Visible Then Return preferred
+            Dim first As DataGridViewColumn = MyBase.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            If first Is Nothing Then Return -1
+            Return first.Index
+        End Function
+
+        Friend Sub SetRowVisible(ByVal r As DataGridViewRow, ByVal visible As Boolean)
+            If r.Visible = visible Then Return
+            Try
+                If Not visible AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = r.Index Then CurrentCell = Nothing
+                Dim cm As CurrencyManager = If(mSource IsNot Nothing, mSource.CurrencyManager, Nothing)
+                If cm IsNot Nothing AndAlso Not visible Then cm.SuspendBinding()
+                r.Visible = visible
+                If cm IsNot Nothing AndAlso Not visible Then cm.ResumeBinding()
+            Catch ex As InvalidOperationException
+                ' The current row of the currency manager cannot be hidden.
+            End Try
+        End Sub
+#End Region
+
+#Region "Applying the layout"
+        Friend Sub ApplyColumn(ByVal c As UltraGridColumn)
+            Dim dc As DataGridViewColumn = FindGridColumn(c.Key)
+            If dc Is Nothing Then Return
+            dc.HeaderText = c.Header.Caption
+            If dc.Visible = c.Hidden Then
+                Try
+                    dc.Visible = Not c.Hidden
+                Catch ex As InvalidOperationException
+                End Try
+            End If
+            If dc.Width <> c.StoredWidth AndAlso c.StoredWidth > 0 Then dc.Width = Math.Max(c.StoredWidth, dc.MinimumWidth)
+            dc.DefaultCellStyle.Format = If(c.Format, "")
+            If c.FormatInfo IsNot Nothing Then dc.DefaultCellStyle.FormatProvider = c.FormatInfo
+            dc.DefaultCellStyle.NullValue = If(c.NullText, If(mLayout.Override.NullText, ""))
+            dc.DefaultCellStyle.WrapMode = If(c.CellMultiLine = DefaultableBoolean.True, DataGridViewTriState.True, DataGridViewTriState.NotSet)
+            ApplyColumnReadOnly(c, dc)
+            Dim a As Appearance = c.CellAppearance
+            If a IsNot Nothing Then
+                If Not a.BackColor.IsEmpty Then dc.DefaultCellStyle.BackColor = a.BackColor
+                If Not a.ForeColor.IsEmpty Then dc.DefaultCellStyle.ForeColor = a.ForeColor
+                dc.DefaultCellStyle.Alignment = ToCellAlignment(a.TextHAlign, a.TextVAlign)
+            End If
+            Dim h As Appearance = c.Header.Appearance
+            If h IsNot Nothing Then
+                If Not h.BackColor.IsEmpty Then dc.HeaderCell.Style.BackColor = h.BackColor
+                If Not h.ForeColor.IsEmpty Then dc.HeaderCell.Style.ForeColor = h.ForeColor
+            End If
+            dc.ToolTipText = c.Header.ToolTipText
+            If c.MinWidth > 0 Then dc.MinimumWidth = Math.Max(c.MinWidth, 2)
+        End Sub
+
+        ''' <summary>A column takes no edits when its activation, the layout's AllowUpdate or a
+        ''' row-select click action say so (button columns still click).</summary>
+        Private Sub ApplyColumnReadOnly(ByVal c As UltraGridColumn, ByVal dc As DataGridViewColumn)
+            Dim ro As Boolean = (c.CellActivation <> Activation.AllowEdit) OrElse
+                                (mLayout.Override.AllowUpdate = DefaultableBoolean.False) OrElse
+                                (mLayout.Override.CellClickAction = CellClickAction.RowSelect AndAlso c.CellClickAction <> CellClickAction.Edit AndAlso c.CellClickAction <> CellClickAction.EditAndSelectText AndAlso Not TypeOf dc Is DataGridViewButtonColumn)
+            If c.Descriptor IsNot Nothing AndAlso c.Descriptor.IsReadOnly Then ro = True
+            Try
+                If dc.ReadOnly <> ro Then dc.ReadOnly = ro
+            Catch ex As InvalidOperationException
+            End Try
+        End Sub
+
+        Private Shared Function ToCellAlignment(ByVal h As HAlign, ByVal v As VAlign) As DataGridViewContentAlignment
+            If h = HAlign.Default AndAlso v = VAlign.Default Then Return DataGridViewContentAlignment.NotSet
+            Return CType(CInt(AppearanceApplier.ToContentAlignment(h, v, ContentAlignment.MiddleLeft)), DataGridViewContentAlignment)
+        End Function
+
+        ''' <summary>Orders the DataGridView columns by the headers' VisiblePosition.</summary>
+        Friend Sub ApplyColumnOrder()
+            If mApplyingOrder OrElse mLayout.Bands.Count = 0 Then Return
+            mApplyingOrder = True
+            Try
+                Dim ordered = mLayout.Bands(0).Columns.List.Select(Function(c, i) New With {.Col = c, .Pos = If(c.Header.VisiblePosition < 0, 10000 + i, c.Header.VisiblePosition), .I = i}).
+                    OrderBy(Function(x) x.Pos).ThenBy(Function(x) x.I).ToList()
+                Dim cols As New List(Of DataGridViewColumn)
+                For Each x In ordered
+                    Dim dc As DataGridViewColumn = FindGridColumn(x.Col.Key)
+                    If dc IsNot Nothing Then cols.Add(dc)
+                Next
+                For Each dc As DataGridViewColumn In MyBase.Columns
+                    If Not cols.Contains(dc) Then cols.Add(dc)
+                Next
+                If IsMono Then
+                    ' Mono renumbers all columns by a plain sort after each change, so each column is
+                    ' sent behind all others in turn, which leaves them in the wanted order.
+                    For n As Integer = 0 To cols.Count - 1
+                        cols(n).DisplayIndex = 100000 + n
+                    Next
+                Else
+                    ' .NET: a column set to its place pushes the rest back.
+                    For n As Integer = 0 To cols.Count - 1
+                        If cols(n).DisplayIndex <> n Then cols(n).DisplayIndex = n
+                    Next
+                End If
+            Catch ex As InvalidOperationException
+            Finally
+                mApplyingOrder = False
+            End Try
+        End Sub
+
+        Friend Sub ApplyAllColumns()
+            If mLayout.Bands.Count = 0 Then Return
+            For Each c As UltraGridColumn In mLayout.Bands(0).Columns
+                If FindGridColumn(c.Key) Is Nothing AndAlso (IsBound OrElse c.IsUnbound) Then AddGridColumn(c)
+                ApplyColumn(c)
+            Next
+            ApplyColumnOrder()
+            ApplySort()
+            ApplyOverride()
+        End Sub
+
+        ''' <summary>Takes the widths and order the user gave the DataGridView columns back into the layout.</summary>
+        Friend Sub ReadBackColumnState()
+            If mLayout.Bands.Count = 0 Then Return
+            For Each c As UltraGridColumn In mLayout.Bands(0).Columns
+                Dim dc As DataGridViewColumn = FindGridColumn(c.Key)
+                If dc IsNot Nothing Then
+                    c.SetWidthSilently(dc.Width)
+                    c.Header.SetVisiblePositionSilently(dc.DisplayIndex)
+                End If
+            Next
+        End Sub
+
+        Friend Sub ApplyOverride()
+            Dim o As UltraGridOverride = mLayout.Override
+            RowHeadersVisible = (o.RowSelectors = DefaultableBoolean.True)
+            If o.RowSelectorWidth > 0 Then
+                Try
+                    RowHeadersWidth = Math.Max(o.RowSelectorWidth, 4)
+                Catch ex As ArgumentException
+                End Try
+            End If
+            Select Case o.SelectTypeRow
+                Case SelectType.Single, SelectType.SingleAutoDrag
+                    MultiSelect = False
+                Case Else
+                    MultiSelect = True
+            End Select
+            If o.CellClickAction = CellClickAction.CellSelect OrElse o.CellClickAction = CellClickAction.Edit OrElse o.CellClickAction = CellClickAction.EditAndSelectText Then
+                If SelectionMode <> DataGridViewSelectionMode.RowHeaderSelect Then SelectionMode = DataGridViewSelectionMode.RowHeaderSelect
+            Else
+                If SelectionMode <> DataGridViewSelectionMode.FullRowSelect Then
+                    Try
+                        SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                    Catch ex As InvalidOperationException
+                    End Try
+                End If
+            End If
+            AllowUserToDeleteRows = (o.AllowDelete = DefaultableBoolean.True)
+            Select Case o.AllowAddNew
+                Case AllowAddNew.Yes, AllowAddNew.TemplateOnBottom, AllowAddNew.TemplateOnTop, AllowAddNew.TemplateOnTopWithTabRepeat, AllowAddNew.FixedAddRowOnTop
+                    AllowUserToAddRows = mBindingList Is Nothing OrElse mBindingList.AllowNew
+                Case Else
+                    AllowUserToAddRows = False
+            End Select
+            If mLayout.Bands.Count > 0 Then
+                For Each c As UltraGridColumn In mLayout.Bands(0).Columns
+                    Dim dc As DataGridViewColumn = FindGridColumn(c.Key)
+                    If dc IsNot Nothing Then ApplyColumnReadOnly(c, dc)
+                Next
+            End If
+            Dim ra As Appearance = o.RowAppearance
+            If ra IsNot Nothing AndAlso Not ra.BackColor.IsEmpty Then RowsDefaultCellStyle.BackColor = ra.BackColor
+            If ra IsNot Nothing AndAlso Not ra.ForeColor.IsEmpty Then RowsDefaultCellStyle.ForeColor = ra.ForeColor
+            Dim alt As Appearance = o.RowAlternateAppearance
+            If alt IsNot Nothing AndAlso Not alt.BackColor.IsEmpty Then AlternatingRowsDefaultCellStyle.BackColor = alt.BackColor
+            Dim sa As Appearance = o.SelectedRowAppearance
+            If sa IsNot Nothing AndAlso Not sa.BackColor.IsEmpty Then DefaultCellStyle.SelectionBackColor = sa.BackColor
+            If sa IsNot Nothing AndAlso Not sa.ForeColor.IsEmpty Then DefaultCellStyle.SelectionForeColor = sa.ForeColor
+            Dim ha As Appearance = o.HeaderAppearance
+            If ha IsNot Nothing AndAlso Not ha.BackColor.IsEmpty Then
+                EnableHeadersVisualStyles = False
+                ColumnHeadersDefaultCellStyle.BackColor = ha.BackColor
+            End If
+            If ha IsNot Nothing AndAlso Not ha.ForeColor.IsEmpty Then ColumnHeadersDefaultCellStyle.ForeColor = ha.ForeColor
+            If o.DefaultRowHeight > 0 Then RowTemplate.Height = o.DefaultRowHeight
+            Dim la As Appearance = mLayout.Appearance
+            If la IsNot Nothing AndAlso Not la.BackColor.IsEmpty Then BackgroundColor = la.BackColor
+            If la IsNot Nothing AndAlso la.FontData.ShouldSerialize Then
+                Dim f As Font = la.FontData.ToFont(Font)
+                If f IsNot Nothing Then Font = f
+            End If
+        End Sub
+
+        Friend Sub ApplyAutoFit()
+            Select Case mLayout.AutoFitStyle
+                Case AutoFitStyle.ResizeAllColumns
+                    For Each dc As DataGridViewColumn In MyBase.Columns
+                        dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                    Next
+                Case AutoFitStyle.ExtendLastColumn
+                    Dim last As DataGridViewColumn = MyBase.Columns.GetLastColumn(DataGridViewElementStates.Visible, DataGridViewElementStates.None)
+                    For Each dc As DataGridViewColumn In MyBase.Columns
+                        dc.AutoSizeMode = If(dc Is last, DataGridViewAutoSizeColumnMode.Fill, DataGridViewAutoSizeColumnMode.NotSet)
+                    Next
+                Case Else
+                    For Each dc As DataGridViewColumn In MyBase.Columns
+                        dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
+                    Next
+            End Select
+        End Sub
+
+        ''' <summary>Sorts the bound list by band 0's sorted columns (group-by columns first).</summary>
+        Friend Sub ApplySort()
+            If mLayout.Bands.Count = 0 OrElse mList Is Nothing Then Return
+            Dim sc As SortedColumnsCollection = mLayout.Bands(0).SortedColumns
+            Dim dv As DataView = TryCast(mList, DataView)
+            If dv IsNot Nothing Then
+                Dim parts As New List(Of String)
+                For Each c As UltraGridColumn In sc
+                    If dv.Table.Columns.Contains(c.Key) Then parts.Add("[" & c.Key & "]" & If(c.SortIndicator = SortIndicator.Descending, " DESC", ""))
+                Next
+                Dim s As String = String.Join(", ", parts)
+                If dv.Sort <> s Then dv.Sort = s
+            ElseIf mBindingList IsNot Nothing AndAlso mBindingList.SupportsSorting Then
+                If sc.Count > 0 AndAlso sc(0).Descriptor IsNot Nothing Then
+                    mBindingList.ApplySort(sc(0).Descriptor, If(sc(0).SortIndicator = SortIndicator.Descending, ListSortDirection.Descending, ListSortDirection.Ascending))
+                ElseIf sc.Count = 0 AndAlso mBindingList.IsSorted Then
+                    mBindingList.RemoveSort()
+                End If
+            End If
+            SyncRows()
+        End Sub
+
+        ''' <summary>Runs band 0's column filters over the rows; rows that fail are hidden.</summary>
+        Friend Sub ApplyFilters()
+            If mLayout.Bands.Count = 0 OrElse Not IsBound Then Return
+            Dim filters As ColumnFiltersCollection = mLayout.Bands(0).ColumnFilters
+            For Each r As UltraGridRow In Rows
+                Dim out As Boolean = Not filters.Passes(r)
+                Dim e As New FilterRowEventArgs(r, out)
+                RaiseEvent FilterRow(Me, e)
+                Dim changed As Boolean = (r.FilteredOut <> e.RowFilteredOut)
+                r.FilteredOut = e.RowFilteredOut
+                If changed OrElse e.RowFilteredOut Then
+                    Dim gr As DataGridViewRow = r.GridRow
+                    If gr IsNot Nothing AndAlso mLayout.Override.RowFilterAction <> RowFilterAction.AppearancesOnly Then SetRowVisible(gr, Not e.RowFilteredOut)
+                End If
+            Next
+            Invalidate()
+            RaiseEvent AfterRowFilterChanged(Me, New AfterRowFilterChangedEventArgs())
+        End Sub
+
+        Friend Sub UpdateSummaries()
+            Invalidate()
+        End Sub
+#End Region
+
+#Region "Operations"
+        ''' <summary>Holds back drawing and the list's changes until the matching EndUpdate.</summary>
+        Public Sub BeginUpdate()
+            mUpdateDepth += 1
+            If mUpdateDepth = 1 AndAlso mSource IsNot Nothing Then mSource.RaiseListChangedEvents = False
+            SuspendLayout()
+        End Sub
+
+        Public Sub EndUpdate()
+            EndUpdate(True)
+        End Sub
+
+        Public Sub EndUpdate(ByVal invalidate As Boolean)
+            If mUpdateDepth > 0 Then
+                mUpdateDepth -= 1
+                ResumeLayout()
+                If mUpdateDepth = 0 AndAlso mSource IsNot Nothing AndAlso Not mSource.RaiseListChangedEvents Then
+                    mSource.RaiseListChangedEvents = True
+                    mSource.ResetBindings(False)
+                End If
+                If mUpdateDepth = 0 AndAlso mDirty Then SyncRows()
+            End If
+            If invalidate AndAlso mUpdateDepth = 0 Then Me.Invalidate()
+        End Sub
+
+        ''' <summary>Commits the edit in progress and the pending row edits into the data.</summary>
+        Public Function UpdateData() As Boolean
+            If IsCurrentCellInEditMode Then EndEdit()
+            If mSource IsNot Nothing Then mSource.EndEdit()
+            Return True
+        End Function
+
+        Public Function PerformAction(ByVal action As UltraGridAction) As Boolean
+            Return PerformAction(action, False, False)
+        End Function
+
+        ''' <summary>Moves the active row, enters or leaves editing, deletes rows.</summary>
+        Public Function PerformAction(ByVal action As UltraGridAction, ByVal shift As Boolean, ByVal control As Boolean) As Boolean
+            Dim cur As Integer = If(CurrentCell IsNot Nothing, CurrentCell.RowIndex, -1)
+            Select Case action
+                Case UltraGridAction.NextRow
+                    Return MoveToRow(NextVisibleRow(cur, 1))
+                Case UltraGridAction.PrevRow
+                    Return MoveToRow(NextVisibleRow(cur, -1))
+                Case UltraGridAction.FirstRowInBand, UltraGridAction.FirstRowInGrid
+                    Return MoveToRow(NextVisibleRow(-1, 1))
+                Case UltraGridAction.LastRowInBand, UltraGridAction.LastRowInGrid
+                    Return MoveToRow(NextVisibleRow(MyBase.Rows.Count, -1))
+                Case UltraGridAction.EnterEditMode
+                    Return BeginEdit(True)
+                Case UltraGridAction.ExitEditMode
+                    Return EndEdit()
+                Case UltraGridAction.CommitRow
+                    Return UpdateData()
+                Case UltraGridAction.UndoCell, UltraGridAction.UndoRow
+                    Return CancelEdit()
+                Case UltraGridAction.DeleteRows
+                    DeleteSelectedRows()
+                    Return True
+                Case UltraGridAction.NextCell, UltraGridAction.PrevCell
+                    If CurrentCell Is Nothing Then Return False
+                    Dim dir As DataGridViewElementStates = DataGridViewElementStates.Visible
+                    Dim cur2 As DataGridViewColumn = MyBase.Columns(CurrentCell.ColumnIndex)
+                    Dim nxt As DataGridViewColumn = If(action = UltraGridAction.NextCell, MyBase.Columns.GetNextColumn(cur2, dir, DataGridViewElementStates.None), MyBase.Columns.GetPreviousColumn(cur2, dir, DataGridViewElementStates.None))
+                    If nxt Is Nothing Then Return False
+                    CurrentCell = MyBase.Rows(CurrentCell.RowIndex).Cells(nxt.Index)
+                    Return True
+                Case UltraGridAction.ToggleCheckbox
+                    If CurrentCell IsNot Nothing AndAlso TypeOf CurrentCell.Value Is Boolean Then
+                        Dim c As UltraGridCell = ActiveCell
+                        If c IsNot Nothing Then c.Value = Not CBool(c.Value)
+                        Return True
+                    End If
+                    Return False
+            End Select
+            Return False
+        End Function
+
+        Private Function NextVisibleRow(ByVal from As Integer, ByVal dir As Integer) As Integer
+            Dim i As Integer = from + dir
+            While i >= 0 AndAlso i < MyBase.Rows.Count
+                If MyBase.Rows(i).Visible Then Return i
+                i += dir
+            End While
+            Return -1
+        End Function
+
+        Private Function MoveToRow(ByVal index As Integer) As Boolean
+            If index < 0 Then Return False
+            Dim col As Integer = FirstVisibleColumnIndex(If(CurrentCell IsNot Nothing, CurrentCell.ColumnIndex, -1))
+            If col < 0 Then Return False
+            CurrentCell = MyBase.Rows(index).Cells(col)
+            If Not MultiSelect OrElse SelectionMode = DataGridViewSelectionMode.FullRowSelect Then
+                ClearSelection()
+                MyBase.Rows(index).Selected = True
+            End If
+            Return True
+        End Function
+
+        Public Sub DeleteSelectedRows()
+            DeleteSelectedRows(True)
+        End Sub
+
+        Public Sub DeleteSelectedRows(ByVal displayPrompt As Boolean)
+            Dim rows As New List(Of UltraGridRow)
+            For Each r As UltraGridRow In mSelected.Rows
+                rows.Add(r)
+            Next
+            If rows.Count > 0 Then DeleteRows(rows.ToArray(), displayPrompt)
+        End Sub
+
+        ''' <summary>Raises BeforeRowsDeleted (with the prompt unless cancelled) and removes the items.</summary>
+        Friend Function DeleteRows(ByVal rows As UltraGridRow(), ByVal displayPrompt As Boolean) As Boolean
+            Dim e As New BeforeRowsDeletedEventArgs(rows, displayPrompt)
+            RaiseEvent BeforeRowsDeleted(Me, e)
+            If e.Cancel Then Return False
+            If e.DisplayPromptMsg Then
+                If MessageBox.Show(String.Format("Delete {0} row(s)?", rows.Length), Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return False
+            End If
+            For Each r As UltraGridRow In rows
+                Dim drv As DataRowView = TryCast(r.ListObject, DataRowView)
+                If drv IsNot Nothing Then
+                    drv.Delete()
+                Else
+                    Dim l As IList = If(r.ParentCollection IsNot Nothing, r.ParentCollection.List, Nothing)
+                    If l IsNot Nothing AndAlso Not l.IsReadOnly AndAlso Not l.IsFixedSize Then l.Remove(r.ListObject)
+                End If
+            Next
+            SyncRows()
+            RaiseEvent AfterRowsDeleted(Me, EventArgs.Empty)
+            Return True
+        End Function
+
+        Public Sub ResetDisplayLayout()
+            mLayout.Bands.Clear()
+        End Sub
+
+        Public Overloads Sub Print()
+            Using pd As New Printing.PrintDocument()
+                AddHandler pd.PrintPage, AddressOf PrintPage
+                pd.Print()
+            End Using
+        End Sub
+
+        Public Sub PrintPreview()
+            Using pd As New Printing.PrintDocument()
+                AddHandler pd.PrintPage, AddressOf PrintPage
+                Using dlg As New PrintPreviewDialog()
+                    dlg.Document = pd
+                    dlg.ShowDialog()
+                End Using
+            End Using
+        End Sub
+
+        Private mPrintRow As Integer
+
+        ''' <summary>Prints the visible columns and rows as a plain table.</summary>
+        Private Sub PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)
+            Dim cols As List(Of DataGridViewColumn) = MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim x As Single = e.MarginBounds.Left
+            Dim y As Single = e.MarginBounds.Top
+            Dim h As Single = Font.GetHeight(e.Graphics) + 4
+            Dim total As Single = Math.Max(cols.Sum(Function(c) c.Width), 1)
+            Dim scale As Single = Math.Min(1.0F, e.MarginBounds.Width / total)
+            For Each c As DataGridViewColumn In cols
+                e.Graphics.DrawString(c.HeaderText, New Font(Font, FontStyle.Bold), Brushes.Black, New RectangleF(x, y, c.Width * scale, h))
+                x += c.Width * scale
+            Next
+            y += h
+            While mPrintRow < MyBase.Rows.Count
+                Dim r As DataGridViewRow = MyBase.Rows(mPrintRow)
+                If r.Visible Then
+                    If y + h > e.MarginBounds.Bottom Then
+                        e.HasMorePages = True
+                        Return
+                    End If
+                    x = e.MarginBounds.Left
+                    For Each c As DataGridViewColumn In cols
+                        e.Graphics.DrawString(Convert.ToString(r.Cells(c.Index).FormattedValue), Font, Brushes.Black, New RectangleF(x, y, c.Width * scale, h))
+                        x += c.Width * scale
+                    Next
+                    y += h
+                End If
+                mPrintRow += 1
+            End While
+            mPrintRow = 0
+            e.HasMorePages = False
+        End Sub
+#End Region
+
+#Region "Events of the DataGridView"
+        Friend Sub FireAfterSelectChange()
+            RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs(GetType(UltraGridRow)))
+        End Sub
+
+        Friend Function FireBeforeCellUpdate(ByVal cell As UltraGridCell, ByVal newValue As Object) As Boolean
+            Dim e As New BeforeCellUpdateEventArgs(cell, newValue)
+            RaiseEvent BeforeCellUpdate(Me, e)
+            Return Not e.Cancel
+        End Function
+
+        Friend Sub FireAfterCellUpdate(ByVal cell As UltraGridCell)
+            RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+        End Sub
+
+        ''' <summary>The DataGridView makes its columns again whenever it rebinds (a new binding
+        ''' context when the grid is shown): the layout's settings go onto the new columns.</summary>
+        Protected Overrides Sub OnDataBindingComplete(ByVal e As DataGridViewBindingCompleteEventArgs)
+            MyBase.OnDataBindingComplete(e)
+            If mBinding OrElse mMerging OrElse Not IsBound OrElse e.ListChangedType <> ListChangedType.Reset Then Return
+            mMerging = True
+            Try
+                MergeGridColumns()
+                ApplyAllColumns()
+                ApplyAutoFit()
+            Finally
+                mMerging = False
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
+            MyBase.OnSelectionChanged(e)
+            If Not mBinding Then FireAfterSelectChange()
+        End Sub
+
+        Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
+            MyBase.OnCurrentCellChanged(e)
+            If mBinding Then Return
+            Dim r As UltraGridRow = ActiveRow
+            If r IsNot mLastActiveRow Then
+                mLastActiveRow = r
+                If r IsNot Nothing Then RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
+            End If
+            If CurrentCell IsNot Nothing Then RaiseEvent AfterCellActivate(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellDoubleClick(e)
+            If e.RowIndex < 0 OrElse Not IsBound OrElse e.RowIndex >= Rows.Count Then Return
+            Dim row As UltraGridRow = Rows(e.RowIndex)
+            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing Then RaiseEvent DoubleClickCell(Me, New DoubleClickCellEventArgs(cell))
+            RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(row, Nothing))
+        End Sub
+
+        Protected Overrides Sub OnCellClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellClick(e)
+            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing Then RaiseEvent ClickCell(Me, New ClickCellEventArgs(cell))
+        End Sub
+
+        Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            If e.ColumnIndex < 0 OrElse e.RowIndex < 0 Then Return
+            If TypeOf MyBase.Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
+                Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
+                If cell IsNot Nothing Then RaiseEvent ClickCellButton(Me, New CellEventArgs(cell))
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            If mBinding Then Return
+            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing Then RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+        End Sub
+
+        Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
+            MyBase.OnCurrentCellDirtyStateChanged(e)
+            If IsCurrentCellDirty AndAlso CurrentCell IsNot Nothing Then
+                Dim cell As UltraGridCell = CellFromGrid(CurrentCell.RowIndex, CurrentCell.ColumnIndex)
+                If cell IsNot Nothing Then
+                    RaiseEvent CellChange(Me, New CellEventArgs(cell))
+                    If TypeOf CurrentCell Is DataGridViewComboBoxCell Then RaiseEvent CellListSelect(Me, New CellEventArgs(cell))
+                End If
+                If UpdateMode = UpdateMode.OnCellChange AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+            MyBase.OnCellBeginEdit(e)
+            If e.Cancel Then Return
+            ' A row or cell whose Activation forbids editing stays as it is.
+            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing AndAlso (cell.Row.Activation <> Activation.AllowEdit OrElse cell.Activation <> Activation.AllowEdit) Then
+                e.Cancel = True
+                Return
+            End If
+            Dim ce As New CancelEventArgs()
+            RaiseEvent BeforeEnterEditMode(Me, ce)
+            e.Cancel = ce.Cancel
+            If Not e.Cancel Then RaiseEvent AfterEnterEditMode(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellEndEdit(e)
+            RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
+            MyBase.OnCellValidating(e)
+            If e.Cancel OrElse Not IsCurrentCellInEditMode Then Return
+            Dim ce As New CancelEventArgs()
+            RaiseEvent BeforeExitEditMode(Me, ce)
+            If ce.Cancel Then
+                e.Cancel = True
+                Return
+            End If
+            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing AndAlso IsCurrentCellDirty Then
+                If Not FireBeforeCellUpdate(cell, e.FormattedValue) Then e.Cancel = True
+            End If
+        End Sub
+
+        Protected Overrides Sub OnRowValidated(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnRowValidated(e)
+            If mBinding OrElse e.RowIndex < 0 OrElse Not IsBound OrElse e.RowIndex >= Rows.Count Then Return
+            Dim r As UltraGridRow = Rows(e.RowIndex)
+            If r.DataChanged Then
+                Dim be As New CancelableRowEventArgs(r)
+                RaiseEvent BeforeRowUpdate(Me, be)
+                If be.Cancel Then
+                    r.CancelUpdate()
+                Else
+                    r.Update()
+                    RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
+                End If
+            End If
+        End Sub
+
+        Protected Overrides Sub OnUserDeletingRow(ByVal e As DataGridViewRowCancelEventArgs)
+            MyBase.OnUserDeletingRow(e)
+            If e.Cancel OrElse e.Row Is Nothing OrElse e.Row.Index < 0 OrElse e.Row.Index >= Rows.Count Then Return
+            Dim be As New BeforeRowsDeletedEventArgs(New UltraGridRow() {Rows(e.Row.Index)}, False)
+            RaiseEvent BeforeRowsDeleted(Me, be)
+            e.Cancel = be.Cancel
+        End Sub
+
+        Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
+            Dim ee As New ErrorEventArgs()
+            ee.Exception = e.Exception
+            ee.ErrorText = If(e.Exception IsNot Nothing, e.Exception.Message, "")
+            RaiseEvent [Error](Me, ee)
+            e.ThrowException = False
+            If Not ee.Cancel Then MyBase.OnDataError(False, e)
+        End Sub
+
+        Protected Overrides Sub OnColumnHeaderMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
+            MyBase.OnColumnHeaderMouseClick(e)
+            ' The DataGridView sorted the list; take the new sort into the layout.
+            If mLayout.Bands.Count = 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim dc As DataGridViewColumn = MyBase.Columns(e.ColumnIndex)
+            Dim b As UltraGridBand = mLayout.Bands(0)
+            If Not b.Columns.Exists(dc.Name) Then Return
+            Dim c As UltraGridColumn = b.Columns(dc.Name)
+            If SortedColumn Is dc Then
+                For Each oc As UltraGridColumn In b.SortedColumns
+                    If oc IsNot c Then b.SortedColumns.RemoveInternal(oc) : oc.SetSortIndicatorSilently(SortIndicator.None)
+                Next
+                If Not b.SortedColumns.Contains(c) Then b.SortedColumns.AddInternal(c)
+                c.SetSortIndicatorSilently(If(SortOrder = SortOrder.Descending, SortIndicator.Descending, SortIndicator.Ascending))
+                SyncRows()
+                Dim be As New BandEventArgs()
+                be.Band = b
+                RaiseEvent AfterSortChange(Me, be)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnColumnHeaderMouseDoubleClick(ByVal e As DataGridViewCellMouseEventArgs)
+            MyBase.OnColumnHeaderMouseDoubleClick(e)
+        End Sub
+
+        Protected Overrides Sub OnColumnDisplayIndexChanged(ByVal e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnDisplayIndexChanged(e)
+        End Sub
+
+        ''' <summary>Shows the appearances of rows, cells, value lists and hidden cells.</summary>
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not IsBound OrElse mLayout.Bands.Count = 0 Then Return
+            If e.RowIndex >= Rows.Count Then Return
+            Dim dc As DataGridViewColumn = MyBase.Columns(e.ColumnIndex)
+            Dim c As UltraGridColumn = mLayout.Bands(0).Columns.Find(dc.Name)
+            If c Is Nothing Then Return
+            Dim r As UltraGridRow = Rows(e.RowIndex)
+            Dim cell As UltraGridCell = Nothing
+            If r.CellsIfCreated IsNot Nothing Then cell = r.CellsIfCreated.IfCreated(c)
+            If c.IsUnbound Then
+                e.Value = r.Cells(c).Value
+                e.FormattingApplied = False
+            End If
+            If cell IsNot Nothing AndAlso cell.Hidden Then
+                e.Value = ""
+                e.FormattingApplied = True
+                Return
+            End If
+            If c.ValueList IsNot Nothing AndAlso Not TypeOf dc Is DataGridViewCheckBoxColumn AndAlso Not TypeOf dc Is DataGridViewImageColumn Then
+                e.Value = c.FormatValue(e.Value)
+                e.FormattingApplied = True
+            End If
+            ' Layout, band, column, row, cell: the later ones win (as the appearances resolve).
+            Dim o As UltraGridOverride = mLayout.Override
+            ApplyAppearance(e.CellStyle, o.RowAppearance)
+            If e.RowIndex Mod 2 = 1 Then ApplyAppearance(e.CellStyle, o.RowAlternateAppearance)
+            ApplyAppearance(e.CellStyle, o.CellAppearance)
+            ApplyAppearance(e.CellStyle, c.CellAppearance)
+            ApplyAppearance(e.CellStyle, r.AppearanceIfSet)
+            ApplyAppearance(e.CellStyle, r.CellAppearanceIfSet)
+            If cell IsNot Nothing Then ApplyAppearance(e.CellStyle, cell.AppearanceIfSet)
+            Dim sel As Appearance = o.SelectedRowAppearance
+            If sel IsNot Nothing Then
+                If Not sel.BackColor.IsEmpty Then e.CellStyle.SelectionBackColor = sel.BackColor
+                If Not sel.ForeColor.IsEmpty Then e.CellStyle.SelectionForeColor = sel.ForeColor
+            End If
+            If r.FilteredOut AndAlso mLayout.Override.RowFilterAction = RowFilterAction.AppearancesOnly Then e.CellStyle.ForeColor = SystemColors.GrayText
+        End Sub
+
+        Private Shared Sub ApplyAppearance(ByVal style As DataGridViewCellStyle, ByVal a As Appearance)
+            If a Is Nothing Then Return
+            If Not a.BackColor.IsEmpty Then style.BackColor = a.BackColor
+            If Not a.ForeColor.IsEmpty Then style.ForeColor = a.ForeColor
+            If a.TextHAlign <> HAlign.Default OrElse a.TextVAlign <> VAlign.Default Then style.Alignment = ToCellAlignment(a.TextHAlign, a.TextVAlign)
+            If a.FontData.Bold = DefaultableBoolean.True OrElse a.FontData.Italic = DefaultableBoolean.True OrElse a.FontData.Strikeout = DefaultableBoolean.True OrElse a.FontData.Underline = DefaultableBoolean.True Then
+                Dim f As Font = a.FontData.ToFont(If(style.Font, Control.DefaultFont))
+                If f IsNot Nothing Then style.Font = f
+            End If
+        End Sub
+
+        ''' <summary>A typed value list text goes back into the data as the item's stored value.</summary>
+        Protected Overrides Sub OnCellParsing(ByVal e As DataGridViewCellParsingEventArgs)
+            MyBase.OnCellParsing(e)
+            If e.ParsingApplied OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse mLayout.Bands.Count = 0 Then Return
+            Dim c As UltraGridColumn = mLayout.Bands(0).Columns.Find(MyBase.Columns(e.ColumnIndex).Name)
+            Dim vl As ValueList = If(c IsNot Nothing, TryCast(c.ValueList, ValueList), Nothing)
+            If vl Is Nothing Then Return
+            Dim txt As String = Convert.ToString(e.Value)
+            For Each it As ValueListItem In vl.ValueListItems
+                If String.Equals(it.DisplayText, txt, StringComparison.CurrentCultureIgnoreCase) Then
+                    e.Value = it.DataValue
+                    e.ParsingApplied = True
+                    Return
+                End If
+            Next
+        End Sub
+
+        ''' <summary>The draw filter (DrawFilter) may take over the focus rectangle of rows and cells.</summary>
+        Protected Overrides Sub OnRowPrePaint(ByVal e As DataGridViewRowPrePaintEventArgs)
+            MyBase.OnRowPrePaint(e)
+            If DrawFilter Is Nothing OrElse Not IsBound OrElse e.RowIndex < 0 OrElse e.RowIndex >= Rows.Count Then Return
+            Dim row As UltraGridRow = Rows(e.RowIndex)
+            Dim re As New RowUIElement(mMainElement, row, e.RowBounds, Me)
+            Dim p As New UIElementDrawParams()
+            p.Element = New RowSelectorUIElement(re, row, e.RowBounds, Me)
+            p.Graphics = e.Graphics
+            p.AppearanceData = row.AppearanceIfSet
+            Try
+                Dim phases As DrawPhase = DrawFilter.GetPhasesToFilter(p)
+                If (phases And DrawPhase.BeforeDrawFocus) <> 0 AndAlso DrawFilter.DrawElement(DrawPhase.BeforeDrawFocus, p) Then
+                    e.PaintParts = e.PaintParts And Not DataGridViewPaintParts.Focus
+                End If
+            Catch ex As Exception
+                ' A failing filter leaves the default drawing.
+            End Try
+        End Sub
+
+        ''' <summary>Row selectors take the colour of the row's RowSelectorAppearance.</summary>
+        Protected Overrides Sub OnRowPostPaint(ByVal e As DataGridViewRowPostPaintEventArgs)
+            MyBase.OnRowPostPaint(e)
+            If Not RowHeadersVisible OrElse Not IsBound OrElse e.RowIndex < 0 OrElse e.RowIndex >= Rows.Count Then Return
+            Dim a As Appearance = Rows(e.RowIndex).RowSelectorAppearanceIfSet
+            If a Is Nothing OrElse a.BackColor.IsEmpty Then Return
+            Dim rect As New Rectangle(e.RowBounds.Left, e.RowBounds.Top, RowHeadersWidth, e.RowBounds.Height)
+            Using b As New SolidBrush(a.BackColor)
+                e.Graphics.FillRectangle(b, rect)
+            End Using
+        End Sub
+
+        ''' <summary>Draws the summary line (sum, count...) of band 0 under the rows.</summary>
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If mLayout.Bands.Count = 0 OrElse mLayout.Bands(0).Summaries.Count = 0 OrElse Not IsBound Then Return
+            Dim parts As New List(Of String)
+            For Each s As SummarySettings In mLayout.Bands(0).Summaries
+                If s.Hidden OrElse s.SourceColumn Is Nothing Then Continue For
+                Dim v As Object = s.Value
+                Dim txt As String
+                Try
+                    txt = String.Format(s.DisplayFormat.Replace("{0}", "{0:" & If(String.IsNullOrEmpty(s.SourceColumn.Format), "N2", s.SourceColumn.Format) & "}"), v)
+                Catch ex As FormatException
+                    txt = Convert.ToString(v)
+                End Try
+                parts.Add(s.SourceColumn.Header.Caption & ": " & txt)
+            Next
+            If parts.Count = 0 Then Return
+            Dim h As Integer = Font.Height + 6
+            Dim rect As New Rectangle(0, ClientSize.Height - h - If(HorizontalScrollBar.Visible, HorizontalScrollBar.Height, 0), ClientSize.Width, h)
+            Using b As New SolidBrush(SystemColors.Control)
+                e.Graphics.FillRectangle(b, rect)
+            End Using
+            TextRenderer.DrawText(e.Graphics, String.Join("   ", parts), Font, rect, SystemColors.ControlText, TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
+        End Sub
+
+        ''' <summary>Enter outside editing stays on the row and reaches KeyPress (as in the
+        ''' Infragistics grid) instead of moving to the next row.</summary>
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            If e.KeyCode = Keys.Enter AndAlso Not e.Control AndAlso Not e.Alt AndAlso Not IsCurrentCellInEditMode Then
+                OnKeyPress(New KeyPressEventArgs(ChrW(13)))
+                Return True
+            End If
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+
+        ''' <summary>Tracks the element under the pointer for DisplayLayout.UIElement.LastElementEntered.</summary>
+        Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+            mMainElement.LastEntered = ElementAt(e.Location)
+            MyBase.OnMouseMove(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            mMainElement.LastEntered = ElementAt(e.Location)
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
+            mMainElement.LastEntered = Nothing
+            MyBase.OnMouseLeave(e)
+        End Sub
+
+        ''' <summary>The element at a point: a cell inside its row, a row selector, a header, or the grid.</summary>
+        Friend Function ElementAt(ByVal pt As Point) As UIElement
+            Dim hit As HitTestInfo = HitTest(pt.X, pt.Y)
+            If IsBound AndAlso hit.RowIndex >= 0 AndAlso hit.RowIndex < Rows.Count Then
+                Dim row As UltraGridRow = Rows(hit.RowIndex)
+                Dim rowRect As Rectangle = GetRowDisplayRectangle(hit.RowIndex, False)
+                Dim re As New RowUIElement(mMainElement, row, rowRect, Me)
+                If hit.Type = DataGridViewHitTestType.RowHeader Then Return New RowSelectorUIElement(re, row, rowRect, Me)
+                If hit.ColumnIndex >= 0 Then
+                    Dim cell As UltraGridCell = CellFromGrid(hit.RowIndex, hit.ColumnIndex)
+                    If cell IsNot Nothing Then Return New CellUIElement(re, cell, GetCellDisplayRectangle(hit.ColumnIndex, hit.RowIndex, False), Me)
+                End If
+                Return re
+            End If
+            If hit.Type = DataGridViewHitTestType.ColumnHeader AndAlso hit.ColumnIndex >= 0 AndAlso mLayout.Bands.Count > 0 Then
+                Dim c As UltraGridColumn = mLayout.Bands(0).Columns.Find(MyBase.Columns(hit.ColumnIndex).Name)
+                If c IsNot Nothing Then Return New HeaderUIElement(mMainElement, c, GetColumnDisplayRectangle(hit.ColumnIndex, False), Me)
+            End If
+            Return mMainElement
+        End Function
+#End Region
+    End Class
+
+    ''' <summary>A grid shown as the drop-down of a combo (only the grid and value members are used).</summary>
+    Public Class UltraCombo
+        Inherits UltraGrid
+        Public Property DisplayMember As String = ""
+        Public Property ValueMember As String = ""
+        Public Property DropDownStyle As UltraComboStyle
+
+        Public Property Value As Object
+            Get
+                Dim r As UltraGridRow = ActiveRow
+                If r Is Nothing OrElse ValueMember = "" Then Return Nothing
+                Return r.Cells(ValueMember).Value
+            End Get
+            Set(ByVal value As Object)
+                For Each r As UltraGridRow In Rows
+                    If Object.Equals(r.Cells(ValueMember).Value, value) Then
+                        r.Activate()
+                        Return
+                    End If
+                Next
+            End Set
+        End Property
+
+        Public ReadOnly Property SelectedRow As UltraGridRow
+            Get
+                Return ActiveRow
+            End Get
+        End Property
+    End Class
+
+    Public Class UltraDropDown
+        Inherits UltraCombo
+    End Class
+
+    Public Enum UltraComboStyle
+        DropDown = 0
+        DropDownList = 1
+    End Enum
+
+End Namespace

@@ -1,0 +1,268 @@
+' Tests of the Infragistics stand-in's grid side (stubs/Infragistics): UltraGrid bound to a table,
+' its rows, active row and cells; the Excel export (read back with NPOI); the layout file.
+Imports System.Data
+Imports System.IO
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinGrid.ExcelExport
+Imports Xunit
+
+Namespace Tests
+
+    Public Class InfragisticsGridTests
+
+        Private Shared Function MakeTable() As DataTable
+            Dim t As New DataTable("TABLE1")
+            t.Columns.Add("ID", GetType(Integer))
+            t.Columns.Add("Name", GetType(String))
+            t.Columns.Add("Amount", GetType(Decimal))
+            t.Rows.Add(10, "Alfa", 1.5D)
+            t.Rows.Add(20, "Beta", 2.25D)
+            t.Rows.Add(30, "Gama", 3D)
+            t.AcceptChanges()
+            Return t
+        End Function
+
+        ''' <summary>A grid on a form that has a handle, as in the program.</summary>
+        Private Shared Function MakeGrid(ByVal form As Form) As UltraGrid
+            Dim g As New UltraGrid()
+            g.Dock = DockStyle.Fill
+            form.Controls.Add(g)
+            form.CreateControl()
+            Dim h As IntPtr = form.Handle
+            Return g
+        End Function
+
+        <Fact>
+        Public Sub BoundGridShowsRowsAndActiveRowGivesTheChosenValue()
+            Using f As New Form()
+                Dim g As UltraGrid = MakeGrid(f)
+                Dim layouts As Integer = 0
+                Dim inits As Integer = 0
+                AddHandler g.InitializeLayout, Sub(s, e) layouts += 1
+                AddHandler g.InitializeRow, Sub(s, e) inits += 1
+                Dim t As DataTable = MakeTable()
+                g.SetDataBinding(t, "")
+
+                Assert.Equal(1, layouts)
+                Assert.Equal(3, inits)
+                Assert.Equal(3, g.Rows.Count)
+                ' The rows are on screen: the DataGridView underneath holds them.
+                Assert.Equal(3, DirectCast(g, DataGridView).Rows.Count)
+                Assert.Equal("Name", g.DisplayLayout.Bands(0).Columns("Name").Header.Caption)
+
+                g.Rows(1).Activate()
+                Assert.Equal(20, CInt(g.ActiveRow.Cells("ID").Value))
+                g.Rows(2).Selected = True
+                Assert.Contains(g.Rows(2), g.Selected.Rows.Cast(Of UltraGridRow)())
+
+                ' A cell written through the grid lands in the bound table.
+                g.ActiveRow.Cells("Name").Value = "Beta 2"
+                Assert.Equal("Beta 2", t.Rows(1)("Name"))
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub TableRefilledInsideBeginUpdateIsShownAfterEndUpdate()
+            Using f As New Form()
+                Dim g As UltraGrid = MakeGrid(f)
+                Dim t As DataTable = MakeTable()
+                g.SetDataBinding(t, "")
+                Dim inits As New List(Of Integer)
+                AddHandler g.InitializeRow, Sub(s, e) inits.Add(CInt(e.Row.Cells("ID").Value))
+                g.BeginUpdate()
+                t.Clear()
+                For i As Integer = 1 To 5
+                    t.Rows.Add(100 + i, "R" & i, i)
+                Next
+                g.EndUpdate()
+                Assert.Equal(5, g.Rows.Count)
+                Assert.Equal(5, DirectCast(g, DataGridView).Rows.Count)
+                Assert.Equal(New Integer() {101, 102, 103, 104, 105}, inits.ToArray())
+                Assert.Equal(104, CInt(g.Rows(3).Cells("ID").Value))
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub ColumnSettingsReachTheShownColumnsAndCellText()
+            Using f As New Form()
+                ' Bound before the form is shown: the columns the DataGridView makes again on
+                ' showing keep the layout's settings.
+                Dim g As New UltraGrid()
+                f.Controls.Add(g)
+                AddHandler g.InitializeLayout, Sub(s, e)
+                                                   e.Layout.Bands(0).Columns("ID").Hidden = True
+                                                   e.Layout.Bands(0).Columns("Amount").Header.Caption = "Částka"
+                                                   e.Layout.Bands(0).Columns("Amount").Format = "0.00"
+                                               End Sub
+                g.DataSource = MakeTable()
+                f.Show()
+                Application.DoEvents()
+                Dim dgv As DataGridView = g
+                Assert.False(dgv.Columns("ID").Visible)
+                Assert.Equal("Částka", dgv.Columns("Amount").HeaderText)
+                Assert.Equal((2.25D).ToString("0.00"), g.Rows(1).Cells("Amount").Text)
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub ExcelExportWritesTheVisibleColumnsAndRows()
+            Dim file As String = Path.Combine(Path.GetTempPath(), "igb_export_" & Guid.NewGuid().ToString("N") & ".xlsx")
+            Try
+                Using f As New Form()
+                    Dim g As UltraGrid = MakeGrid(f)
+                    g.SetDataBinding(MakeTable(), "")
+                    g.DisplayLayout.Bands(0).Columns("Amount").Hidden = True
+                    g.DisplayLayout.Bands(0).Columns("Name").Header.Caption = "Název"
+                    Using exp As New UltraGridExcelExporter()
+                        Dim exported As Integer = 0
+                        AddHandler exp.RowExporting, Sub(s, e) exported += 1
+                        exp.Export(g, file, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
+                        Assert.Equal(3, exported)
+                    End Using
+                End Using
+
+                Using fs As New FileStream(file, FileMode.Open, FileAccess.Read)
+                    Dim wb As New NPOI.XSSF.UserModel.XSSFWorkbook(fs)
+                    Dim sh As NPOI.SS.UserModel.ISheet = wb.GetSheetAt(0)
+                    Assert.Equal("ID", sh.GetRow(0).GetCell(0).StringCellValue)
+                    Assert.Equal("Název", sh.GetRow(0).GetCell(1).StringCellValue)
+                    Assert.Null(sh.GetRow(0).GetCell(2))
+                    Assert.Equal(3, sh.LastRowNum)
+                    Assert.Equal(20.0, sh.GetRow(2).GetCell(0).NumericCellValue)
+                    Assert.Equal("Gama", sh.GetRow(3).GetCell(1).StringCellValue)
+                End Using
+            Finally
+                If IO.File.Exists(file) Then IO.File.Delete(file)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ExcelExportAsXlsSkipsRowsFilteredOut()
+            Dim file As String = Path.Combine(Path.GetTempPath(), "igb_export_" & Guid.NewGuid().ToString("N") & ".xls")
+            Try
+                Using f As New Form()
+                    Dim g As UltraGrid = MakeGrid(f)
+                    g.SetDataBinding(MakeTable(), "")
+                    g.DisplayLayout.Bands(0).ColumnFilters("Name").FilterConditions.Add(FilterComparisionOperator.StartsWith, "G")
+                    Assert.Equal(1, g.Rows.FilteredInRowCount)
+                    Using exp As New UltraGridExcelExporter()
+                        exp.Export(g, file, Infragistics.Documents.Excel.WorkbookFormat.Excel97To2003)
+                    End Using
+                End Using
+                Using fs As New FileStream(file, FileMode.Open, FileAccess.Read)
+                    Dim wb As New NPOI.HSSF.UserModel.HSSFWorkbook(fs)
+                    Dim sh As NPOI.SS.UserModel.ISheet = wb.GetSheetAt(0)
+                    Assert.Equal(1, sh.LastRowNum)
+                    Assert.Equal("Gama", sh.GetRow(1).GetCell(1).StringCellValue)
+                End Using
+            Finally
+                If IO.File.Exists(file) Then IO.File.Delete(file)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub LayoutFileKeepsOrderWidthAndHiddenAndRefusesOtherXml()
+            Dim ms As New MemoryStream()
+            Using f As New Form()
+                Dim g As UltraGrid = MakeGrid(f)
+                g.SetDataBinding(MakeTable(), "")
+                g.DisplayLayout.Bands(0).Columns("Name").Width = 177
+                g.DisplayLayout.Bands(0).Columns("ID").Hidden = True
+                g.DisplayLayout.Bands(0).Columns("Amount").Header.VisiblePosition = 0
+                g.DisplayLayout.SaveAsXml(ms, PropertyCategories.All)
+            End Using
+            ms.Position = 0
+            Using f As New Form()
+                Dim g As UltraGrid = MakeGrid(f)
+                g.SetDataBinding(MakeTable(), "")
+                g.DisplayLayout.LoadFromXml(ms, PropertyCategories.All)
+                Dim dgv As DataGridView = g
+                Assert.Equal(177, dgv.Columns("Name").Width)
+                Assert.False(dgv.Columns("ID").Visible)
+                Assert.Equal(0, dgv.Columns("Amount").DisplayIndex)
+                Dim other As New MemoryStream(Text.Encoding.UTF8.GetBytes("<Other/>"))
+                Assert.Throws(Of InvalidDataException)(Sub() g.DisplayLayout.LoadFromXml(other, PropertyCategories.All))
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub CalendarShowsTheTablesAppointmentsAndAsksBeforeRemoving()
+            Dim t As New DataTable()
+            t.Columns.Add("ID", GetType(String))
+            t.Columns.Add("DateStart", GetType(Date))
+            t.Columns.Add("DateFinish", GetType(Date))
+            t.Columns.Add("EventName", GetType(String))
+            t.Rows.Add("1_1", New Date(2026, 3, 2, 9, 0, 0), New Date(2026, 3, 2, 10, 0, 0), "Porada")
+            t.Rows.Add("2_1", New Date(2026, 3, 3, 14, 0, 0), New Date(2026, 3, 3, 15, 0, 0), "Servis")
+            Dim cal As New Infragistics.Win.UltraWinSchedule.UltraCalendarInfo()
+            With cal.DataBindingsForAppointments
+                .DataKeyMember = "ID"
+                .StartDateTimeMember = "DateStart"
+                .EndDateTimeMember = "DateFinish"
+                .SubjectMember = "EventName"
+                .DataSource = t
+            End With
+            Assert.Equal(2, cal.Appointments.Count)
+            Dim day As Infragistics.Win.UltraWinSchedule.Day = cal.GetDay(New Date(2026, 3, 3))
+            Assert.Equal(1, day.Appointments.Count)
+            Assert.Equal("Servis", day.Appointments(0).Subject)
+
+            ' A handler that cancels keeps the appointment and its row.
+            Dim refuse As Boolean = True
+            Dim asked As New List(Of Object)
+            AddHandler cal.BeforeAppointmentRemoved, Sub(s, e)
+                                                         asked.Add(e.Appointment.DataKey)
+                                                         e.Cancel = refuse
+                                                     End Sub
+            Assert.False(cal.Appointments.Remove(day.Appointments(0)))
+            Assert.Equal(2, t.Rows.Count)
+            refuse = False
+            Assert.True(cal.Appointments.Remove(cal.GetDay(New Date(2026, 3, 3)).Appointments(0)))
+            Assert.Equal(New Object() {"2_1", "2_1"}, asked.ToArray())
+            Assert.Equal(1, t.Select("", "", DataViewRowState.CurrentRows).Length)
+
+            ' Moving an appointment writes the new period into its row.
+            Dim a As Infragistics.Win.UltraWinSchedule.Appointment = cal.Appointments(0)
+            a.MoveTo(New Date(2026, 3, 9, 9, 0, 0))
+            Assert.Equal(New Date(2026, 3, 9, 10, 0, 0), CDate(t.Rows(0)("DateFinish")))
+        End Sub
+
+        <Fact>
+        Public Sub ChartDrawsTheTablesValuesAsBars()
+            Dim t As New DataTable()
+            t.Columns.Add("Month", GetType(String))
+            t.Columns.Add("Hours", GetType(Integer))
+            t.Rows.Add("Jan", 10)
+            t.Rows.Add("Feb", 0)
+            Dim file As String = Path.Combine(Path.GetTempPath(), "igb_chart_" & Guid.NewGuid().ToString("N") & ".png")
+            Try
+                Using ch As New Infragistics.Win.UltraWinChart.UltraChart()
+                    ch.Size = New Drawing.Size(300, 200)
+                    ch.ChartType = Infragistics.UltraChart.Shared.Styles.ChartType.ColumnChart
+                    ch.DataSource = t
+                    ch.DataBind()
+                    ch.SaveTo(file, Drawing.Imaging.ImageFormat.Png)
+                    Dim barColor As Drawing.Color = ch.ColorModel.ColorBegin
+                    Using bmp As New Drawing.Bitmap(file)
+                        ' The Jan bar fills the left half of the plot; nothing of that colour on the right.
+                        Dim left As Integer = 0, right As Integer = 0
+                        For x As Integer = 0 To bmp.Width - 1
+                            For y As Integer = 0 To bmp.Height - 1
+                                If bmp.GetPixel(x, y).ToArgb() = barColor.ToArgb() Then
+                                    If x < 175 Then left += 1 Else right += 1
+                                End If
+                            Next
+                        Next
+                        Assert.True(left > 1000, "bar pixels: " & left)
+                        Assert.Equal(0, right)
+                    End Using
+                End Using
+            Finally
+                If IO.File.Exists(file) Then IO.File.Delete(file)
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,152 @@
+' Tests of the Infragistics stand-in (stubs/Infragistics), parts 1 and 2: editors, toolbars, tree.
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinToolbars
+Imports Infragistics.Win.UltraWinTree
+Imports Xunit
+
+Namespace Tests
+
+    Public Class InfragisticsTests
+
+        ''' <summary>A form with the control, shown so that WinForms creates the handles.</summary>
+        Private Shared Function ShowOn(ByVal c As Control) As Form
+            Dim f As New Form()
+            f.ShowInTaskbar = False
+            f.StartPosition = FormStartPosition.Manual
+            f.Location = New Point(0, 0)
+            f.Controls.Add(c)
+            f.Show()
+            Application.DoEvents()
+            Return f
+        End Function
+
+        <Fact>
+        Public Sub ComboItemChosenByUserComesBackAsDataValueAndRaisesValueChanged()
+            Dim cbo As New UltraComboEditor()
+            cbo.DropDownStyle = DropDownStyle.DropDownList
+            cbo.Items.Add(10, "Deset")
+            Dim twenty As ValueListItem = cbo.Items.Add(20, "Dvacet")
+            Dim f As Form = ShowOn(cbo)
+            Try
+                Dim changes As Integer = 0
+                AddHandler cbo.ValueChanged, Sub(s, e) changes += 1
+                ' The user picks the second line of the list (the WinForms combo's own selection).
+                DirectCast(cbo, ComboBox).SelectedIndex = 1
+                Assert.Same(twenty, cbo.SelectedItem)
+                Assert.Equal(20, cbo.SelectedItem.DataValue)
+                Assert.Equal("Dvacet", cbo.Text)
+                Assert.Equal(20, cbo.Value)
+                Assert.Equal(1, changes)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ComboValueWithoutMatchingItemSelectsNothing()
+            Dim cbo As New UltraComboEditor()
+            cbo.DropDownStyle = DropDownStyle.DropDownList
+            cbo.Items.Add(1, "Jedna")
+            cbo.Value = 1
+            Assert.Equal(0, cbo.SelectedIndex)
+            cbo.Value = 99
+            Assert.Equal(-1, cbo.SelectedIndex)
+            Assert.Null(cbo.SelectedItem)
+            Assert.Null(cbo.Value)
+        End Sub
+
+        <Fact>
+        Public Sub EditorButtonClickReachesHandlerWithItsKey()
+            Dim txt As New UltraTextEditor()
+            Dim btn As New EditorButton("Find")
+            btn.Text = "..."
+            txt.ButtonsRight.Add(btn)
+            Dim f As Form = ShowOn(txt)
+            Try
+                Dim keys As New List(Of String)
+                AddHandler txt.EditorButtonClick, Sub(s, e)
+                                                      Assert.Same(txt, s)
+                                                      keys.Add(e.Button.Key)
+                                                  End Sub
+                ' The button is a real child button of the editor: click it.
+                Assert.Same(txt, btn.Control.Parent)
+                btn.Control.PerformClick()
+                Assert.Equal(New String() {"Find"}, keys.ToArray())
+                ' A disabled button does not reach the handler.
+                txt.ButtonsRight("Find").Enabled = False
+                btn.PerformClick()
+                Assert.Single(keys)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ToolClickHandlerGetsClickedToolKey()
+            Dim host As New UserControl() With {.Size = New Size(400, 300)}
+            Dim mgr As New UltraToolbarsManager()
+            CType(mgr, System.ComponentModel.ISupportInitialize).BeginInit()
+            mgr.DockWithinContainer = host
+            Dim bar As New UltraToolbar("main")
+            bar.NonInheritedTools.AddRange(New ToolBase() {New ButtonTool("Save"), New ButtonTool("Delete")})
+            mgr.Toolbars.AddRange(New UltraToolbar() {bar})
+            Dim saveRoot As New ButtonTool("Save")
+            saveRoot.SharedPropsInternal.Caption = "Uložit"
+            Dim deleteRoot As New ButtonTool("Delete")
+            deleteRoot.SharedPropsInternal.Caption = "Smazat"
+            mgr.Tools.AddRange(New ToolBase() {saveRoot, deleteRoot})
+            CType(mgr, System.ComponentModel.ISupportInitialize).EndInit()
+            Dim f As Form = ShowOn(host)
+            Try
+                Dim clicked As New List(Of String)
+                AddHandler mgr.ToolClick, Sub(s, e) clicked.Add(e.Tool.Key)
+                Dim strip As ToolStrip = FindStrip(host)
+                Assert.NotNull(strip)
+                Dim deleteItem As ToolStripItem = strip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Smazat")
+                deleteItem.PerformClick()
+                Assert.Equal(New String() {"Delete"}, clicked.ToArray())
+                ' A tool disabled through SharedProps is disabled on the strip too.
+                mgr.Tools("Delete").SharedProps.Enabled = False
+                Assert.False(deleteItem.Enabled)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        Private Shared Function FindStrip(ByVal c As Control) As ToolStrip
+            For Each child As Control In c.Controls
+                If TypeOf child Is ToolStrip Then Return DirectCast(child, ToolStrip)
+                Dim inner As ToolStrip = FindStrip(child)
+                If inner IsNot Nothing Then Return inner
+            Next
+            Return Nothing
+        End Function
+
+        <Fact>
+        Public Sub TreeNodeChosenByUserRaisesAfterSelectWithThatNode()
+            Dim tree As New UltraTree()
+            Dim root As UltraTreeNode = tree.Nodes.Add("1", "Sklad")
+            Dim child As UltraTreeNode = root.Nodes.Add("2", "Regál A")
+            Dim f As Form = ShowOn(tree)
+            Try
+                Dim chosen As New List(Of UltraTreeNode)
+                AddHandler tree.AfterSelect, Sub(s, e) chosen.Add(e.NewSelections(0))
+                root.Expanded = True
+                ' The user clicks the node: the WinForms tree selects it.
+                DirectCast(tree, TreeView).SelectedNode = child
+                Assert.Equal(1, chosen.Count)
+                Assert.Same(child, chosen(0))
+                Assert.Equal("2", chosen(0).Key)
+                Assert.Equal(1, tree.SelectedNodes.Count)
+                Assert.Same(child, tree.SelectedNodes(0))
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
