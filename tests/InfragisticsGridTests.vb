@@ -235,32 +235,27 @@ Namespace Tests
             t.Columns.Add("Hours", GetType(Integer))
             t.Rows.Add("Jan", 10)
             t.Rows.Add("Feb", 0)
-            Dim file As String = Path.Combine(Path.GetTempPath(), "igb_chart_" & Guid.NewGuid().ToString("N") & ".png")
-            Try
-                Using ch As New Infragistics.Win.UltraWinChart.UltraChart()
-                    ch.Size = New Drawing.Size(300, 200)
-                    ch.ChartType = Infragistics.UltraChart.Shared.Styles.ChartType.ColumnChart
-                    ch.DataSource = t
-                    ch.DataBind()
-                    ch.SaveTo(file, Drawing.Imaging.ImageFormat.Png)
-                    Dim barColor As Drawing.Color = ch.ColorModel.ColorBegin
-                    Using bmp As New Drawing.Bitmap(file)
-                        ' The Jan bar fills the left half of the plot; nothing of that colour on the right.
-                        Dim left As Integer = 0, right As Integer = 0
-                        For x As Integer = 0 To bmp.Width - 1
-                            For y As Integer = 0 To bmp.Height - 1
-                                If bmp.GetPixel(x, y).ToArgb() = barColor.ToArgb() Then
-                                    If x < 175 Then left += 1 Else right += 1
-                                End If
-                            Next
+            Using ch As New Infragistics.Win.UltraWinChart.UltraChart()
+                ch.Size = New Drawing.Size(300, 200)
+                ch.ChartType = Infragistics.UltraChart.Shared.Styles.ChartType.ColumnChart
+                ch.DataSource = t
+                ch.DataBind()
+                Dim barColor As Drawing.Color = ch.ColorModel.ColorBegin
+                Using bmp As New Drawing.Bitmap(300, 200)
+                    ch.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, 300, 200))
+                    ' The Jan bar fills the left half of the plot; nothing of that colour on the right.
+                    Dim left As Integer = 0, right As Integer = 0
+                    For x As Integer = 0 To bmp.Width - 1
+                        For y As Integer = 0 To bmp.Height - 1
+                            If bmp.GetPixel(x, y).ToArgb() = barColor.ToArgb() Then
+                                If x < 175 Then left += 1 Else right += 1
+                            End If
                         Next
-                        Assert.True(left > 1000, "bar pixels: " & left)
-                        Assert.Equal(0, right)
-                    End Using
+                    Next
+                    Assert.True(left > 1000, "bar pixels: " & left)
+                    Assert.Equal(0, right)
                 End Using
-            Finally
-                If IO.File.Exists(file) Then IO.File.Delete(file)
-            End Try
+            End Using
         End Sub
 
     End Class

@@ -100,8 +100,8 @@ Partial Public Class AXFindBar
             ' Both bounds are padded to whole days, so with From and To on the same day every time
             ' from 00:00:00 to 23:59:59 matches. The dd.MM.yyyy text is read by the server, so the
             ' filter depends on the server accepting that date format.
-            Qry = "SELECT * FROM (" & OrigQry & ") DTBL WHERE [" & DateComNam & "]>='" & Format(FilterDateFrom, "dd.MM.yyyy") & " 00:00:00'" & _
-                  " AND [" & DateComNam & "]<='" & Format(FilterDateTo, "dd.MM.yyyy") & " 23:59:59' "
+            Qry = "SELECT * FROM (" & OrigQry & ") DTBL WHERE [" & DateComNam & "]>='" & Strings.Format(FilterDateFrom, "dd.MM.yyyy") & " 00:00:00'" & _
+                  " AND [" & DateComNam & "]<='" & Strings.Format(FilterDateTo, "dd.MM.yyyy") & " 23:59:59' "
         Else
             Return OrigQry
         End If
@@ -320,7 +320,7 @@ Partial Public Class AXFindBar
         ' This overwrites the record of the layout currently loaded. When no row has that ID (for
         ' example -1), it falls back to SaveVzhledAs, which also sets the default.
         If Not rsT.EOF Then
-            Dim sstream As New IO.MemoryStream
+            Dim sstream As New System.IO.MemoryStream
             Layout.SaveAsXml(sstream)
             rsT("ID_Uzivatel").Value = CurrentConnection.mdCurrent.User.ID
             rsT("GUID").Value = Me.iGUID
@@ -348,7 +348,7 @@ Partial Public Class AXFindBar
         rsT.Open("SELECT * from GLOBAL_Seting_User WHERE ID=" & Core.NETCore.Database.NewID("GLOBAL_Seting_User"), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not rsT.EOF Then
-            Dim sstream As New IO.MemoryStream
+            Dim sstream As New System.IO.MemoryStream
             Layout.SaveAsXml(sstream)
             rsT("ID_Uzivatel").Value = CurrentConnection.mdCurrent.User.ID
             rsT("GUID").Value = Me.iGUID

@@ -119,11 +119,11 @@ Public Class AX_PracovniSmenyPrestavky
     End Sub
 
     Private Sub grd_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles grd.InitializeRow
-        Dim dt As DateTime
+        Dim dt As System.DateTime
         ' Today's date only carries the time and is not displayed. An empty or null Cas_H or Cas_M
         ' reads as 0, and an hour outside 0-23 or a minute outside 0-59 throws. Example: Cas_H 7
         ' and Cas_M 5 give "07:05".
-        dt = New DateTime(Now.Year, Now.Month, Now.Day, CInt(Val(e.Row.Cells("Cas_H").Value)), CInt(Val(e.Row.Cells("Cas_M").Value)), 0)
+        dt = New System.DateTime(Now.Year, Now.Month, Now.Day, CInt(Val(e.Row.Cells("Cas_H").Value)), CInt(Val(e.Row.Cells("Cas_M").Value)), 0)
         e.Row.Cells("Cas").Value = Format(dt, "HH:mm")
     End Sub
 

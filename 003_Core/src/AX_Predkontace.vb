@@ -124,10 +124,10 @@ Public Class AX_Predkontace
             ' User_Syntetic 2, SynteticAnylytic 3, User_Anylytic 4.
             iUcet.SynteticAnylytic = sTmp(2)
             iUcet.User_Anylytic = sTmp(3)
-            iUcet.Ucet = NUMERIC_FormatInt(iUcet.Action, 3) & "-"
-            iUcet.Ucet &= NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
-            iUcet.Ucet &= NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
-            iUcet.Ucet &= NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
+            iUcet.Ucet = CoreOld.NUMERIC_FormatInt(iUcet.Action, 3) & "-"
+            iUcet.Ucet &= CoreOld.NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
+            iUcet.Ucet &= CoreOld.NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
+            iUcet.Ucet &= CoreOld.NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
         Catch
             RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
         End Try
@@ -152,10 +152,10 @@ Public Class AX_Predkontace
             iUcet.User_Syntetic = Val(sTmp(1) & "")
             iUcet.SynteticAnylytic = Val(sTmp(2) & "")
             iUcet.User_Anylytic = Val(sTmp(3) & "")
-            iUcet.Ucet = NUMERIC_FormatInt(iUcet.Action, 3) & "-"
-            iUcet.Ucet &= NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
-            iUcet.Ucet &= NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
-            iUcet.Ucet &= NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
+            iUcet.Ucet = CoreOld.NUMERIC_FormatInt(iUcet.Action, 3) & "-"
+            iUcet.Ucet &= CoreOld.NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
+            iUcet.Ucet &= CoreOld.NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
+            iUcet.Ucet &= CoreOld.NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
         Catch
             RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
         End Try
@@ -168,19 +168,19 @@ Public Class AX_Predkontace
 
             Select Case iMode
                 Case ViewMode.All
-                    Me.LblStatus.Text = NUMERIC_FormatInt(iUcet.Action, 3) & "-"
-                    Me.LblStatus.Text &= NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
-                    Me.LblStatus.Text &= NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
-                    Me.LblStatus.Text &= NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
+                    Me.LblStatus.Text = CoreOld.NUMERIC_FormatInt(iUcet.Action, 3) & "-"
+                    Me.LblStatus.Text &= CoreOld.NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
+                    Me.LblStatus.Text &= CoreOld.NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
+                    Me.LblStatus.Text &= CoreOld.NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
                 Case ViewMode.Syntetic_Anylytic
-                    Me.LblStatus.Text = NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & ""
+                    Me.LblStatus.Text = CoreOld.NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & ""
                 Case ViewMode.Syntetic_Anylytic_User
-                    Me.LblStatus.Text = NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
-                    Me.LblStatus.Text &= NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
-                    Me.LblStatus.Text &= NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
+                    Me.LblStatus.Text = CoreOld.NUMERIC_FormatInt(iUcet.User_Syntetic, 3) & "-"
+                    Me.LblStatus.Text &= CoreOld.NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6) & "-"
+                    Me.LblStatus.Text &= CoreOld.NUMERIC_FormatInt(iUcet.User_Anylytic, 3)
                 Case ViewMode.Syntetic_Anylytic_Action
-                    Me.LblStatus.Text = NUMERIC_FormatInt(iUcet.Action, 3) & "-"
-                    Me.LblStatus.Text &= NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6)
+                    Me.LblStatus.Text = CoreOld.NUMERIC_FormatInt(iUcet.Action, 3) & "-"
+                    Me.LblStatus.Text &= CoreOld.NUMERIC_FormatInt(iUcet.SynteticAnylytic, 6)
             End Select
         Catch
             RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)

@@ -35,7 +35,7 @@ Public Class AddDPHPrirazeni
         If VR.Read Then
             ' Appending "" turns DBNull into an empty string, so Val gives 0 for a missing DPHID.
             lblTypPolozky.Text = VR("Description") & ""
-            Ucto.DPH.UI.Seznam_CleneniDPH(cboCleneni, Val(VR("DPHID") & ""))
+            Ucto.DPH.UI.DefaultInstance.Seznam_CleneniDPH(cboCleneni, Val(VR("DPHID") & ""))
         End If
         Core.NETCore.Database.Close(VR, VCmd)
     End Sub

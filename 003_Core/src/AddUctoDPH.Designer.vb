@@ -54,7 +54,7 @@ Partial Class AddUctoDPH
         Me.Add_PolozkaDPH_Fill_Panel = New System.Windows.Forms.Panel
         Me.cboRadek = New Infragistics.Win.UltraWinEditors.UltraComboEditor
         Me.UltraLabel5 = New Infragistics.Win.Misc.UltraLabel
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.InfoLabel1 = New Core.InfoLabel
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.UltraLabel6 = New Infragistics.Win.Misc.UltraLabel
@@ -412,7 +412,7 @@ Partial Class AddUctoDPH
     Friend WithEvents Add_PolozkaDPH_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents cboRadek As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents InfoLabel1 As Core.InfoLabel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel

@@ -60,9 +60,9 @@ Public Class AddUctoDPH
 
             If mRs.EOF = False Then
 
-                Ucto.DPH.UI.Seznam_DPHSazby2(CboSazba, Val(mRs.Fields("Sazba").Value & ""))
+                Ucto.DPH.UI.DefaultInstance.Seznam_DPHSazby2(CboSazba, Val(mRs.Fields("Sazba").Value & ""))
 
-                Ucto.DPH.UI.Seznam_CleneniDPH(cboCleneni, CInt(Val(mRs.Fields("ID_Sazba").Value & "")))
+                Ucto.DPH.UI.DefaultInstance.Seznam_CleneniDPH(cboCleneni, CInt(Val(mRs.Fields("ID_Sazba").Value & "")))
 
                 nmZaklad.Text = NETCore.Database.cSysnum(mRs.Fields("Zaklad").Value & "")
                 nmDan.Text = NETCore.Database.cSysnum(mRs.Fields("Dan").Value & "")

@@ -19,7 +19,7 @@ Partial Class AddUctoLikvidace
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents InfoLabel1 As InfoLabel
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -82,7 +82,7 @@ Partial Class AddUctoLikvidace
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.UltraLabel6 = New Infragistics.Win.Misc.UltraLabel
         Me.InfoLabel1 = New Core.InfoLabel
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         CType(Me.DT_Operace, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CboTyp, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TxtCastka, System.ComponentModel.ISupportInitialize).BeginInit()

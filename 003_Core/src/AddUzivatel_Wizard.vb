@@ -59,7 +59,7 @@ Public Class AddUzivatel_Wizard
                     Return False
                 Else
                     If Uzivatel.JeUzivatel(idUzivatel) = False Then
-                        If Zamestnanec.JeZamestnanec(idUzivatel) = True Then
+                        If Zamestnanci.Zamestnanec.JeZamestnanec(idUzivatel) = True Then
                             MsgBox(Translator.LocalizedStringByKey("<LS:2085#>"), MsgBoxStyle.Information)
 
                             ' This opens the existing employee's record, not iID, so the record
@@ -85,7 +85,7 @@ Public Class AddUzivatel_Wizard
                                         "WHERE      ID=@ID"
                     ' Left keeps at most 10 characters, matching the field's MaxLength. Appending
                     ' "" turns Nothing into an empty string.
-                    adoCmd.Parameters.AddWithValue("@RC1", Left(TxtRodneCislo.Text & "", 10))
+                    adoCmd.Parameters.AddWithValue("@RC1", Strings.Left(TxtRodneCislo.Text & "", 10))
                     adoCmd.Parameters.AddWithValue("@Jmeno", TxtJmeno.Text & "")
                     adoCmd.Parameters.AddWithValue("@Prijmeni", TxtPrijmeni.Text & "")
                     adoCmd.Parameters.AddWithValue("@TitulPred", CboTitulPred.Text & "")

@@ -22,7 +22,7 @@ Partial Class AddVSRedirect
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.btnCancel = New Infragistics.Win.Misc.UltraButton()
         Me.btnOK = New Infragistics.Win.Misc.UltraButton()
@@ -83,7 +83,7 @@ Partial Class AddVSRedirect
 
     End Sub
 
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents btnCancel As Infragistics.Win.Misc.UltraButton
     Friend WithEvents btnOK As Infragistics.Win.Misc.UltraButton

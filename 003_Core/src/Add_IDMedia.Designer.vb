@@ -27,7 +27,7 @@ Partial Class Add_IDMedia
         Me.txtKodMedia = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.txtDatumZruseni = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.txtDatumZavedeni = New Infragistics.Win.UltraWinEditors.UltraTextEditor
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.chkAktivni = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.txtDůvod = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel6 = New Infragistics.Win.Misc.UltraLabel
@@ -267,7 +267,7 @@ Partial Class Add_IDMedia
     Friend WithEvents txtDůvod As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents chkAktivni As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents txtDatumZruseni As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents txtDatumZavedeni As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents txtKodMedia As Infragistics.Win.UltraWinEditors.UltraTextEditor

@@ -95,7 +95,7 @@ Public Class Add_KurzPlatny
             ' whatever the row held before.
             If OptDenni.Checked = True Then
                 rs.Fields("ID_TypObdobi").Value = Periody.Enums.Perioda.Den
-                rs.Fields("D").Value = Day(Datum.Value)
+                rs.Fields("D").Value = Microsoft.VisualBasic.Day(Datum.Value)
                 rs.Fields("M").Value = Month(Datum.Value)
                 rs.Fields("R").Value = Year(Datum.Value)
             ElseIf OptMesicni.Checked Then
@@ -150,7 +150,7 @@ Public Class Add_KurzPlatny
         If OptDenni.Checked = True Then
             ' ID<> excludes the record being edited, so saving it unchanged is not reported as its
             ' own duplicate.
-            rs.Open("SELECT * FROM GLOBAL_KurzyMen_Platne where ID<>" & Me.iID & " AND  D=" & Day(Datum.Value) & " AND M=" & Month(Datum.Value) & " AND R=" & Year(Datum.Value) & " AND ID_TypObdobi=" & 1 & " AND ID_Mena=" & CboMena.SelectedItem.DataValue, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open("SELECT * FROM GLOBAL_KurzyMen_Platne where ID<>" & Me.iID & " AND  D=" & Microsoft.VisualBasic.Day(Datum.Value) & " AND M=" & Month(Datum.Value) & " AND R=" & Year(Datum.Value) & " AND ID_TypObdobi=" & 1 & " AND ID_Mena=" & CboMena.SelectedItem.DataValue, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
                 MsgBox(Translator.LocalizedStringByKey("<LS:617#>"), MsgBoxStyle.Information)
                 Return False

@@ -72,10 +72,10 @@ Public Class Add_Sklad
                               "                       EshopFictiveState=@EshopFictiveState" & " " & _
                               "WHERE          ID=" & iID
             ' The texts are cut to 100, 50, 500 and 30 characters before binding.
-            Cmd.Parameters.AddWithValue("@Name", Left(txtNazev.Text & "", 100))
-            Cmd.Parameters.AddWithValue("@Number", Left(txtCislo.Text & "", 50))
-            Cmd.Parameters.AddWithValue("@Popis", Left(txtPopis.Text & "", 500))
-            Cmd.Parameters.AddWithValue("@NameEshop", Left(Me.txtEshopName.Text & "", 30))
+            Cmd.Parameters.AddWithValue("@Name", Microsoft.VisualBasic.Left(txtNazev.Text & "", 100))
+            Cmd.Parameters.AddWithValue("@Number", Microsoft.VisualBasic.Left(txtCislo.Text & "", 50))
+            Cmd.Parameters.AddWithValue("@Popis", Microsoft.VisualBasic.Left(txtPopis.Text & "", 500))
+            Cmd.Parameters.AddWithValue("@NameEshop", Microsoft.VisualBasic.Left(Me.txtEshopName.Text & "", 30))
             ' Val reads leading digits only, so "12ks" saves 12 and empty or non-numeric text
             ' saves 0.
             Cmd.Parameters.AddWithValue("@EshopFictiveState", Val(Me.nmEshopState.Text))

@@ -9,7 +9,7 @@ Partial Class Add_Skupina
         MyBase.Dispose(disposing)
     End Sub
     Friend WithEvents Add_Skupina_Fill_Panel As System.Windows.Forms.Panel
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
 
@@ -41,7 +41,7 @@ Partial Class Add_Skupina
         Me.BtnPrava = New Infragistics.Win.Misc.UltraButton
         Me.BtnOK = New Infragistics.Win.Misc.UltraButton
         Me.Add_Skupina_Fill_Panel = New System.Windows.Forms.Panel
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.Panel8 = New System.Windows.Forms.Panel
         Me.UltraLabel6 = New Infragistics.Win.Misc.UltraLabel
         CType(Me.TxtNazev, System.ComponentModel.ISupportInitialize).BeginInit()

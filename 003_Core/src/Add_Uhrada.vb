@@ -24,7 +24,7 @@ Public Class Add_Uhrada
             'Oprávnění MODIFY
             If Uzivatele.Opravneni.OveritOpravneni(464, False) = False Then
                 InfoLabel1.InfoType = InfoLabel.InfoLabelType.LOCK
-                InfoLabel1.SetInfoText(LocalizedStringByKey("<LS:41#>"), 0)
+                InfoLabel1.SetInfoText(Translator.LocalizedStringByKey("<LS:41#>"), 0)
                 Me.Add_Uhrada_Fill_Panel.Enabled = False
                 BtnOK.Enabled = False
             End If
@@ -48,7 +48,7 @@ Public Class Add_Uhrada
             If Periody.Overovani.Uzamceno(Me.DT_Uhrada.Value) = True Then
                 'nastavit jako readonly
                 iReadOnly = True
-                Me.InfoLabel1.SetInfoText(LocalizedStringByKey("<LS:42#>"), Me.Height)
+                Me.InfoLabel1.SetInfoText(Translator.LocalizedStringByKey("<LS:42#>"), Me.Height)
                 Me.nmCastkaUhrady.ReadOnly = True
                 Me.nmKurz.ReadOnly = True
                 Me.CboMena.ReadOnly = True
@@ -284,36 +284,36 @@ Public Class Add_Uhrada
     Private Function ValidateForm() As Boolean
         If Me.AddNewMode = True Then
             If Core.DateTime.mdDateTime.IsDateTime(Me.DT_Uhrada.Value & "") = False Then
-                MsgBox(LocalizedStringByKey("<LS:43#>"), MsgBoxStyle.Information)
+                MsgBox(Translator.LocalizedStringByKey("<LS:43#>"), MsgBoxStyle.Information)
                 Me.DT_Uhrada.Focus()
                 Return (False)
             End If
             If Periody.Overovani.Uzamceno(Me.DT_Uhrada.Value) = True Then
-                MsgBox(LocalizedStringByKey("<LS:44#>"), MsgBoxStyle.Information)
+                MsgBox(Translator.LocalizedStringByKey("<LS:44#>"), MsgBoxStyle.Information)
                 Me.DT_Uhrada.Focus()
                 Return (False)
             End If
         End If
         ' SelectedItem is read directly, so a currency must be selected before this check runs.
         If Me.CboMena.SelectedItem.DataValue < 1 Then
-            MsgBox(LocalizedStringByKey("<LS:45#>"), MsgBoxStyle.Information)
+            MsgBox(Translator.LocalizedStringByKey("<LS:45#>"), MsgBoxStyle.Information)
             Me.CboMena.Focus()
             Return (False)
         End If
         If NETCore.Database.cSysnum(Me.nmCastkaUhrady.Value) = 0 Then
-            MsgBox(LocalizedStringByKey("<LS:46#>"), MsgBoxStyle.Information)
+            MsgBox(Translator.LocalizedStringByKey("<LS:46#>"), MsgBoxStyle.Information)
             Me.nmCastkaUhrady.Focus()
             Me.nmCastkaUhrady.SelectAll()
             Return (False)
         End If
 
         If Me.AX_Doklad1.IDDoklad < 1 Then
-            MsgBox(LocalizedStringByKey("<LS:47#>"), MsgBoxStyle.Exclamation)
+            MsgBox(Translator.LocalizedStringByKey("<LS:47#>"), MsgBoxStyle.Exclamation)
             Return (False)
         End If
         ' Tag holds the document currency set in Nacist.
         If Me.LblMena1.Tag <> Me.CboMena.SelectedItem.DataValue And Me.nmKurz.Value = 1 Then
-            If MsgBox(LocalizedStringByKey("<LS:48#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox(Translator.LocalizedStringByKey("<LS:48#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Return (True)
             Else
                 Return (False)
@@ -364,7 +364,7 @@ Public Class Add_Uhrada
         Select Case Typ
 
             Case Uhrady.ZpusobyUhrady.BankovniPrevod
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:49#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:49#>")
                 rs.Open("SELECT * from BANKA_Vypisy_Polozky where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
                     Me.LblCislo.Text = Trim(rs.Fields("RefCisloiBanky").Value & "")
@@ -372,16 +372,16 @@ Public Class Add_Uhrada
                     Me.LblDatumUhrady.Text = Trim(rs.Fields("Datum_Splatnost").Value & "")
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka").Value & ""), "# ### ##0.00")
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
 
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.PrijmovyDoklad
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:50#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:50#>")
                 rs.Open("SELECT * from DOKLADY_PrijmoveDoklady where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
                     Me.LblCislo.Text = Trim(rs.Fields("Cislo").Value & "")
@@ -389,15 +389,15 @@ Public Class Add_Uhrada
                     Me.LblDatumUhrady.Text = Trim(rs.Fields("Datum").Value & "")
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka").Value & ""), "# ### ##0.00")
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.VydajovyDoklad
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:51#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:51#>")
                 ' Reads the same table as the PrijmovyDoklad case.
                 rs.Open("SELECT * from DOKLADY_PrijmoveDoklady where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
@@ -407,16 +407,16 @@ Public Class Add_Uhrada
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka").Value & ""), "# ### ##0.00")
 
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
 
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.Zapocet
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:52#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:52#>")
                 rs.Open("SELECT * from DOKLADY where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
                     Me.LblCislo.Text = Trim(rs.Fields("Cislo_Dokladu").Value & "")
@@ -424,15 +424,15 @@ Public Class Add_Uhrada
                     Me.LblDatumUhrady.Text = Trim(rs.Fields("Datum").Value & "")
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka_Cizi").Value & ""), "# ### ##0.00")
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.Factoring
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:53#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:53#>")
                 rs.Open("SELECT * from DOKLADY where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
                     Me.LblCislo.Text = Trim(rs.Fields("Cislo_Dokladu").Value & "")
@@ -440,15 +440,15 @@ Public Class Add_Uhrada
                     Me.LblDatumUhrady.Text = Trim(rs.Fields("Datum").Value & "")
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka_Cizi").Value & ""), "# ### ##0.00")
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.BalikPohledavek
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:54#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:54#>")
                 rs.Open("SELECT * from DOKLADY where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
                     Me.LblCislo.Text = Trim(rs.Fields("Cislo_Dokladu").Value & "")
@@ -456,16 +456,16 @@ Public Class Add_Uhrada
                     Me.LblDatumUhrady.Text = Trim(rs.Fields("Datum").Value & "")
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka_Cizi").Value & ""), "# ### ##0.00")
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
 
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.Uver
-                Me.LblTypPlatby.Text = LocalizedStringByKey("<LS:55#>")
+                Me.LblTypPlatby.Text = Translator.LocalizedStringByKey("<LS:55#>")
                 rs.Open("SELECT * from DOKLADY where ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = False Then
                     Me.LblCislo.Text = Trim(rs.Fields("Cislo_Dokladu").Value & "")
@@ -473,19 +473,19 @@ Public Class Add_Uhrada
                     Me.LblDatumUhrady.Text = Trim(rs.Fields("Datum").Value & "")
                     Me.LblCastka.Text = Format(NETCore.Database.cSysnum(rs.Fields("Castka_Cizi").Value & ""), "# ### ##0.00")
                 Else
-                    Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                    Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                    Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                    Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
                 End If
                 rs.Close()
 
             Case Uhrady.ZpusobyUhrady.VyuctovaniVymahaniPohledavek
 
-                Me.LblCislo.Text = LocalizedStringByKey("<LS:56#>")
-                Me.LblVarSym.Text = LocalizedStringByKey("<LS:56#>")
-                Me.LblDatumUhrady.Text = LocalizedStringByKey("<LS:56#>")
-                Me.LblCastka.Text = LocalizedStringByKey("<LS:56#>")
+                Me.LblCislo.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                Me.LblVarSym.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                Me.LblDatumUhrady.Text = Translator.LocalizedStringByKey("<LS:56#>")
+                Me.LblCastka.Text = Translator.LocalizedStringByKey("<LS:56#>")
 
         End Select
         ' Each branch closes its own recordset, so only the reference is dropped here.
@@ -526,7 +526,7 @@ Public Class Add_Uhrada
     ''' </summary>
     Private Sub BtnPredkontovat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.AddNewMode = True Then
-            If MsgBox(LocalizedStringByKey("<LS:57#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+            If MsgBox(Translator.LocalizedStringByKey("<LS:57#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
         End If
         Me.Ulozit()
         Ucto.Uctovani.DefaultInstance.PreuctovatUhradu(iID)
@@ -593,7 +593,7 @@ Public Class Add_Uhrada
             Me.CboMena.Items.Clear()
 
             If IDDoklad < 1 Then
-                Me.CboMena.Items.Add(-1, LocalizedStringByKey("<LS:58#>"))
+                Me.CboMena.Items.Add(-1, Translator.LocalizedStringByKey("<LS:58#>"))
                 Me.CboMena.Enabled = False
             Else
                 Me.CboMena.Enabled = True

@@ -27,17 +27,17 @@ Public Class CleneniDPH_Doklad
 
                 ' Appending "" turns a DBNull field into an empty string, so Val returns 0 instead
                 ' of throwing.
-                Ucto.DPH.UI.Seznam_CleneniDPH(Me.CboCleneniDPHZakladni, Val(rsC.Fields("Castka_IDCleneni_Zakladni").Value & ""))
-                Ucto.DPH.UI.Seznam_CleneniDPH(Me.CboCleneniDPHSnizena, Val(rsC.Fields("Castka_IDCleneni_Snizena").Value & ""))
+                Ucto.DPH.UI.DefaultInstance.Seznam_CleneniDPH(Me.CboCleneniDPHZakladni, Val(rsC.Fields("Castka_IDCleneni_Zakladni").Value & ""))
+                Ucto.DPH.UI.DefaultInstance.Seznam_CleneniDPH(Me.CboCleneniDPHSnizena, Val(rsC.Fields("Castka_IDCleneni_Snizena").Value & ""))
 
                 If Val(rsC.Fields("Castka_Rozcleneno").Value & "") = 1 Then
-                    Me.LblRozcleneno.Text = (TranslateText("<LS:365#>") & rsC.Fields("Castka_Rozcleneno_Datum").Value & " - " & Uzivatele.Uzivatel.JmenoUzivatele(Val(rsC.Fields("Castka_Rozcleneno_IDUzivatel").Value & ""), ""))
+                    Me.LblRozcleneno.Text = (Translator.LocalizedStringByKey("<LS:365#>") & rsC.Fields("Castka_Rozcleneno_Datum").Value & " - " & Uzivatele.Uzivatel.JmenoUzivatele(Val(rsC.Fields("Castka_Rozcleneno_IDUzivatel").Value & ""), ""))
                     Me.LblRozcleneno.ForeColor = Color.Crimson
                 ElseIf Val(rsC.Fields("Castka_Rozcleneno").Value & "") = 2 Then 'Kde je 2 je předkontace
-                    Me.LblRozcleneno.Text = (TranslateText("<LS:365#>") & TranslateText("<LS:366#>"))
+                    Me.LblRozcleneno.Text = (Translator.LocalizedStringByKey("<LS:365#>") & Translator.LocalizedStringByKey("<LS:366#>"))
                     Me.LblRozcleneno.ForeColor = Color.Crimson
                 Else
-                    Me.LblRozcleneno.Text = TranslateText("<LS:367#>")
+                    Me.LblRozcleneno.Text = Translator.LocalizedStringByKey("<LS:367#>")
                     Me.LblRozcleneno.ForeColor = Color.DarkGray
                 End If
             End If
@@ -66,7 +66,7 @@ Public Class CleneniDPH_Doklad
                 ' user. 2 is shown as a suggestion, and any other value as not classified.
                 rsC.Fields("Castka_Rozcleneno").Value = 1
                 ' The time comes from the server, not this machine's clock.
-                rsC.Fields("Castka_Rozcleneno_Datum").Value = DateTime.ServerDateTime.GetServerDateTime
+                rsC.Fields("Castka_Rozcleneno_Datum").Value = DateTime.ServerDateTime.DefaultInstance.GetServerDateTime
                 rsC.Fields("Castka_Rozcleneno_IDUzivatel").Value = CurrentConnection.User.ID
                 rsC.Update()
 
@@ -133,7 +133,7 @@ Public Class CleneniDPH_Doklad
 
     Private Sub BtnPredkontovat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPredkontovat.Click
 
-        If MsgBox(TranslateText("<LS:368#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
+        If MsgBox(Translator.LocalizedStringByKey("<LS:368#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
             Exit Sub
         End If
 
@@ -143,7 +143,7 @@ Public Class CleneniDPH_Doklad
         rsC.Open("UPDATE DOKLADY SET Castka_Rozcleneno=0 WHERE ID=" & iIDDoklad, CurrentConnection.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rsC = Nothing
 
-        Ucto.DPH.UI.CleneniDPH_Doklad(iIDDoklad)
+        Ucto.DPH.UI.DefaultInstance.CleneniDPH_Doklad(iIDDoklad)
 
         Call Nacist()
 

@@ -18,7 +18,7 @@ Public Class CleneniDPH_PolozkaDokladu
             rs.Open("SELECT * from DOKLADY_Polozky where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
                 ' Appending "" before Val turns a Null field into 0 instead of raising an error.
-                Ucto.DPH.UI.Seznam_CleneniDPH(CboCleneniDPH, Val(rs.Fields("DPH_IDCleneni").Value & ""))
+                Ucto.DPH.UI.DefaultInstance.Seznam_CleneniDPH(CboCleneniDPH, Val(rs.Fields("DPH_IDCleneni").Value & ""))
 
                 ' A manual setting takes precedence over UCT_Predkontovano_Doklad = 2 when
                 ' choosing the label text.
@@ -111,7 +111,7 @@ Public Class CleneniDPH_PolozkaDokladu
         Dim rs2 As New ADODB.Recordset
         rs2.Open("UPDATE DOKLADY_Polozky SET DPH_Nastaveno=0 WHERE ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rs2 = Nothing
-        Ucto.DPH.UI.CleneniDPH_Polozka(iID)
+        Ucto.DPH.UI.DefaultInstance.CleneniDPH_Polozka(iID)
         Call Nacist()
     End Sub
 

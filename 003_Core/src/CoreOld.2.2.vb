@@ -32,6 +32,7 @@ Partial Public Class CoreOld
         Public Celkem As Double
     End Structure
 
+#If False Then ' repeat of CoreOld.9.vb structure_LicenceInfo and structure_Ukoly: one copy is built
     Public Structure structure_LicenceInfo
         Public NazevFirmy As String
         Public Ulice As String
@@ -48,6 +49,7 @@ Partial Public Class CoreOld
         Public NesplneneNaDnes As Integer
         Public NesplnenePoTerminu As Integer
     End Structure
+#End If
 
     ''' <summary>
     ''' Prijem and Vydej have the same numbers as in enums_DruhPohybu, so the two convert into each
@@ -239,10 +241,12 @@ Partial Public Class CoreOld
     End Structure
 
 
+#If False Then ' repeat of CoreOld.6.vb enums_TypObjednavky (other members, unused): one copy is built
     Public Enum enums_TypObjednavky
         ObjednavkaOdberatele = 1
         ObjednavkauDodavatele = 2
     End Enum
+#End If
 
     Public Enum enums_TypCekaniReseniPohledavky
         OdVytvoreniBaliku = 1
@@ -280,6 +284,7 @@ Partial Public Class CoreOld
         Dim ID As Integer
     End Structure
 
+#If False Then ' repeat of CoreOld.6.vb NakupniCena: one copy is built
     Public Structure NakupniCena
         Dim IDDodavatel As Integer
         Dim Cena As Double
@@ -292,6 +297,7 @@ Partial Public Class CoreOld
         Dim TypCeny As Enums.TypNakupniCeny
         Dim Mena As Core.NETCore.WorldRegions.Currency.CurrencyInfo
     End Structure
+#End If
 
     Public Structure NakupniCena_Kratka
         Dim Cena As Double

@@ -34,7 +34,7 @@ Partial Public Class CoreOld
         End If
     End Function
     Public Function CROSS_UpresnitCislo(ByVal Cislo As String) As Integer
-        Dim Frm As New Core.Frm_UpresnitCross
+        Dim Frm As New Core.Frm_Upresnit_Cross
         Frm.Nacist(Cislo)
         Frm.ShowDialog()
         CROSS_UpresnitCislo = Val(Frm.Tag & "")

@@ -162,9 +162,9 @@ Partial Public Class CoreOld
         For intColIndex = 0 To GrdLayout.Bands(0).Columns.Count - 1
             rs.Open("SELECT * from GLOBAL_Nastaveni_Seznamy WHERE " & _
                     "     ID_Seznam=" & ID_Seznam & " AND " & _
-                    "           ID_Uzivatel=" & mdCurrent.User.ID & " AND " & _
+                    "           ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & " AND " & _
                     "           Sloupec_Klic like '" & Replace(Trim(GrdLayout.Bands(0).Columns(intColIndex).Key), "'", "''") & "'", _
-                    mdCurrent.ADO, 2, 3)
+                    CurrentConnection.mdCurrent.ADO, 2, 3)
             If Not rs.EOF Then
                 ' Stored as 0 for hidden and 1 for shown. On load any non-zero value shows the
                 ' column.
@@ -205,8 +205,8 @@ Partial Public Class CoreOld
         ' keep the literal closed, and LIKE still treats % and _ in a key as wildcards.
         rs.Open("SELECT * from GLOBAL_Nastaveni_Seznamy WHERE " & _
                 "     ID_Seznam=" & ID_Seznam & " AND " & _
-                "           ID_Uzivatel=" & mdCurrent.User.ID & " AND " & _
-                "           Sloupec_Klic like '" & Replace(Trim(GrdCol.Key), "'", "''") & "'", mdCurrent.ADO, 2, 3)
+                "           ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & " AND " & _
+                "           Sloupec_Klic like '" & Replace(Trim(GrdCol.Key), "'", "''") & "'", CurrentConnection.mdCurrent.ADO, 2, 3)
 
         If Not rs.EOF Then
             ' Appending "" turns a DBNull into an empty string, and Val("") gives 0, so a NULL
@@ -234,7 +234,7 @@ Partial Public Class CoreOld
         ' same query, so the system table supplies the defaults when the user has no saved row.
         rs.Open("SELECT * from Z_SYSTEM_GLOBAL_SETING_Seznamy_Sloupce WHERE " & _
                 "     ID_Seznam=" & ID_Seznam & " AND " & _
-                "           Sloupec_Klic like '" & Replace(Trim(GrdCol.Key), "'", "''") & "'", mdCurrent.ADO, 2, 3)
+                "           Sloupec_Klic like '" & Replace(Trim(GrdCol.Key), "'", "''") & "'", CurrentConnection.mdCurrent.ADO, 2, 3)
 
         If Not rs.EOF Then
             If Val(rs.Fields("Sloupec_Zobrazit").Value & "") = 0 Then
@@ -264,7 +264,7 @@ Partial Public Class CoreOld
         Dim rs As New ADODB.Recordset
         rs.Open("SELECT * from Z_SYSTEM_GLOBAL_SETING_Seznamy_Sloupce WHERE " & _
                 "     ID_Seznam=" & ID_Seznam & " AND " & _
-                "           Sloupec_Klic like '" & Replace(Trim(Key), "'", "''") & "'", mdCurrent.ADO, 2, 3)
+                "           Sloupec_Klic like '" & Replace(Trim(Key), "'", "''") & "'", CurrentConnection.mdCurrent.ADO, 2, 3)
         If Not rs.EOF Then
 
             If Val(rs.Fields("KeyCol").Value & "") = 1 Then
@@ -316,7 +316,7 @@ Partial Public Class CoreOld
         cBoxID.Items.Clear()
 
         Dim rs As New ADODB.Recordset
-        rs.Open("SELECT * from a_Ciselnik where CiselnikID=" & cCiselnik & " order by sortindex", mdCurrent.ADO, 0, 1)
+        rs.Open("SELECT * from a_Ciselnik where CiselnikID=" & cCiselnik & " order by sortindex", CurrentConnection.mdCurrent.ADO, 0, 1)
         Do Until rs.EOF
             cBox.Items.Add(Trim(rs.Fields("Val_" & cSloupec).Value & ""))
             ' Both lists are filled in step, so the same index links the display text in cBox to
@@ -413,7 +413,7 @@ Partial Public Class CoreOld
 
         Catch ex As Exception
 
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CoreNets Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CoreNets Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -54,8 +54,8 @@ Public Class Download_KurzyCNB
         Dim Datum2 As Integer
         ' Each month counts as 31 days here, so the difference can exceed the real day count. For
         ' example, 28 Feb → 1 Mar gives (2·31+28)=90 → (3·31+1)=94, a difference of 4 for one day.
-        Datum1 = Year(DT_DatumOd.Value) * 372 + Month(DT_DatumOd.Value) * 31 + Day(DT_DatumOd.Value)
-        Datum2 = Year(DT_DatumDO.Value) * 372 + Month(DT_DatumDO.Value) * 31 + Day(DT_DatumDO.Value)
+        Datum1 = Year(DT_DatumOd.Value) * 372 + Month(DT_DatumOd.Value) * 31 + Microsoft.VisualBasic.Day(DT_DatumOd.Value)
+        Datum2 = Year(DT_DatumDO.Value) * 372 + Month(DT_DatumDO.Value) * 31 + Microsoft.VisualBasic.Day(DT_DatumDO.Value)
         Dim i As Integer
         Dim l As Date
         ' A single date is downloaded with Progres True, so progress is shown per line of the list
@@ -76,13 +76,13 @@ Public Class Download_KurzyCNB
             For i = 0 To Datum2 - Datum1
                 ' DateSerial rolls day overflow into the next month or year. For example, 30 April
                 ' plus 3 gives 3 May.
-                l = DateSerial(Year(DT_DatumOd.Value), Month(DT_DatumOd.Value), Day(DT_DatumOd.Value) + i)
+                l = DateSerial(Year(DT_DatumOd.Value), Month(DT_DatumOd.Value), Microsoft.VisualBasic.Day(DT_DatumOd.Value) + i)
 
                 MainForm.GetNew.RaiseProgress((Datum2 - Datum1), i, Translator.LocalizedStringByKey("<LS:582#>") & l)
 
                 ' Because the loop count can be too high, the loop stops as soon as l reaches the
                 ' end date. The exit happens before that date is processed.
-                If (l.Day = Day(DT_DatumDO.Value)) And (l.Month = Month(DT_DatumDO.Value)) And (l.Year = Year(DT_DatumDO.Value)) Then
+                If (l.Day = Microsoft.VisualBasic.Day(DT_DatumDO.Value)) And (l.Month = Month(DT_DatumDO.Value)) And (l.Year = Year(DT_DatumDO.Value)) Then
                     Exit For
                 End If
                 If ChkDoplnitJenCoChybi.Checked = False Then
@@ -106,7 +106,7 @@ Public Class Download_KurzyCNB
 
         ' Any row on that calendar date counts, whatever the currency. Comparing year, month and
         ' day ignores the time part.
-        rs.Open("SELECT count(ID) as cid FROM GLOBAL_KurzyMen where year(datum)=" & Year(Datum) & " AND Month(datum)=" & Month(Datum) & " AND Day(datum)=" & Day(Datum), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        rs.Open("SELECT count(ID) as cid FROM GLOBAL_KurzyMen where year(datum)=" & Year(Datum) & " AND Month(datum)=" & Month(Datum) & " AND Day(datum)=" & Microsoft.VisualBasic.Day(Datum), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not rs.EOF Then
             If Val(rs.Fields("cid").Value & "") > 0 Then Exist = True Else Exist = False

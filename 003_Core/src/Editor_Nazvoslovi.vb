@@ -39,7 +39,7 @@ Public Class Editor_Nazvoslovi
             End If
         Catch ex As Exception
             If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._WindowsFormsBetaUI Then
-                UIPrivate.AddEvent(Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+                UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
 
@@ -71,7 +71,7 @@ Public Class Editor_Nazvoslovi
                     End If
             End Select
         Catch
-            UI.RaiseErr(Err.Description, MethodBase.GetCurrentMethod, False)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, MethodBase.GetCurrentMethod, False)
         End Try
     End Sub
 
@@ -95,7 +95,7 @@ Public Class Editor_Nazvoslovi
             Me.AX_DF_Nazvy1.Nacist()
             MsgBox(Translator.LocalizedStringByKey("<LS:2677#>"), 64)
         Catch
-            UI.RaiseErr(Err.Description, MethodBase.GetCurrentMethod, False)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, MethodBase.GetCurrentMethod, False)
         End Try
         ' This sits outside the Try so it also runs after a failed delete.
         MainForm.GetNew.RaiseProgress()

@@ -7,10 +7,10 @@ Public Class FrmEncrypt
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        Me.CboAlgoritmus.Items.Add(Enums.CryptoAlgorithm.AES_Rijndael, Enums.CryptoAlgorithm.AES_Rijndael.ToString)
-        Me.CboAlgoritmus.Items.Add(Enums.CryptoAlgorithm.DES_TripleDES, Enums.CryptoAlgorithm.DES_TripleDES.ToString)
-        Me.CboAlgoritmus.Items.Add(Enums.CryptoAlgorithm.DES_CryptoService, Enums.CryptoAlgorithm.DES_CryptoService.ToString)
-        Me.CboAlgoritmus.Items.Add(Enums.CryptoAlgorithm.DES_RC2, Enums.CryptoAlgorithm.DES_RC2.ToString)
+        Me.CboAlgoritmus.Items.Add(IO.Files.Enums.CryptoAlgorithm.AES_Rijndael, IO.Files.Enums.CryptoAlgorithm.AES_Rijndael.ToString)
+        Me.CboAlgoritmus.Items.Add(IO.Files.Enums.CryptoAlgorithm.DES_TripleDES, IO.Files.Enums.CryptoAlgorithm.DES_TripleDES.ToString)
+        Me.CboAlgoritmus.Items.Add(IO.Files.Enums.CryptoAlgorithm.DES_CryptoService, IO.Files.Enums.CryptoAlgorithm.DES_CryptoService.ToString)
+        Me.CboAlgoritmus.Items.Add(IO.Files.Enums.CryptoAlgorithm.DES_RC2, IO.Files.Enums.CryptoAlgorithm.DES_RC2.ToString)
         ' Index 0 is the first item added, so AES_Rijndael is the default.
         Me.CboAlgoritmus.SelectedIndex = 0
 

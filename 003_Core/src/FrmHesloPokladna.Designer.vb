@@ -18,7 +18,7 @@ Partial Class FrmHesloPokladna
     Friend WithEvents Label3 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents BtnStorno As Infragistics.Win.Misc.UltraButton
     Friend WithEvents FrmHesloPokladna_Fill_Panel As System.Windows.Forms.Panel
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents BtnOK As Infragistics.Win.Misc.UltraButton
@@ -36,7 +36,7 @@ Partial Class FrmHesloPokladna
         Me.BtnStorno = New Infragistics.Win.Misc.UltraButton
         Me.BtnOK = New Infragistics.Win.Misc.UltraButton
         Me.FrmHesloPokladna_Fill_Panel = New System.Windows.Forms.Panel
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.Panel3 = New System.Windows.Forms.Panel
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
         CType(Me.TxtHeslo, System.ComponentModel.ISupportInitialize).BeginInit()

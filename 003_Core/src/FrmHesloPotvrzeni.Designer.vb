@@ -20,7 +20,7 @@ Partial Class FrmHesloPotvrzeni
     Friend WithEvents FrmHesloPotvrzeni_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents BtnOK As Infragistics.Win.Misc.UltraButton
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -37,7 +37,7 @@ Partial Class FrmHesloPotvrzeni
         Me.FrmHesloPotvrzeni_Fill_Panel = New System.Windows.Forms.Panel
         Me.Panel3 = New System.Windows.Forms.Panel
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         CType(Me.TxtHeslo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.FrmHesloPotvrzeni_Fill_Panel.SuspendLayout()
         Me.Panel3.SuspendLayout()

@@ -88,7 +88,7 @@ Partial Class FrmObratZakaznika
     Friend WithEvents BtnRefresh As Infragistics.Win.Misc.UltraButton
     Friend WithEvents FrmObratZakaznika_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents AxCaption2 As Global.Core.Login.AXCaption
+    Friend WithEvents AxCaption2 As Global.Core.DBConnector.AXCaption
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -256,7 +256,7 @@ Partial Class FrmObratZakaznika
         Me.FrmObratZakaznika_Fill_Panel = New System.Windows.Forms.Panel
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
-        Me.AxCaption2 = New Core.Login.AXCaption
+        Me.AxCaption2 = New Core.DBConnector.AXCaption
         Me.Panel1.SuspendLayout()
         Me.UltraTabPageControl2.SuspendLayout()
         CType(Me.nmRok, System.ComponentModel.ISupportInitialize).BeginInit()

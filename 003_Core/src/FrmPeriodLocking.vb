@@ -137,7 +137,7 @@ Public Class FrmPeriodLocking
                 ' nothing and changes nothing.
                 If Uzivatele.Opravneni.OveritOpravneni(370) = False Then Exit Sub
 
-                UI.TaskShow(Me, Translator.LocalizedStringByKey("<LS:2548#>"), Translator.LocalizedStringByKey("<LS:2549#>"))
+                UI.TaskShow(Me, Translator.LocalizedStringByKey("<LS:2548#>"), Translator.LocalizedStringByKey("<LS:2549#>"), "")
 
                 For Pom1 = 0 To lstObdobi.SelectedItems.Count - 1
                     UI.TaskChange(Translator.LocalizedStringByKey("<LS:2548#>"), Translator.LocalizedStringByKey("<LS:2549#>"), Translator.LocalizedStringByKey("<LS:2550#>") & lstObdobi.SelectedItems(Pom1).Text, Zmena)
@@ -157,7 +157,7 @@ Public Class FrmPeriodLocking
             Case "LockAll"
                 If Uzivatele.Opravneni.OveritOpravneni(371) = False Then Exit Sub
 
-                UI.TaskShow(Me, Translator.LocalizedStringByKey("<LS:2548#>"), Translator.LocalizedStringByKey("<LS:2549#>"))
+                UI.TaskShow(Me, Translator.LocalizedStringByKey("<LS:2548#>"), Translator.LocalizedStringByKey("<LS:2549#>"), "")
 
                 For Pom1 = 0 To lstObdobi.SelectedItems.Count - 1
                     UI.TaskChange(Translator.LocalizedStringByKey("<LS:2548#>"), Translator.LocalizedStringByKey("<LS:2549#>"), Translator.LocalizedStringByKey("<LS:2550#>") & lstObdobi.SelectedItems(Pom1).Text, Zmena)
@@ -177,7 +177,7 @@ Public Class FrmPeriodLocking
             Case "Unlock"
                 If Uzivatele.Opravneni.OveritOpravneni(372) = False Then Exit Sub
 
-                UI.TaskShow(Me, Translator.LocalizedStringByKey("<LS:2551#>"), Translator.LocalizedStringByKey("<LS:2552#>"))
+                UI.TaskShow(Me, Translator.LocalizedStringByKey("<LS:2551#>"), Translator.LocalizedStringByKey("<LS:2552#>"), "")
 
                 For Pom1 = 0 To lstObdobi.SelectedItems.Count - 1
 

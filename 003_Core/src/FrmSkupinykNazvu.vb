@@ -181,7 +181,7 @@ Public Class FrmSkupinykNazvu
             End If
 
         Catch
-            UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)
         End Try
     End Sub
 

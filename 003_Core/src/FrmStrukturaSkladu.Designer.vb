@@ -32,7 +32,7 @@ Partial Class FrmStrukturaSkladu
         Me.FrmStrukturaSkladu_Fill_Panel = New System.Windows.Forms.Panel
         Me.UltraTabPageControl6 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.FrmStrukturaSkladu_Fill_Panel.SuspendLayout()
         CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UltraGroupBox1.SuspendLayout()
@@ -148,6 +148,6 @@ Partial Class FrmStrukturaSkladu
     Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents FrmStrukturaSkladu_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
 End Class

@@ -56,7 +56,7 @@ Partial Class FrmTisk
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel()
         Me.chkSendByEmail = New Infragistics.Win.UltraWinEditors.UltraCheckEditor()
         Me.chkPrint = New Infragistics.Win.UltraWinEditors.UltraCheckEditor()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         CType(Me.chkUsePrintServer, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CboDokument, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nm_Kopie, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -383,7 +383,7 @@ Partial Class FrmTisk
     End Sub
     Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents chkUsePrintServer As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents gbPrint As Infragistics.Win.Misc.UltraGroupBox

@@ -190,8 +190,8 @@ Public Class FrmTisk
                     ' The PDF is deleted once it has been handed to sendmail; a failed delete is
                     ' ignored.
                     Try
-                        If IO.File.Exists(soubor) Then
-                            IO.File.Delete(soubor)
+                        If System.IO.File.Exists(soubor) Then
+                            System.IO.File.Delete(soubor)
                         End If
                     Catch
                     End Try
@@ -202,7 +202,7 @@ Public Class FrmTisk
             If Me.chkPrint.Checked Then
                 ' Print status and the event are recorded only when Print.Tisk reports success.
                 ' The copy count comes from nm_Kopie, which is limited to 1 to 10000.
-                If Print.Tisk(CboDokument.SelectedItem.DataValue, iDocName, iQry, iQry2, iQry3, iQry4, iQry5, CurrentConnection.mdCurrent.User.UserName, CboTiskarna.SelectedItem.DataValue, nm_Kopie.Value, "", "", IsUseTCPServer) Then
+                If Print.PrintByServerSetting(CboDokument.SelectedItem.DataValue, iDocName, iQry, iQry2, iQry3, iQry4, iQry5, CurrentConnection.mdCurrent.User.UserName, CboTiskarna.SelectedItem.DataValue, nm_Kopie.Value, "", "", IsUseTCPServer) Then
                     ' Other document types, including _NODOC, are not marked as printed.
                     Select Case iSavePrintStatusDocType
                         Case PrintedDocumentType.Doklad

@@ -71,7 +71,7 @@ Partial Class FrmUctoLikvidace
         Me.UltraGroupBox3 = New Infragistics.Win.Misc.UltraGroupBox()
         Me.lblZamek = New Infragistics.Win.Misc.UltraLabel()
         Me.btnZamek = New Infragistics.Win.Misc.UltraButton()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel()
         Me.UltraTabPageControl4.SuspendLayout()

@@ -8,7 +8,7 @@ Public Class FrmUctoLikvidace
     ''' </summary>
     Dim iIDPrvDoklad As Int32 = -1
 
-    Public Sub New(IDPrvDoklad As Integer, IDTypVazby As Enums.TypVazbyDeniku)
+    Public Sub New(IDPrvDoklad As Integer, IDTypVazby As Ucto.Enums.TypVazbyDeniku)
         MyBase.New()
 
         InitializeComponent()
@@ -19,16 +19,16 @@ Public Class FrmUctoLikvidace
         ' A link type not listed here keeps the designer state: single print shown, bulk print
         ' hidden. Bulk print is offered only for a plain document.
         Select Case iIDTypVazby
-            Case Enums.TypVazbyDeniku.VazbaNa_Doklad
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Doklad
                 BtnPrint.Visible = True
                 BtnPrintHromadny.Visible = True
-            Case Enums.TypVazbyDeniku.VazbaNa_Uhradu
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Uhradu
                 BtnPrint.Visible = False
                 BtnPrintHromadny.Visible = False
-            Case Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
                 BtnPrint.Visible = True
                 BtnPrintHromadny.Visible = False
-            Case Enums.TypVazbyDeniku.VazbaNa_Zapocet
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Zapocet
                 BtnPrint.Visible = True
                 BtnPrintHromadny.Visible = False
         End Select
@@ -55,7 +55,7 @@ Public Class FrmUctoLikvidace
             NacistZamek()
             Dim RS_Doklad As New ADODB.Recordset
             Select Case iIDTypVazby
-                Case Enums.TypVazbyDeniku.VazbaNa_Doklad
+                Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Doklad
                     ' A set-off uses the same DOKLADY query as a plain document; only the caption
                     ' texts differ.
                     RS_Doklad.Open("SELECT DOKLADY.*, DOKLADY_CIS_Typy.Nazev  as TypDokladu ,DOKLADY_CIS_Druhy.Nazev as DruhDokladu " & _
@@ -66,42 +66,42 @@ Public Class FrmUctoLikvidace
                     ' first load.
                     If Not RS_Doklad.EOF Then
                         ' Appending "" turns a DBNull field into an empty string before Trim.
-                        Me.AxCaption1.Caption = LocalizedStringByKey("<LS:505#>") & Trim(RS_Doklad.Fields("Cislo_Dokladu").Value & "")
+                        Me.AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:505#>") & Trim(RS_Doklad.Fields("Cislo_Dokladu").Value & "")
                         Me.AxCaption1.Description = Trim(RS_Doklad.Fields("TypDokladu").Value & "") & " - " & Trim(RS_Doklad.Fields("DruhDokladu").Value & "") & _
-                        LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
+                        Translator.LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
 
                     End If
                     RS_Doklad.Close()
-                Case Enums.TypVazbyDeniku.VazbaNa_Uhradu
+                Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Uhradu
                     RS_Doklad.Open("SELECT DOKLADY_Uhrady.*, DOKLADY_Uhrady_Typy.Nazev  as TypUhrady " & _
                      "FROM DOKLADY_Uhrady with (nolock)            LEFT OUTER JOIN            DOKLADY_Uhrady_Typy with (nolock)            ON DOKLADY_Uhrady.ID_Uhrada_Typ=DOKLADY_Uhrady_Typy.ID " & _
                     "WHERE      DOKLADY_Uhrady.ID=" & iIDPrvDoklad, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS_Doklad.EOF Then
-                        Me.AxCaption1.Caption = LocalizedStringByKey("<LS:507#>") & Trim(RS_Doklad.Fields("Cislo").Value & "")
+                        Me.AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:507#>") & Trim(RS_Doklad.Fields("Cislo").Value & "")
                         Me.AxCaption1.Description = Trim(RS_Doklad.Fields("TypUhrady").Value & "") & _
-                                                    LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
+                                                    Translator.LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
 
                     End If
                     RS_Doklad.Close()
-                Case Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
+                Case Ucto.Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
                     RS_Doklad.Open("SELECT DOKLADY_Prijemky.*, DOKLADY_CIS_DruhPohybu.Nazev  as TypPohybu " & _
                     "FROM DOKLADY_Prijemky with (nolock)            LEFT OUTER JOIN            DOKLADY_CIS_DruhPohybu with (nolock)            ON DOKLADY_Prijemky.ID_Typ=DOKLADY_CIS_DruhPohybu.ID " & _
                     "WHERE      DOKLADY_Prijemky.ID=" & iIDPrvDoklad, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS_Doklad.EOF Then
-                        Me.AxCaption1.Caption = LocalizedStringByKey("<LS:508#>") & Trim(RS_Doklad.Fields("Cislo").Value & "")
+                        Me.AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:508#>") & Trim(RS_Doklad.Fields("Cislo").Value & "")
                         Me.AxCaption1.Description = Trim(RS_Doklad.Fields("TypPohybu").Value & "") & _
-                        LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
+                        Translator.LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
 
                     End If
                     RS_Doklad.Close()
-                Case Enums.TypVazbyDeniku.VazbaNa_Zapocet
+                Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Zapocet
                     RS_Doklad.Open("SELECT DOKLADY.*, DOKLADY_CIS_Typy.Nazev  as TypDokladu ,DOKLADY_CIS_Druhy.Nazev as DruhDokladu " & _
                     "FROM DOKLADY with (nolock)            LEFT OUTER JOIN            DOKLADY_CIS_Typy with (nolock)            ON DOKLADY.ID_TypDokladu=DOKLADY_CIS_Typy.ID            " & _
                     "LEFT OUTER JOIN            DOKLADY_CIS_Druhy with (nolock)            ON DOKLADY.ID_DruhDokladu=DOKLADY_CIS_Druhy.ID " & _
                     "WHERE      DOKLADY.ID=" & iIDPrvDoklad, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS_Doklad.EOF Then
-                        Me.AxCaption1.Caption = LocalizedStringByKey("<LS:509#>") & Trim(RS_Doklad.Fields("Cislo_Dokladu").Value & "")
-                        Me.AxCaption1.Description = LocalizedStringByKey("<LS:510#>") & LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
+                        Me.AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:509#>") & Trim(RS_Doklad.Fields("Cislo_Dokladu").Value & "")
+                        Me.AxCaption1.Description = Translator.LocalizedStringByKey("<LS:510#>") & Translator.LocalizedStringByKey("<LS:506#>") & Trim(RS_Doklad.Fields("Datum").Value & "")
 
                     End If
                     RS_Doklad.Close()
@@ -110,11 +110,11 @@ Public Class FrmUctoLikvidace
 
             RS_Doklad = Nothing
 
-            NETCore.UserInterface.MainForm.GetNew.RaiseProgress(4, 2, LocalizedStringByKey("<LS:511#>"))
+            NETCore.UserInterface.MainForm.GetNew.RaiseProgress(4, 2, Translator.LocalizedStringByKey("<LS:511#>"))
             Ucto_Denik_Likvidace1.Nacist(iIDPrvDoklad, Me.iIDTypVazby)
-            NETCore.UserInterface.MainForm.GetNew.RaiseProgress(4, 3, LocalizedStringByKey("<LS:512#>"))
+            NETCore.UserInterface.MainForm.GetNew.RaiseProgress(4, 3, Translator.LocalizedStringByKey("<LS:512#>"))
             Ucto_Denik_Zustatky1.Nacist(iIDPrvDoklad, Me.iIDTypVazby)
-            NETCore.UserInterface.MainForm.GetNew.RaiseProgress(4, 4, LocalizedStringByKey("<LS:513#>"))
+            NETCore.UserInterface.MainForm.GetNew.RaiseProgress(4, 4, Translator.LocalizedStringByKey("<LS:513#>"))
             Ucto_Denik_DPH1.Nacist(iIDPrvDoklad, Me.iIDTypVazby)
             NETCore.UserInterface.MainForm.GetNew.RaiseProgress()
 
@@ -137,25 +137,25 @@ Public Class FrmUctoLikvidace
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
-    Private iIDTypVazby As Enums.TypVazbyDeniku = Enums.TypVazbyDeniku.VazbaNa_Doklad
+    Private iIDTypVazby As Ucto.Enums.TypVazbyDeniku = Ucto.Enums.TypVazbyDeniku.VazbaNa_Doklad
 
     ''' <summary>
     ''' The button Tag keeps the current lock state for btnZamek_Click to read. Reposting is
     ''' disabled while the posting is locked.
     ''' </summary>
     Private Sub NacistZamek()
-        If Ucto.Zamek.Item(iIDPrvDoklad, iIDTypVazby) = Enums.StavZamku.Uzamceno Then
-            lblZamek.Text = LocalizedStringByKey("<LS:514#>") & _
-                Uzivatele.Uzivatel.JmenoUzivatele(Ucto.Zamek.IDUzamknul(iIDPrvDoklad, iIDTypVazby), "") & _
-                LocalizedStringByKey("<LS:515#>") & Ucto.Zamek.DatumUzamceni(iIDPrvDoklad, iIDTypVazby) & "."
-            btnZamek.Text = LocalizedStringByKey("<LS:516#>")
-            btnZamek.Tag = Enums.StavZamku.Uzamceno
+        If Ucto.Zamek.DefaultInstance.Uzamceno(iIDPrvDoklad, iIDTypVazby) = Ucto.Enums.StavZamku.Uzamceno Then
+            lblZamek.Text = Translator.LocalizedStringByKey("<LS:514#>") & _
+                Uzivatele.Uzivatel.JmenoUzivatele(Ucto.Zamek.DefaultInstance.IDUzamknul(iIDPrvDoklad, iIDTypVazby), "") & _
+                Translator.LocalizedStringByKey("<LS:515#>") & Ucto.Zamek.DefaultInstance.DatumUzamceni(iIDPrvDoklad, iIDTypVazby) & "."
+            btnZamek.Text = Translator.LocalizedStringByKey("<LS:516#>")
+            btnZamek.Tag = Ucto.Enums.StavZamku.Uzamceno
             BtnPreuctovat.Enabled = False
             lblZamek.Appearance.Image = My.Resources.Secure
         Else
-            lblZamek.Text = LocalizedStringByKey("<LS:517#>")
-            btnZamek.Text = LocalizedStringByKey("<LS:518#>")
-            btnZamek.Tag = Enums.StavZamku.Odemceno
+            lblZamek.Text = Translator.LocalizedStringByKey("<LS:517#>")
+            btnZamek.Text = Translator.LocalizedStringByKey("<LS:518#>")
+            btnZamek.Tag = Ucto.Enums.StavZamku.Odemceno
             BtnPreuctovat.Enabled = True
             lblZamek.Appearance.Image = My.Resources.Secure1
         End If
@@ -164,32 +164,32 @@ Public Class FrmUctoLikvidace
     Private Sub btnZamek_Click(sender As System.Object, e As System.EventArgs) Handles btnZamek.Click
         ' This relies on the Tag that NacistZamek stored, not on the designer text Tag.
         Select Case CInt(btnZamek.Tag)
-            Case Enums.StavZamku.Odemceno
+            Case Ucto.Enums.StavZamku.Odemceno
                 ' A failed password check leaves the lock unchanged and skips the reload.
-                If UZIVATELE_PotvrzeniHeslem() = True Then
+                If df.UZIVATELE_PotvrzeniHeslem() = True Then
                     Select Case iIDTypVazby
                         ' A set-off is locked through the document path, the same as a plain
                         ' document.
-                        Case Enums.TypVazbyDeniku.VazbaNa_Doklad, Enums.TypVazbyDeniku.VazbaNa_Zapocet
-                            Ucto.Zamek.UzamknoutDoklad(iIDPrvDoklad)
-                        Case Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
-                            Ucto.Zamek.UzamknoutPrijemku(iIDPrvDoklad)
-                        Case Enums.TypVazbyDeniku.VazbaNa_Uhradu
-                            Ucto.Zamek.UzamknoutUhradu(iIDPrvDoklad)
+                        Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Doklad, Ucto.Enums.TypVazbyDeniku.VazbaNa_Zapocet
+                            Ucto.Zamek.DefaultInstance.UzamknoutDoklad(iIDPrvDoklad)
+                        Case Ucto.Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
+                            Ucto.Zamek.DefaultInstance.UzamknoutPrijemku(iIDPrvDoklad)
+                        Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Uhradu
+                            Ucto.Zamek.DefaultInstance.UzamknoutUhradu(iIDPrvDoklad)
                     End Select
                     ' Reloading flips the label, the button text and the Tag, so the next click
                     ' toggles the other way.
                     Me.Nacist()
                 End If
-            Case Enums.StavZamku.Uzamceno
-                If UZIVATELE_PotvrzeniHeslem() = True Then
+            Case Ucto.Enums.StavZamku.Uzamceno
+                If df.UZIVATELE_PotvrzeniHeslem() = True Then
                     Select Case iIDTypVazby
-                        Case Enums.TypVazbyDeniku.VazbaNa_Doklad, Enums.TypVazbyDeniku.VazbaNa_Zapocet
-                            Ucto.Zamek.OdemknoutDoklad(iIDPrvDoklad)
-                        Case Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
-                            Ucto.Zamek.OdemknoutPrijemku(iIDPrvDoklad)
-                        Case Enums.TypVazbyDeniku.VazbaNa_Uhradu
-                            Ucto.Zamek.OdemknoutUhradu(iIDPrvDoklad)
+                        Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Doklad, Ucto.Enums.TypVazbyDeniku.VazbaNa_Zapocet
+                            Ucto.Zamek.DefaultInstance.OdemknoutDoklad(iIDPrvDoklad)
+                        Case Ucto.Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
+                            Ucto.Zamek.DefaultInstance.OdemknoutPrijemku(iIDPrvDoklad)
+                        Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Uhradu
+                            Ucto.Zamek.DefaultInstance.OdemknoutUhradu(iIDPrvDoklad)
                     End Select
                     Me.Nacist()
                 End If
@@ -198,38 +198,38 @@ Public Class FrmUctoLikvidace
 
     Private Sub BtnPreuctovat_Click(sender As System.Object, e As System.EventArgs) Handles BtnPreuctovat.Click
         ' The password is checked before anything is reposted.
-        If UZIVATELE_PotvrzeniHeslem() = False Then Exit Sub
+        If df.UZIVATELE_PotvrzeniHeslem() = False Then Exit Sub
         Select Case iIDTypVazby
-            Case Enums.TypVazbyDeniku.VazbaNa_Doklad, Enums.TypVazbyDeniku.VazbaNa_Zapocet
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Doklad, Ucto.Enums.TypVazbyDeniku.VazbaNa_Zapocet
                 ' For the invoice types, the ledger is reposted first; VAT is reposted only if the
                 ' user answers Yes.
                 Select Case df.DOKLADY_TypDokladu(iIDPrvDoklad)
-                    Case df.DennikTypDokladu.FA_VSF, df.DennikTypDokladu.FA_VSZ
+                    Case Doklady.Enums.Typy.Vydany
                         Ucto.Uctovani.PreuctovatDoklad(iIDPrvDoklad)
-                        If MsgBox(LocalizedStringByKey("<LS:519#>"), vbYesNo) = vbYes Then
+                        If MsgBox(Translator.LocalizedStringByKey("<LS:519#>"), vbYesNo) = vbYes Then
                             Ucto.DPH.UctovaniDPH.PreuctovatDoklad(iIDPrvDoklad)
                         End If
-                    Case df.DennikTypDokladu.FA_PVSF, df.DennikTypDokladu.FA_PVSZ
+                    Case Doklady.Enums.Typy.Prijaty
                         Ucto.Uctovani.PreuctovatDoklad(iIDPrvDoklad)
-                        If MsgBox(LocalizedStringByKey("<LS:519#>"), vbYesNo) = vbYes Then
+                        If MsgBox(Translator.LocalizedStringByKey("<LS:519#>"), vbYesNo) = vbYes Then
                             Ucto.DPH.UctovaniDPH.PreuctovatDoklad(iIDPrvDoklad)
                         End If
                     ' Any other document is reposted only when it is a credit or debit set-off.
                     ' Other kinds change nothing, but the window still reloads.
                     Case Else
                         Select Case df.DOKLADY_DruhDokladu(iIDPrvDoklad)
-                            Case df.DennikDruhDokladu.Zapocet_Kredit
-                                Ucto.Uctovani.PreuctovatZapocet(iIDPrvDoklad)
-                            Case df.DennikDruhDokladu.Zapocet_Debet
-                                Ucto.Uctovani.PreuctovatZapocet(iIDPrvDoklad)
+                            Case Doklady.Enums.Druhy.Zapocet
+                                Ucto.Uctovani.DefaultInstance.PreuctovatZapocet(iIDPrvDoklad)
+                            Case Doklady.Enums.Druhy.Zapocet
+                                Ucto.Uctovani.DefaultInstance.PreuctovatZapocet(iIDPrvDoklad)
                         End Select
                 End Select
-            Case Enums.TypVazbyDeniku.VazbaNa_Uhradu
-                Ucto.Uctovani.PreuctovatUhradu(iIDPrvDoklad)
-            Case Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_Uhradu
+                Ucto.Uctovani.DefaultInstance.PreuctovatUhradu(iIDPrvDoklad)
+            Case Ucto.Enums.TypVazbyDeniku.VazbaNa_VydejPrijem
                 ' Receipts and issues both go through PreuctovatPrijemku. Transfers between stores
                 ' are not reposted.
-                Select Case Sklad.UI.PrijemkaNeboVydejka(iIDPrvDoklad)
+                Select Case Sklad.UI.DefaultInstance.PrijemkaNeboVydejka(iIDPrvDoklad)
                     Case Sklad.Enums.DruhPohybu.PrevodZeSkladu
                         'To se nikdy nestane 
                     Case Sklad.Enums.DruhPohybu.PrevodNaSklad
@@ -248,7 +248,7 @@ Public Class FrmUctoLikvidace
     Private Sub BtnPrint_Click(sender As System.Object, e As System.EventArgs) Handles BtnPrint.Click
 
         ' The third argument is True only for a set-off.
-        Dim Tisk As New Tisk_UctoLikvidace(iIDPrvDoklad, iIDTypVazby, CBool(IIf(iIDTypVazby = Enums.TypVazbyDeniku.VazbaNa_Zapocet, True, False)))
+        Dim Tisk As New Tisk_UctoLikvidace(iIDPrvDoklad, iIDTypVazby, CBool(IIf(iIDTypVazby = Ucto.Enums.TypVazbyDeniku.VazbaNa_Zapocet, True, False)))
 
         ' Show(Me) opens the print window modelessly, owned by this form.
         Tisk.Show(Me)

@@ -92,7 +92,7 @@ Partial Class FrmZmenaHesel
         Me.BtnCancel = New Infragistics.Win.Misc.UltraButton()
         Me.UltraTabControl1 = New Infragistics.Win.UltraWinTabControl.UltraTabControl()
         Me.UltraTabSharedControlsPage1 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -781,7 +781,7 @@ Partial Class FrmZmenaHesel
     Friend WithEvents Label14 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents TxtHeslo3_NewConfirm As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel

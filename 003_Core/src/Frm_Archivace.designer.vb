@@ -20,7 +20,7 @@ Partial Class Frm_Archivace
     Friend WithEvents BtnArchivace As Infragistics.Win.Misc.UltraButton
     Friend WithEvents Frm_Archivace_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents InboxControlStyler1 As Infragistics.Win.AppStyling.Runtime.InboxControlStyler
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents BtnAktivace As Infragistics.Win.Misc.UltraButton
 
 
@@ -48,7 +48,7 @@ Partial Class Frm_Archivace
         Me.BtnArchivace = New Infragistics.Win.Misc.UltraButton()
         Me.BtnAktivace = New Infragistics.Win.Misc.UltraButton()
         Me.Frm_Archivace_Fill_Panel = New System.Windows.Forms.Panel()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.InboxControlStyler1 = New Infragistics.Win.AppStyling.Runtime.InboxControlStyler(Me.components)
         Me.Frm_Archivace_Fill_Panel.SuspendLayout()
         CType(Me.InboxControlStyler1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -21,10 +21,10 @@ Public Class GetSerialNumsOut
         ' issued ones. Zero sets neither, so the mode and info text keep their defaults.
         If Mnozstvi > 0 Then
             iStyl = Sklad.SeriovaCisla.SerialNumbertOutStyle.Hold
-            LblInfo.Text = Translate.Translator.GetString("<LS:1744#>")
+            LblInfo.Text = Translator.LocalizedStringByKey("<LS:1744#>")
         ElseIf Mnozstvi < 0 Then
             iStyl = Sklad.SeriovaCisla.SerialNumbertOutStyle.Relieve
-            LblInfo.Text = Translate.Translator.GetString("<LS:1745#>")
+            LblInfo.Text = Translator.LocalizedStringByKey("<LS:1745#>")
         End If
 
         Dim IDVydejky As Integer = Sklad.Vydej.IDVydejkykPolozce(IDPolozkaOut)
@@ -134,7 +134,7 @@ Public Class GetSerialNumsOut
     Private Function ValidateForm() As Boolean
 
         If LstSerNums.CheckedItems.Count <> Math.Abs(iMnozstvi) Then
-            MsgBox(Translate.Translator.GetString("<LS:1746#>") & LstSerNums.CheckedItems.Count & Translate.Translator.GetString("<LS:1747#>") & iMnozstvi & Translate.Translator.GetString("<LS:1748#>"))
+            MsgBox(Translator.LocalizedStringByKey("<LS:1746#>") & LstSerNums.CheckedItems.Count & Translator.LocalizedStringByKey("<LS:1747#>") & iMnozstvi & Translator.LocalizedStringByKey("<LS:1748#>"))
             Return False
         End If
 

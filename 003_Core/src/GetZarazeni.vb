@@ -18,15 +18,14 @@ Public Class GetZarazeni
 
     Private Sub Nacist()
         Try
-            NETCore.Produkty.Struktura.GetList_Sortimenty(Me.CboSortiment)
+            NETCore.Produkty.Struktura.GetList_Sortimenty(Me.CboSortiment, -1)
 
             ' The group list is preselected with the group that owns the current subgroup.
             NETCore.Produkty.Struktura.GetList_Podskupiny(Me.cboProduktovaPodskupina, _
-                                                            NETCore.Produkty.Struktura.IDPodskupina())
+                                                            -1)
 
             NETCore.Produkty.Struktura.GetList_Skupiny(Me.cboProduktovaSkupina, _
-                                                            NETCore.Produkty.Struktura.IDSkupina( _
-                                                            NETCore.Produkty.Struktura.IDPodskupina()))
+                                                            -1)
 
 
             cboProduktovaSkupina.Focus()

@@ -167,7 +167,7 @@ Public Class GrmGetDoklady
         ' Closing reads Rows(0) right after this check, so the two must stay in step.
         If Seznam_Doklady1.Grd.Selected.Rows.Count = 0 Then
             ' The warning text is always looked up in Czech, whatever the user's language.
-            MsgBox(Translator.GetLanguageString(Enums.Language.CZE, "<LS:2216#>"), MsgBoxStyle.Information)
+            MsgBox(Translator.LocalizedStringByKey("<LS:2216#>"), MsgBoxStyle.Information)
             Return False
         End If
         Return True

@@ -105,11 +105,11 @@ Public Class IxlezaCaption
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property DateFrom() As DateTime
+    Public Property DateFrom() As Date
         Get
             Return dtFrom.Value
         End Get
-        Set(ByVal Value As DateTime)
+        Set(ByVal Value As Date)
             dtFrom.Value = Value
         End Set
     End Property
@@ -120,11 +120,11 @@ Public Class IxlezaCaption
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property DateTo() As DateTime
+    Public Property DateTo() As Date
         Get
             Return dtTo.Value
         End Get
-        Set(ByVal Value As DateTime)
+        Set(ByVal Value As Date)
             dtTo.Value = Value
         End Set
     End Property

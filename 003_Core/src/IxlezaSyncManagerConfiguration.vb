@@ -573,7 +573,7 @@ Public Class IxlezaSyncManagerConfiguration
             Get
                 ' The values go into the connection string as they are. An empty Server or
                 ' Database reaches SqlConnection unchanged.
-                Dim Tmp As String = "server=" & Server & ";Database=" & Database & ";User ID=" & User & ";password=" & Pwd & ";Asynchronous Processing=false"
+                Dim Tmp As String = "server=" & Server & ";Database=" & Database & ";User ID=" & User & ";password=" & Pwd
                 Dim Conn As SqlClient.SqlConnection = New SqlClient.SqlConnection(Tmp)
                 Try
                     Conn.Open()

@@ -133,6 +133,6 @@ Public Class Predkontace_PolozkaDokladu
     End Sub
 
     Private Sub btnNastaveni_Click(sender As System.Object, e As System.EventArgs) Handles btnNastaveni.Click
-        Setting.Enums.SectionList.UC_Predkontace.ShowSetting(True)
+        Setting.UI.ShowSetting(Setting.Enums.SectionList.UC_Predkontace, True)
     End Sub
 End Class

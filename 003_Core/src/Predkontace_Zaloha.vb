@@ -27,13 +27,13 @@ Public Class Predkontace_Zaloha
                 ' 1 shows the date and user, 2 shows a fixed text, and anything else shows not
                 ' proposed. A null status becomes "" and Val gives 0.
                 If Val(prsPolozka.Fields("UCT_Predkontovano").Value & "") = 1 Then
-                    LblPredkontovano.Text = LocalizeString("<LS:408#>") & prsPolozka.Fields("UCT_Predkontovano_Datum").Value & " - " & Uzivatele.Uzivatel.JmenoUzivatele(Val(prsPolozka.Fields("UCT_Predkontovano_IDUzivatel").Value & ""))
+                    LblPredkontovano.Text = Translator.LocalizedStringByKey("<LS:408#>") & prsPolozka.Fields("UCT_Predkontovano_Datum").Value & " - " & Uzivatele.Uzivatel.JmenoUzivatele(Val(prsPolozka.Fields("UCT_Predkontovano_IDUzivatel").Value & ""))
                     LblPredkontovano.ForeColor = Color.Crimson
                 ElseIf Val(prsPolozka.Fields("UCT_Predkontovano").Value & "") = 2 Then
-                    LblPredkontovano.Text = LocalizeString("<LS:408#>") & LocalizeString("<LS:409#>")
+                    LblPredkontovano.Text = Translator.LocalizedStringByKey("<LS:408#>") & Translator.LocalizedStringByKey("<LS:409#>")
                     LblPredkontovano.ForeColor = Color.Crimson
                 Else
-                    LblPredkontovano.Text = LocalizeString("<LS:410#>")
+                    LblPredkontovano.Text = Translator.LocalizedStringByKey("<LS:410#>")
                     LblPredkontovano.ForeColor = Color.DarkGray
                 End If
             End If
@@ -41,7 +41,7 @@ Public Class Predkontace_Zaloha
             prsPolozka = Nothing
 
         Catch
-            UI.RaiseErr(Err.Description, Reflection.MethodBase.GetCurrentMethod)
+            UI.RaiseErr(Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
 
@@ -117,7 +117,7 @@ Public Class Predkontace_Zaloha
     End Sub
 
     Private Sub BtnPredkontovat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPredkontovat.Click
-        If MsgBox(LocalizeString("<LS:431#>"), vbOKCancel) <> vbOK Then Exit Sub
+        If MsgBox(Translator.LocalizedStringByKey("<LS:431#>"), vbOKCancel) <> vbOK Then Exit Sub
         ' The flag is reset to 0 before re-proposing, and only after the user confirms the prompt.
         Dim prs As New ADODB.Recordset : prs.Open("UPDATE DOKLADY_VAZBY_Zalohy SET UCT_Predkontovano=0 WHERE ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) : prs = Nothing
 

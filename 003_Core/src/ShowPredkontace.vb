@@ -28,24 +28,24 @@ Public Class ShowPredkontace
     End Sub
     Private Function GetNazevUctu(ByVal cislo As Integer) As String
         Dim rec As New ADODB.Recordset
-        Call rec.Open("SELECT * from UCTO_Predkontace WHERE Cislo=" & cislo, mdCurrent.ADO, 2, 3)
+        Call rec.Open("SELECT * from UCTO_Predkontace WHERE Cislo=" & cislo, CurrentConnection.mdCurrent.ADO, 2, 3)
         If Not rec.EOF Then
             ' Appending "" turns a Null name into an empty string before Trim.
             GetNazevUctu = Trim(rec.Fields("Nazev").Value & "")
         Else
             ' When no row matches, the translated fallback text is shown instead.
-            GetNazevUctu = Translator.Value("<LS:795#>")
+            GetNazevUctu = Translator.LocalizedStringByKey("<LS:795#>")
         End If
         Call rec.Close()
         rec = Nothing
     End Function
     Private Function GetNazevZarazeni(ByVal ID As Integer) As String
         Dim rec As New ADODB.Recordset
-        Call rec.Open("SELECT * from Ucto_Zarazeni WHERE Cislo=" & ID, mdCurrent.ADO, 2, 3)
+        Call rec.Open("SELECT * from Ucto_Zarazeni WHERE Cislo=" & ID, CurrentConnection.mdCurrent.ADO, 2, 3)
         If Not rec.EOF Then
             GetNazevZarazeni = Trim(rec.Fields("Nazev").Value & "")
         Else
-            GetNazevZarazeni = Translator.Value("<LS:795#>")
+            GetNazevZarazeni = Translator.LocalizedStringByKey("<LS:795#>")
         End If
         Call rec.Close()
         rec = Nothing
@@ -53,11 +53,11 @@ Public Class ShowPredkontace
 
     Private Function GetNazevAkce(ByVal ID As Integer) As String
         Dim rec As New ADODB.Recordset
-        Call rec.Open("SELECT * from UCTO_akce WHERE Cislo=" & ID, mdCurrent.ADO, 2, 3)
+        Call rec.Open("SELECT * from UCTO_akce WHERE Cislo=" & ID, CurrentConnection.mdCurrent.ADO, 2, 3)
         If Not rec.EOF Then
             GetNazevAkce = Trim(rec.Fields("Nazev").Value & "")
         Else
-            GetNazevAkce = Translator.Value("<LS:795#>")
+            GetNazevAkce = Translator.LocalizedStringByKey("<LS:795#>")
         End If
         Call rec.Close()
         rec = Nothing

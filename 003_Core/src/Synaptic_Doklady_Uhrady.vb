@@ -58,7 +58,7 @@ Public Class Synaptic_Doklady_Uhrady
         iIDUhrada = -1
         iIDUhradaTyp = ZpusobyUhrady.neni_
         iTypZobrazeni = TypZobrazeni.ZeStranyDokladu
-        iIDUhradaMena = Currency.aa.ID
+        iIDUhradaMena = Currency.CzechCurrency.ID
         Nacist()
     End Sub
 
@@ -72,7 +72,7 @@ Public Class Synaptic_Doklady_Uhrady
         iTypZobrazeni = TypZobrazeni.ZeStranyUhrady
 
         If IDMena = -1 Then
-            iIDUhradaMena = Currency.aa.ID
+            iIDUhradaMena = Currency.CzechCurrency.ID
         Else
             iIDUhradaMena = IDMena
         End If
@@ -286,7 +286,7 @@ Public Class Synaptic_Doklady_Uhrady
         Try
             Edit()
         Catch
-            UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), False)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), False)
         End Try
     End Sub
 
@@ -360,7 +360,7 @@ Public Class Synaptic_Doklady_Uhrady
 
                 ' In the payment view the base currency goes to ID_Mena and the payment's currency
                 ' to ID_Mena_Cizi.
-                SC.CommandText = "UPDATE DOKLADY_Uhrady SET ID_Uhrada=" & iIDUhrada & ", ID_Uhrada_Typ=" & CInt(iIDUhradaTyp) & ", ID_Mena=" & Currency.aa.ID & ", ID_Mena_Cizi=" & iIDUhradaMena & " WHERE ID=" & IDNew
+                SC.CommandText = "UPDATE DOKLADY_Uhrady SET ID_Uhrada=" & iIDUhrada & ", ID_Uhrada_Typ=" & CInt(iIDUhradaTyp) & ", ID_Mena=" & Currency.CzechCurrency.ID & ", ID_Mena_Cizi=" & iIDUhradaMena & " WHERE ID=" & IDNew
 
             End If
 

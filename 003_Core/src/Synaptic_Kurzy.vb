@@ -6,7 +6,7 @@ Imports Core.NETCore.UserInterface
 Imports Core.NETCore.WorldRegions
 
 Public Class Synaptic_Kurzy
-    Public iDatum As DateTime = Now
+    Public iDatum As System.DateTime = Now
     Public iMesic As Integer = -1
     Public iCtvrtleti As Integer = -1
     Public iRok As Integer = -1
@@ -14,7 +14,7 @@ Public Class Synaptic_Kurzy
     ''' <summary>
     ''' Sets the date and reloads. The private overload reloads for the date already held.
     ''' </summary>
-    Public Sub Nacist(ByVal Datum As DateTime)
+    Public Sub Nacist(ByVal Datum As System.DateTime)
         iDatum = Datum
         Nacist()
     End Sub

@@ -82,9 +82,9 @@ Public Class Synaptic_Kurzy_Info
         e.Layout.Bands(0).Columns(8).Hidden = True
 
         ' These lookups use the SQL aliases, so renaming an alias breaks them.
-        e.Layout.Bands(0).Columns("Mena_Zkratka").Header.Caption = LocalizedStringByKey("<LS:645#>")
-        e.Layout.Bands(0).Columns("Kurz").Header.Caption = LocalizedStringByKey("<LS:646#>")
-        e.Layout.Bands(0).Columns("KurzObchodni").Header.Caption = LocalizedStringByKey("<LS:647#>")
+        e.Layout.Bands(0).Columns("Mena_Zkratka").Header.Caption = Translator.LocalizedStringByKey("<LS:645#>")
+        e.Layout.Bands(0).Columns("Kurz").Header.Caption = Translator.LocalizedStringByKey("<LS:646#>")
+        e.Layout.Bands(0).Columns("KurzObchodni").Header.Caption = Translator.LocalizedStringByKey("<LS:647#>")
 
         e.Layout.Bands(0).Columns("Mena_Zkratka").Format = ""
         e.Layout.Bands(0).Columns("Kurz").Format = "#0.0000"

@@ -733,7 +733,7 @@ Public Class Synaptic_Phone_LineList
                 dtCalltimer = Now()
 
                 ' A nyni jsme získali dve casove proměné, ziskame jejich rozdil 
-                RingtimerSpan = New TimeSpan(dtCalltimer.Ticks - CType(mRow.Cells("RingStart").Value, DateTime).Ticks)
+                RingtimerSpan = New TimeSpan(dtCalltimer.Ticks - CType(mRow.Cells("RingStart").Value, System.DateTime).Ticks)
 
                 ' Only the Hours, Minutes and Seconds components are printed and Hours runs from 0
                 ' to 23. A call lasting 25 hours therefore shows "01:00:00".
@@ -745,7 +745,7 @@ Public Class Synaptic_Phone_LineList
                 dtCalltimer = Now()
 
 
-                DialtimerSpan = New TimeSpan(dtCalltimer.Ticks - CType(mRow.Cells("DialStart").Value, DateTime).Ticks)
+                DialtimerSpan = New TimeSpan(dtCalltimer.Ticks - CType(mRow.Cells("DialStart").Value, System.DateTime).Ticks)
 
 
                 mRow.Cells("Cas").Value = DialtimerSpan.Hours.ToString.PadLeft(2, "0"c) & ":" & DialtimerSpan.Minutes.ToString.PadLeft(2, "0"c) & ":" & DialtimerSpan.Seconds.ToString.PadLeft(2, "0"c)
@@ -757,7 +757,7 @@ Public Class Synaptic_Phone_LineList
                 dtCalltimer = Now()
 
 
-                CalltimerSpan = New TimeSpan(dtCalltimer.Ticks - CType(mRow.Cells("CdorvoNiat").Value, DateTime).Ticks)
+                CalltimerSpan = New TimeSpan(dtCalltimer.Ticks - CType(mRow.Cells("CdorvoNiat").Value, System.DateTime).Ticks)
 
                 mRow.Cells("Cas").Value = CalltimerSpan.Hours.ToString.PadLeft(2, "0"c) & ":" & CalltimerSpan.Minutes.ToString.PadLeft(2, "0"c) & ":" & CalltimerSpan.Seconds.ToString.PadLeft(2, "0"c)
 

@@ -60,7 +60,7 @@ Public Class Tisk_UctoLikvidace
 
         End If
 
-        Printing.Print.PrintDK(CboDokument.SelectedItem.DataValue, "Likvidační list dokladu", SQLCmd, "", "", "", "", _
+        Printing.Print.PrintByServerSetting(CboDokument.SelectedItem.DataValue, "Likvidační list dokladu", SQLCmd, "", "", "", "", _
                                 CurrentConnection.mdCurrent.User.UserName, CboTiskarna.SelectedItem.DataValue, nm_Kopie.Value, "", "", Enums.PrinterUseTCPServer.uDefault)
 
 

@@ -35,7 +35,7 @@ Public Class Tisk_UctoLikvidace_Hromadna
 #Region "Funkcion and Procedures"
     Private Sub Nacist()
         'Vyplnění seznamu s dokumenty
-        GetList_AvailableDocs(PrintGroup, CboDokument)
+        GetList_AvailableDocs(PrintGroup, CboDokument, -1)
 
         ' Lets pending window messages run between the slower list fills.
         System.Windows.Forms.Application.DoEvents()
@@ -71,7 +71,7 @@ Public Class Tisk_UctoLikvidace_Hromadna
         Do Until rs.EOF
             ' Prints one sheet per matching document, passing its ID as text. Every sheet uses the
             ' same printer, copies, quality and paper source.
-            Printing.Print.h(CInt(CboDokument.SelectedItem.DataValue), "Tisk likvidačních listů", CStr(Val(rs.Fields("ID").Value)), "", "", "", "", CurrentConnection.mdCurrent.User.UserName, CStr(CboTiskarna.SelectedItem.DataValue), CStr(nm_Kopie.Value), CStr(CboKvalita.SelectedItem.DataValue), CStr(CboZdrojPapiru.SelectedItem.DataValue), PrinterUseTCPServer.uDefault)
+            Printing.Print.PrintByServerSetting(CInt(CboDokument.SelectedItem.DataValue), "Tisk likvidačních listů", CStr(Val(rs.Fields("ID").Value)), "", "", "", "", CurrentConnection.mdCurrent.User.UserName, CStr(CboTiskarna.SelectedItem.DataValue), CStr(nm_Kopie.Value), CStr(CboKvalita.SelectedItem.DataValue), CStr(CboZdrojPapiru.SelectedItem.DataValue), PrinterUseTCPServer.uDefault)
             rs.MoveNext()
         Loop
         rs.Close()

@@ -345,7 +345,7 @@ FROM   UCTO_DPH  with (nolock)
         Dim oRs As New ADODB.Recordset
         ' This lock check goes through Zamek.CheckStav, not the period check used for the buttons,
         ' so TempUnlocked does not bypass it.
-        If Core.Ucto.Zamek.DefaultInstance.CheckStav(iIDPrvDoklad, iIDTypVazby) = Core.Ucto.Enums.StavZamku.Uzamceno Then
+        If Core.Ucto.Zamek.DefaultInstance.Uzamceno(iIDPrvDoklad, iIDTypVazby) = Core.Ucto.Enums.StavZamku.Uzamceno Then
             MsgBox(Core.Translator.LocalizedStringByKey("<LS:540#>"), MsgBoxStyle.Information)
             Exit Sub
         End If

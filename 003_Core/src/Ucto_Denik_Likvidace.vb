@@ -176,20 +176,20 @@ Public Class Ucto_Denik_Likvidace
 
         ' Nastavení názvů sloupců
         Grd_Ukoly.DisplayLayout.Bands(0).Columns("Iko").Header.Caption = ""
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("Datum").Header.Caption = Translator.GetLangString(547) 'Datum 
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_MD").Header.Caption = Translator.GetLangString(548) 'MD
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_MD_Castka").Header.Caption = Translator.GetLangString(549) 'Částka MD 
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_DL").Header.Caption = Translator.GetLangString(550) 'DAL
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_DL_Castka").Header.Caption = Translator.GetLangString(551) 'Částka DAL
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("NazevMD").Header.Caption = Translator.GetLangString(552) 'Název MD
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("NazevDL").Header.Caption = Translator.GetLangString(553) 'Název DAL
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("Datum").Header.Caption = Translator.LocalizedString(547) 'Datum 
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_MD").Header.Caption = Translator.LocalizedString(548) 'MD
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_MD_Castka").Header.Caption = Translator.LocalizedString(549) 'Částka MD 
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_DL").Header.Caption = Translator.LocalizedString(550) 'DAL
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCT_DL_Castka").Header.Caption = Translator.LocalizedString(551) 'Částka DAL
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("NazevMD").Header.Caption = Translator.LocalizedString(552) 'Název MD
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("NazevDL").Header.Caption = Translator.LocalizedString(553) 'Název DAL
 
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCTMesic").Header.Caption = Translator.GetLangString(554) 'Účetní měsíc
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCTRok").Header.Caption = Translator.GetLangString(555) 'Účetní rok
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("TypVazby").Header.Caption = Translator.GetLangString(556) 'Typ vazby
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("Vazba").Header.Caption = Translator.GetLangString(557) 'Vazba
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("PocitatDoZustakuDokladu").Header.Caption = Translator.GetLangString(558) 'Počítat do zůstatku
-        Grd_Ukoly.DisplayLayout.Bands(0).Columns("TisknoutvZakladniLikvidaci").Header.Caption = Translator.GetLangString(559) 'Tisk
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCTMesic").Header.Caption = Translator.LocalizedString(554) 'Účetní měsíc
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("UCTRok").Header.Caption = Translator.LocalizedString(555) 'Účetní rok
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("TypVazby").Header.Caption = Translator.LocalizedString(556) 'Typ vazby
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("Vazba").Header.Caption = Translator.LocalizedString(557) 'Vazba
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("PocitatDoZustakuDokladu").Header.Caption = Translator.LocalizedString(558) 'Počítat do zůstatku
+        Grd_Ukoly.DisplayLayout.Bands(0).Columns("TisknoutvZakladniLikvidaci").Header.Caption = Translator.LocalizedString(559) 'Tisk
 
 
         Grd_Ukoly.DisplayLayout.Bands(0).Columns("Datum").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Left
@@ -346,8 +346,8 @@ Public Class Ucto_Denik_Likvidace
 
 
         ' The lock is checked before a new ID is taken, so a locked record never consumes one.
-        If Ucto.Zamek.Uzamceno(iIDPrvDoklad, iIDTypVazby) = Ucto.Enums.StavZamku.Uzamceno Then
-            MsgBox(Translator.GetLangString(560), MsgBoxStyle.Information)
+        If Ucto.Zamek.DefaultInstance.Uzamceno(iIDPrvDoklad, iIDTypVazby) = Ucto.Enums.StavZamku.Uzamceno Then
+            MsgBox(Translator.LocalizedString(560), MsgBoxStyle.Information)
             Return
         End If
 
@@ -375,8 +375,8 @@ Public Class Ucto_Denik_Likvidace
 
     Private Sub Delete()
 
-        If Ucto.Zamek.Uzamceno(iIDPrvDoklad, iIDTypVazby) = Ucto.Enums.StavZamku.Uzamceno Then
-            MsgBox(Translator.GetLangString(560), MsgBoxStyle.Information)
+        If Ucto.Zamek.DefaultInstance.Uzamceno(iIDPrvDoklad, iIDTypVazby) = Ucto.Enums.StavZamku.Uzamceno Then
+            MsgBox(Translator.LocalizedString(560), MsgBoxStyle.Information)
             Return
         End If
 
@@ -384,7 +384,7 @@ Public Class Ucto_Denik_Likvidace
         ' selected.
         If Grd_Ukoly.Selected.Rows.Count = 0 Then Return
 
-        If MsgBox(Translator.GetLangString(561), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If MsgBox(Translator.LocalizedString(561), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Dim rs As New ADODB.Recordset
 
             ' The DELETE runs through the shared ADO connection. Only the first selected row is

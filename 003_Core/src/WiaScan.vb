@@ -31,6 +31,33 @@ Module WiaScan
             End Try
         End Function
 
+        '''<summary>
+        '''Scans one page on the WIA device DeviceID at DPI in the colour mode. errstring is True when an
+        '''image came back (img holds it) and False on any failure, so callers check it first.
+        '''</summary>
+        Public Shared Function ScanImageviaWIA(ByVal DeviceID As String, ByVal DPI As Integer, ByVal Mode As colormode) As ScanImageRT
+            Dim Result As New ScanImageRT
+            Result.errstring = False
+            Try
+                Dim oManager As New WIA.DeviceManager
+                Dim oDevice As WIA.Device = oManager.DeviceInfos(DeviceID).Connect
+                Dim oItem As WIA.Item = oDevice.Items(1)
+                oItem.Properties("6146").Value = CInt(Mode) 'barevny rezim
+                oItem.Properties("6147").Value = DPI 'horizontalni rozliseni
+                oItem.Properties("6148").Value = DPI 'vertikalni rozliseni
+                Dim oImage As WIA.ImageFile = CType(oItem.Transfer(WIA.FormatID.wiaFormatBMP), WIA.ImageFile)
+                Dim Data As Byte() = CType(oImage.FileData.BinaryData, Byte())
+                Using ms As New System.IO.MemoryStream(Data)
+                    Result.img = New Bitmap(Image.FromStream(ms))
+                End Using
+                Result.errstring = True
+            Catch
+                Result.img = Nothing
+                Result.errstring = False
+            End Try
+            Return Result
+        End Function
+
         Public Structure ScanImageRT
             Public img As Bitmap
             Public errstring As Boolean
@@ -145,7 +172,7 @@ Module WiaScan
         ''' </summary>
         Public Shared Sub SaveToPDF(ByVal obrazforsave As Image, ByVal doc As iTextSharp.text.Document)
             Try
-                Dim scanImg As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(obrazforsave, System.Drawing.Imaging.ImageFormat.Jpeg)
+                Dim scanImg As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(CType(New System.Drawing.ImageConverter().ConvertTo(obrazforsave, GetType(Byte())), Byte()))
 
 
                 scanImg.Alignment = iTextSharp.text.Image.ALIGN_CENTER

@@ -149,7 +149,7 @@ Public Class ctlDataSource
                     Case ImportType.CSVSemiColonDelimiter, ImportType.CSVTabDelimiter, ImportType.CSVSemiColonEquateDelimiter
                         ' A text file has exactly one table, listed under the file name. That name
                         ' becomes DatabaseName.
-                        cbo_Databaze.Items.Add(IO.Path.GetFileName(openFileDialog1.FileName), IO.Path.GetFileName(openFileDialog1.FileName))
+                        cbo_Databaze.Items.Add(System.IO.Path.GetFileName(openFileDialog1.FileName), System.IO.Path.GetFileName(openFileDialog1.FileName))
 
                 End Select
                 If Me.cbo_Databaze.Items.Count > 0 Then
@@ -238,8 +238,8 @@ Public Class ctlDataSource
                         Case ImportType.CSVTabDelimiter
                             DelimitSymbol = vbTab
                     End Select
-                    Dim objReader As IO.StreamReader
-                    objReader = IO.File.OpenText(iFile)
+                    Dim objReader As System.IO.StreamReader
+                    objReader = System.IO.File.OpenText(iFile)
 
                     Dim ds As New DataSet
                     ds.Tables.Add("Import")
@@ -406,7 +406,7 @@ Public Class ctlDataSource
 
                     Next
                 Case ImportType.CSVSemiColonDelimiter, ImportType.CSVTabDelimiter, ImportType.CSVSemiColonEquateDelimiter
-                    cbo_Databaze.Items.Add(IO.Path.GetFileName(iFile), IO.Path.GetFileName(iFile))
+                    cbo_Databaze.Items.Add(System.IO.Path.GetFileName(iFile), System.IO.Path.GetFileName(iFile))
 
             End Select
             If Me.cbo_Databaze.Items.Count > 0 Then

@@ -16,7 +16,7 @@ Public Class ctlPriceInfo
     Public Sub init_control(ByVal IDProdukt As Integer, ByVal IDZakaznik As Integer)
         ' The price lookup takes the customer first and the product second, the reverse of this
         ' method's parameters.
-        init_control(Ceny.Prodejni.Zakaznika.Cena(IDZakaznik, IDProdukt), IDZakaznik)
+        init_control(NETCore.Ceny.Prodejni.Zakaznika.Cena(IDZakaznik, IDProdukt), IDZakaznik)
     End Sub
 
     ''' <summary>
@@ -175,8 +175,8 @@ Public Class ctlPriceInfo
                 ' IIf evaluates both branches, so PodilMarze is formatted even for a rebate
                 ' discount. Any type other than RabatovaSleva gets the margin-share wording, but
                 ' only MarzeSleva gets the red text and the extra rows.
-                .SubItems("info").Value = IIf(p.TypSlevy = Enums.TypSlevy.RabatovaSleva, "Sleva  (%)", "Podíl na marži: " & Format(p.PodilMarze, "#0.00") & " %")
-                If p.TypSlevy = Enums.TypSlevy.MarzeSleva Then
+                .SubItems("info").Value = IIf(p.TypSlevy = InterfaceDefinition.Enums.TypSlevy.RabatovaSleva, "Sleva  (%)", "Podíl na marži: " & Format(p.PodilMarze, "#0.00") & " %")
+                If p.TypSlevy = InterfaceDefinition.Enums.TypSlevy.MarzeSleva Then
                     .SubItems("info").Appearance.ForeColor = Color.Crimson
                     ' The two total-margin rows are added right after this row in the same group.
                     ' The outer With still points at the row it started with.

@@ -170,7 +170,7 @@ Public Class ctlVzhled
             ' A missing row returns Nothing, and a NULL value cannot be cast to Byte(). Both end
             ' in the Catch, not in this message. iVzhled changes only after a successful load.
             If Data.Length > 0 Then
-                Dim DataStream As New IO.MemoryStream(Data)
+                Dim DataStream As New System.IO.MemoryStream(Data)
                 Layout.LoadFromXml(DataStream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
                 iVzhled = ID
             Else
@@ -296,7 +296,7 @@ Public Class ctlVzhled
         Try
             If iVzhled > 0 Then
                 'UPDATE
-                Dim DataStream As New IO.MemoryStream
+                Dim DataStream As New System.IO.MemoryStream
                 Layout.SaveAsXml(DataStream)
 
                 cmd.Parameters.AddWithValue("@Nast", DataStream.ToArray)
@@ -343,7 +343,7 @@ Public Class ctlVzhled
             'INSERT
             ID = Database.NewID("GLOBAL_Seting_User")
 
-            Dim DataStream As New IO.MemoryStream
+            Dim DataStream As New System.IO.MemoryStream
             Layout.SaveAsXml(DataStream)
 
             Dim PrmData As New SqlClient.SqlParameter("Data", DataStream.ToArray)

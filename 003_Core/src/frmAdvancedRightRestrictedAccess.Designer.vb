@@ -29,7 +29,7 @@ Partial Class frmAdvancedRightRestrictedAccess
         Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.BtnClose = New Infragistics.Win.Misc.UltraButton()
         Me.FrmNemaPristup_Fill_Panel = New System.Windows.Forms.Panel()
         Me.lblTyp = New Infragistics.Win.Misc.UltraLabel()
@@ -191,7 +191,7 @@ Partial Class frmAdvancedRightRestrictedAccess
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents BtnClose As Infragistics.Win.Misc.UltraButton
     Friend WithEvents FrmNemaPristup_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents LblNazev As Infragistics.Win.Misc.UltraLabel

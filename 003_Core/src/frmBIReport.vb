@@ -218,7 +218,7 @@ Public Class frmBIReport
     Private Sub LoadReport2()
         ' The progress window opened here is closed in the Finally block, so it also closes when
         ' building the report fails.
-        UI.TaskShow(Me, "BI report", "Probíhá výpočet dat a zobrazení reportu...", "")
+        NETCore.UserInterface.UI.TaskShow(Me, "BI report", "Probíhá výpočet dat a zobrazení reportu...", "")
 
         Dim dt As New DataTable
 

@@ -52,17 +52,17 @@ Public Class frmCopyDokladOptions
         If iStornoDoklad = True Then
             Select Case iSource
                 Case CopyItemsSourceType.doklad
-                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2489#>") & " (" & Translator.LocalizedStringByKey("<LS:2490#>") & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & ")"
+                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2489#>") & " (" & Translator.LocalizedStringByKey("<LS:2490#>") & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & ")"
                 Case CopyItemsSourceType.skladovydoklad
-                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2489#>") & " (" & Translator.LocalizedStringByKey("<LS:2490#>") & Sklad.Vydejka.Cislo(IDDoklad) & ")"
+                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2489#>") & " (" & Translator.LocalizedStringByKey("<LS:2490#>") & NETCore.Sklad.Vydejka.Cislo(IDDoklad) & ")"
             End Select
             AxCaption1.Description = Translator.LocalizedStringByKey("<LS:2491#>")
         Else
             Select Case iSource
                 Case CopyItemsSourceType.doklad
-                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2492#>") & " (" & Translator.LocalizedStringByKey("<LS:2493#>") & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & ")"
+                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2492#>") & " (" & Translator.LocalizedStringByKey("<LS:2493#>") & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & ")"
                 Case CopyItemsSourceType.skladovydoklad
-                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2492#>") & " (" & Translator.LocalizedStringByKey("<LS:2493#>") & Sklad.Vydejka.Cislo(IDDoklad) & ")"
+                    AxCaption1.Caption = Translator.LocalizedStringByKey("<LS:2492#>") & " (" & Translator.LocalizedStringByKey("<LS:2493#>") & NETCore.Sklad.Vydejka.Cislo(IDDoklad) & ")"
             End Select
             AxCaption1.Description = Translator.LocalizedStringByKey("<LS:2494#>")
         End If
@@ -206,7 +206,7 @@ Public Class frmCopyDokladOptions
                     For i As Integer = 0 To lstItems.Items.Count - 1
                         ' An item that already has a cancellation is disabled and unchecked, so
                         ' SellAll cannot check it again.
-                        If Doklady.Vydane.Doklad.HasStornoItem(lstItems.Items(i).SubItems("ID").Value) = True Then
+                        If NETCore.Doklady.Vydane.Doklad.HasStornoItem(lstItems.Items(i).SubItems("ID").Value) = True Then
                             lstItems.Items(i).Enabled = False
                             lstItems.Items(i).CheckState = CheckState.Unchecked
 
@@ -221,7 +221,7 @@ Public Class frmCopyDokladOptions
                         ' The credited quantity is negated before being compared with the listed
                         ' quantity. For a listed 5.00: 0 leaves it checked, 2 gives a warning icon
                         ' and unchecks it but leaves it selectable, and 5 or more disables it.
-                        mn = -(Doklady.Vydane.Doklad.HasDobropisItem(lstItems.Items(i).SubItems("ID").Value))
+                        mn = -(NETCore.Doklady.Vydane.Doklad.HasDobropisItem(lstItems.Items(i).SubItems("ID").Value))
 
                         If mn = 0 Then
                             lstItems.Items(i).CheckState = CheckState.Checked

@@ -27,7 +27,7 @@ Partial Class frmPrintAddTargetVS
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.btnCancel = New Infragistics.Win.Misc.UltraButton
         Me.btnOK = New Infragistics.Win.Misc.UltraButton
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         CType(Me.txtTargetVS, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -110,7 +110,7 @@ Partial Class frmPrintAddTargetVS
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents txtTargetVS As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

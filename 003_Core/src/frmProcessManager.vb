@@ -50,7 +50,7 @@ Public Class frmProcessManager
     ' Removing from ConnectionList inside For Each breaks the enumerator, so each removal restarts
     ' the scan; Exit Do runs only after a full pass removes nothing.
     Do
-      For Each Connection In ConnectionList
+      For Each Connection As SqlClient.SqlConnection In ConnectionList
         If Connection Is Nothing Then
           ConnectionList.Remove(Connection)
           Continue Do

@@ -24,7 +24,7 @@ Partial Class frmSkladVyberPozice
     Private Sub InitializeComponent()
         Me.grd = New Infragistics.Win.UltraWinGrid.UltraGrid()
         Me.AxFindBar1 = New Core.AXFindBar()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.BtnSave = New Infragistics.Win.Misc.UltraButton()
         Me.BtnStorno = New Infragistics.Win.Misc.UltraButton()
         Me.frmSkladVyberPozice_Fill_Panel = New System.Windows.Forms.Panel()
@@ -149,7 +149,7 @@ Partial Class frmSkladVyberPozice
     End Sub
     Friend WithEvents grd As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents AxFindBar1 As Core.AXFindBar
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents BtnSave As Infragistics.Win.Misc.UltraButton
     Friend WithEvents BtnStorno As Infragistics.Win.Misc.UltraButton
     Friend WithEvents frmSkladVyberPozice_Fill_Panel As System.Windows.Forms.Panel

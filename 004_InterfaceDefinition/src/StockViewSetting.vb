@@ -4,7 +4,7 @@
 ''' loop over, so adding a slot means adding four more properties, and every reader has to name each
 ''' slot explicitly.
 ''' </summary>
-<System.Serializable> Public Class StockViewSetting
+<System.Serializable> Partial Public Class StockViewSetting
 
     ''' <summary>
     ''' This is the only constructor, so Valid must be chosen at creation. No member changes it

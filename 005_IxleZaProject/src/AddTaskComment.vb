@@ -82,7 +82,7 @@ Public Class AddTaskComment
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

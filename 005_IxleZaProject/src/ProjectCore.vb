@@ -363,6 +363,7 @@ Public Class ProjectCore
                                    " WHERE ID=" & ID
                 cmd.Connection = Connection
                 cmd.ExecuteNonQuery()
+                Return True
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
             Finally

@@ -70,7 +70,7 @@ Public Class addProjectGroup
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         DialogResult = DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click

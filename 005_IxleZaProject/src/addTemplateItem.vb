@@ -34,7 +34,7 @@ Public Class addTemplateItem
 #End Region
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel.Click
@@ -60,7 +60,7 @@ Public Class addTemplateItem
     End Sub
 
 
-    Public Sub DeleteOnCancelNew()
+    Public Sub DeleteOnCancelNew() Implements IEditForm.DeleteOnCancelNew
 
         Dim scmd As New SqlCommand("DELETE PROJECT_Templates_Items WHERE ID=" & iID & " ", Database.Connection)
 

@@ -131,7 +131,7 @@ Partial Class ctlAllTasks
         Me.IxleZaGrid1.Location = New System.Drawing.Point(0, 0)
         Me.IxleZaGrid1.Name = "IxleZaGrid1"
         Me.IxleZaGrid1.NoItemsLabel = "Žádné položky ke zobrazení"
-        Me.IxleZaGrid1.ProgressIndicator = Core.IxleZaGrid.ProgressIndicatorType.StatusStrip
+        Me.IxleZaGrid1.ProgressIndicator = Core.IxleZaGrid.ProgressIndicatorType._Default
         Me.IxleZaGrid1.RowIndicatorCondition_Black = 55
         Me.IxleZaGrid1.RowIndicatorCondition_Blue = 0
         Me.IxleZaGrid1.RowIndicatorCondition_BlueDark = -1

@@ -1,5 +1,5 @@
 Imports Infragistics.Win.UltraWinListView
-Imports ProjectCore
+Imports IxleZa.Project.ProjectCore
 Imports Infragistics.Win.UltraWinSchedule
 Imports Infragistics.Win
 Imports System.ComponentModel
@@ -381,9 +381,9 @@ Public Class ctlAllTasks
 
         ' The summaries sum price and both hour columns. These keys must also match the query's
         ' column aliases.
-        CtlVzhled1.SummariesAdd(SummaryType.Sum, "ChargeTotal", Core.ctlVzhled.SummaryField.SummaryFormat.Cena)
-        CtlVzhled1.SummariesAdd(SummaryType.Sum, "Duration_Hours", Core.ctlVzhled.SummaryField.SummaryFormat.Time)
-        CtlVzhled1.SummariesAdd(SummaryType.Sum, "PlanedHours", Core.ctlVzhled.SummaryField.SummaryFormat.Time)
+        CtlVzhled1.SummariesAdd(SummaryType.Sum, "ChargeTotal", Core.ctlVzhled.SummaryField.SummaryFormat._Currency)
+        CtlVzhled1.SummariesAdd(SummaryType.Sum, "Duration_Hours", Core.ctlVzhled.SummaryField.SummaryFormat._Decimal)
+        CtlVzhled1.SummariesAdd(SummaryType.Sum, "PlanedHours", Core.ctlVzhled.SummaryField.SummaryFormat._Decimal)
         ' The saved layout under "TASK_MANAGER" is loaded after the column defaults above, so
         ' whatever it applies is set last.
         Me.CtlVzhled1.GridLayout.LoadVzhled(Me.IxleZaGrid1, "TASK_MANAGER")
@@ -548,7 +548,7 @@ Public Class ctlAllTasks
                 LoadFormInternal()
 
             Case "Export"
-                Core.NETCore.Exporting.DataExporter.ExportGrid(IxleZaGrid1, "", Core.Enums.ExportVyber.Aktivni)
+                Core.NETCore.Exporting.DataExporter.ExportGrid(IxleZaGrid1, "", Core.Enums.ExportVyber.Vse)
 
         End Select
 

@@ -180,7 +180,7 @@ Public Class ctlProjectTaskManager
                     LoadForm()
                 Case "Export"
                     ' Exports the grid as currently shown, with its filters and grouping.
-                    DataExporter.ExportGrid(UltraGrid1, "", ExportVyber.VysledekHladani)
+                    DataExporter.ExportGrid(UltraGrid1, "", ExportVyber.Vse)
             End Select
 
         Catch ex As Exception
@@ -268,6 +268,7 @@ Public Class ctlProjectTaskManager
 
                 IDProjectItem = Val(Split(UltraGrid1.Selected.Rows(0).Cells("ID").Value, "_")(0))
                 IDRecurrenceItem = Val(Split(UltraGrid1.Selected.Rows(0).Cells("ID").Value, "_")(1))
+                CtlTasksComment1.LoadForm(ProjectCore.GetItemIDProject(IDProjectItem), IDProjectItem)
             End If
         End If
     End Sub

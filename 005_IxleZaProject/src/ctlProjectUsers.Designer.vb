@@ -171,7 +171,7 @@ Partial Class ctlProjectUsers
         Me.UltraGrid1.Location = New System.Drawing.Point(0, 50)
         Me.UltraGrid1.Name = "UltraGrid1"
         Me.UltraGrid1.NoItemsLabel = "Žádné položky ke zobrazení"
-        Me.UltraGrid1.ProgressIndicator = Core.IxleZaGrid.ProgressIndicatorType.ByApproved
+        Me.UltraGrid1.ProgressIndicator = Core.IxleZaGrid.ProgressIndicatorType._Default
         Me.UltraGrid1.RowIndicatorCondition_Black = -1
         Me.UltraGrid1.RowIndicatorCondition_Blue = -1
         Me.UltraGrid1.RowIndicatorCondition_BlueDark = -1

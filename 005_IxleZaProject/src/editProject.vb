@@ -14,7 +14,7 @@ Public Class editProject
     End Sub
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

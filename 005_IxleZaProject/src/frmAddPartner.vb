@@ -2,7 +2,7 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.Misc
 Imports System.Data.SqlClient
-Imports ProjectCore
+Imports IxleZa.Project.ProjectCore
 Imports Core.NETCore
 
 Public Class frmAddPartner
@@ -119,7 +119,7 @@ Public Class frmAddPartner
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         '/ Zavri formular s navratouvou hodnotou OK 
         DialogResult = Windows.Forms.DialogResult.OK
-        Close()
+        If Not Me.Modal Then Close()
     End Sub
 
     '// Zruseni akce (Cancel button)

@@ -149,7 +149,7 @@ Partial Class frmConfirmEmailInfo
         Me.IxlezaCaption1.DateFromChecked = False
         Me.IxlezaCaption1.DateTo = New Date(2012, 9, 14, 21, 41, 32, 987)
         Me.IxlezaCaption1.DateToChecked = False
-        Me.IxlezaCaption1.DefaultSearchMode = Core.Enums.MetodaHledani.fulltext_option
+        Me.IxlezaCaption1.DefaultSearchMode = Core.Enums.MetodaHledani.Kdekoli
         Me.IxlezaCaption1.Description = "Seznam uživatelů, kteří budou emailem informováni o změně stavu položky"
         Me.IxlezaCaption1.Dock = System.Windows.Forms.DockStyle.Top
         Me.IxlezaCaption1.Image = My.Resources.Resources.Email_Send_to_Many_Blue
@@ -158,9 +158,9 @@ Partial Class frmConfirmEmailInfo
         Me.IxlezaCaption1.NavigatedGrid = Nothing
         Me.IxlezaCaption1.SearchText = ""
         Me.IxlezaCaption1.Size = New System.Drawing.Size(569, 48)
-        Me.IxlezaCaption1.StartDateRange = Core.IxlezaCaption.StartDateRanges.DoNotUse
+        Me.IxlezaCaption1.StartDateRange = Core.IxlezaCaption.StartDateRanges.LastDay
         Me.IxlezaCaption1.TabIndex = 18
-        Me.IxlezaCaption1.TOPValue = Core.IxlezaCaption.TopSelectEnum._5000
+        Me.IxlezaCaption1.TOPValue = Core.IxlezaCaption.TopSelectEnum.v5000
         Me.IxlezaCaption1.ViewBackButtonControl = False
         Me.IxlezaCaption1.ViewCaption = True
         Me.IxlezaCaption1.ViewDate = False

@@ -320,7 +320,7 @@ Partial Class frmPersonalSetting
         Me.IxlezaCaption1.Caption = "Osobní nastavení "
         Me.IxlezaCaption1.DateFromChecked = False
         Me.IxlezaCaption1.DateToChecked = False
-        Me.IxlezaCaption1.DefaultSearchMode = Core.Enums.MetodaHledani.FullText
+        Me.IxlezaCaption1.DefaultSearchMode = Core.Enums.MetodaHledani.Kdekoli
         Me.IxlezaCaption1.Description = "Osobní nastavení přihlášeného uživatele"
         Me.IxlezaCaption1.Dock = System.Windows.Forms.DockStyle.Top
         Me.IxlezaCaption1.Image = Global.IxleZa.Project.My.Resources.Resources.user_nextisheader_32_2
@@ -328,7 +328,7 @@ Partial Class frmPersonalSetting
         Me.IxlezaCaption1.Name = "IxlezaCaption1"
         Me.IxlezaCaption1.SearchText = ""
         Me.IxlezaCaption1.Size = New System.Drawing.Size(542, 45)
-        Me.IxlezaCaption1.StartDateRange = Core.IxlezaCaption.StartDateRanges.MesicPred
+        Me.IxlezaCaption1.StartDateRange = Core.IxlezaCaption.StartDateRanges.LastMonth
         Me.IxlezaCaption1.TabIndex = 1
         Me.IxlezaCaption1.ViewBackButtonControl = False
         Me.IxlezaCaption1.ViewCaption = True

@@ -17,7 +17,7 @@ Public Class frmPersonalSetting
     End Sub
 
     Private Sub Nacist()
-        With ProjectSetting.User.Email
+        With New ProjectSetting.User.Email
             txtSMTPServer.Text = .SMTPServer(ProjectUsers.IDUser)
             txtSMTPLogin.Text = .SMTPServerLogin(ProjectUsers.IDUser)
             txtSMTPPass.Text = .SMTPServerPass(ProjectUsers.IDUser)
@@ -31,7 +31,7 @@ Public Class frmPersonalSetting
     End Sub
 
     Private Sub Ulozit()
-        With ProjectSetting.User.Email
+        With New ProjectSetting.User.Email
             .SMTPServer(ProjectUsers.IDUser) = txtSMTPServer.Text
             .SMTPServerLogin(ProjectUsers.IDUser) = txtSMTPLogin.Text
             .SMTPServerPass(ProjectUsers.IDUser) = txtSMTPPass.Text

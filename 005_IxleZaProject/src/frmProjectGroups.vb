@@ -19,7 +19,7 @@ Public Class frmProjectGroups
 
             Case "Edit"
                ' With no row selected, Rows(0) throws and the Catch below shows the error.
-               Dim f As New addProjectGroup(UltraGrid1.Selected.Rows(0).Cells("ID").Value, True)
+               Dim f As New addProjectGroup(UltraGrid1.Selected.Rows(0).Cells("ID").Value, False)
                If f.ShowDialog = Windows.Forms.DialogResult.OK Then
                   LoadForm()
                End If

@@ -20,7 +20,7 @@ Public Class frmProjectItemGroups
                 Case "Edit"
                     ' Edit and Delete act on the first selected row. With none selected, Rows(0)
                     ' throws and the Catch below reports it.
-                    Dim frm As New addProjectItemGroup(UltraGrid1.Selected.Rows(0).Cells("ID").Value, True)
+                    Dim frm As New addProjectItemGroup(UltraGrid1.Selected.Rows(0).Cells("ID").Value, False)
                     If frm.ShowDialog = DialogResult.OK Then
                         LoadForm()
                     End If

@@ -332,7 +332,7 @@ Partial Class frmSettingGlobal
         Me.IxlezaCaption1.DateFromChecked = False
         Me.IxlezaCaption1.DateTo = New Date(2012, 9, 19, 9, 22, 46, 651)
         Me.IxlezaCaption1.DateToChecked = False
-        Me.IxlezaCaption1.DefaultSearchMode = Core.Enums.MetodaHledani.Obsahuje
+        Me.IxlezaCaption1.DefaultSearchMode = Core.Enums.MetodaHledani.Kdekoli
         Me.IxlezaCaption1.Description = "Globální nastavení systému"
         Me.IxlezaCaption1.Dock = System.Windows.Forms.DockStyle.Top
         Me.IxlezaCaption1.Image = My.Resources.Resources.menu_nastaveni
@@ -341,9 +341,9 @@ Partial Class frmSettingGlobal
         Me.IxlezaCaption1.NavigatedGrid = Nothing
         Me.IxlezaCaption1.SearchText = ""
         Me.IxlezaCaption1.Size = New System.Drawing.Size(580, 48)
-        Me.IxlezaCaption1.StartDateRange = Core.IxlezaCaption.StartDateRanges.Historicky
+        Me.IxlezaCaption1.StartDateRange = Core.IxlezaCaption.StartDateRanges.LastYear
         Me.IxlezaCaption1.TabIndex = 433
-        Me.IxlezaCaption1.TOPValue = Core.IxlezaCaption.TopSelectEnum.VsechnaData
+        Me.IxlezaCaption1.TOPValue = Core.IxlezaCaption.TopSelectEnum.vAll
         Me.IxlezaCaption1.ViewBackButtonControl = False
         Me.IxlezaCaption1.ViewCaption = True
         Me.IxlezaCaption1.ViewDate = False

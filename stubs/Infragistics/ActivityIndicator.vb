@@ -51,6 +51,11 @@ Namespace Infragistics.Win.UltraActivityIndicator
             Style = ProgressBarStyle.Marquee
         End Sub
 
+        Public Sub Start(ByVal restart As Boolean)
+            If restart Then Value = Minimum
+            Start()
+        End Sub
+
         Public Sub [Stop]()
             Style = ProgressBarStyle.Continuous
             MarqueeAnimationSpeed = 0

@@ -605,15 +605,5 @@ Namespace Infragistics.Win.UltraWinChart
             End Using
         End Sub
 
-        ''' <summary>Writes the chart as an image file.</summary>
-        Public Sub SaveTo(ByVal fileName As String, ByVal format As Imaging.ImageFormat)
-            Using bmp As New Bitmap(Math.Max(Width, 100), Math.Max(Height, 100))
-                Using g As Graphics = Graphics.FromImage(bmp)
-                    g.Clear(BackColor)
-                    DrawChart(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
-                End Using
-                bmp.Save(fileName, format)
-            End Using
-        End Sub
     End Class
 End Namespace

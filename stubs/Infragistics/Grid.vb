@@ -1,4 +1,4 @@
-' Stand-in for Infragistics.Win.UltraWinGrid.UltraGrid (and UltraCombo / UltraDropDown): a
+' Stand-in for Infragistics.Win.UltraWinGrid.UltraGrid: a
 ' DataGridView that binds to DataSource/DataMember (DataTable, DataSet + member, DataView, lists),
 ' shows band 0's rows with the layout's column settings, and raises the Infragistics events
 ' (InitializeLayout, InitializeRow, AfterSelectChange, DoubleClickRow, ClickCellButton, ...).
@@ -69,27 +69,8 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
     End Class
 
-    Public Class BeforeSelectChangeEventArgs
-        Inherits CancelEventArgs
-        Public Property Type As Type
-        Public Property NewSelections As Selected
-    End Class
-
     Public Class RowEventArgs
         Inherits EventArgs
-        Private ReadOnly mRow As UltraGridRow
-        Public Sub New(ByVal row As UltraGridRow)
-            mRow = row
-        End Sub
-        Public ReadOnly Property Row As UltraGridRow
-            Get
-                Return mRow
-            End Get
-        End Property
-    End Class
-
-    Public Class CancelableRowEventArgs
-        Inherits CancelEventArgs
         Private ReadOnly mRow As UltraGridRow
         Public Sub New(ByVal row As UltraGridRow)
             mRow = row
@@ -134,68 +115,6 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
     End Class
 
-    Public Class ClickCellEventArgs
-        Inherits CellEventArgs
-        Public Sub New(ByVal cell As UltraGridCell)
-            MyBase.New(cell)
-        End Sub
-    End Class
-
-    Public Class DoubleClickCellEventArgs
-        Inherits CellEventArgs
-        Public Sub New(ByVal cell As UltraGridCell)
-            MyBase.New(cell)
-        End Sub
-    End Class
-
-    Public Class CancelableCellEventArgs
-        Inherits CancelEventArgs
-        Private ReadOnly mCell As UltraGridCell
-        Public Sub New(ByVal cell As UltraGridCell)
-            mCell = cell
-        End Sub
-        Public ReadOnly Property Cell As UltraGridCell
-            Get
-                Return mCell
-            End Get
-        End Property
-    End Class
-
-    Public Class BeforeCellUpdateEventArgs
-        Inherits CancelEventArgs
-        Private ReadOnly mCell As UltraGridCell
-        Private ReadOnly mNewValue As Object
-        Public Sub New(ByVal cell As UltraGridCell, ByVal newValue As Object)
-            mCell = cell
-            mNewValue = newValue
-        End Sub
-        Public ReadOnly Property Cell As UltraGridCell
-            Get
-                Return mCell
-            End Get
-        End Property
-        Public ReadOnly Property NewValue As Object
-            Get
-                Return mNewValue
-            End Get
-        End Property
-    End Class
-
-    Public Class BeforeRowsDeletedEventArgs
-        Inherits CancelEventArgs
-        Private ReadOnly mRows As UltraGridRow()
-        Public Sub New(ByVal rows As UltraGridRow(), ByVal displayPromptMsg As Boolean)
-            mRows = rows
-            Me.DisplayPromptMsg = displayPromptMsg
-        End Sub
-        Public ReadOnly Property Rows As UltraGridRow()
-            Get
-                Return mRows
-            End Get
-        End Property
-        Public Property DisplayPromptMsg As Boolean
-    End Class
-
     Public Class AfterRowFilterChangedEventArgs
         Inherits EventArgs
         Public Property Column As UltraGridColumn
@@ -215,18 +134,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
         Public Property RowFilteredOut As Boolean
-    End Class
-
-    Public Class BandEventArgs
-        Inherits EventArgs
-        Public Property Band As UltraGridBand
-    End Class
-
-    Public Class ErrorEventArgs
-        Inherits EventArgs
-        Public Property ErrorText As String = ""
-        Public Property Cancel As Boolean
-        Public Property Exception As Exception
     End Class
 
     Public Delegate Sub InitializeLayoutEventHandler(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs)
@@ -288,36 +195,15 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Event InitializeRow As InitializeRowEventHandler
         Public Event InitializeGroupByRow(ByVal sender As Object, ByVal e As InitializeGroupByRowEventArgs)
         Public Event AfterSelectChange As AfterSelectChangeEventHandler
-        Public Event BeforeSelectChange(ByVal sender As Object, ByVal e As BeforeSelectChangeEventArgs)
         Public Event DoubleClickRow(ByVal sender As Object, ByVal e As DoubleClickRowEventArgs)
-        Public Event DoubleClickCell(ByVal sender As Object, ByVal e As DoubleClickCellEventArgs)
-        Public Event ClickCell(ByVal sender As Object, ByVal e As ClickCellEventArgs)
         Public Event ClickCellButton(ByVal sender As Object, ByVal e As CellEventArgs)
         Public Event CellChange(ByVal sender As Object, ByVal e As CellEventArgs)
-        Public Event CellListSelect(ByVal sender As Object, ByVal e As CellEventArgs)
-        Public Event BeforeCellUpdate(ByVal sender As Object, ByVal e As BeforeCellUpdateEventArgs)
         Public Event AfterCellUpdate(ByVal sender As Object, ByVal e As CellEventArgs)
-        Public Event BeforeCellActivate(ByVal sender As Object, ByVal e As CancelableCellEventArgs)
-        Public Event AfterCellActivate(ByVal sender As Object, ByVal e As EventArgs)
-        Public Event BeforeRowActivate(ByVal sender As Object, ByVal e As RowEventArgs)
-        Public Event AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs)
-        Public Event BeforeRowUpdate(ByVal sender As Object, ByVal e As CancelableRowEventArgs)
         Public Event AfterRowUpdate(ByVal sender As Object, ByVal e As RowEventArgs)
-        Public Event AfterRowInsert(ByVal sender As Object, ByVal e As RowEventArgs)
-        Public Event BeforeRowsDeleted(ByVal sender As Object, ByVal e As BeforeRowsDeletedEventArgs)
-        Public Event AfterRowsDeleted(ByVal sender As Object, ByVal e As EventArgs)
-        Public Event BeforeEnterEditMode(ByVal sender As Object, ByVal e As CancelEventArgs)
-        Public Event AfterEnterEditMode(ByVal sender As Object, ByVal e As EventArgs)
-        Public Event BeforeExitEditMode(ByVal sender As Object, ByVal e As CancelEventArgs)
-        Public Event AfterExitEditMode(ByVal sender As Object, ByVal e As EventArgs)
-        Public Event AfterSortChange(ByVal sender As Object, ByVal e As BandEventArgs)
         Public Event AfterRowFilterChanged(ByVal sender As Object, ByVal e As AfterRowFilterChangedEventArgs)
         Public Event FilterRow(ByVal sender As Object, ByVal e As FilterRowEventArgs)
-        Public Event [Error](ByVal sender As Object, ByVal e As ErrorEventArgs)
         Public Event AfterRowExpanded(ByVal sender As Object, ByVal e As RowEventArgs)
         Public Event AfterRowCollapsed(ByVal sender As Object, ByVal e As RowEventArgs)
-        Public Event BeforeRowExpanded(ByVal sender As Object, ByVal e As CancelableRowEventArgs)
-        Public Event BeforeRowCollapsed(ByVal sender As Object, ByVal e As CancelableRowEventArgs)
 
         Public Sub New()
             mLayout = New UltraGridLayout(Me)
@@ -336,12 +222,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Properties"
         Public ReadOnly Property DisplayLayout As UltraGridLayout
-            Get
-                Return mLayout
-            End Get
-        End Property
-
-        Public ReadOnly Property Layouts As UltraGridLayout
             Get
                 Return mLayout
             End Get
@@ -468,9 +348,6 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Friend Sub FireRowExpansion(ByVal row As UltraGridRow, ByVal expanded As Boolean)
-            Dim be As New CancelableRowEventArgs(row)
-            If expanded Then RaiseEvent BeforeRowExpanded(Me, be) Else RaiseEvent BeforeRowCollapsed(Me, be)
-            If be.Cancel Then Return
             If expanded Then RaiseEvent AfterRowExpanded(Me, New RowEventArgs(row)) Else RaiseEvent AfterRowCollapsed(Me, New RowEventArgs(row))
         End Sub
 
@@ -510,11 +387,20 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             If mBindingList IsNot Nothing Then RemoveHandler mBindingList.ListChanged, AddressOf List_ListChanged
             If mSource IsNot Nothing Then
+                mBinding = True
+                Try
+                    MyBase.DataSource = Nothing
+                Finally
+                    mBinding = False
+                End Try
                 mSource.Dispose()
                 mSource = Nothing
             End If
             mDataSource = dataSource
             mDataMember = If(dataMember, "")
+            ' A DataSet without a member shows its first table.
+            Dim ds As DataSet = TryCast(dataSource, DataSet)
+            If mDataMember = "" AndAlso ds IsNot Nothing AndAlso ds.Tables.Count > 0 Then mDataMember = ds.Tables(0).TableName
             mList = Nothing
             mBindingList = Nothing
             mRows = Nothing
@@ -1064,13 +950,6 @@ Namespace Infragistics.Win.UltraWinGrid
             If invalidate AndAlso mUpdateDepth = 0 Then Me.Invalidate()
         End Sub
 
-        ''' <summary>Commits the edit in progress and the pending row edits into the data.</summary>
-        Public Function UpdateData() As Boolean
-            If IsCurrentCellInEditMode Then EndEdit()
-            If mSource IsNot Nothing Then mSource.EndEdit()
-            Return True
-        End Function
-
         Public Function PerformAction(ByVal action As UltraGridAction) As Boolean
             Return PerformAction(action, False, False)
         End Function
@@ -1092,12 +971,17 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case UltraGridAction.ExitEditMode
                     Return EndEdit()
                 Case UltraGridAction.CommitRow
-                    Return UpdateData()
+                    If IsCurrentCellInEditMode Then EndEdit()
+                    If mSource IsNot Nothing Then mSource.EndEdit()
+                    Return True
                 Case UltraGridAction.UndoCell, UltraGridAction.UndoRow
                     Return CancelEdit()
                 Case UltraGridAction.DeleteRows
-                    DeleteSelectedRows()
-                    Return True
+                    Dim sel As New List(Of UltraGridRow)
+                    For Each r As UltraGridRow In mSelected.Rows
+                        sel.Add(r)
+                    Next
+                    Return sel.Count > 0 AndAlso DeleteRows(sel.ToArray(), True)
                 Case UltraGridAction.NextCell, UltraGridAction.PrevCell
                     If CurrentCell Is Nothing Then Return False
                     Dim dir As DataGridViewElementStates = DataGridViewElementStates.Visible
@@ -1138,24 +1022,9 @@ Namespace Infragistics.Win.UltraWinGrid
             Return True
         End Function
 
-        Public Sub DeleteSelectedRows()
-            DeleteSelectedRows(True)
-        End Sub
-
-        Public Sub DeleteSelectedRows(ByVal displayPrompt As Boolean)
-            Dim rows As New List(Of UltraGridRow)
-            For Each r As UltraGridRow In mSelected.Rows
-                rows.Add(r)
-            Next
-            If rows.Count > 0 Then DeleteRows(rows.ToArray(), displayPrompt)
-        End Sub
-
-        ''' <summary>Raises BeforeRowsDeleted (with the prompt unless cancelled) and removes the items.</summary>
+        ''' <summary>Asks (when displayPrompt) and removes the rows' items from the bound list.</summary>
         Friend Function DeleteRows(ByVal rows As UltraGridRow(), ByVal displayPrompt As Boolean) As Boolean
-            Dim e As New BeforeRowsDeletedEventArgs(rows, displayPrompt)
-            RaiseEvent BeforeRowsDeleted(Me, e)
-            If e.Cancel Then Return False
-            If e.DisplayPromptMsg Then
+            If displayPrompt Then
                 If MessageBox.Show(String.Format("Delete {0} row(s)?", rows.Length), Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return False
             End If
             For Each r As UltraGridRow In rows
@@ -1168,77 +1037,15 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             Next
             SyncRows()
-            RaiseEvent AfterRowsDeleted(Me, EventArgs.Empty)
             Return True
         End Function
 
-        Public Sub ResetDisplayLayout()
-            mLayout.Bands.Clear()
-        End Sub
-
-        Public Overloads Sub Print()
-            Using pd As New Printing.PrintDocument()
-                AddHandler pd.PrintPage, AddressOf PrintPage
-                pd.Print()
-            End Using
-        End Sub
-
-        Public Sub PrintPreview()
-            Using pd As New Printing.PrintDocument()
-                AddHandler pd.PrintPage, AddressOf PrintPage
-                Using dlg As New PrintPreviewDialog()
-                    dlg.Document = pd
-                    dlg.ShowDialog()
-                End Using
-            End Using
-        End Sub
-
-        Private mPrintRow As Integer
-
-        ''' <summary>Prints the visible columns and rows as a plain table.</summary>
-        Private Sub PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)
-            Dim cols As List(Of DataGridViewColumn) = MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
-            Dim x As Single = e.MarginBounds.Left
-            Dim y As Single = e.MarginBounds.Top
-            Dim h As Single = Font.GetHeight(e.Graphics) + 4
-            Dim total As Single = Math.Max(cols.Sum(Function(c) c.Width), 1)
-            Dim scale As Single = Math.Min(1.0F, e.MarginBounds.Width / total)
-            For Each c As DataGridViewColumn In cols
-                e.Graphics.DrawString(c.HeaderText, New Font(Font, FontStyle.Bold), Brushes.Black, New RectangleF(x, y, c.Width * scale, h))
-                x += c.Width * scale
-            Next
-            y += h
-            While mPrintRow < MyBase.Rows.Count
-                Dim r As DataGridViewRow = MyBase.Rows(mPrintRow)
-                If r.Visible Then
-                    If y + h > e.MarginBounds.Bottom Then
-                        e.HasMorePages = True
-                        Return
-                    End If
-                    x = e.MarginBounds.Left
-                    For Each c As DataGridViewColumn In cols
-                        e.Graphics.DrawString(Convert.ToString(r.Cells(c.Index).FormattedValue), Font, Brushes.Black, New RectangleF(x, y, c.Width * scale, h))
-                        x += c.Width * scale
-                    Next
-                    y += h
-                End If
-                mPrintRow += 1
-            End While
-            mPrintRow = 0
-            e.HasMorePages = False
-        End Sub
 #End Region
 
 #Region "Events of the DataGridView"
         Friend Sub FireAfterSelectChange()
             RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs(GetType(UltraGridRow)))
         End Sub
-
-        Friend Function FireBeforeCellUpdate(ByVal cell As UltraGridCell, ByVal newValue As Object) As Boolean
-            Dim e As New BeforeCellUpdateEventArgs(cell, newValue)
-            RaiseEvent BeforeCellUpdate(Me, e)
-            Return Not e.Cancel
-        End Function
 
         Friend Sub FireAfterCellUpdate(ByVal cell As UltraGridCell)
             RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
@@ -1264,30 +1071,11 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not mBinding Then FireAfterSelectChange()
         End Sub
 
-        Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
-            MyBase.OnCurrentCellChanged(e)
-            If mBinding Then Return
-            Dim r As UltraGridRow = ActiveRow
-            If r IsNot mLastActiveRow Then
-                mLastActiveRow = r
-                If r IsNot Nothing Then RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
-            End If
-            If CurrentCell IsNot Nothing Then RaiseEvent AfterCellActivate(Me, EventArgs.Empty)
-        End Sub
-
         Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
             MyBase.OnCellDoubleClick(e)
             If e.RowIndex < 0 OrElse Not IsBound OrElse e.RowIndex >= Rows.Count Then Return
             Dim row As UltraGridRow = Rows(e.RowIndex)
-            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
-            If cell IsNot Nothing Then RaiseEvent DoubleClickCell(Me, New DoubleClickCellEventArgs(cell))
             RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(row, Nothing))
-        End Sub
-
-        Protected Overrides Sub OnCellClick(ByVal e As DataGridViewCellEventArgs)
-            MyBase.OnCellClick(e)
-            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
-            If cell IsNot Nothing Then RaiseEvent ClickCell(Me, New ClickCellEventArgs(cell))
         End Sub
 
         Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
@@ -1312,7 +1100,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim cell As UltraGridCell = CellFromGrid(CurrentCell.RowIndex, CurrentCell.ColumnIndex)
                 If cell IsNot Nothing Then
                     RaiseEvent CellChange(Me, New CellEventArgs(cell))
-                    If TypeOf CurrentCell Is DataGridViewComboBoxCell Then RaiseEvent CellListSelect(Me, New CellEventArgs(cell))
                 End If
                 If UpdateMode = UpdateMode.OnCellChange AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
             End If
@@ -1325,31 +1112,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
             If cell IsNot Nothing AndAlso (cell.Row.Activation <> Activation.AllowEdit OrElse cell.Activation <> Activation.AllowEdit) Then
                 e.Cancel = True
-                Return
-            End If
-            Dim ce As New CancelEventArgs()
-            RaiseEvent BeforeEnterEditMode(Me, ce)
-            e.Cancel = ce.Cancel
-            If Not e.Cancel Then RaiseEvent AfterEnterEditMode(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
-            MyBase.OnCellEndEdit(e)
-            RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
-            MyBase.OnCellValidating(e)
-            If e.Cancel OrElse Not IsCurrentCellInEditMode Then Return
-            Dim ce As New CancelEventArgs()
-            RaiseEvent BeforeExitEditMode(Me, ce)
-            If ce.Cancel Then
-                e.Cancel = True
-                Return
-            End If
-            Dim cell As UltraGridCell = CellFromGrid(e.RowIndex, e.ColumnIndex)
-            If cell IsNot Nothing AndAlso IsCurrentCellDirty Then
-                If Not FireBeforeCellUpdate(cell, e.FormattedValue) Then e.Cancel = True
             End If
         End Sub
 
@@ -1358,32 +1120,9 @@ Namespace Infragistics.Win.UltraWinGrid
             If mBinding OrElse e.RowIndex < 0 OrElse Not IsBound OrElse e.RowIndex >= Rows.Count Then Return
             Dim r As UltraGridRow = Rows(e.RowIndex)
             If r.DataChanged Then
-                Dim be As New CancelableRowEventArgs(r)
-                RaiseEvent BeforeRowUpdate(Me, be)
-                If be.Cancel Then
-                    r.CancelUpdate()
-                Else
-                    r.Update()
-                    RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
-                End If
+                r.Update()
+                RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
             End If
-        End Sub
-
-        Protected Overrides Sub OnUserDeletingRow(ByVal e As DataGridViewRowCancelEventArgs)
-            MyBase.OnUserDeletingRow(e)
-            If e.Cancel OrElse e.Row Is Nothing OrElse e.Row.Index < 0 OrElse e.Row.Index >= Rows.Count Then Return
-            Dim be As New BeforeRowsDeletedEventArgs(New UltraGridRow() {Rows(e.Row.Index)}, False)
-            RaiseEvent BeforeRowsDeleted(Me, be)
-            e.Cancel = be.Cancel
-        End Sub
-
-        Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
-            Dim ee As New ErrorEventArgs()
-            ee.Exception = e.Exception
-            ee.ErrorText = If(e.Exception IsNot Nothing, e.Exception.Message, "")
-            RaiseEvent [Error](Me, ee)
-            e.ThrowException = False
-            If Not ee.Cancel Then MyBase.OnDataError(False, e)
         End Sub
 
         Protected Overrides Sub OnColumnHeaderMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
@@ -1401,18 +1140,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If Not b.SortedColumns.Contains(c) Then b.SortedColumns.AddInternal(c)
                 c.SetSortIndicatorSilently(If(SortOrder = SortOrder.Descending, SortIndicator.Descending, SortIndicator.Ascending))
                 SyncRows()
-                Dim be As New BandEventArgs()
-                be.Band = b
-                RaiseEvent AfterSortChange(Me, be)
             End If
-        End Sub
-
-        Protected Overrides Sub OnColumnHeaderMouseDoubleClick(ByVal e As DataGridViewCellMouseEventArgs)
-            MyBase.OnColumnHeaderMouseDoubleClick(e)
-        End Sub
-
-        Protected Overrides Sub OnColumnDisplayIndexChanged(ByVal e As DataGridViewColumnEventArgs)
-            MyBase.OnColumnDisplayIndexChanged(e)
         End Sub
 
         ''' <summary>Shows the appearances of rows, cells, value lists and hidden cells.</summary>
@@ -1589,44 +1317,5 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
 #End Region
     End Class
-
-    ''' <summary>A grid shown as the drop-down of a combo (only the grid and value members are used).</summary>
-    Public Class UltraCombo
-        Inherits UltraGrid
-        Public Property DisplayMember As String = ""
-        Public Property ValueMember As String = ""
-        Public Property DropDownStyle As UltraComboStyle
-
-        Public Property Value As Object
-            Get
-                Dim r As UltraGridRow = ActiveRow
-                If r Is Nothing OrElse ValueMember = "" Then Return Nothing
-                Return r.Cells(ValueMember).Value
-            End Get
-            Set(ByVal value As Object)
-                For Each r As UltraGridRow In Rows
-                    If Object.Equals(r.Cells(ValueMember).Value, value) Then
-                        r.Activate()
-                        Return
-                    End If
-                Next
-            End Set
-        End Property
-
-        Public ReadOnly Property SelectedRow As UltraGridRow
-            Get
-                Return ActiveRow
-            End Get
-        End Property
-    End Class
-
-    Public Class UltraDropDown
-        Inherits UltraCombo
-    End Class
-
-    Public Enum UltraComboStyle
-        DropDown = 0
-        DropDownList = 1
-    End Enum
 
 End Namespace

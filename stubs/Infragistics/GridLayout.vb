@@ -293,6 +293,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Width As Integer
         Public Property ShowCaption As Boolean = True
         Public Property AllowSizing As Boolean
+        Public Property AutoFit As Boolean
     End Class
 
     ''' <summary>Texts the grid shows, replaceable by key (SetCustomizedString).</summary>

@@ -814,14 +814,13 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
 
         ''' <summary>The value of the cell in the data. Setting it writes the bound item (or the
-        ''' grid's own store for unbound columns) and raises BeforeCellUpdate / AfterCellUpdate.</summary>
+        ''' grid's own store for unbound columns) and raises AfterCellUpdate.</summary>
         Public Property Value As Object
             Get
                 Return RawValue()
             End Get
             Set(ByVal value As Object)
                 Dim g As UltraGrid = mRow.Grid
-                If g IsNot Nothing AndAlso Not g.FireBeforeCellUpdate(Me, value) Then Return
                 WriteValue(value)
                 If g IsNot Nothing Then g.FireAfterCellUpdate(Me)
                 mRow.InvalidateRow()

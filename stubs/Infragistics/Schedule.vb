@@ -1281,6 +1281,13 @@ Namespace Infragistics.Win.UltraWinSchedule
     ''' <summary>A date picker: Value (a date, or Nothing when AllowNull) and the date buttons.</summary>
     Public Class UltraCalendarCombo
         Inherits DateTimePicker
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Private ReadOnly mButtons As New Infragistics.Win.UltraWinSchedule.CalendarCombo.DateButtonsCollection()
         Private mIsNull As Boolean

@@ -46,7 +46,7 @@ Public Class Database
         For Each c In Path.GetInvalidFileNameChars()
             n = n.Replace(c, "_"c)
         Next
-        FilePath = Path.Combine(DataFolder, n & ".sqlite")
+        FilePath = Path.Combine(DataFolder, n & ".db")
         Using cn = OpenRaw()
             Exec(cn, "PRAGMA journal_mode=WAL")
             Exec(cn, "CREATE TABLE IF NOT EXISTS __tsql_columns (table_name TEXT COLLATE NOCASE, column_name TEXT COLLATE NOCASE, ordinal INTEGER, type_text TEXT, data_type TEXT, max_len INTEGER, num_prec INTEGER, num_scale INTEGER, is_identity INTEGER, is_nullable INTEGER, col_default TEXT)")

@@ -19,6 +19,11 @@ Public Class ResultSetEvent
     Inherits EngineEvent
     Public Columns As New List(Of ColInfo)
     Public Rows As New List(Of Object())
+    ' browse-mode information (SqlClient KeyInfo): base tables, and per column its table (1-based, 0 = expression)
+    Public TableNames As List(Of String)
+    Public ColTable As List(Of Integer)
+    Public ColKey As List(Of Boolean)
+    Public ColBaseName As List(Of String)
 End Class
 
 Public Class DoneEvent
@@ -106,6 +111,7 @@ Public Class Session
         Vars.Clear()
         NoCount = False
         FmtOnly = False
+        BrowseMode = False
     End Sub
 
     ' ---------------------------------------------------------------------------------------------
@@ -344,6 +350,7 @@ Public Class Session
         If t.Count >= 3 AndAlso t(1).IsWord("NOCOUNT") Then NoCount = t(2).IsWord("ON")
         ' FMTONLY (SqlClient's CommandBehavior.SchemaOnly): metadata only, no rows, no changes
         If t.Count >= 3 AndAlso t(1).IsWord("FMTONLY") Then FmtOnly = t(2).IsWord("ON")
+        If t.Count >= 3 AndAlso t(1).IsWord("NO_BROWSETABLE") Then BrowseMode = t(2).IsWord("ON")
         ' DATEFORMAT, ANSI_NULLS, QUOTED_IDENTIFIER, TRANSACTION ISOLATION LEVEL …: nothing to do
     End Sub
 
@@ -450,6 +457,44 @@ Public Class Session
         Emit(New DoneEvent With {.Count = rs.Rows.Count, .HasCount = Not NoCount, .Cmd = &HC1})
     End Sub
 
+    ''' <summary>SET NO_BROWSETABLE ON (SqlClient's KeyInfo): results carry their base tables and key columns.</summary>
+    Public BrowseMode As Boolean
+
+    Private Sub FillBrowseInfo(rs As ResultSetEvent, rd As SqliteDataReader)
+        rs.TableNames = New List(Of String)
+        rs.ColTable = New List(Of Integer)
+        rs.ColKey = New List(Of Boolean)
+        rs.ColBaseName = New List(Of String)
+        Dim st As System.Data.DataTable = Nothing
+        Try
+            st = rd.GetSchemaTable()
+        Catch
+        End Try
+        For i = 0 To rd.FieldCount - 1
+            Dim tbl As String = Nothing
+            Dim baseCol As String = Nothing
+            Dim isKey = False
+            If st IsNot Nothing AndAlso i < st.Rows.Count Then
+                Dim r = st.Rows(i)
+                If st.Columns.Contains("BaseTableName") AndAlso Not IsDBNull(r("BaseTableName")) Then tbl = CStr(r("BaseTableName"))
+                If st.Columns.Contains("BaseColumnName") AndAlso Not IsDBNull(r("BaseColumnName")) Then baseCol = CStr(r("BaseColumnName"))
+                If st.Columns.Contains("IsKey") AndAlso Not IsDBNull(r("IsKey")) Then isKey = CBool(r("IsKey"))
+            End If
+            If String.IsNullOrEmpty(tbl) OrElse tbl.StartsWith("__") Then
+                rs.ColTable.Add(0)
+            Else
+                Dim k = rs.TableNames.FindIndex(Function(x) String.Equals(x, tbl, StringComparison.OrdinalIgnoreCase))
+                If k < 0 Then
+                    rs.TableNames.Add(tbl)
+                    k = rs.TableNames.Count - 1
+                End If
+                rs.ColTable.Add(k + 1)
+            End If
+            rs.ColKey.Add(isKey)
+            rs.ColBaseName.Add(baseCol)
+        Next
+    End Sub
+
     Public Function RunQuery(sql As String, Optional guesses As List(Of String) = Nothing) As ResultSetEvent
         Dim rs As New ResultSetEvent
         Using cm = MakeCommand(sql)
@@ -476,6 +521,7 @@ Public Class Session
                     Next
                     rs.Rows.Add(row)
                 End While
+                If BrowseMode Then FillBrowseInfo(rs, rd)
                 For i = 0 To n - 1
                     Dim nm = rd.GetName(i)
                     Dim guess = If(guesses IsNot Nothing AndAlso guesses.Count = n, guesses(i), Nothing)

@@ -264,6 +264,7 @@ Public Class TdsConnection
             If TypeOf e Is ResultSetEvent Then
                 Dim rs = DirectCast(e, ResultSetEvent)
                 w.ColMetadata(rs.Columns, Collation)
+                If rs.TableNames IsNot Nothing Then w.BrowseInfo(rs)
                 For Each r In rs.Rows
                     w.Row(rs.Columns, r)
                 Next
@@ -698,6 +699,35 @@ Public Class TdsWriter
         U16(status)
         U16(cmd)
         I64(count)
+    End Sub
+
+    ''' <summary>TABNAME and COLINFO tokens (browse mode).</summary>
+    Public Sub BrowseInfo(rs As ResultSetEvent)
+        Dim tn As New TdsWriter
+        For Each t In rs.TableNames
+            tn.U8(1)
+            tn.USVarChar(t)
+        Next
+        Dim tb = tn.ToArray()
+        U8(&HA4)
+        U16(tb.Length)
+        Bytes(tb)
+        Dim ci As New TdsWriter
+        For i = 0 To rs.Columns.Count - 1
+            ci.U8(CByte(i + 1))
+            ci.U8(CByte(rs.ColTable(i)))
+            Dim st As Byte = 0
+            If rs.ColTable(i) = 0 Then st = st Or CByte(&H4)
+            If rs.ColKey(i) Then st = st Or CByte(&H8)
+            Dim diff = rs.ColBaseName(i) IsNot Nothing AndAlso Not String.Equals(rs.ColBaseName(i), rs.Columns(i).Name, StringComparison.Ordinal)
+            If diff Then st = st Or CByte(&H20)
+            ci.U8(st)
+            If diff Then ci.BVarChar(rs.ColBaseName(i))
+        Next
+        Dim cb = ci.ToArray()
+        U8(&HA5)
+        U16(cb.Length)
+        Bytes(cb)
     End Sub
 
     Public Sub ColMetadata(cols As List(Of ColInfo), coll As Byte())

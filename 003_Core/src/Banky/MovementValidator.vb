@@ -34,7 +34,7 @@ Namespace Banky
                                       "FROM BANKA_Vypisy_Polozky " & _
                                       "WHERE      Year(Datum_Splatnost)=" & Year(Datum) & " AND " & _
                                       "           Month(Datum_Splatnost)=" & Month(Datum) & " AND " & _
-                                      "           Day(Datum_Splatnost)=" & Day(Datum) & " AND " & _
+                                      "           Day(Datum_Splatnost)=" & Microsoft.VisualBasic.Day(Datum) & " AND " & _
                                       "           convert(int(4),Castka)=" & Val(Castka) & " AND " & _
                                       "           convert(numeric(9),VarSymbol)=" & Val(VarSymbol) & " " & _
                                     "", NETCore.Database.Connection)

@@ -62,7 +62,7 @@ Namespace Communication
                 Dim arr_att() As String
                 arr_att = Split(Mail_attach, ";")
                 For i = 0 To arr_att.Length - 1
-                    If IO.File.Exists(arr_att(i)) Then
+                    If System.IO.File.Exists(arr_att(i)) Then
                         email.AddFileAttachment(arr_att(i))
                     End If
                 Next

@@ -32,7 +32,7 @@ Partial Class Vyber_CiselneRady
         Dim appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Me.Grd = New Infragistics.Win.UltraWinGrid.UltraGrid()
-        Me.AxGridInfo1 = New Core.CustomForms.AXGridInfo()
+        Me.AxGridInfo1 = New Core.AXGridInfo()
         CType(Me.Grd, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -154,6 +154,6 @@ Partial Class Vyber_CiselneRady
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents AxGridInfo1 As Core.CustomForms.AXGridInfo
+    Friend WithEvents AxGridInfo1 As Core.AXGridInfo
 End Class
 End Namespace

@@ -25,8 +25,8 @@ Public Class Doklad
             Dim IDMenaCizi = NETCore.Doklady.Vydane.Doklad.IDMenaCizi(IDDoklad)
 
 
-            Dim Zaokrouhleni_Styl As Int16 = Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(IDMenaCizi)
-            Dim Zaokrouhleni_Typ As Int32 = Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky_Typ(IDMenaCizi)
+            Dim Zaokrouhleni_Styl As Int16 = Core.Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(IDMenaCizi)
+            Dim Zaokrouhleni_Typ As Int32 = Core.Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky_Typ(IDMenaCizi)
             Dim CenaTyp As Enums.TypCeny = Enums.TypCeny.VcetneDPH
             Dim Kurz As Double = NETCore.Doklady.Vydane.Doklad.Kurz(IDDoklad)
 

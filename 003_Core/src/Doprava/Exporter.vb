@@ -846,12 +846,12 @@ Public Class Exporter
             ' The zip takes the data file's base name, with an extension made of the collection
             ' post office number followed by "1". The control file below uses the same base name
             ' ending in "0".
-            soubor_zip.NewZip(New System.IO.FileInfo(Soubor).DirectoryName & "\" & IO.Path.GetFileNameWithoutExtension(Soubor) & "." & Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostCisloSbernePosty(10001) & "1")
+            soubor_zip.NewZip(New System.IO.FileInfo(Soubor).DirectoryName & "\" & System.IO.Path.GetFileNameWithoutExtension(Soubor) & "." & Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostCisloSbernePosty(10001) & "1")
             soubor_zip.AppendOneFileOrDir(Soubor)
             soubor_zip.WriteZipAndClose()
             ' The control file holds only the zip's file name. It is written after
             ' WriteZipAndClose, so it never names a zip that is still open.
-            writer = System.IO.File.CreateText(New System.IO.FileInfo(Soubor).DirectoryName & "\" & IO.Path.GetFileNameWithoutExtension(Soubor) & "." & Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostCisloSbernePosty(10001) & "0")
+            writer = System.IO.File.CreateText(New System.IO.FileInfo(Soubor).DirectoryName & "\" & System.IO.Path.GetFileNameWithoutExtension(Soubor) & "." & Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostCisloSbernePosty(10001) & "0")
             writer.Write(New System.IO.FileInfo(soubor_zip.FileName.ToString).Name)
             writer.Close()
 

@@ -7,5 +7,6 @@ Public Enum MSGType
     Vystraha = 2
     Varovani = 3
     Otazka = 4
+    Chyba = 5
 End Enum
 End Namespace

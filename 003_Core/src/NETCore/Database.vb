@@ -34,7 +34,7 @@ Public Class Database
                                              + "Database=" + CurrentConnection.mdCurrent.ConnectFile.DBDatabaseName + ";" _
                                              + "User ID=" + CurrentConnection.mdCurrent.ConnectFile.DBUserName + ";" _
                                              + "password=" + CurrentConnection.mdCurrent.ConnectFile.DBUserPwd + ";" _
-                                             + "Asynchronous Processing=true")
+                                             + "Pooling=true")
             Try
                 cn.Open()
 

@@ -22,7 +22,7 @@ Public Class UI
 
         cbo.Items.Clear()
 
-        If AddNullValue Then cbo.Items.Add(-1, Translator.Tran("<LS:909#>"))
+        If AddNullValue Then cbo.Items.Add(-1, Translator.LocalizedStringByKey("<LS:909#>"))
 
         cbo.Items.Add(1, "Leden")
         cbo.Items.Add(2, "Únor")
@@ -54,7 +54,7 @@ Public Class UI
     Public Shared Sub SeznamCtvrtleti(ByVal cbo As Infragistics.Win.UltraWinEditors.UltraComboEditor, ByVal Selected As Integer, Optional ByVal AddNullValue As Boolean = True)
         cbo.Items.Clear()
 
-        If AddNullValue Then cbo.Items.Add(-1, Translator.Tran("<LS:909#>"))
+        If AddNullValue Then cbo.Items.Add(-1, Translator.LocalizedStringByKey("<LS:909#>"))
 
         cbo.Items.Add(1, "Q1")
         cbo.Items.Add(2, "Q2")
@@ -80,7 +80,7 @@ Public Class UI
 
         cbo.Items.Clear()
 
-        If AddNullValue Then cbo.Items.Add(-1, Translator.Tran("<LS:909#>"))
+        If AddNullValue Then cbo.Items.Add(-1, Translator.LocalizedStringByKey("<LS:909#>"))
         cbo.SelectedIndex = 0
 
 
@@ -102,7 +102,7 @@ Public Class UI
 
         cbo.Items.Clear()
 
-        If AddNullValue Then cbo.Items.Add(-1, Translator.Tran("<LS:909#>"))
+        If AddNullValue Then cbo.Items.Add(-1, Translator.LocalizedStringByKey("<LS:909#>"))
         cbo.SelectedIndex = 0
 
 

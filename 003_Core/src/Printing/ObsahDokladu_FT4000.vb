@@ -76,7 +76,7 @@ Namespace Printing
             ''' Uses the same rounding as the FM520 content: 2 places, to even, so 2.125 becomes
             ''' 2.12. TypPlozky is stored unchanged.
             ''' </summary>
-            Public Sub Add(ByVal Nazev As String, ByVal CenaMJbezDPH As Double, ByVal CenaMJsDPH As Double, ByVal MJ As String, ByVal CenaCelkembezDPH As Double, ByVal CenaCelkemsDPH As Double, ByVal Pocet As Double, ByVal SazbaDPH As Integer, ByVal TypPlozky As Enums.TypPolozky)
+            Public Sub Add(ByVal Nazev As String, ByVal CenaMJbezDPH As Double, ByVal CenaMJsDPH As Double, ByVal MJ As String, ByVal CenaCelkembezDPH As Double, ByVal CenaCelkemsDPH As Double, ByVal Pocet As Double, ByVal SazbaDPH As Integer, ByVal TypPlozky As Doklady.Enums.TypPolozky)
                 Polozky.Add(New PolozkaDokladu_FT4000(Nazev, Math.Round(CenaMJbezDPH, 2), Math.Round(CenaMJsDPH, 2), MJ, Math.Round(CenaCelkembezDPH, 2), Math.Round(CenaCelkemsDPH, 2), Math.Round(Pocet, 2), Math.Round(SazbaDPH, 2), TypPlozky))
             End Sub
 
@@ -112,7 +112,7 @@ Namespace Printing
 
             Private iTypPolozky As Doklady.Enums.TypPolozky
 
-            Public Sub New(ByVal NazevPolozky As String, ByVal CenaMJbezDPH As Double, ByVal CenaMJsDPH As Double, ByVal MJ As String, ByVal CenaCelkembezDPH As Double, ByVal CenaCelkemsDPH As Double, ByVal Mnozstvi As Double, ByVal SazbaDPH As Integer, ByVal TypPolozky As Enums.TypPolozky)
+            Public Sub New(ByVal NazevPolozky As String, ByVal CenaMJbezDPH As Double, ByVal CenaMJsDPH As Double, ByVal MJ As String, ByVal CenaCelkembezDPH As Double, ByVal CenaCelkemsDPH As Double, ByVal Mnozstvi As Double, ByVal SazbaDPH As Integer, ByVal TypPolozky As Doklady.Enums.TypPolozky)
                 iNazevPolozky = NazevPolozky
                 iCenaMJbezDPH = CenaMJbezDPH
                 iCenaMJsDPH = CenaMJsDPH
@@ -124,7 +124,7 @@ Namespace Printing
                 iTypPolozky = TypPolozky
             End Sub
 
-            Public ReadOnly Property TypPolozky() As Enums.TypPolozky
+            Public ReadOnly Property TypPolozky() As Doklady.Enums.TypPolozky
                 Get
                     Return iTypPolozky
                 End Get

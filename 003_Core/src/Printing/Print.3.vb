@@ -50,11 +50,11 @@ Namespace Printing
                 Dim DPHSazba As Core.Ucto.DPH.SazbaDPH = NETCore.Produkty.Skupina.DPHSazba(ID_Skupina)
                 Dim Sazba As Double = DPHSazba.Sazba
 
-                Dim strukDPH As structure_DPH
+                Dim strukDPH As CoreOld.structure_DPH
                 ' CInt rounds the VAT rate to a whole number before it is passed on. From here on
                 ' PC holds Celkem from the returned structure instead of the rounded counter
                 ' price, and that value is what gets split and stored.
-                strukDPH = NUMERIC_DPH_Vypocet(PC, CInt(Sazba), enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
+                strukDPH = CoreOld.NUMERIC_DPH_Vypocet(PC, CInt(Sazba), CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
                 PC = strukDPH.Celkem
 
                 With NETCore.WorldRegions.Currency.ActiveCurrency.danouMenou

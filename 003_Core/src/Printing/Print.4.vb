@@ -83,7 +83,7 @@ Partial Public Class Print
             ' Val of an empty string is 0, so a missing user or transport ID is passed on as 0.
             ParagonInfo.Vystavil = Core.Uzivatele.Uzivatel.JmenoUzivatele(Val(rd2("ID_Uzivatel") & ""), "")
 
-            ParagonInfo.Doprava = Doprava.Info.DopravaNazev(Val(rd2("ID_Doprava") & ""))
+            ParagonInfo.Doprava = (New Doprava.Info(CurrentConnection.mdCurrent.ADO)).DopravaNazev(Val(rd2("ID_Doprava") & ""))
         End If
         Core.NETCore.Database.Close(rd2, cmd2)
         If ShowProgress = True Then Core.NETCore.UserInterface.UI.Multitask.TaskProgressValue("1") = 20
@@ -91,7 +91,7 @@ Partial Public Class Print
 
         ' Only the first row for this rate is read. Any further rows with the same Sazba and
         ' ID_Doklad are ignored.
-        cmd2 = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt(UCTO.DPH.UI.DPHSazbaZakladni) & "AND ID_Doklad=" & IDDoklad, Core.NETCore.Database.Connection)
+        cmd2 = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt((New UCTO.DPH.UI(CurrentConnection.mdCurrent.ADO)).DPHSazbaZakladni) & "AND ID_Doklad=" & IDDoklad, Core.NETCore.Database.Connection)
         rd2 = cmd2.ExecuteReader()
         If rd2.Read = True Then
             If IsStorno = False Then
@@ -121,7 +121,7 @@ Partial Public Class Print
         If ShowProgress = True Then Core.NETCore.UserInterface.UI.Multitask.TaskProgressValue("1") = 40
 
 
-        cmd2 = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt(UCTO.DPH.UI.DPHSazbaSnizena) & "AND ID_Doklad=" & IDDoklad, Core.NETCore.Database.Connection)
+        cmd2 = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt((New UCTO.DPH.UI(CurrentConnection.mdCurrent.ADO)).DPHSazbaSnizena) & "AND ID_Doklad=" & IDDoklad, Core.NETCore.Database.Connection)
         rd2 = cmd2.ExecuteReader()
         If rd2.Read = True Then
             If IsStorno = False Then

@@ -89,7 +89,7 @@ Partial Public Class Print
 
             ' A NULL user or transport ID reaches these lookups as 0 through Val.
             ParagonInfo.Vystavil = Uzivatele.Uzivatel.JmenoUzivatele(Val(dr.Item("ID_Uzivatel") & ""), "")
-            ParagonInfo.Doprava = Doprava.Info.DopravaNazev(Val(dr.Item("ID_Doprava") & ""))
+            ParagonInfo.Doprava = (New Doprava.Info(CurrentConnection.mdCurrent.ADO)).DopravaNazev(Val(dr.Item("ID_Doprava") & ""))
 
         End If
         ' The next ExecuteReader runs on the same Connection, which allows only one open reader
@@ -97,7 +97,7 @@ Partial Public Class Print
         Close(dr, cmd)
 
         'REM === ZAKLADNI DPH - !!! nezapomenout uprsvnit i pri tvorbe FT neobsahujici i polozky v CS, dy nejsou tady mno
-        cmd = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt(Ucto.DPH.UI.DPHSazbaZakladni) & "AND ID_Doklad=" & IDDoklad, Connection)
+        cmd = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt((New Ucto.DPH.UI(CurrentConnection.mdCurrent.ADO)).DPHSazbaZakladni) & "AND ID_Doklad=" & IDDoklad, Connection)
         dr = cmd.ExecuteReader
 
         ' Only the first row for this rate is used.
@@ -128,7 +128,7 @@ Partial Public Class Print
         Close(dr, cmd)
 
         'REM === SNIZENA DPH ==========================================================================================================================================
-        cmd = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt(Ucto.DPH.UI.DPHSazbaSnizena) & "AND ID_Doklad=" & IDDoklad, Connection)
+        cmd = New SqlClient.SqlCommand("SELECT Zaklad,Dan,SDani from DOKLADY_DPH with (nolock) WHERE Sazba=" & CInt((New Ucto.DPH.UI(CurrentConnection.mdCurrent.ADO)).DPHSazbaSnizena) & "AND ID_Doklad=" & IDDoklad, Connection)
         dr = cmd.ExecuteReader
 
         If dr.Read Then

@@ -349,13 +349,13 @@ Namespace Printing
                         ' tells them apart. Any other ExportType leaves cFN empty.
                         Select Case (ExportType)
                             Case DataExporter.ExportType.InfragisticsExcel2003
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xls"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xls"
                             Case DataExporter.ExportType.InfragisticsExcel2007
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xlsx"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xlsx"
                             Case DataExporter.ExportType.CSVSemiColonDelimiter
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
                             Case DataExporter.ExportType.CSVTabDelimiter
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "VD_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
                         End Select
 
                     Case ExportItemsType.DodaciListy
@@ -369,13 +369,13 @@ Namespace Printing
 
                         Select Case (ExportType)
                             Case DataExporter.ExportType.InfragisticsExcel2003
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xls"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xls"
                             Case DataExporter.ExportType.InfragisticsExcel2007
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xlsx"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".xlsx"
                             Case DataExporter.ExportType.CSVSemiColonDelimiter
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
                             Case DataExporter.ExportType.CSVTabDelimiter
-                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
+                                cFN = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "DL_Items_" & NETCore.Doklady.Vydane.Doklad.CisloDokladu(IDDoklad) & "_" & Format(Now, "ddMMyyyyHHmmss") & ".csv"
                         End Select
 
                 End Select

@@ -112,24 +112,24 @@ Public Class SettingForBankaPokladnaUhrady
                     ' wins.
                     If dr.Read Then
 
-                        CruIto.NazevBanky = UI.DatabaseValueToString(dr("Banka_Text"))
-                        CruIto.KodBanky = UI.DatabaseValueToString(dr("CisloUctu_KodBanky"))
+                        CruIto.NazevBanky = ArrangeServices.DatabaseValueToString(dr("Banka_Text"))
+                        CruIto.KodBanky = ArrangeServices.DatabaseValueToString(dr("CisloUctu_KodBanky"))
 
-                        CruIto.Ucet_Predcisli = UI.DatabaseValueToString(dr("CisloUctu_Predcisli"))
-                        CruIto.Ucet_Cislo = UI.DatabaseValueToString(dr("CisloUctu_Text"))
+                        CruIto.Ucet_Predcisli = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Predcisli"))
+                        CruIto.Ucet_Cislo = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Text"))
                         ' Format is prefix, space, number, slash, bank code. If Str1 gives 19,
                         ' 123456 and 0100, the result is "19 123456/0100".
                         CruIto.Ucet_Kompletni = Trim(ArrangeServices.Str1(CruIto.Ucet_Predcisli) & " " & ArrangeServices.Str1(CruIto.Ucet_Cislo) & "/" & ArrangeServices.Str1(CruIto.KodBanky))
-                        CruIto.SystemoveCisloUctu = UI.DatabaseValueToString(dr("CisloUctu_System"))
+                        CruIto.SystemoveCisloUctu = ArrangeServices.DatabaseValueToString(dr("CisloUctu_System"))
 
                         CruIto.ID_Mena = Val(dr("ID_Mena"))
                         CruIto.Mena = Ciselniky.Ciselnik.GetItem(Val(dr("ID_Mena")), 2)
 
                         CruIto.VolbyTisku = Val(dr("VolbaTisku"))
 
-                        CruIto.num_BLZ = UI.DatabaseValueToString(dr("BLZ"))
+                        CruIto.num_BLZ = ArrangeServices.DatabaseValueToString(dr("BLZ"))
                         CruIto.num_IBAN = ArrangeServices.Str1(dr("IBAN"))
-                        CruIto.num_Swift = UI.DatabaseValueToString(dr("Swift"))
+                        CruIto.num_Swift = ArrangeServices.DatabaseValueToString(dr("Swift"))
 
                         ' Only a stored value of exactly 1 counts as main. Any other number reads
                         ' as False.
@@ -145,7 +145,7 @@ Public Class SettingForBankaPokladnaUhrady
                             CruIto.JePlatny = False
                         End If
 
-                        CruIto.Popis = UI.DatabaseValueToString(dr("Popis"))
+                        CruIto.Popis = ArrangeServices.DatabaseValueToString(dr("Popis"))
 
                         ' For any VolbyTisku value other than these two, CisloUctuProTisk stays
                         ' empty.
@@ -180,16 +180,16 @@ Public Class SettingForBankaPokladnaUhrady
                     ' Without a stredisko row, CruIto keeps the values it got from New.
                     If drS.Read Then
 
-                        CruIto.NazevBanky = Trim(UI.DatabaseValueToString(drS("ADR_BankUcetBanka")))
+                        CruIto.NazevBanky = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcetBanka")))
                         CruIto.KodBanky = ""
                         CruIto.Ucet_Predcisli = ""
-                        CruIto.Ucet_Cislo = Trim(UI.DatabaseValueToString(drS("ADR_BankUcet")))
-                        CruIto.Ucet_Kompletni = Trim(UI.DatabaseValueToString(drS("ADR_BankUcet")))
-                        CruIto.SystemoveCisloUctu = Trim(UI.DatabaseValueToString(drS("ADR_BankUcet")))
+                        CruIto.Ucet_Cislo = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
+                        CruIto.Ucet_Kompletni = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
+                        CruIto.SystemoveCisloUctu = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
 
                         CruIto.CisloUctuProTisk = CruIto.Ucet_Kompletni
 
-                        CruIto.ID_Mena = NETCore.WorldRegions.Currency.ID
+                        CruIto.ID_Mena = SettingForMenaKurz.HlavniObchodniMena
                         CruIto.Mena = ""
 
                         CruIto.JeHlavni = True
@@ -209,7 +209,7 @@ Public Class SettingForBankaPokladnaUhrady
                 End If
 
             Catch ex As Exception
-                UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+                NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
             End Try
 
             Return CruIto
@@ -240,7 +240,7 @@ Public Class SettingForBankaPokladnaUhrady
         Set(ByVal Value As String)
             ' An UPDATE changes nothing when the SET_ID row is missing, so VerifySetID runs first
             ' with the default value.
-            VerifySetID(4, " ")
+            Service.VerifySetID(4, " ")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE=@Value where SET_ID=4", Database.Connection)
             cmd.Parameters.AddWithValue("@Value", Trim(Value))
             cmd.ExecuteNonQuery()
@@ -266,7 +266,7 @@ Public Class SettingForBankaPokladnaUhrady
         End Get
 
         Set(ByVal Value As Double)
-            VerifySetID(72, "0")
+            Service.VerifySetID(72, "0")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Database.cSQLnum(Value) & "' where SET_ID=72", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -289,7 +289,7 @@ Public Class SettingForBankaPokladnaUhrady
         End Get
 
         Set(ByVal Value As Double)
-            VerifySetID(71, "0")
+            Service.VerifySetID(71, "0")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Database.cSQLnum(Value) & "' where SET_ID=71", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -314,7 +314,7 @@ Public Class SettingForBankaPokladnaUhrady
         End Get
 
         Set(ByVal Value As Pokladna.Enums.TypPohybu)
-            VerifySetID(100771, 2)
+            Service.VerifySetID(100771, 2)
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Val(Value) & "' where SET_ID=100771 ", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -348,7 +348,7 @@ Public Class SettingForBankaPokladnaUhrady
         End Get
 
         Set(ByVal Value As Boolean)
-            VerifySetID(73, "0")
+            Service.VerifySetID(73, "0")
             ' The flag is stored as the text 1 or 0.
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & IIf(Value = True, 1, 0) & "' where SET_ID=73", Database.Connection)
             cmd.ExecuteNonQuery()
@@ -376,7 +376,7 @@ Public Class SettingForBankaPokladnaUhrady
         End Get
 
         Set(ByVal Value As Double)
-            VerifySetID(80000001, "0")
+            Service.VerifySetID(80000001, "0")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Database.cSQLnum(Value) & "' where SET_ID=80000001", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)

@@ -28,7 +28,7 @@ Public Class SettingForMenaKurz
         End Get
 
         Set(ByVal Value As Integer)
-            VerifySetID(8, "-1")
+            Service.VerifySetID(8, "-1")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Trim(Value) & "' where SET_ID=8", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -49,7 +49,7 @@ Public Class SettingForMenaKurz
         End Get
 
         Set(ByVal Value As Periody.Enums.Perioda)
-            VerifySetID(19900119, "4")
+            Service.VerifySetID(19900119, "4")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Value & "' where SET_ID=19900119", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -70,7 +70,7 @@ Public Class SettingForMenaKurz
         End Get
 
         Set(ByVal Value As Boolean)
-            VerifySetID(199001201, "0")
+            Service.VerifySetID(199001201, "0")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & IIf(Value = True, 1, 0) & "' where SET_ID=199001201", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -92,7 +92,7 @@ Public Class SettingForMenaKurz
         End Get
 
         Set(ByVal Value As ExchangeRates.ExchangeRatePeriodSelection)
-            VerifySetID(19900122, 1)
+            Service.VerifySetID(19900122, 1)
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & CInt(Value) & "' where SET_ID=19900122", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)

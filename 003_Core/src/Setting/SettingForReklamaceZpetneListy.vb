@@ -33,7 +33,7 @@ Public Class SettingForReklamaceZpetneListy
         End Get
 
         Set(ByVal Value As Boolean)
-            VerifySetID(2, "0")
+            Service.VerifySetID(2, "0")
             ' The setter always stores the text 1 or 0, whatever was stored before.
             If Value = True Then
                 Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='1' where SET_ID=2", Database.Connection)
@@ -67,7 +67,7 @@ Public Class SettingForReklamaceZpetneListy
         End Get
 
         Set(ByVal Value As Boolean)
-            VerifySetID(200954501, "0")
+            Service.VerifySetID(200954501, "0")
             If Value = True Then
                 Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='1' where SET_ID=200954501", Database.Connection)
                 cmd.ExecuteNonQuery()
@@ -97,7 +97,7 @@ Public Class SettingForReklamaceZpetneListy
 		End Get
 
 		Set(ByVal Value As Integer)
-			VerifySetID(201112009, "-1")
+			Service.VerifySetID(201112009, "-1")
 			Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Value & "' where SET_ID=201112009", Database.Connection)
 			cmd.ExecuteNonQuery()
 			Database.Close(cmd)
@@ -119,7 +119,7 @@ Public Class SettingForReklamaceZpetneListy
         End Get
 
         Set(ByVal Value As Integer)
-            VerifySetID(201112005, "-1")
+            Service.VerifySetID(201112005, "-1")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Value & "' where SET_ID=201112005", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
@@ -145,7 +145,7 @@ Public Class SettingForReklamaceZpetneListy
         End Get
 
         Set(ByVal Value As Integer)
-            VerifySetID(3, "25")
+            Service.VerifySetID(3, "25")
             Dim cmd As New SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Trim(Value) & "' where SET_ID=3", Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)

@@ -115,7 +115,7 @@ Partial Class frmNastaveni
         Me._Panel3_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me._Panel3_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         CType(Me.TxtAdrVypisy, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraTabbedMdiManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.treeMenu, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -560,7 +560,7 @@ Partial Class frmNastaveni
     Friend WithEvents Label20 As Infragistics.Win.Misc.UltraLabel
     Public WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents treeMenu As Infragistics.Win.UltraWinTree.UltraTree
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents pnCurrentSetting As System.Windows.Forms.Panel
     Friend WithEvents gbSaving As System.Windows.Forms.Panel
     Friend WithEvents _Panel3_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea

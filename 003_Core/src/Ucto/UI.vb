@@ -27,25 +27,25 @@ Public Class UI
     ''' Returns the dialog's result so callers can react to OK or Cancel.
     ''' </summary>
     Public Shared Function EditPredkontace_Doklad(ByVal IDDoklad As Integer) As DialogResult
-        Dim F As New UCTO.Predkontace_Doklad(IDDoklad)
+        Dim F As New Core.Predkontace_Doklad(IDDoklad)
         EditPredkontace_Doklad = F.ShowDialog
     End Function
 
     Public Shared Function EditPredkontace_PolozkaDokladu(ByVal IDPolozka As Integer) As DialogResult
-        Dim F As New UCTO.Predkontace_PolozkaDokladu(IDPolozka)
+        Dim F As New Core.Predkontace_PolozkaDokladu(IDPolozka)
         EditPredkontace_PolozkaDokladu = F.ShowDialog
     End Function
     Public Shared Function EditPredkontace_PolozkaPrijemky(ByVal IDPolozka As Integer) As DialogResult
-        Dim F As New UCTO.Predkontace_PolozkaPrijemky(IDPolozka)
+        Dim F As New Core.Predkontace_PolozkaPrijemky(IDPolozka)
         EditPredkontace_PolozkaPrijemky = F.ShowDialog
     End Function
     Public Shared Function EditPredkontace_PolozkaUhrada(ByVal IDPolozka As Integer) As DialogResult
-        Dim F As New UCTO.Predkontace_Uhrada(IDPolozka)
+        Dim F As New Core.Predkontace_Uhrada(IDPolozka)
         EditPredkontace_PolozkaUhrada = F.ShowDialog
     End Function
 
     Public Shared Function EditPredkontace_Zaloha(ByVal IDPolozka As Integer) As DialogResult
-        Dim F As New UCTO.Predkontace_Zaloha(IDPolozka)
+        Dim F As New Core.Predkontace_Zaloha(IDPolozka)
         EditPredkontace_Zaloha = F.ShowDialog
     End Function
 

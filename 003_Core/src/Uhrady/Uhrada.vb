@@ -64,7 +64,7 @@ Public Class Uhrada
             If IDMenaCizi = Setting.SettingForMenaKurz.HlavniObchodniMena Then
                 Kurz = 1.0
             Else
-                Dim kurzObj = WorldRegions.ExchangeRates.GetExchnageRate(IDMenaCizi, Datum)
+                Dim kurzObj = NETCore.WorldRegions.ExchangeRates.GetExchnageRate(IDMenaCizi, Datum)
                 Kurz = kurzObj.KurzZaklad
             End If
 
@@ -143,7 +143,7 @@ Public Class Uhrada
             If IDMenaCizi = Setting.SettingForMenaKurz.HlavniObchodniMena Then
                 Kurz = 1.0
             Else
-                Dim kurzObj = WorldRegions.ExchangeRates.GetExchnageRate(IDMenaCizi, Datum)
+                Dim kurzObj = NETCore.WorldRegions.ExchangeRates.GetExchnageRate(IDMenaCizi, Datum)
                 Kurz = kurzObj.KurzZaklad
             End If
 
@@ -260,7 +260,7 @@ Public Class Uhrada
             ' This is the latest payment date, or the server's current date when there are no
             ' payments.
             Dim Datum As Date = DatumPosledniUhrady(IDDoklad)
-            If Doklady.get_Uhrada(IDDoklad) = Doklady.StavDokladu.Uhrazeno Then
+            If NETCore.Doklady.UniversalController.Castka(IDDoklad).Uhrada = NETCore.Doklady.UniversalController.StavDokladu.Uhrazeno Then
                 ' Each call exits unless the document has its kind, so at most one of the two
                 ' acts.
                 DOKLADY_Factoring_UhraditSouvisejiciDoklady(IDDoklad, Datum)
@@ -268,14 +268,13 @@ Public Class Uhrada
             End If
 
         Catch
-            UI.RaiseErr("Chyba : " & Err.Description, System.Reflection.MethodBase.GetCurrentMethod())
-
+            NETCore.UserInterface.UI.RaiseErr("Chyba : " & Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
         End Try
     End Sub
 
     Public Shared Sub DOKLADY_Factoring_UhraditSouvisejiciDoklady(ByVal IDFactoring As Integer, ByVal Datum As Date)
         Try
-            Dim Factoring_Druh = Doklady.get_Druh(IDFactoring)
+            Dim Factoring_Druh = NETCore.Doklady.UniversalController.Druh(IDFactoring)
             ' VB compares from left to right, so this reads (Druh = Factoring) = False and exits
             ' for every other kind.
             If Factoring_Druh = Doklady.Enums.Druhy.Factoring = False Then Exit Sub
@@ -288,7 +287,7 @@ Public Class Uhrada
 
             mrsDF.Open("SELECT * from DOKLADY_Factoring where ID_Factoring=" & IDFactoring, mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Do While Not mrsDF.EOF
-                Dim DokladCastka = Doklady.get_Castka(IDFactoring)
+                Dim DokladCastka = NETCore.Doklady.UniversalController.Castka(IDFactoring)
 
 
                 CastkaOrig = Database.cSysnum(mrsDF.Fields("Castka").Value & "")
@@ -306,12 +305,12 @@ Public Class Uhrada
             '--------------------------------------------------------------------
 
         Catch
-            UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
     Public Shared Sub DOKLADY_Zapocet_UhraditSouvisejiciDoklady(ByVal IDZapocet As Integer, ByVal Datum As Date)
         Try
-            Dim Zapocet_Druh = Doklady.get_Druh(IDZapocet)
+            Dim Zapocet_Druh = NETCore.Doklady.UniversalController.Druh(IDZapocet)
             If Zapocet_Druh <> Doklady.Enums.Druhy.Zapocet Then Exit Sub
 
             '---------------------Propoji s Uhrazovane doklady--------------------
@@ -324,8 +323,8 @@ Public Class Uhrada
             mrsDF.Open("SELECT * from DOKLADY_Zapocty with (nolock) where ID_Zapocet=" & IDZapocet, mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Do While Not mrsDF.EOF
 
-                Dim ZapocetCastka = Doklady.get_Castka(IDZapocet)
-                Dim DatumVystaveni = Doklady.Ostatni.Zapocet.get_DatumVystaveni(IDZapocet)
+                Dim ZapocetCastka = NETCore.Doklady.UniversalController.Castka(IDZapocet)
+                Dim DatumVystaveni = NETCore.Doklady.Ostatni.Zapocet.DatumVystaveni(IDZapocet)
 
                 CastkaOrig = Database.cSysnum(mrsDF.Fields("Castka_Pouzita_Cizi").Value & "")
                 Dim kurz = Database.cSysnum(mrsDF.Fields("Kurz").Value & "")
@@ -334,7 +333,7 @@ Public Class Uhrada
                 IDDoklad = Val(mrsDF.Fields("ID_Doklad").Value & "")
 
                 ' Received documents take the offset amount as negative.
-                If Doklady.get_Typ(IDDoklad) = Doklady.Enums.Typy.Prijaty Then CastkaOrig *= -1
+                If NETCore.Doklady.UniversalController.Typ(IDDoklad) = Doklady.Enums.Typy.Prijaty Then CastkaOrig *= -1
                 ' This uses the offset's issue date and the row's stored rate instead of Datum and
                 ' a looked-up rate.
                 Call UHRADY_Add(IDDoklad, IDZapocet, ZpusobyUhrady.Zapocet, 1, IDMenaCizi, CastkaOrig, DatumVystaveni, "", False, kurz)
@@ -346,7 +345,7 @@ Public Class Uhrada
             '--------------------------------------------------------------------
 
         Catch
-            UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
 

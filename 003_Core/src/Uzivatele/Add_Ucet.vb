@@ -83,7 +83,7 @@ Partial Public Class Add_Ucet
     Private Sub Set_Tlacitka()
         If Me.ChkIndivRights.Checked Then BtnPrava.Enabled = True Else BtnPrava.Enabled = False
         ' Without right 256 the group cannot be changed. Nothing here clears ReadOnly again.
-        If OveritOpravneni(256, False) = False Then Cbo_Skupina.ReadOnly = True
+        If Opravneni.OveritOpravneni(256, False) = False Then Cbo_Skupina.ReadOnly = True
 
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class Add_Ucet
     End Sub
 
     Private Sub BtnPrava_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrava.Click
-        If OveritOpravneni(67) = False Then Exit Sub
+        If Opravneni.OveritOpravneni(67) = False Then Exit Sub
         ' Extended rights use the group selected in the form, which may not be saved yet.
         Dim opr As New Uzivatele.Setting.Forms.FrmEditOpravneni(Me.iID, Me.Cbo_Skupina.SelectedItem.DataValue)
         opr.ShowDialog()
@@ -131,7 +131,7 @@ Partial Public Class Add_Ucet
     End Sub
 
     Private Sub BtnHesla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHesla.Click
-        If OveritOpravneni(270) = False Then Exit Sub
+        If Opravneni.OveritOpravneni(270) = False Then Exit Sub
         Dim frm As New Hesla(iID, Me.iIDUzivatel)
         If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 

@@ -271,15 +271,15 @@ Namespace Uzivatele
 			End Get
 		End Property
 
-		Public Shared ReadOnly Property InterfaceType(ByVal ID As Integer) As Enums.InterfaceTypes
+		Public Shared ReadOnly Property InterfaceType(ByVal ID As Integer) As Login.Enums.InterfaceTypes
 			Get
 				Dim cmd As New SqlCommand("SELECT set_UsedInterface from UZIVATELE where ID=" & ID, NetCore.Database.Connection)
-				Dim Temp As Enums.InterfaceTypes = Val(cmd.ExecuteScalar & "")
+				Dim Temp As Login.Enums.InterfaceTypes = Val(cmd.ExecuteScalar & "")
 				Database.Close(cmd)
 				' 0 comes from a NULL column or a missing user, and both fall back to
 				' _TraditionalButton.
 				If Temp = 0 Then
-					Return Enums.InterfaceTypes._TraditionalButton
+					Return Login.Enums.InterfaceTypes._TraditionalButton
 				Else
 					Return Temp
 				End If
@@ -405,7 +405,7 @@ Namespace Uzivatele
 				End If
 				Database.Close(rd, cmd)
 				If Result = False Then
-					If Zamestnanec.JeZamestnanec(IDUzivatel) = True Then Result = True
+					If Zamestnanci.Zamestnanec.JeZamestnanec(IDUzivatel) = True Then Result = True
 				End If
 				Return Result
 			End Get

@@ -30,7 +30,7 @@ Partial Class BarCodeReader
         Me.btnOK = New Infragistics.Win.Misc.UltraButton
         Me.btnCancel = New Infragistics.Win.Misc.UltraButton
         Me.BarCodeReader_Fill_Panel = New System.Windows.Forms.Panel
-        Me.CtlBarCode1 = New Core.Hardware.ctlBarCode
+        Me.CtlBarCode1 = New Core.ctlBarCode
         Me.UltraPictureBox1 = New Infragistics.Win.UltraWinEditors.UltraPictureBox
         Me._BarCodeReader_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
         Me.UltraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
@@ -185,6 +185,6 @@ Partial Class BarCodeReader
     Friend WithEvents _BarCodeReader_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _BarCodeReader_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _BarCodeReader_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents CtlBarCode1 As Core.Hardware.ctlBarCode
+    Friend WithEvents CtlBarCode1 As Core.ctlBarCode
 End Class
 End Namespace

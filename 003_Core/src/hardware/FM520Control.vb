@@ -117,7 +117,7 @@ Namespace hardware
 #End Region
 
 #Region "Vlastnosti"
-		Private WithEvents serport As SerialPort
+		Private WithEvents serport As System.IO.Ports.SerialPort
 		''' <summary>
 		''' This flag is written by the serial event thread and polled by SendDataToPrinter.
 		''' </summary>
@@ -133,7 +133,7 @@ Namespace hardware
 		Private TimerElapsed As Boolean = False
 
 		'posledni smena a uzaverky
-		Public Shared Property AktualniSmena(ComputerName As String) As DateTime
+		Public Shared Property AktualniSmena(ComputerName As String) As System.DateTime
 			Get
 				' A missing row and a NULL column both come back as the fixed 1900 value.
 				Dim command As New SqlClient.SqlCommand("SELECT isnull(DatumPosledniSmeny,'01.01.1900 00:00:00') as DatumPosledniSmeny FROM FISKALNIMODUL_Data WHERE ComputerName=@ComputerName ", Core.NETCore.Database.Connection)
@@ -147,13 +147,13 @@ Namespace hardware
 				End If
 				Database.Close(reader, command)
 			End Get
-			Set(ByVal value As DateTime)
-				Dim datum As DateTime
+			Set(ByVal value As System.DateTime)
+				Dim datum As System.DateTime
 				' DateTime Nothing is year 1, which SQL Server datetime cannot store, so it is
 				' mapped to the 1900 value. The other two setters pass the value through
 				' unchanged.
 				If value = Nothing Then
-					datum = New DateTime(1900, 1, 1)
+					datum = New System.DateTime(1900, 1, 1)
 				Else
 					datum = value
 				End If
@@ -183,7 +183,7 @@ Namespace hardware
 			End Set
 		End Property
 
-		Public Shared Property PosledniDenniUzaverka(ComputerName As String) As DateTime
+		Public Shared Property PosledniDenniUzaverka(ComputerName As String) As System.DateTime
 			Get
 				Dim command As New SqlClient.SqlCommand("SELECT isnull(DatumPosledniDenniUzaverky,'01.01.1900 00:00:00') as DatumPosledniDenniUzaverky FROM FISKALNIMODUL_Data WHERE ComputerName=@ComputerName ", Core.NETCore.Database.Connection)
 				command.Parameters.AddWithValue("@ComputerName", If(ComputerName, ""))
@@ -196,7 +196,7 @@ Namespace hardware
 				End If
 				Database.Close(reader, command)
 			End Get
-			Set(ByVal value As DateTime)
+			Set(ByVal value As System.DateTime)
 				'zkontrolovat jestli uz polozka  existuje pokud ano tak update pokud ne tak insert
 				Dim command As New SqlClient.SqlCommand("SELECT ID  FROM FISKALNIMODUL_Data WHERE ComputerName=@ComputerName ", Core.NETCore.Database.Connection)
 				command.Parameters.AddWithValue("@ComputerName", If(ComputerName, ""))
@@ -218,7 +218,7 @@ Namespace hardware
 			End Set
 		End Property
 
-		Public Shared Property PosledniMesicniUzaverka(ComputerName As String) As DateTime
+		Public Shared Property PosledniMesicniUzaverka(ComputerName As String) As System.DateTime
 			Get
 				Dim command As New SqlClient.SqlCommand("SELECT isnull(DatumPosledniMesicniUzaverky,'01.01.1900 00:00:00') as DatumPosledniMesicniUzaverky FROM FISKALNIMODUL_Data WHERE ComputerName=@ComputerName ", Core.NETCore.Database.Connection)
 				command.Parameters.AddWithValue("@ComputerName", If(ComputerName, ""))
@@ -231,7 +231,7 @@ Namespace hardware
 				End If
 				Database.Close(reader, command)
 			End Get
-			Set(ByVal value As DateTime)
+			Set(ByVal value As System.DateTime)
 				'zkontrolovat jestli uz polozka  existuje pokud ano tak update pokud ne tak insert
 				Dim command As New SqlClient.SqlCommand("SELECT ID  FROM FISKALNIMODUL_Data WHERE ComputerName=@ComputerName ", Core.NETCore.Database.Connection)
 				command.Parameters.AddWithValue("@ComputerName", If(ComputerName, ""))
@@ -340,7 +340,7 @@ Namespace hardware
 			Try
 
 				'inicializace serioveho portu
-				Me.serport = New SerialPort
+				Me.serport = New System.IO.Ports.SerialPort
 				Me.serport.PortName = ComPort
 				Me.serport.BaudRate = BaudRate
 				Me.serport.DataBits = DataBits
@@ -810,7 +810,7 @@ Namespace hardware
 		''' <summary>
 		'''Otevreni smeny
 		''' </summary>
-		Public Function OtevritSmenu(ByVal Datum As DateTime) As NavratovyStav
+		Public Function OtevritSmenu(ByVal Datum As System.DateTime) As NavratovyStav
 			' The date is sent as eight digits in year, month, day order.
 			Dim den, mesic, rok As String
 			den = Datum.Day.ToString.PadLeft(2, "0")
@@ -837,7 +837,7 @@ Namespace hardware
 		''' <summary>
 		'''Denni uzaverka
 		''' </summary>
-		Public Function DenniUzaverka(ByVal datum As DateTime) As NavratovyStav
+		Public Function DenniUzaverka(ByVal datum As System.DateTime) As NavratovyStav
 			Dim den, mesic, rok As String
 			den = datum.Day.ToString.PadLeft(2, "0")
 			mesic = datum.Month.ToString.PadLeft(2, "0")
@@ -849,7 +849,7 @@ Namespace hardware
 		''' <summary>
 		'''Mesicni uzaverka
 		''' </summary>
-		Public Function MesicniUzaverka(ByVal datum As DateTime) As NavratovyStav
+		Public Function MesicniUzaverka(ByVal datum As System.DateTime) As NavratovyStav
 			Dim den, mesic, rok As String
 			den = datum.Day.ToString.PadLeft(2, "0")
 			mesic = datum.Month.ToString.PadLeft(2, "0")
@@ -860,7 +860,7 @@ Namespace hardware
 		''' <summary>
 		'''Tisk celkovych součtů od do
 		''' </summary>
-		Public Function VypisCelkovychSouctuOdDo(ByVal DatumOd As DateTime, ByVal DatumDo As DateTime) As NavratovyStav
+		Public Function VypisCelkovychSouctuOdDo(ByVal DatumOd As System.DateTime, ByVal DatumDo As System.DateTime) As NavratovyStav
 			Dim denOd, mesicOd, rokOd, denDo, mesicDo, rokDo As String
 
 			denOd = DatumOd.Day.ToString.PadLeft(2, "0")
@@ -948,7 +948,7 @@ Namespace hardware
 		''' <summary>
 		'''hlavicka parangu hned jak to jde
 		''' </summary>
-		Private Function HlavickaParagonu1Ramec(ByVal datum As DateTime, ByVal text As String) As NavratovyStav
+		Private Function HlavickaParagonu1Ramec(ByVal datum As System.DateTime, ByVal text As String) As NavratovyStav
 			Dim den, mesic, rok As String
 			den = datum.Day.ToString.PadLeft(2, "0")
 			mesic = datum.Month.ToString.PadLeft(2, "0")

@@ -195,10 +195,10 @@ Public Class FT4000Control
         Try
             Dim FiskalSettings As FT4000_FiskalSettings.Settings = FT4000_FiskalSettings.LoadFiskalSettings
             'Struktura pro tisk dat na fiskální modul
-            Dim MStream As New IO.MemoryStream
+            Dim MStream As New System.IO.MemoryStream
             ' The printer data is encoded as Windows-1250. Characters outside that code page do
             ' not survive the encoding.
-            Dim freader As New IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
+            Dim freader As New System.IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
 
             'Načtení designu
             Dim design As FT4000_ParagonNavrh.Paragon = FT4000_ParagonNavrh.LoadParagonDesign
@@ -232,7 +232,7 @@ Public Class FT4000Control
             ' Items are read with 1-based indices. With no items the loop does not run, and one
             ' empty line is still printed for the item block.
             For j = 1 To paragon.Count
-                Polozky = Polozky & FT4000_ParagonNavrh.ReplaceVariablesPolozka(design.Polozky_Text, design.DelkaNazvuPolozky, design.ZarovnavatCastkyNaPocetZnaku, paragon.Item(j), design.OdstranitDiakritiku, design.ZarovnavatKusyNaPocetZnaku)
+                Polozky = Polozky & FT4000_ParagonNavrh.ReplaceVariablesPolozka(design.Polozky_Text, design.DelkaNazvuPolozky, design.ZarovnavatCastkyNaPocetZnaku, paragon.Polozka(j), design.OdstranitDiakritiku, design.ZarovnavatKusyNaPocetZnaku)
             Next
             Dim RadkyPolozek = Split(Replace(Polozky, vbLf, "", 1), "<LF>") 'Rozsekání na položky pro tisk
 
@@ -276,8 +276,8 @@ Public Class FT4000Control
             Dim FiskalSettings As FT4000_FiskalSettings.Settings = FT4000_FiskalSettings.LoadFiskalSettings
 
             'Struktura pro tisk dat na fiskální modul
-            Dim MStream As New IO.MemoryStream
-            Dim freader As New IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
+            Dim MStream As New System.IO.MemoryStream
+            Dim freader As New System.IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
 
             'Vstupní nastavení
             Dim design As FT4000_ParagonStornoNavrh.ParagonStorno = FT4000_ParagonStornoNavrh.LoadParagonDesign
@@ -304,7 +304,7 @@ Public Class FT4000Control
             Dim Polozky As String = ""
             Dim j As Integer = 1
             For j = 1 To paragon.Count
-                Polozky = Polozky & FT4000_ParagonStornoNavrh.ReplaceVariablesPolozka(design.Polozky_Text, design.DelkaNazvuPolozky, design.ZarovnavatCastkyNaPocetZnaku, paragon.Item(j), design.OdstranitDiakritiku, design.ZarovnavatKusyNaPocetZnaku)
+                Polozky = Polozky & FT4000_ParagonStornoNavrh.ReplaceVariablesPolozka(design.Polozky_Text, design.DelkaNazvuPolozky, design.ZarovnavatCastkyNaPocetZnaku, paragon.Polozka(j), design.OdstranitDiakritiku, design.ZarovnavatKusyNaPocetZnaku)
             Next
             Dim RadkyPolozek = Split(Replace(Polozky, vbLf, "", 1), "<LF>") 'Rozsekání na položky pro tisk
 
@@ -350,8 +350,8 @@ Public Class FT4000Control
             Dim FiskalSettings As FT4000_FiskalSettings.Settings = FT4000_FiskalSettings.LoadFiskalSettings
 
             'Struktura pro tisk dat na fiskální modul
-            Dim MStream As New IO.MemoryStream
-            Dim freader As New IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
+            Dim MStream As New System.IO.MemoryStream
+            Dim freader As New System.IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
 
             'Načtení designu
             Dim design As FT4000_VkladDoPokladnyNavrh.VkladDoPokladny = FT4000_VkladDoPokladnyNavrh.LoadVkladDesign
@@ -403,8 +403,8 @@ Public Class FT4000Control
             Dim FiskalSettings As FT4000_FiskalSettings.Settings = FT4000_FiskalSettings.LoadFiskalSettings
 
             'Struktura pro tisk dat na fiskální modul
-            Dim MStream As New IO.MemoryStream
-            Dim freader As New IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
+            Dim MStream As New System.IO.MemoryStream
+            Dim freader As New System.IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
 
             'Načtení designu
             Dim design As FT4000_VyberZPokladnyNavrh.VyberZPokladny = FT4000_VyberZPokladnyNavrh.LoadVyberDesign
@@ -459,8 +459,8 @@ Public Class FT4000Control
             Dim FiskalSettings As FT4000_FiskalSettings.Settings = FT4000_FiskalSettings.LoadFiskalSettings
 
             'Struktura pro tisk dat na fiskální modul
-            Dim MStream As New IO.MemoryStream
-            Dim freader As New IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
+            Dim MStream As New System.IO.MemoryStream
+            Dim freader As New System.IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
 
             'Načtení designu
             Dim design As FT4000_UhradaFaktury.UhradaFaktury = FT4000_UhradaFaktury.LoadUhradaDesign
@@ -505,8 +505,8 @@ Public Class FT4000Control
 
     Public Shared Function PrintKopie(ByVal Datum As Date, ByVal Poradi As Integer, ByVal TypDoklad As TypDatovehoStreamu) As FiskalDataProcessedResult
         'Struktura pro tisk dat na fiskální modul
-        Dim MStream As New IO.MemoryStream
-        Dim freader As New IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
+        Dim MStream As New System.IO.MemoryStream
+        Dim freader As New System.IO.StreamWriter(MStream, System.Text.Encoding.GetEncoding(1250))
 
         freader.WriteLine(FT4000ControlCodes.Kopie(Datum, Poradi))
         freader.Close()
@@ -561,19 +561,19 @@ Public Class FT4000Control
     ''' Queues one finished document for the fiscal server, waits for its status, and returns
     ''' Success only if the status ends at 1. The caller's stream is disposed here.
     ''' </summary>
-    Public Shared Function SendFiskalDataToSpooler(ByVal Datastream As IO.MemoryStream, ByVal IDDoklad As Integer, ByVal TypDoklad As TypDatovehoStreamu) As FiskalDataProcessedResult
+    Public Shared Function SendFiskalDataToSpooler(ByVal Datastream As System.IO.MemoryStream, ByVal IDDoklad As Integer, ByVal TypDoklad As TypDatovehoStreamu) As FiskalDataProcessedResult
         Try
-            UI.MultitaskShow(Nothing, False)
-            UI.MultitaskChange("Tisk dokladu", "Tisk dokladu přes fiskálni modul", "")
+            NETCore.UserInterface.UI.MultitaskShow(Nothing, False)
+            NETCore.UserInterface.UI.MultitaskChange("Tisk dokladu", "Tisk dokladu přes fiskálni modul", "")
 
-            UI.Multitask.Add("1", "Generování obsahu dokladu", "")
-            UI.Multitask.Add("2", "Předání dokladu ke spracování", "")
-            UI.Multitask.Add("3", "Čekám na převzetí dokladu fiskálním server", "")
-            UI.Multitask.Add("4", "Čekám na odpoveď fiskálního modulu", "")
+            NETCore.UserInterface.UI.Multitask.Add("1", "Generování obsahu dokladu", "")
+            NETCore.UserInterface.UI.Multitask.Add("2", "Předání dokladu ke spracování", "")
+            NETCore.UserInterface.UI.Multitask.Add("3", "Čekám na převzetí dokladu fiskálním server", "")
+            NETCore.UserInterface.UI.Multitask.Add("4", "Čekám na odpoveď fiskálního modulu", "")
 
             ' The content already exists by the time this runs, so the first step is marked
             ' complete at once.
-            UI.Multitask.TaskProgressValue("1") = 100
+            NETCore.UserInterface.UI.Multitask.TaskProgressValue("1") = 100
             ' ToArray still works after the writer has closed this MemoryStream. It returns the
             ' bytes written in code page 1250.
             Dim Data As Byte() = Datastream.ToArray
@@ -584,14 +584,14 @@ Public Class FT4000Control
             ' The document type goes into TypDokladu as its numeric enum value.
             Dim com As New SqlClient.SqlCommand("UPDATE FISKALNIMODUL_PrintSpooler SET ID_Doklad =" & IDDoklad & ", TypDokladu=" & TypDoklad & ", ID_Uzivatel=" & mdCurrent.User.ID & ", FiskalName=@fiskalname, ComputerName=@computername, Data=@data , PrintStatus=-1 WHERE ID=" & SpoolerID, Connection)
             com.Parameters.AddWithValue("@fiskalname", FT4000_FiskalSettings.LoadFiskalSettings.FiskalName)
-            com.Parameters.AddWithValue("@computername", GetComputerInfo.ComputerName)
+            com.Parameters.AddWithValue("@computername", hardware.FiskalniModuly.GetComputerInfo.ComputerName)
             com.Parameters.AddWithValue("@data", Data)
             com.ExecuteNonQuery()
             Close(com)
             Datastream.Dispose()
 
-            UI.Multitask.TaskProgressValue("2") = 100
-            UI.Multitask.TaskProgressValue("3") = 0
+            NETCore.UserInterface.UI.Multitask.TaskProgressValue("2") = 100
+            NETCore.UserInterface.UI.Multitask.TaskProgressValue("3") = 0
 
             Dim PrinterStatus As Integer = -1
             Dim f As Integer = 0
@@ -608,9 +608,9 @@ Public Class FT4000Control
                 f = f + 1
                 ' The progress value equals the poll count, which runs 1 to 100, so it reads
                 ' directly as a percentage of the timeout.
-                UI.Multitask.TaskProgressValue("3") = f
+                NETCore.UserInterface.UI.Multitask.TaskProgressValue("3") = f
             Loop
-            UI.Multitask.TaskProgressValue("3") = 100
+            NETCore.UserInterface.UI.Multitask.TaskProgressValue("3") = 100
             Dim PrinterSpoolerStatus As Integer
             If PrinterStatus <> -1 Then
                 PrinterSpoolerStatus = 0
@@ -626,13 +626,13 @@ Public Class FT4000Control
 
                     Threading.Thread.Sleep(1000)
                     h = h + 1
-                    UI.Multitask.TaskProgressValue("4") = h
+                    NETCore.UserInterface.UI.Multitask.TaskProgressValue("4") = h
                 Loop
-                UI.Multitask.TaskProgressValue("4") = 100
+                NETCore.UserInterface.UI.Multitask.TaskProgressValue("4") = 100
             End If
 
 
-            UI.MultitaskHide()
+            NETCore.UserInterface.UI.MultitaskHide()
 
             ' Either failure deletes the spooler row, so the queue no longer holds a document this
             ' call reports as Failed.

@@ -3,7 +3,7 @@ Namespace RALMETEC
 ''' Starts with Valid set to False, every amount at zero and the IDs at -1. Both discount modes
 ''' default to SlevaProdavanehoProduktu.
 ''' </summary>
-<Serializable()> Public Class CatalogItemPrice
+<Serializable()> Partial Public Class CatalogItemPrice
     Private iIDProdukt As Integer = -1
     Public IDProduktRidici As Integer = -1
     Public IDDodavatel As Integer = -1
@@ -205,10 +205,12 @@ Namespace RALMETEC
 #Region " Enums "
     Public Enum ZpusobyStanoveniZakladniSlevy
         SlevaProdavanehoProduktu = 1
+        ProdavanyProdukt = 1
         SlevaRidicihoProduktu = 2
     End Enum
     Public Enum ZpusobyStanoveniDodatecneSlevy
         SlevaProdavanehoProduktu = 1
+        ProdavanyProdukt = 1
         SlevaRidicihoProduktu = 2
     End Enum
 

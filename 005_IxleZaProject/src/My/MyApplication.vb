@@ -16,6 +16,7 @@ Namespace My
                 End If
 
                 'inicializační moduly....
+                If Not ConnectAndLogIn() Then e.Cancel = True : Exit Sub
                 InitProjectWS()
 
             Catch ex As Exception

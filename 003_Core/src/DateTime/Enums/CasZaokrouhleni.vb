@@ -7,5 +7,7 @@ Public Enum CasZaokrouhleni
     Nezaokrouhlovat = 1
     VzdyNahoru = 2
     Vzdydolu = 3
+    ZaokrouhlitNaZacatekSmeny = 4
+    ZaokrouhlitNaKonecSmeny = 5
 End Enum
 End Namespace

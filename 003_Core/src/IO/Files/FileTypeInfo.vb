@@ -118,7 +118,7 @@ Namespace IO.Files
                     Me.Ikona_32_32 = Nothing
                     Me.Ikona_48_48 = Nothing
                     Me.Ikona_64_64 = Nothing
-                    Popis = get_LocalizedStringByKey("<LS:953#>") 'Bez přípony
+                    Popis = Translator.LocalizedStringByKey("<LS:953#>") 'Bez přípony
                     Exit Sub
                 End If
                 ' The chain goes from the extension key to its default value, then to that key's
@@ -159,11 +159,11 @@ Namespace IO.Files
                     Me.Popis = tmpValue
                 Catch
                     'Ikona s definovanou priponou nenalezena, takze je pouzita vychozi
-                    Me.Ikona_16_16 = My.Resources.FileLined_16
-                    Me.Ikona_32_32 = My.Resources.FileLined_32
-                    Me.Ikona_48_48 = My.Resources.FileLined_48
-                    Me.Ikona_64_64 = My.Resources.FileLined_48 'neexistuje 64, tak je tam 48
-                    Me.Popis = get_LocalizedStringByKey("<LS:953#>") 'Bez přípony
+                    Me.Ikona_16_16 = Icon.FromHandle(My.Resources.FileLined_16.GetHicon)
+                    Me.Ikona_32_32 = Icon.FromHandle(My.Resources.FileLined_32.GetHicon)
+                    Me.Ikona_48_48 = Icon.FromHandle(My.Resources.FileLined_48.GetHicon)
+                    Me.Ikona_64_64 = Icon.FromHandle(My.Resources.FileLined_48.GetHicon) 'neexistuje 64, tak je tam 48
+                    Me.Popis = Translator.LocalizedStringByKey("<LS:953#>") 'Bez přípony
                 End Try
             End Sub
             ''' <summary>

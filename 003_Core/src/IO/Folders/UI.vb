@@ -17,10 +17,10 @@ Namespace IO.Folders
         End Function
         Public Shared Function GetFolderName(ByVal ID As Integer) As String
             ' IDs -1 to -4 are virtual roots with localized names and no table row.
-            If ID = -1 Then Return get_LocalizedStringByKey("<LS:954#>") 'Oblíbené
-            If ID = -2 Then Return get_LocalizedStringByKey("<LS:955#>") 'Autory
-            If ID = -3 Then Return get_LocalizedStringByKey("<LS:956#>") 'Moje dokumenty
-            If ID = -4 Then Return get_LocalizedStringByKey("<LS:957#>") 'Koš
+            If ID = -1 Then Return Translator.LocalizedStringByKey("<LS:954#>") 'Oblíbené
+            If ID = -2 Then Return Translator.LocalizedStringByKey("<LS:955#>") 'Autory
+            If ID = -3 Then Return Translator.LocalizedStringByKey("<LS:956#>") 'Moje dokumenty
+            If ID = -4 Then Return Translator.LocalizedStringByKey("<LS:957#>") 'Koš
 
             Dim RS As ADODB.Recordset = New ADODB.Recordset
             RS.Open("SELECT * FROM FILES_Slozky WHERE ID=" & ID, CurrentConnection.mdCurrent.ADO, _

@@ -4,19 +4,19 @@ Namespace NETCore.Dochazka
 
             Select Case den
                 Case DayOfWeek.Monday
-                    Return Translate.Translator.GetTranslation("<LS:2442#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2442#>")
                 Case DayOfWeek.Tuesday
-                    Return Translate.Translator.GetTranslation("<LS:2443#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2443#>")
                 Case DayOfWeek.Wednesday
-                    Return Translate.Translator.GetTranslation("<LS:2444#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2444#>")
                 Case DayOfWeek.Thursday
-                    Return Translate.Translator.GetTranslation("<LS:2445#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2445#>")
                 Case DayOfWeek.Friday
-                    Return Translate.Translator.GetTranslation("<LS:2446#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2446#>")
                 Case DayOfWeek.Saturday
-                    Return Translate.Translator.GetTranslation("<LS:2447#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2447#>")
                 Case DayOfWeek.Sunday
-                    Return Translate.Translator.GetTranslation("<LS:2448#>")
+                    Return Global.Core.Translator.LocalizedStringByKey("<LS:2448#>")
 
                 ' Reached only by integers cast to DayOfWeek outside 0 to 6.
                 Case Else

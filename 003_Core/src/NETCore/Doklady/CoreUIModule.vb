@@ -345,10 +345,10 @@ Namespace NETCore.Doklady
             Private iID As Integer = -1
             Private iValuePayed As Double = 0
             Private iValueToPay As Double = 0
-            Private iDateOfPayment As New DateTime
+            Private iDateOfPayment As New System.DateTime
             Private iDaysAfterPaymentDate As Integer = 0
 
-            Public Sub New(ByVal ID As Integer, ByVal ValuePayed As Double, ByVal ValueToPay As Double, ByVal DateOfPayment As DateTime)
+            Public Sub New(ByVal ID As Integer, ByVal ValuePayed As Double, ByVal ValueToPay As Double, ByVal DateOfPayment As System.DateTime)
                 iID = ID
                 iValuePayed = ValuePayed
                 iValueToPay = ValueToPay
@@ -377,7 +377,7 @@ Namespace NETCore.Doklady
                 End Set
             End Property
 
-            Public ReadOnly Property DateOfPayment As DateTime
+            Public ReadOnly Property DateOfPayment As System.DateTime
                 Get
                     Return iDateOfPayment
                 End Get

@@ -38,7 +38,7 @@ Namespace NETCore.Import
 
                     ' Runs once per distinct combination, and must finish before the UPDATE so the
                     ' join can find the entries.
-                    Produkty.Struktura.Add(reader("Skupina") & "", reader("Podskupina"), reader("Sortiment") & "", reader("Nazev") & "", IDImport)
+                    NETCore.Produkty.Struktura.Add(reader("Skupina") & "", reader("Podskupina"), reader("Sortiment") & "", reader("Nazev") & "", IDImport)
 
                 End While
 

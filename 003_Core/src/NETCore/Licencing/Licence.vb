@@ -70,7 +70,7 @@ Public Class Licence
     Public Shared Function LoadLicence() As Licence
         Dim DecKey As String = ""
 
-        Dim sqlcomm As New SqlClient.SqlCommand("Select ICO from Global_SidloFirmy where ID=1", Core.Database.Connection)
+        Dim sqlcomm As New SqlClient.SqlCommand("Select ICO from Global_SidloFirmy where ID=1", Core.NETCore.Database.Connection)
         ' Appending "" turns a NULL or missing ICO into an empty string, and Trim drops padding
         ' that would change the key.
         DecKey = Trim(sqlcomm.ExecuteScalar & "")
@@ -87,11 +87,11 @@ Public Class Licence
         Dim Lic As New Licence
         Try
             ' Row ID=1 is the only company record read or written for the licence.
-            Dim SelLic As New SqlClient.SqlCommand("Select LicenceData from  Global_SidloFirmy WHERE ID=1 ", Core.Database.Connection)
+            Dim SelLic As New SqlClient.SqlCommand("Select LicenceData from  Global_SidloFirmy WHERE ID=1 ", Core.NETCore.Database.Connection)
             Dim LicBin As Byte() = SelLic.ExecuteScalar
             ' A wrong key, a NULL LicenceData or undecryptable bytes all land in the Catch below.
             Dim MemStream As New MemoryStream(LicenceCrypthing.Decrypt(LicBin, DecryptKey))
-            Core.Database.Close(SelLic)
+            Core.NETCore.Database.Close(SelLic)
             'nacteni XML informace
             Dim XmlDoc As New XmlDocument
             ' Without a resolver, Load does not fetch external DTDs or entities named in the
@@ -336,12 +336,12 @@ Public Class Licence
         ' the database.
         XmlDoc.Save(Stream)
         'Ulozim do db  
-        Dim sqlcomm As New SqlClient.SqlCommand("UPDATE Global_SidloFirmy SET LicenceData=@data WHERE ID=1 ", Core.Database.Connection)
+        Dim sqlcomm As New SqlClient.SqlCommand("UPDATE Global_SidloFirmy SET LicenceData=@data WHERE ID=1 ", Core.NETCore.Database.Connection)
         ' Encrypting with OwnerICO means a licence edited to a different owner no longer decrypts
         ' with the ICO that LoadLicence() reads, unless the ICO column matches it.
         sqlcomm.Parameters.AddWithValue("@data", Core.NETCore.Licencing.LicenceCrypthing.Encrypt(Stream.ToArray, Licence.OwnerICO))
         sqlcomm.ExecuteNonQuery()
-        Core.Database.Close(sqlcomm)
+        Core.NETCore.Database.Close(sqlcomm)
 
         Stream = Nothing
         XmlDoc = Nothing

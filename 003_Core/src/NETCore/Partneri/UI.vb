@@ -34,7 +34,7 @@ Public Class UI
     ''' partner's own contacts. A branch found either way is returned in IDProvozovna, with
     ''' IDKontakt set to its IDSidla.
     ''' </summary>
-    Public Shared Function FindByKontakt(ByVal Kontakt As String, Optional ByVal Metoda As Enums.MetodaHledani = Enums.MetodaHledani.Kdekoli) As PartnerSearchResult
+    Public Shared Function FindByKontakt(ByVal Kontakt As String, Optional ByVal Metoda As Core.Enums.MetodaHledani = Core.Enums.MetodaHledani.Kdekoli) As PartnerSearchResult
         Dim oCMD As SqlClient.SqlCommand
         ' Values shorter than 5 characters after trimming return not-found without a query.
         ' IDProvozovna stays 0 in this return.
@@ -47,10 +47,10 @@ Public Class UI
             Dim iKontakt As String
             ' PresnaHodnota adds no wildcard, so LIKE has to match the whole value.
             Select Case Metoda
-                Case Enums.MetodaHledani.Kdekoli : Kontakt = "%" & Kontakt & "%"
-                Case Enums.MetodaHledani.ZacatekPole : Kontakt = Kontakt & "%"
-                Case Enums.MetodaHledani.KonecPole : Kontakt = "%" & Kontakt
-                Case Enums.MetodaHledani.PresnaHodnota :
+                Case Core.Enums.MetodaHledani.Kdekoli : Kontakt = "%" & Kontakt & "%"
+                Case Core.Enums.MetodaHledani.ZacatekPole : Kontakt = Kontakt & "%"
+                Case Core.Enums.MetodaHledani.KonecPole : Kontakt = "%" & Kontakt
+                Case Core.Enums.MetodaHledani.PresnaHodnota :
             End Select
 
             iKontakt = Kontakt
@@ -63,10 +63,10 @@ Public Class UI
             End If
 
             Select Case Metoda
-                Case Enums.MetodaHledani.Kdekoli : iKontakt = "%" & iKontakt & "%"
-                Case Enums.MetodaHledani.ZacatekPole : iKontakt = iKontakt & "%"
-                Case Enums.MetodaHledani.KonecPole : iKontakt = "%" & iKontakt
-                Case Enums.MetodaHledani.PresnaHodnota :
+                Case Core.Enums.MetodaHledani.Kdekoli : iKontakt = "%" & iKontakt & "%"
+                Case Core.Enums.MetodaHledani.ZacatekPole : iKontakt = iKontakt & "%"
+                Case Core.Enums.MetodaHledani.KonecPole : iKontakt = "%" & iKontakt
+                Case Core.Enums.MetodaHledani.PresnaHodnota :
             End Select
 
             ' The second condition is added only when the prefix stripping changed the value.
@@ -83,11 +83,11 @@ Public Class UI
             res.IDOsoba = IIf(Ident > 0, Ident, -1)
             Close(oCMD)
             If res.IDOsoba <> -1 Then
-                If Not Core.NETCore.Partneri.Partner.JeProvozovna(Osoby(res.IDOsoba)) Then
+                If Not Core.NETCore.Partneri.Partner.JeProvozovna(Osoby.DefaultInstance(res.IDOsoba)) Then
                     res.IDProvozovna = -1
-                    res.IDKontakt = Osoby(res.IDOsoba)
+                    res.IDKontakt = Osoby.DefaultInstance(res.IDOsoba)
                 Else
-                    res.IDProvozovna = Osoby(res.IDOsoba)
+                    res.IDProvozovna = Osoby.DefaultInstance(res.IDOsoba)
                     res.IDKontakt = Core.NETCore.Partneri.Partner.IDSidla(res.IDProvozovna)
 
                 End If

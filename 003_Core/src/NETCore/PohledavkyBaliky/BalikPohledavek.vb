@@ -4,7 +4,7 @@ Namespace NETCore.PohledavkyBaliky
     ''' stored through SetNew.
     ''' </summary>
     Public Class BalikPohledavek
-        Implements InterfaceDefinition.Ixleza.IxlezaInterface_BalikPohledavek
+        Implements IxlezaInterface_BalikPohledavek
 
         ''' <summary>
         ''' Returns a new instance on every access.
@@ -19,15 +19,15 @@ Namespace NETCore.PohledavkyBaliky
         ''' The stored object handles every Add and Open call made through any instance.
         ''' </summary>
         Public Shared Sub SetNew(ByVal InterfaceClass As Object)
-            InterfaceDefinition.Ixleza.IxlezaInterfaceClass_BalikPohledavek.iInterfaceClass = InterfaceClass
+            IxlezaInterfaceClass_BalikPohledavek.iInterfaceClass = InterfaceClass
         End Sub
 
-        Public Function Add() As Integer Implements InterfaceDefinition.Ixleza.IxlezaInterface_BalikPohledavek.Add
-            Return InterfaceDefinition.Ixleza.IxlezaInterfaceClass_BalikPohledavek.iInterfaceClass.Add()
+        Public Function Add() As Integer Implements IxlezaInterface_BalikPohledavek.Add
+            Return IxlezaInterfaceClass_BalikPohledavek.iInterfaceClass.Add()
         End Function
 
-        Public Sub Open(ByVal ID As Integer) Implements InterfaceDefinition.Ixleza.IxlezaInterface_BalikPohledavek.Open
-            InterfaceDefinition.Ixleza.IxlezaInterfaceClass_BalikPohledavek.iInterfaceClass.Open(ID)
+        Public Sub Open(ByVal ID As Integer) Implements IxlezaInterface_BalikPohledavek.Open
+            IxlezaInterfaceClass_BalikPohledavek.iInterfaceClass.Open(ID)
         End Sub
 
         Public Shared Sub CreateAutomatic(ByVal ShowProgress As Boolean)
@@ -140,7 +140,7 @@ Namespace NETCore.PohledavkyBaliky
                 "        Datum=getdate()," & _
                 "        ID_Stredisko=" & Core.CurrentConnection.mdCurrent.IDStredisko & "," & _
                 "        ID_Provozovna=" & Core.CurrentConnection.mdCurrent.IDProvozovna & "," & _
-                "        ID_Mena=" & Core.NETCore.WorldRegions.Currency.aa.ID & " WHERE  ID=" & IDBalik, Database.Connection)
+                "        ID_Mena=" & Core.NETCore.WorldRegions.Currency.CzechCurrency.ID & " WHERE  ID=" & IDBalik, Database.Connection)
                 ' & "" turns a Nothing result into an empty string before it is bound as @Cislo.
                 SQLCommand.Parameters.AddWithValue("@Cislo", CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.Pohledavka) & "")
                 SQLCommand.ExecuteNonQuery()

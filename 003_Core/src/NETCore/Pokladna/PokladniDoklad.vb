@@ -133,7 +133,7 @@ Public Class PokladniDoklad
                 End If
                 ' The ID is taken before the exchange rate is read, so an error in the rate lookup
                 ' leaves that ID unused.
-                MyID = Core.Database.NewID("DOKLADY_PrijmoveDoklady")
+                MyID = Core.NETCore.Database.NewID("DOKLADY_PrijmoveDoklady")
                 IDMeny = Core.NETCore.Doklady.UniversalController.Castka(IDDoklad).IDMena
                 IDMenyZakl = Core.Setting.SettingForMenaKurz.HlavniObchodniMena
                 Kurz = 1
@@ -233,7 +233,7 @@ Public Class PokladniDoklad
             Vysledek = Val(CastkaZbyva)
             Typ = CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_PokladniPrijmovy)  ' Je to prijem typ=1
             TypDoklad = 1
-            MyID = Core.Database.NewID("DOKLADY_PrijmoveDoklady")
+            MyID = Core.NETCore.Database.NewID("DOKLADY_PrijmoveDoklady")
             IDMeny = Core.NETCore.Doklady.UniversalController.Castka(IDDoklad).IDMena
             IDMenyZakl = Core.Setting.SettingForMenaKurz.HlavniObchodniMena
             Kurz = 1
@@ -308,7 +308,7 @@ Public Class PokladniDoklad
             Vysledek = Val(CastkaZbyva)
             Typ = CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_PokladniVydajovy) ' Je to vydaj typ=2
             TypDoklad = 2
-            MyID = Core.Database.NewID("DOKLADY_PrijmoveDoklady")
+            MyID = Core.NETCore.Database.NewID("DOKLADY_PrijmoveDoklady")
             IDMeny = Core.NETCore.Doklady.UniversalController.Castka(IDDoklad).IDMena
             IDMenyZakl = Core.Setting.SettingForMenaKurz.HlavniObchodniMena
             Kurz = 1

@@ -1,4 +1,4 @@
-Imports Core.NETCore.Communicator.IxlezaInterface_Communicator
+Imports Core.NETCore.Communicator
 
 Namespace NETCore.Prevodniky
 

@@ -21,7 +21,7 @@ Namespace NETCore.Uhrady
         Try
           cmdDelete.CommandText = "DELETE DOKLADY_Uhrady " & _
                                   " WHERE ID=" & ID
-          cmdDelete.Connection = Core.Database.Connection
+          cmdDelete.Connection = Core.NETCore.Database.Connection
           ' The affected-row count is not checked, so an ID that matches no row still returns
           ' True.
           cmdDelete.ExecuteNonQuery()
@@ -35,7 +35,7 @@ Namespace NETCore.Uhrady
           End If
           Return False
         Finally
-          Core.Database.Close(cmdDelete)
+          Core.NETCore.Database.Close(cmdDelete)
         End Try
       Else
         MsgBox("Položka se nachází v uzamčeném období.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)

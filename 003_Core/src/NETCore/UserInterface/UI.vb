@@ -346,7 +346,7 @@ Namespace NETCore.UserInterface
                 iTasks.Add(New MultitaskProgressItem(Key, Text, Desc), Key)
                 RaiseEvent ItemsAdded(CType(iTasks(Key), MultitaskProgressItem))
             Else
-                MsgBox(Translate.Text("<LS:2973#>"), MsgBoxStyle.Exclamation)
+                MsgBox(Translator.LocalizedStringByKey("<LS:2973#>"), MsgBoxStyle.Exclamation)
             End If
 
         End Sub

@@ -81,12 +81,12 @@ Public Class ExchangeRatesDownload
       ' Two minutes, in milliseconds.
       wr.Timeout = 120000
       Dim myresp As Net.WebResponse = wr.GetResponse
-      Dim receivestr As IO.Stream = myresp.GetResponseStream()
+      Dim receivestr As System.IO.Stream = myresp.GetResponseStream()
       ' ASCII decodes bytes above 127 as '?'; the code, amount and rate fields are what reach the
       ' database.
       Dim encode As System.Text.Encoding = System.Text.Encoding.ASCII
 
-      Dim readstr As New IO.StreamReader(receivestr, encode)
+      Dim readstr As New System.IO.StreamReader(receivestr, encode)
       Dim output As String = readstr.ReadToEnd()
       readstr.Close()
       GetHTMLPage = output

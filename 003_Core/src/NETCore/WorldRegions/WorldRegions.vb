@@ -126,7 +126,7 @@ Public Class Country
 
 End Class
 
-Public Class Currency
+Partial Public Class Currency
 	Public Structure CurrencyInfo
 		Dim ID As Integer
 		Dim Zkratka As String

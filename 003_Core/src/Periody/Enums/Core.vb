@@ -1045,6 +1045,8 @@ Namespace NETCore.EventsWatcher.Enums
         _SYSTEMOFFLINE = -99
         _SYSTEMONLINE = -98
         _errraised = -9
+        Test_naPrijemAlive = -97
+        SERVICE_ERROR_InWatcher = -96
 
         UnknownEvent_ = -1
 

@@ -206,7 +206,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grd.
             Case "Delete"
                 Delete()
             Case "Export"
-                NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Enums.ExportVyber.Vse)
+                NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Core.Enums.ExportVyber.Vse)
             Case "Aktualizovat"
                 Nacist()
         End Select

@@ -115,12 +115,12 @@ Public Class sctlCiselneRady
         e.Layout.Bands(0).Columns("NazevRady").Hidden = True
 
         With e.Layout.Bands(0)
-            .Columns("DruhRady").Header.Caption = LS("<LS:1084#>")
-            .Columns("NazevRady").Header.Caption = LS("<LS:1085#>")
-            .Columns("Platna_Od").Header.Caption = LS("<LS:1086#>")
-            .Columns("Platna_Do").Header.Caption = LS("<LS:1087#>")
-            .Columns("Stredisko").Header.Caption = LS("<LS:1088#>")
-            .Columns("Nahled").Header.Caption = LS("<LS:1089#>")
+            .Columns("DruhRady").Header.Caption = Translator.LocalizedStringByKey("<LS:1084#>")
+            .Columns("NazevRady").Header.Caption = Translator.LocalizedStringByKey("<LS:1085#>")
+            .Columns("Platna_Od").Header.Caption = Translator.LocalizedStringByKey("<LS:1086#>")
+            .Columns("Platna_Do").Header.Caption = Translator.LocalizedStringByKey("<LS:1087#>")
+            .Columns("Stredisko").Header.Caption = Translator.LocalizedStringByKey("<LS:1088#>")
+            .Columns("Nahled").Header.Caption = Translator.LocalizedStringByKey("<LS:1089#>")
             .Columns("NazevRady").Header.VisiblePosition = 1
             .Columns("DruhRady").Header.VisiblePosition = 2
             .Columns("Nahled").Header.VisiblePosition = 3
@@ -176,15 +176,15 @@ Public Class sctlCiselneRady
             ' An active series is marked red. The past-date check runs after the future-date
             ' check, so for an inverted range the expired text wins.
             If dDateOD <= dDate And dDateDo >= dDate Then
-                e.Row.Cells("STATE").Value = LS("<LS:1090#>")
+                e.Row.Cells("STATE").Value = Translator.LocalizedStringByKey("<LS:1090#>")
                 e.Row.Cells("STATE").Appearance.ForeColor = Color.Red
             Else
                 If dDateOD > dDate Then
-                    e.Row.Cells("STATE").Value = LS("<LS:1091#>")
+                    e.Row.Cells("STATE").Value = Translator.LocalizedStringByKey("<LS:1091#>")
                 End If
 
                 If dDateDo < dDate Then
-                    e.Row.Cells("STATE").Value = LS("<LS:1092#>")
+                    e.Row.Cells("STATE").Value = Translator.LocalizedStringByKey("<LS:1092#>")
                 End If
             End If
 

@@ -53,7 +53,7 @@ Partial Class sctlExportyStavuSkladu
         Me._sctlExportyStavuSkladu_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
         Me._sctlExportyStavuSkladu_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
         Me._sctlExportyStavuSkladu_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-        Me.AxCaption1 = New Core.Setting.ActiveXControls.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         CType(Me.Grd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -200,7 +200,7 @@ Partial Class sctlExportyStavuSkladu
     Friend WithEvents _sctlExportyStavuSkladu_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _sctlExportyStavuSkladu_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _sctlExportyStavuSkladu_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents AxCaption1 As Core.Setting.ActiveXControls.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
 
 End Class
 End Namespace

@@ -12,7 +12,7 @@ Public Class sctlPartneri
     Public Sub LoadSetting() Implements ISettingControl.LoadSetting
         ' Shows the home currency abbreviation beside the amounts; the amounts themselves are not
         ' converted.
-        Me.lblMena.Text = Core.NETCore.WorldRegions.Currency.aa.Zkratka
+        Me.lblMena.Text = Core.NETCore.WorldRegions.Currency.Currency(Core.Setting.SettingForMenaKurz.HlavniObchodniMena).Zkratka
         Me.nmKreditPred.Value = SettingForPartneri.KreditZakaznika
         Me.nmKreditPo.Value = SettingForPartneri.KreditZakaznikaPoSplatnosti
     End Sub

@@ -130,8 +130,8 @@ Public Class sctlSetAkceTerminaly
             e.Layout.Bands(0).Columns("Popis").Width = 400
 
 
-            e.Layout.Bands(0).Columns("System").Header.Caption = Translator.GetString("1202")  'Typ
-            e.Layout.Bands(0).Columns("Popis").Header.Caption = Translator.GetString("1203") 'Výstup
+            e.Layout.Bands(0).Columns("System").Header.Caption = Translator.LocalizedStringByKey("1202")  'Typ
+            e.Layout.Bands(0).Columns("Popis").Header.Caption = Translator.LocalizedStringByKey("1203") 'Výstup
 
 
         Catch ex As Exception
@@ -179,11 +179,11 @@ Public Class sctlSetAkceTerminaly
         ' This is checked before the row count, so a multi-selection whose first row is a system
         ' action gets the "cannot delete" message, not the "select one row" message.
         If grd.Selected.Rows.Count > 0 AndAlso grd.Selected.Rows(0).Cells("Is_ReadOnly").Value = 1 Then
-            MsgBox(Translator.GetString("1204"), MsgBoxStyle.Information) 'Toto nelze odstranit!
+            MsgBox(Translator.LocalizedStringByKey("1204"), MsgBoxStyle.Information) 'Toto nelze odstranit!
             Return
         End If
         If grd.Selected.Rows.Count = 1 Then
-            If MsgBox(Translator.GetString("1205"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+            If MsgBox(Translator.LocalizedStringByKey("1205"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
             Dim rs As New ADODB.Recordset
 
             rs.Open("DELETE DOCHAZKA_Terminal_Akce " & _
@@ -194,7 +194,7 @@ Public Class sctlSetAkceTerminaly
 
             nacist()
         Else
-            MsgBox(Translator.GetString("1206"), MsgBoxStyle.Information) 'Nejdříve vyberte jeden řádek!
+            MsgBox(Translator.LocalizedStringByKey("1206"), MsgBoxStyle.Information) 'Nejdříve vyberte jeden řádek!
             Return
         End If
 

@@ -9,7 +9,7 @@ Partial Class sctlSetAutomatickePolozky
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents Synaptic_Automat_Polozky1 As Core.sctlAutomatickePolozky
+    Friend WithEvents Synaptic_Automat_Polozky1 As Core.Setting.ActiveXControls.sctlAutomatickePolozky
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -19,7 +19,7 @@ Partial Class sctlSetAutomatickePolozky
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Synaptic_Automat_Polozky1 = New Core.sctlAutomatickePolozky
+        Me.Synaptic_Automat_Polozky1 = New Core.Setting.ActiveXControls.sctlAutomatickePolozky
         Me.SuspendLayout()
         '
         'Synaptic_Automat_Polozky1

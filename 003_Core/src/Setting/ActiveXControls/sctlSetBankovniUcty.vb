@@ -279,7 +279,7 @@ Public Class sctlSetBankovniUcty
             Case "Aktualizovat"
                 Me.Nacist()
             Case "Export"
-                NETCore.Exporting.DataExporter.ExportGrid(Me.Grd, "", Enums.ExportVyber.Vse)
+                NETCore.Exporting.DataExporter.ExportGrid(Me.Grd, "", Core.Enums.ExportVyber.Vse)
             Case "Add"
                 Me.Add_BankUcet()
         End Select

@@ -27,7 +27,7 @@ Public Class sctlSetBonusovyProgram
         txtHodnotaBoduFaktura.Text = SettingForBonusovyProgram.HodnotaBoduProFaktury
         txtHodnotaBoduDobropis.Text = SettingForBonusovyProgram.HodnotaBoduProDobropis
         txtHodnotaProZakaznika.Text = SettingForBonusovyProgram.HodnotaBoduPriPouziti
-        lblMena1.Text = WorldRegions.Currency.Zakladni.Zkratka
+        lblMena1.Text = WorldRegions.Currency.Currency(Core.Setting.SettingForMenaKurz.HlavniObchodniMena).Zkratka
         lblMena2.Text = lblMena1.Text
         lblMena3.Text = lblMena1.Text
 

@@ -10,7 +10,7 @@ Public Class sctlSetDokladyVydane
     Sub New()
         InitializeComponent()
         ' Both tolerance fields are amounts in the base currency, so both labels show its code.
-        lblMena1.Text = Core.NETCore.WorldRegions.Currency.currBaseCurrency.Zkratka
+        lblMena1.Text = Core.NETCore.WorldRegions.Currency.Currency(Core.Setting.SettingForMenaKurz.HlavniObchodniMena).Zkratka
         lblMena2.Text = lblMena1.Text
     End Sub
 
@@ -83,10 +83,10 @@ Public Class sctlSetDokladyVydane
 
 
         'Konstantní symbol na faktuře
-        CboKonstFaktura.Text = SettingForDokladyFakturace.KonstantniSymbol(Doklady.Enums.Druhy.Faktura_Vydana)
+        CboKonstFaktura.Text = SettingForDokladyFakturace.KonstantniSymbol(Doklady.Enums.Druhy.Faktura)
 
         'Konstantní symbol na dobropisu
-        CboKonstDobropis.Text = SettingForDokladyFakturace.KonstantniSymbol(Doklady.Enums.Druhy.Dobropis_vydany)
+        CboKonstDobropis.Text = SettingForDokladyFakturace.KonstantniSymbol(Doklady.Enums.Druhy.Dobropis)
 
         'Checky
         ChkNovaSluzba.Checked = SettingForDokladyFakturace.NabidnoutPridaniPolozkySluzba
@@ -137,10 +137,10 @@ Public Class sctlSetDokladyVydane
         SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky_Typ(-1) = CboZoakrouh_Celkem_Typ.SelectedItem.DataValue
 
         'Konstntní symbol na faktuře
-        SettingForDokladyFakturace.KonstantniSymbol(Core.Doklady.Enums.Druhy.Faktura_Vydana) = CboKonstFaktura.Text
+        SettingForDokladyFakturace.KonstantniSymbol(Core.Doklady.Enums.Druhy.Faktura) = CboKonstFaktura.Text
 
         'Konstantní symbol na dobropisu
-        SettingForDokladyFakturace.KonstantniSymbol(Core.Doklady.Enums.Druhy.Dobropis_vydany) = CboKonstDobropis.Text
+        SettingForDokladyFakturace.KonstantniSymbol(Core.Doklady.Enums.Druhy.Dobropis) = CboKonstDobropis.Text
 
         'Checky
         SettingForDokladyFakturace.NabidnoutPridaniPolozkySluzba = ChkNovaSluzba.Checked

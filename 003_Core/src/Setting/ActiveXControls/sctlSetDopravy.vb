@@ -107,7 +107,7 @@ Public Class sctlSetDopravy
             e.Layout.Bands(0).Columns("Prevodem").Header.Caption = Translator.LocalizedStringByKey("<LS:1461#>")
 
         Catch
-            UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
         End Try
     End Sub
 
@@ -258,14 +258,14 @@ Public Class sctlSetDopravy
                 If polozkyDPD.IsValid = True Then
                     ' Progress is reported only for valid lines. It is measured against the same
                     ' Length - 2 bound as the loop.
-                    UserInterface.MainForm.GetNew().RaiseProgress(radecek.Length - 2, INT, Translator.LocalizedStringByKey("<LS:1465#>"))
+                    NETCore.UserInterface.MainForm.GetNew().RaiseProgress(radecek.Length - 2, INT, Translator.LocalizedStringByKey("<LS:1465#>"))
                     'vlozeni dat
                     Insert(polozkyDPD)
                 End If
             End If
         Next
 
-        UserInterface.MainForm.GetNew.RaiseProgress()
+        NETCore.UserInterface.MainForm.GetNew.RaiseProgress()
 
     End Sub
 

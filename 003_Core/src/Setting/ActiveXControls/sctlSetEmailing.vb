@@ -180,7 +180,7 @@ Public Class sctlSetEmailing
         ' These keys must match the tool keys set in the designer.
         Select Case e.Tool.Key
             Case "Edit" : Edit()
-            Case "Export" : ExportGrid(Grd, "", Enums.ExportVyber.Vse)
+            Case "Export" : NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Core.Enums.ExportVyber.Vse)
             Case "Aktualizovat" : Nacist()
 
         End Select

@@ -101,7 +101,7 @@ Public Class sctlSetExportyDopravcu
 
 
         Catch
-            UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
         End Try
 
     End Sub
@@ -129,12 +129,12 @@ Public Class sctlSetExportyDopravcu
     End Sub
 
     Public Sub Add()
-        Dim Dialog As New Core.Setting.ActiveXControls.Add_Doprava(Core.NETCore.Database.NewID("DOPRAVA_CIS_SkupinyDoprav"), True)
+        Dim Dialog As New Core.Add_Doprava(Core.NETCore.Database.NewID("DOPRAVA_CIS_SkupinyDoprav"), True)
         If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then Nacist()
     End Sub
 
     Private Sub Edit()
-        Dim Dialog As New Core.Setting.ActiveXControls.Add_NastaveniExportu(CInt(Grd.Selected.Rows(0).Cells.Item("ID").Value), False)
+        Dim Dialog As New Core.Add_NastaveniExportu(CInt(Grd.Selected.Rows(0).Cells.Item("ID").Value), False)
         If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then Nacist()
     End Sub
 

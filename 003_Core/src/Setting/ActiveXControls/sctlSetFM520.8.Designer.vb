@@ -20,8 +20,8 @@ Partial Class sctlSetFM520
     Private WithEvents UltraComboEditor5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Private WithEvents UltraComboEditor6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt1 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
-    Friend WithEvents RichTextBoxSyntaxHighligt2 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt1 As Core.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt2 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
     Private WithEvents GroupBox7 As System.Windows.Forms.GroupBox
@@ -49,14 +49,14 @@ Partial Class sctlSetFM520
     Friend WithEvents UltraTextEditor4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl17 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTextEditor5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents RichTextBoxSyntaxHighligt3 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt3 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt4 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt4 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel21 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt5 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt5 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt6 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt6 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabPageControl18 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraLabel25 As Infragistics.Win.Misc.UltraLabel
@@ -88,14 +88,14 @@ Partial Class sctlSetFM520
     Friend WithEvents UltraTextEditor10 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl22 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTextEditor11 As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents RichTextBoxSyntaxHighligt7 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt7 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel28 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt8 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt8 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel29 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel30 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt9 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt9 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel31 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt10 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligt
+    Friend WithEvents RichTextBoxSyntaxHighligt10 As Core.RichTextBoxSyntaxHighligt
     Friend WithEvents UltraLabel32 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabSharedControlsPage7 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
     Friend WithEvents UltraTabPageControl24 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl

@@ -16,18 +16,18 @@ Partial Class sctlSetFT4000
     Friend WithEvents UltraTextEditor14 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl22 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTextEditor15 As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents RichTextBoxSyntaxHighligt9 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt9 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel30 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt10 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt10 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel31 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel32 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt11 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt11 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel33 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt12 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt12 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel34 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabPageControl24 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt13 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents RichTextBoxSyntaxHighligt14 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt13 As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt14 As Core.RichTextBoxSyntaxHighligtFT4000
     Private WithEvents GroupBox9 As GroupBox
     Friend WithEvents UltraTextEditor16 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTextEditor17 As Infragistics.Win.UltraWinEditors.UltraTextEditor
@@ -85,8 +85,8 @@ Partial Class sctlSetFT4000
     Private WithEvents UltraComboEditor11 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Private WithEvents UltraComboEditor12 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents UltraTabPageControl30 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt15 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents RichTextBoxSyntaxHighligt16 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt15 As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt16 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel41 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel42 As Infragistics.Win.Misc.UltraLabel
     Private WithEvents GroupBox12 As GroupBox

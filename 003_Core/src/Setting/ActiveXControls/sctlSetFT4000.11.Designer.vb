@@ -22,18 +22,18 @@ Partial Class sctlSetFT4000
     Friend WithEvents UltraTextEditor28 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl34 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTextEditor29 As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents RichTextBoxSyntaxHighligt17 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt17 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel44 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt18 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt18 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel45 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel46 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt19 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt19 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel47 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt20 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt20 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel48 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabPageControl35 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt21 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents RichTextBoxSyntaxHighligt22 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt21 As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt22 As Core.RichTextBoxSyntaxHighligtFT4000
     Private WithEvents GroupBox13 As System.Windows.Forms.GroupBox
     Friend WithEvents UltraTextEditor30 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTextEditor31 As Infragistics.Win.UltraWinEditors.UltraTextEditor
@@ -66,18 +66,18 @@ Partial Class sctlSetFT4000
     Friend WithEvents UltraTextEditor35 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl39 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTextEditor36 As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents RichTextBoxSyntaxHighligt23 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt23 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel52 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt24 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt24 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel53 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel54 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt25 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt25 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel55 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt26 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt26 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel56 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabPageControl40 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt27 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents RichTextBoxSyntaxHighligt28 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt27 As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt28 As Core.RichTextBoxSyntaxHighligtFT4000
     Private WithEvents GroupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents UltraTextEditor37 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTextEditor38 As Infragistics.Win.UltraWinEditors.UltraTextEditor

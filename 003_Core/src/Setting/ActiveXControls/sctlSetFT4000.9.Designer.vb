@@ -8,8 +8,8 @@ Partial Public Class sctlSetFT4000
     Friend WithEvents txtZakladniInfoUhrada As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl59 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents txtGrafikaUhrada As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents richZahlaviUhrada As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents richZapatiUhrada As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZahlaviUhrada As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZapatiUhrada As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel86 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabSharedControlsPage4 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
     Friend WithEvents UltraTabPageControl12 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
@@ -36,8 +36,8 @@ Partial Public Class sctlSetFT4000
     Private WithEvents UltraComboEditor5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Private WithEvents UltraComboEditor6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt1 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents RichTextBoxSyntaxHighligt2 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt1 As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt2 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel19 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
     Private WithEvents GroupBox7 As System.Windows.Forms.GroupBox
@@ -70,18 +70,18 @@ Partial Public Class sctlSetFT4000
     Friend WithEvents UltraTextEditor7 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl17 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTextEditor8 As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents RichTextBoxSyntaxHighligt3 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt3 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt4 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt4 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt5 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt5 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel25 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents RichTextBoxSyntaxHighligt6 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt6 As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel26 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabPageControl18 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents RichTextBoxSyntaxHighligt7 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents RichTextBoxSyntaxHighligt8 As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt7 As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichTextBoxSyntaxHighligt8 As Core.RichTextBoxSyntaxHighligtFT4000
     Private WithEvents GroupBox8 As System.Windows.Forms.GroupBox
     Friend WithEvents UltraTextEditor9 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTextEditor10 As Infragistics.Win.UltraWinEditors.UltraTextEditor

@@ -61,16 +61,16 @@ Partial Public Class sctlSetFT4000
     ''' RichTextBoxSyntaxHighligtFT4000 type. A change to that type's behaviour reaches all of them
     ''' at once.
     ''' </summary>
-    Friend WithEvents richZahlavi As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZahlavi As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents richZapati As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZapati As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
     ''' <summary>
     ''' Visual Basic names are case-insensitive, so the capital R here means nothing next to
     ''' richPolozkyStorno. RichPolozky and txtPolozky are separate controls of different types, so
     ''' code has to pick which of the two it reads or writes.
     ''' </summary>
-    Friend WithEvents RichPolozky As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents RichPolozky As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
     ''' <summary>
     ''' The Vklad run has nmZarovnavatCastkyVklad, txtZakladniInfoVklad, txtGrafikaVklad,
@@ -87,9 +87,9 @@ Partial Public Class sctlSetFT4000
     Friend WithEvents txtZakladniInfoVklad As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl11 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents txtGrafikaVklad As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents richZahlaviVklad As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZahlaviVklad As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents richZapatiVklad As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZapatiVklad As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
     ''' <summary>
     ''' The Storno run has the same kinds of members as the base set, one for one. txtPoložkyStorno
@@ -111,10 +111,10 @@ Partial Public Class sctlSetFT4000
     Friend WithEvents txtZakladniInfoStorno As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTabPageControl49 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents txtDisplayStorno As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents richZahlaviStorno As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents richZapatiStorno As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZahlaviStorno As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZapatiStorno As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel71 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents richPolozkyStorno As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richPolozkyStorno As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel74 As Infragistics.Win.Misc.UltraLabel
     ''' <summary>
     ''' The Vyber run has the same shape as the Vklad run: ZarovnavatCastky, ZakladniInfo, Grafika,
@@ -135,8 +135,8 @@ Partial Public Class sctlSetFT4000
     ''' txtZakladniInfoVyber, txtGrafikaVyber) uses Vyber. Code that finds this group by suffix
     ''' needs both spellings. nmVydejDelkaUcelu further down also uses Vydej.
     ''' </summary>
-    Friend WithEvents richZahlaviVydej As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
-    Friend WithEvents richZapatiVydej As Core.Setting.ActiveXControls.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZahlaviVydej As Core.RichTextBoxSyntaxHighligtFT4000
+    Friend WithEvents richZapatiVydej As Core.RichTextBoxSyntaxHighligtFT4000
     Friend WithEvents UltraLabel78 As Infragistics.Win.Misc.UltraLabel
     ''' <summary>
     ''' The Uhrada run has DelkaPolozky, ZarovnavatCastky, Adresy, ZakladniInfo, Grafika, a header

@@ -42,12 +42,12 @@ Public Class sctlSetMenaKurz
         Call MdCore.df.CISELNIK_GetCiselnik(19, Me.cboMena, 1, SettingForMenaKurz.HlavniObchodniMena)
 
         ' -1 marks the optional choice and is saved, cast to Perioda, like the real periods.
-        CboTypKurzu.Items.Add(-1, _LS(1285)) '  Volitelný: 
-        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Den, _LS(1286)) ' Den
-        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Tyden, _LS(1287)) ' Týden
-        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Mesic, _LS(1288)) ' Měsíc
-        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Ctvrtleti, _LS(1289)) ' Čtvrtletí
-        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Rok, _LS(1290)) ' Rok
+        CboTypKurzu.Items.Add(-1, Translator.LocalizedString(1285)) '  Volitelný: 
+        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Den, Translator.LocalizedString(1286)) ' Den
+        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Tyden, Translator.LocalizedString(1287)) ' Týden
+        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Mesic, Translator.LocalizedString(1288)) ' Měsíc
+        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Ctvrtleti, Translator.LocalizedString(1289)) ' Čtvrtletí
+        CboTypKurzu.Items.Add(Periody.Enums.Perioda.Rok, Translator.LocalizedString(1290)) ' Rok
 
         ' Index 0 is the -1 optional entry, so a stored period that matches no item leaves the
         ' choice at optional.

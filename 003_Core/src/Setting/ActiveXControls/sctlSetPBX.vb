@@ -60,10 +60,10 @@ Public Class sctlSetPBX
             Case Core.hardware.PBX.PBXInterfaceType.NEXSPAN
                 Dim obj As New Core.Setting.Forms.set_NexSpan
                 obj.ShowDialog()
-            Case Core.hardware.PBX.PBXInterfaceType.OMEGA
+            Case Core.hardware.PBX.PBXInterfaceType.OmegaXapi
                 Dim obj As New Core.Setting.Forms.set_Omega
                 obj.ShowDialog()
-            Case Core.hardware.PBX.PBXInterfaceType.CX3
+            Case Core.hardware.PBX.PBXInterfaceType.ThreeCX
                 Dim obj As New Core.Setting.Forms.set_3CX
                 obj.ShowDialog()
         End Select

@@ -145,9 +145,9 @@ Public Class sctlSetPracovniSmeny
             ' into 0, and today's date only carries the time for formatting: PocatekH 6 and
             ' PocatekM 5 show as "06:05". An hour outside 0 to 23 or a minute outside 0 to 59
             ' throws.
-            Dim start As DateTime = New Date(Now.Year, Now.Month, Now.Day, CInt(Val(e.Row.Cells("PocatekH").Value)), CInt(Val(e.Row.Cells("PocatekM").Value)), 0)
+            Dim start As Global.System.DateTime = New Date(Now.Year, Now.Month, Now.Day, CInt(Val(e.Row.Cells("PocatekH").Value)), CInt(Val(e.Row.Cells("PocatekM").Value)), 0)
             e.Row.Cells("Pocatek").Value = Format(start, "HH:mm")
-            Dim konec As DateTime = New Date(Now.Year, Now.Month, Now.Day, CInt(Val(e.Row.Cells("KonecH").Value)), CInt(Val(e.Row.Cells("KonecM").Value)), 0)
+            Dim konec As Global.System.DateTime = New Date(Now.Year, Now.Month, Now.Day, CInt(Val(e.Row.Cells("KonecH").Value)), CInt(Val(e.Row.Cells("KonecM").Value)), 0)
             e.Row.Cells("Konec").Value = Format(konec, "HH:mm")
             ' Colours are stored as KnownColor integer values. Any exception in this block is
             ' swallowed, so the cells after the failing step keep their empty values for that row.

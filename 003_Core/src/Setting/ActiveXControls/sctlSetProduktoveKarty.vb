@@ -30,8 +30,8 @@ Public Class sctlSetProduktoveKarty
     ''' </summary>
     Public Sub LoadSetting()
         'Dane pre ComboPoly
-        Core.Ucto.DPH.UI.Seznam_DPHSazby(Me.Cbo_DPH_Produkt, SettingForSkladProdukty.KartaProduktuDPHSazba)
-        Core.Ucto.DPH.UI.Seznam_DPHSazby(Me.Cbo_DPH_Sluzba, SettingForSkladProdukty.KartaSluzbyDPHSazba)
+        Core.Ucto.DPH.UI.DefaultInstance.Seznam_DPHSazby(Me.Cbo_DPH_Produkt, SettingForSkladProdukty.KartaProduktuDPHSazba)
+        Core.Ucto.DPH.UI.DefaultInstance.Seznam_DPHSazby(Me.Cbo_DPH_Sluzba, SettingForSkladProdukty.KartaSluzbyDPHSazba)
 
         df.CISELNIK_GetCiselnik(20, Me.Cbo_MJ_Produkt, 1, SettingForSkladProdukty.KartaProduktuMerneJednotky, False, " ",
                             CoreOld.enums_CntrSortType.OrderBy_SortIndex,

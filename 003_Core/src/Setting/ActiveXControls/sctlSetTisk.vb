@@ -33,19 +33,19 @@ Public Class sctlSetTisk
         chkUkladatKopie.Checked = SettingForPrint.UkladatKopieTisku
 
         'výchozí tiskopisy
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaTuzemska, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.TuzemskaFaktura), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaTuzemska, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.TuzemskaFaktura), False)
         ' Foreign invoices, with and without VAT, are offered the same Faktura template list as
         ' domestic ones. Only the stored default differs, through its own VychoziTiskopisy key.
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaZahranicniBezDPH, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniFakturabezDPH), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaZahranicniSDPH, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniFakturaSDPH), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ParagonTuzemsko, cboParagon, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.Paragon), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaZahranicniBezDPH, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniFakturabezDPH), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaZahranicniSDPH, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniFakturaSDPH), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ParagonTuzemsko, cboParagon, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.Paragon), False)
         'dobropisy
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisTuzemsky, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.TuzemskyDobropis), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisZahranicniBezDPH, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniDobropisbezDPH), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisZahranicniSDPH, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniDobropisSDPH), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisTuzemsky, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.TuzemskyDobropis), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisZahranicniBezDPH, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniDobropisbezDPH), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisZahranicniSDPH, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniDobropisSDPH), False)
         'zalohove faktury
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ZalohovaFakturaTuzemsko, cboFakturaZalohovaTuzemska, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.TuzemskaZalohovaFaktura), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ZalohovaFakturaTuzemsko, cboFakturaZalohovaZahranicni, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniZalohovaFaktura), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ZalohovaFakturaTuzemsko, cboFakturaZalohovaTuzemska, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.TuzemskaZalohovaFaktura), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ZalohovaFakturaTuzemsko, cboFakturaZalohovaZahranicni, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniZalohovaFaktura), False)
 
         '============== tisk etiket
         'skladove štítky
@@ -58,10 +58,10 @@ Public Class sctlSetTisk
         chkShowSelectReportDialogStockLabelPrint.Checked = SettingForPrint.ShowReportSelectDialogForStockLabelPrint
 
         'nastavení účetního tisku
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaproUcto, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.FakturaProUcetnictvi), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ParagonTuzemsko, cboParahonproUcto, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ParagonProUcetnictvi), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisproUcto, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.DoprobisProUcetnictvi), False)
-        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ZalohovaFakturaTuzemsko, cboZalFakturaproUcto, Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZalohovaFakturaProUcetnictvi), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Faktura, cboFakturaproUcto, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.FakturaProUcetnictvi), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ParagonTuzemsko, cboParahonproUcto, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ParagonProUcetnictvi), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DobropisTuzemsko, cboDobropisproUcto, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.DoprobisProUcetnictvi), False)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.ZalohovaFakturaTuzemsko, cboZalFakturaproUcto, Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZalohovaFakturaProUcetnictvi), False)
 
         chkDocumentSendByEmail.Checked = SettingForPrint.AllowSendDocumentsViaEmail
         txtEmailFrom.Text = SettingForPrint.EmailFrom
@@ -94,15 +94,15 @@ Public Class sctlSetTisk
         SettingForPrint.UkladatKopieTisku = chkUkladatKopie.Checked
 
         'vychozi tiskopisy
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.TuzemskaFaktura) = cboFakturaTuzemska.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniFakturabezDPH) = cboFakturaZahranicniBezDPH.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniFakturaSDPH) = cboFakturaZahranicniSDPH.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.Paragon) = cboParagon.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.TuzemskyDobropis) = cboDobropisTuzemsky.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniDobropisbezDPH) = cboDobropisZahranicniBezDPH.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniDobropisSDPH) = cboDobropisZahranicniSDPH.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.TuzemskaZalohovaFaktura) = cboFakturaZalohovaTuzemska.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZahranicniZalohovaFaktura) = cboFakturaZalohovaZahranicni.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.TuzemskaFaktura) = cboFakturaTuzemska.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniFakturabezDPH) = cboFakturaZahranicniBezDPH.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniFakturaSDPH) = cboFakturaZahranicniSDPH.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.Paragon) = cboParagon.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.TuzemskyDobropis) = cboDobropisTuzemsky.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniDobropisbezDPH) = cboDobropisZahranicniBezDPH.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniDobropisSDPH) = cboDobropisZahranicniSDPH.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.TuzemskaZalohovaFaktura) = cboFakturaZalohovaTuzemska.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZahranicniZalohovaFaktura) = cboFakturaZalohovaZahranicni.Value
 
         '============ tisk etiket
         ' skladove stitky ==============================
@@ -123,10 +123,10 @@ Public Class sctlSetTisk
         SettingForPrint.ShowReportSelectDialogForStockLabelPrint = chkShowSelectReportDialogStockLabelPrint.Checked
 
         'ucetni tiskopisy
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.FakturaProUcetnictvi) = cboFakturaproUcto.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ParagonProUcetnictvi) = cboParahonproUcto.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.DoprobisProUcetnictvi) = cboDobropisproUcto.Value
-        Doklady.Setting.VychoziTiskopis(Enums.VychoziTiskopisy.ZalohovaFakturaProUcetnictvi) = cboZalFakturaproUcto.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.FakturaProUcetnictvi) = cboFakturaproUcto.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ParagonProUcetnictvi) = cboParahonproUcto.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.DoprobisProUcetnictvi) = cboDobropisproUcto.Value
+        Doklady.Setting.VychoziTiskopis(Doklady.Enums.VychoziTiskopisy.ZalohovaFakturaProUcetnictvi) = cboZalFakturaproUcto.Value
 
         ' EmailFrom is stored as typed, whether or not sending by e-mail is enabled.
         SettingForPrint.AllowSendDocumentsViaEmail = chkDocumentSendByEmail.Checked

@@ -30,7 +30,7 @@ Partial Public Class sctlSetUcto
     ''' </summary>
     Public Sub LoadSetting()
 
-        Core.NETCore.Strediska.UI.LoadList_Strediska(cboStredisko)
+        Core.NETCore.Strediska.UI.LoadList_Strediska(cboStredisko, -1)
         Nacist()
         SetTlacitka()
 

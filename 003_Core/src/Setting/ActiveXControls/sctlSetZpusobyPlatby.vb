@@ -198,7 +198,7 @@ Public Class sctlSetZpusobyPlatby
           Delete()
 
         Case "Export"
-          NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Enums.ExportVyber.Vse)
+          NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Core.Enums.ExportVyber.Vse)
 
 
       End Select

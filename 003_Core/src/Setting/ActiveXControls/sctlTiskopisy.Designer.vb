@@ -20,7 +20,7 @@ Partial Class sctlTiskopisy
     Friend WithEvents _Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents AxFindBar1 As Core.Setting.ActiveXControls.AXFindBar
+    Friend WithEvents AxFindBar1 As Core.AXFindBar
     Friend WithEvents _Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
 
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -55,7 +55,7 @@ Partial Class sctlTiskopisy
         Me._Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me._Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me._Synaptic_Tisk_Reporty_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
-        Me.AxFindBar1 = New Core.Setting.ActiveXControls.AXFindBar()
+        Me.AxFindBar1 = New Core.AXFindBar()
         CType(Me.Grd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -195,7 +195,7 @@ Partial Class sctlTiskopisy
         Me.AxFindBar1.Size = New System.Drawing.Size(520, 26)
         Me.AxFindBar1.SwitchDateButtonVisible = False
         Me.AxFindBar1.TabIndex = 242
-        Me.AxFindBar1.TOPValue = Core.Setting.ActiveXControls.AXFindBar.TopSelectEnum.Top_5000
+        Me.AxFindBar1.TOPValue = Core.AXFindBar.TopSelectEnum.Top_5000
         Me.AxFindBar1.UCTCtvrtleti = 1
         Me.AxFindBar1.UCTCtvrtletiChecked = False
         Me.AxFindBar1.UCTCtvrtletiCheckVisible = False

@@ -127,11 +127,11 @@ Public Class sctlTiskopisy
 
             ' These keys must match the column names and aliases in the query in Nacist, or the
             ' lookup fails.
-            .Bands(0).Columns("Knihovna").Header.Caption = Translator.Tranlate("<LS:1906#>")
-            .Bands(0).Columns("Skupina").Header.Caption = Translator.Tranlate("<LS:1907#>")
-            .Bands(0).Columns("Nazev").Header.Caption = Translator.Tranlate("<LS:1908#>")
-            .Bands(0).Columns("Default_Printer").Header.Caption = Translator.Tranlate("<LS:1909#>")
-            .Bands(0).Columns("Default_Copies").Header.Caption = Translator.Tranlate("<LS:1910#>")
+            .Bands(0).Columns("Knihovna").Header.Caption = Translator.LocalizedStringByKey("<LS:1906#>")
+            .Bands(0).Columns("Skupina").Header.Caption = Translator.LocalizedStringByKey("<LS:1907#>")
+            .Bands(0).Columns("Nazev").Header.Caption = Translator.LocalizedStringByKey("<LS:1908#>")
+            .Bands(0).Columns("Default_Printer").Header.Caption = Translator.LocalizedStringByKey("<LS:1909#>")
+            .Bands(0).Columns("Default_Copies").Header.Caption = Translator.LocalizedStringByKey("<LS:1910#>")
 
             .Bands(0).Columns("Skupina").Header.VisiblePosition = 1
             .Bands(0).Columns("Nazev").Header.VisiblePosition = 2
@@ -246,7 +246,7 @@ Public Class sctlTiskopisy
         End If
     End Sub
 
-    Private Sub AxFindBar1_Find(ByVal e As Core.Setting.ActiveXControls.AXFindBar.FindEventRaiseBy) Handles AxFindBar1.Find
+    Private Sub AxFindBar1_Find(ByVal e As Core.AXFindBar.FindEventRaiseBy) Handles AxFindBar1.Find
         Nacist()
     End Sub
 End Class

@@ -41,7 +41,7 @@ Partial Class sctlVSRedirect
         Me._sctlVSRedirect_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
         Me._sctlVSRedirect_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
         Me._sctlVSRedirect_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-        Me.AxFindBar1 = New Core.Setting.ActiveXControls.AXFindBar
+        Me.AxFindBar1 = New Core.AXFindBar
         CType(Me.Grd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -178,7 +178,7 @@ Partial Class sctlVSRedirect
         Me.AxFindBar1.Size = New System.Drawing.Size(622, 26)
         Me.AxFindBar1.SwitchDateButtonVisible = False
         Me.AxFindBar1.TabIndex = 243
-        Me.AxFindBar1.TOPValue = Core.Setting.ActiveXControls.AXFindBar.TopSelectEnum.Top_5000
+        Me.AxFindBar1.TOPValue = Core.AXFindBar.TopSelectEnum.Top_5000
         Me.AxFindBar1.UCTCtvrtleti = 1
         Me.AxFindBar1.UCTCtvrtletiChecked = False
         Me.AxFindBar1.UCTCtvrtletiCheckVisible = False
@@ -218,7 +218,7 @@ Partial Class sctlVSRedirect
     Friend WithEvents _sctlVSRedirect_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _sctlVSRedirect_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _sctlVSRedirect_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents AxFindBar1 As Core.Setting.ActiveXControls.AXFindBar
+    Friend WithEvents AxFindBar1 As Core.AXFindBar
 
 End Class
 End Namespace

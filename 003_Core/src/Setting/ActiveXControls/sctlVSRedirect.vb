@@ -265,7 +265,7 @@ Public Class sctlVSRedirect
     ''' <summary>
     ''' Every search runs the full load again with the new find bar settings.
     ''' </summary>
-    Private Sub AxFindBar1_Find(ByVal e As Core.Setting.ActiveXControls.AXFindBar.FindEventRaiseBy) Handles AxFindBar1.Find
+    Private Sub AxFindBar1_Find(ByVal e As Core.AXFindBar.FindEventRaiseBy) Handles AxFindBar1.Find
         Nacist()
 
     End Sub

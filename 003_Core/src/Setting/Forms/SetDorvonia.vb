@@ -147,7 +147,7 @@ Public Class SetDorvonia
 
     Private Sub btnVyberSoubor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVyberSoubor.Click
         Dim ofd As New OpenFileDialog
-        ofd.Filter = LS(SR.AllFilesFilter) + "(*.*)|*.*"
+        ofd.Filter = "Všechny soubory " + "(*.*)|*.*"
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtFileJmenoSouboruProImport.Text = ofd.FileName
         End If

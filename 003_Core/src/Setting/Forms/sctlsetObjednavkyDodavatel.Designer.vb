@@ -1,7 +1,7 @@
-Namespace Setting.Forms
+Namespace Setting.ActiveXControls
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class sctlsetObjednavkyDodavatel
-    Inherits System.Windows.Forms.Form
+    Inherits System.Windows.Forms.UserControl
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -44,7 +44,7 @@ Partial Class set_Dochazka
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel()
         Me.UltraTabControl2 = New Infragistics.Win.UltraWinTabControl.UltraTabControl()
         Me.UltraTabSharedControlsPage2 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.gbJmeno = New Infragistics.Win.Misc.UltraGroupBox()
         Me.TxtRodneCislo = New Infragistics.Win.UltraWinEditors.UltraTextEditor()
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel()

@@ -358,7 +358,7 @@ Public Class set_Dochazka
 
 
         'popis sloupcu
-        e.Layout.Bands(0).Columns("Nazev").Header.Caption = rm.GetString("txtName")
+        e.Layout.Bands(0).Columns("Nazev").Header.Caption = "Název"
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
@@ -388,7 +388,7 @@ Public Class set_Dochazka
 
 
         'popis sloupcu
-        e.Layout.Bands(0).Columns("Nazev").Header.Caption = rm.GetString("txtName")
+        e.Layout.Bands(0).Columns("Nazev").Header.Caption = "Název"
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
@@ -421,7 +421,7 @@ Public Class set_Dochazka
 
 
         'popis sloupcu
-        e.Layout.Bands(0).Columns("Nazev").Header.Caption = rm.GetString("txtName")
+        e.Layout.Bands(0).Columns("Nazev").Header.Caption = "Název"
     End Sub
 
     Private Sub btnAddAkce_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAkce.Click
@@ -451,7 +451,7 @@ Public Class set_Dochazka
 
 
         'popis sloupcu
-        e.Layout.Bands(0).Columns("Nazev").Header.Caption = rm.GetString("txtName")
+        e.Layout.Bands(0).Columns("Nazev").Header.Caption = "Název"
     End Sub
 
     ''' <summary>

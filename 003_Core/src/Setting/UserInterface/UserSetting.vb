@@ -5,7 +5,7 @@ Namespace Setting.UserInterface
 ''' current user's.
 ''' </summary>
 Public Class UserSetting
-    Public Shared Property InterfaceDockPanels() As IO.MemoryStream
+    Public Shared Property InterfaceDockPanels() As Global.System.IO.MemoryStream
         Get
             Dim ado As New ADODB.Recordset
 
@@ -18,7 +18,7 @@ Public Class UserSetting
 
                 ' The stream wraps the stored bytes with its position at 0, so a caller can load
                 ' from it without rewinding.
-                Dim mem As New IO.MemoryStream(b)
+                Dim mem As New Global.System.IO.MemoryStream(b)
 
                 InterfaceDockPanels = mem
             Else
@@ -30,7 +30,7 @@ Public Class UserSetting
 
 
         End Get
-        Set(ByVal mem As IO.MemoryStream)
+        Set(ByVal mem As Global.System.IO.MemoryStream)
             Try
 
                 Dim ado As New ADODB.Recordset

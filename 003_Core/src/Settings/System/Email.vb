@@ -7,7 +7,7 @@ Public Class Email
     ''' Each member read below runs its own query, so building this value costs six database round
     ''' trips.
     ''' </summary>
-    Public Shared ReadOnly Property SMTPSetting() As Core.SMTPSetting
+    Public Shared ReadOnly Property SMTPSetting() As Core.Settings.SMTPSetting
         Get
             With SMTPSetting
                 .SMTPServer = SMTPServer

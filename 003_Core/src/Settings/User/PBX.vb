@@ -40,7 +40,7 @@ Namespace Settings.User
                 Database.Close(vCommand)
                 ' Raised only after the write, so screens that refresh on this event read the new
                 ' value.
-                UI.AddEvent(Enums.Events.NETPHONE_LineChangeUser)
+                UI.AddEvent(EventsWatcher.Enums.Events.NETPHONE_LineChangeUser)
             End Set
         End Property
 
@@ -87,7 +87,7 @@ Namespace Settings.User
                 vCommand.Parameters.AddWithValue("@Value", vSetValueUser)
                 vCommand.ExecuteNonQuery()
                 Database.Close(vCommand)
-                UI.AddEvent(Enums.Events.NETPHONE_ExtensionVisibilityListChange)
+                UI.AddEvent(EventsWatcher.Enums.Events.NETPHONE_ExtensionVisibilityListChange)
             End Set
         End Property
 
@@ -129,7 +129,7 @@ Namespace Settings.User
                 vCommand.Parameters.AddWithValue("@Value", vSetValueUser)
                 vCommand.ExecuteNonQuery()
                 Database.Close(vCommand)
-                UI.AddEvent(Enums.Events.NETPHONE_ExtensionVisibilityListChange)
+                UI.AddEvent(EventsWatcher.Enums.Events.NETPHONE_ExtensionVisibilityListChange)
             End Set
         End Property
 

@@ -12,7 +12,7 @@ Public Class UserInterface
         Dim cm As New SqlClient.SqlCommand
         ' Stays Nothing unless a saved layout exists, which is why the Finally block checks it
         ' before closing.
-        Dim DataStream As IO.MemoryStream
+        Dim DataStream As Global.System.IO.MemoryStream
         cm.Connection = NETCore.Database.Connection
         Try
             Dim B() As Byte
@@ -44,14 +44,14 @@ Public Class UserInterface
             NETCore.Database.Close(cm)
 
             If B.Length > 0 Then
-                DataStream = New IO.MemoryStream(B)
+                DataStream = New Global.System.IO.MemoryStream(B)
                 e.LoadFromXML(DataStream)
             End If
 
         Catch ex As Exception
             ' Errors are only shown to the user. The caller is not told, and the dock manager
             ' keeps its current layout.
-            MsgBox("Chyba v: " & System.Reflection.MethodBase.GetCurrentMethod.ToString & vbNewLine & ex.Message.ToString)
+            MsgBox("Chyba v: " & Global.System.Reflection.MethodBase.GetCurrentMethod.ToString & vbNewLine & ex.Message.ToString)
         Finally
             NETCore.Database.Close(cm)
             If Not DataStream Is Nothing Then
@@ -67,7 +67,7 @@ Public Class UserInterface
     ''' </summary>
     Public Shared Sub Save_MainFormDockmanager(ByRef e As Infragistics.Win.UltraWinDock.UltraDockManager)
         Dim cm As New SqlClient.SqlCommand
-        Dim DataStream As New IO.MemoryStream
+        Dim DataStream As New Global.System.IO.MemoryStream
         cm.Connection = NETCore.Database.Connection
         Try
             Dim ID As Integer = -1
@@ -100,7 +100,7 @@ Public Class UserInterface
         Catch ex As Exception
             ' A failure is only shown in a message box, and the previously saved layout stays in
             ' the table.
-            MsgBox("Chyba v: " & System.Reflection.MethodBase.GetCurrentMethod.ToString & vbNewLine & ex.Message.ToString)
+            MsgBox("Chyba v: " & Global.System.Reflection.MethodBase.GetCurrentMethod.ToString & vbNewLine & ex.Message.ToString)
         Finally
             NETCore.Database.Close(cm)
             If Not DataStream Is Nothing Then

@@ -18,7 +18,7 @@ Partial Class FrmNemaPristup
     Friend WithEvents LblNazev As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents LblKod As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents FrmNemaPristup_Fill_Panel As System.Windows.Forms.Panel
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents LblLevel As Infragistics.Win.Misc.UltraLabel
@@ -46,7 +46,7 @@ Partial Class FrmNemaPristup
         Me.Label8 = New Infragistics.Win.Misc.UltraLabel()
         Me.BtnClose = New Infragistics.Win.Misc.UltraButton()
         Me.FrmNemaPristup_Fill_Panel = New System.Windows.Forms.Panel()
-        Me.AxCaption1 = New Core.AXCaption()
+        Me.AxCaption1 = New Core.DBConnector.AXCaption()
         Me.Panel6 = New System.Windows.Forms.Panel()
         Me.UltraLabel7 = New Infragistics.Win.Misc.UltraLabel()
         Me.FrmNemaPristup_Fill_Panel.SuspendLayout()

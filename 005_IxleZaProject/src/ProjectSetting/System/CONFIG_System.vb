@@ -25,7 +25,7 @@ Namespace ProjectSetting.System
                     VerifyIsStringURL = False
                 End If
             Catch
-                VerifyIsStringURL = False
+                VerifyIsStringURL = Uri.IsWellFormedUriString(Trim(sPath), UriKind.Absolute)
             End Try
         End Function
 

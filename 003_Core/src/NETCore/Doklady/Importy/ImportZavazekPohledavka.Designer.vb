@@ -110,7 +110,7 @@ Partial Class ImportZavazekPohledavka
         Me.pnButtons = New System.Windows.Forms.Panel
         Me.btnStop = New Infragistics.Win.Misc.UltraButton
         Me.btnCancel = New Infragistics.Win.Misc.UltraButton
-        Me.AxCaption1 = New Core.AXCaption
+        Me.AxCaption1 = New Core.DBConnector.AXCaption
         Me.Panel1.SuspendLayout()
         CType(Me.gbImportedData, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gbImportedData.SuspendLayout()
@@ -1001,7 +1001,7 @@ Partial Class ImportZavazekPohledavka
     Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents btnStop As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents AxCaption1 As Core.AXCaption
+    Friend WithEvents AxCaption1 As Core.DBConnector.AXCaption
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraComboEditor1 As Infragistics.Win.UltraWinEditors.UltraComboEditor

@@ -40,7 +40,7 @@ Public Class Smlouva
 
     Public Shared Shadows Function Delete(ByVal ID As Integer) As Boolean
         ' The user confirms first. Answering No returns False and nothing is deleted.
-        If MsgBox(Translator.GetLanguage.GetString("<LS:2487#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If MsgBox(Translator.LocalizedStringByKey("<LS:2487#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' The contract row goes first, then its items, amendments and the documents linked
             ' through ID_Smlouva. An exception from any step reaches the caller.
             Dim cmd As New SqlClient.SqlCommand("DELETE SMLOUVY WHERE ID=" & ID, Database.Connection)

@@ -78,21 +78,21 @@ Namespace NETCore.Doklady.Prijate
         ''' confirmation. Every early exit returns False.
         ''' </summary>
         Public Shared Function Delete(ID As Integer, ShowQuestion As Boolean) As Boolean
-            If OpravneniUzivatele.OverovatOpravneni = True AndAlso Uzivatele.Opravneni_Pouzivat(Uzivatele.pouzprDoklady) = False Then
+            If Not Core.Uzivatele.Opravneni.OveritOpravneni(88) Then
                 Return False
             End If
 
             ' Deletion is blocked only when the note's approval level is above the user's; an
             ' equal level is allowed.
-            If Doklad.IDApproving(ID) > Uzivatele.CurrentUser.IDApproving Then
-                MsgBox(TranslateLS("<LS:2458#>"), MsgBoxStyle.Information)
+            If Doklad.IDApproving(ID) > CurrentConnection.mdCurrent.User.IDApproving Then
+                MsgBox(Translator.LocalizedStringByKey("<LS:2458#>"), MsgBoxStyle.Information)
                 Exit Function
             End If
 
             If IsDeletable(ID) = False Then Exit Function
 
             If ShowQuestion = True Then
-                If MsgBox(TranslateLS("<LS:2464#>"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Function
+                If MsgBox(Translator.LocalizedStringByKey("<LS:2464#>"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Function
             End If
 
             Dim CMD As SqlClient.SqlCommand
@@ -126,7 +126,7 @@ Namespace NETCore.Doklady.Prijate
 
             Catch ex As Exception
                 T.Rollback()
-                MsgBox(TranslateLS("<LS:2465#>") & vbNewLine & vbNewLine & TranslateLS("<LS:2461#>") & ex.Message, MsgBoxStyle.Exclamation)
+                MsgBox(Translator.LocalizedStringByKey("<LS:2465#>") & vbNewLine & vbNewLine & Translator.LocalizedStringByKey("<LS:2461#>") & ex.Message, MsgBoxStyle.Exclamation)
                 Delete = False
             Finally
                 Database.Close(CMD)
@@ -146,8 +146,8 @@ Namespace NETCore.Doklady.Prijate
                 Return False
             Else
                 ' The locked-period check runs only when nothing is stocked.
-                If Doklady.Doklad.IsInLockedPeriod(ID) Then
-                    MsgBox(TranslateLS("<LS:2462#>"), MsgBoxStyle.Information)
+                If Doklad.IsInLockedPeriod(ID) Then
+                    MsgBox(Translator.LocalizedStringByKey("<LS:2462#>"), MsgBoxStyle.Information)
                     Return False
                 End If
             End If

@@ -21,13 +21,13 @@ Public Class Doklad
 
     Public Function Add() As Integer Implements IxlezaInterface_Doklady.Add
         ' Without create permission (86), returns -1 without calling the interface class.
-        If Not Uzivatele.Opravneni.OveritOpravneni(86) Then Return -1
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(86) Then Return -1
         Return iInterfaceClass.Add()
 
     End Function
 
     Public Function Add(ByVal Typ As Core.Doklady.Enums.TypyPrijatychFaktur) As Integer Implements IxlezaInterface_Doklady.Add
-        If Not Uzivatele.Opravneni.OveritOpravneni(86) Then Return -1
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(86) Then Return -1
         Return iInterfaceClass.Add(Typ)
 
     End Function
@@ -39,7 +39,7 @@ Public Class Doklad
     End Function
 
     Public Shared Function Delete(ByVal ID As Integer, ByVal ShowQuestion As Boolean) As Boolean
-        If Not Uzivatele.Opravneni.OveritOpravneni(88) Then Return False
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(88) Then Return False
         ' Checks run in this order: delete permission (88), approval level, locked accounting
         ' period, then the optional question. A document whose ID_Provereni is higher than the
         ' user's IDApproving cannot be deleted by that user.
@@ -89,12 +89,12 @@ Public Class Doklad
 
     Public Sub Open(ByVal ID As Integer) Implements IxlezaInterface_Doklady.Open
         ' Without open permission (87), nothing happens.
-        If Not Uzivatele.Opravneni.OveritOpravneni(87) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(87) Then Exit Sub
         iInterfaceClass.Open(ID)
     End Sub
 
     Public Sub Open(ByVal ID As Integer, ByVal OpenType As OpenType) Implements IxlezaInterface_Doklady.Open
-        If Not Uzivatele.Opravneni.OveritOpravneni(87) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(87) Then Exit Sub
         iInterfaceClass.Open(ID, OpenType)
     End Sub
 
@@ -582,7 +582,7 @@ Public Class Doklad
     ''' because that path has no Return.
     ''' </summary>
     Public Shared Function Copy(ByVal SourceIDDoklad As Integer, ByVal Faktura As Boolean, ByVal DruhDokladu As Core.Doklady.Enums.Druhy, ByVal OpenAfterCreate As Boolean, ByVal PrijmoutNaSklad As Boolean, ByVal Zobrazeni As Core.NETCore.Doklady.Prijate.Enums.TypZobrazeniPolozek) As Integer
-        If Not Uzivatele.Opravneni.OveritOpravneni(346) Then Return -1
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(346) Then Return -1
 
         ' The source must be at LEVEL5 lock state (stocked) before it can be copied.
         If LevelLock.LockState(SourceIDDoklad, LevelLock.LevelLockLevels.LEVEL5) = False Then

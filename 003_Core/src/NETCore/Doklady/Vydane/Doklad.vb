@@ -46,7 +46,7 @@ Namespace NETCore.Doklady.Vydane
         ''' </summary>
         Public Function Add() As Integer Implements IxlezaInterface_Doklady.Add
 
-            If Not Uzivatele.Opravneni.OveritOpravneni(346) Then Return Nothing
+            If Not Core.Uzivatele.Opravneni.OveritOpravneni(346) Then Return Nothing
 
             Add = IxlezaInterfaceClass_Doklady.iInterfaceClass.Add
 
@@ -54,7 +54,7 @@ Namespace NETCore.Doklady.Vydane
 
         Public Function Add(ByVal IDPartner As Integer) As Integer Implements IxlezaInterface_Doklady.Add
 
-            If Not Uzivatele.Opravneni.OveritOpravneni(346) Then Return Nothing
+            If Not Core.Uzivatele.Opravneni.OveritOpravneni(346) Then Return Nothing
 
             Add = IxlezaInterfaceClass_Doklady.iInterfaceClass.Add(IDPartner)
 
@@ -66,7 +66,7 @@ Namespace NETCore.Doklady.Vydane
         ''' </summary>
         Public Function Open(ByVal ID As Integer) As Boolean Implements IxlezaInterface_Doklady.Open
 
-            If Not Uzivatele.Opravneni.OveritOpravneni(347) Then Return Nothing
+            If Not Core.Uzivatele.Opravneni.OveritOpravneni(347) Then Return Nothing
 
             If Me.IDApproving(ID) > CurrentConnection.mdCurrent.User.IDApproving Then
                 MsgBox(Translator.LocalizedStringByKey("<LS:2458#>"), MsgBoxStyle.Information)
@@ -85,7 +85,7 @@ Namespace NETCore.Doklady.Vydane
         ''' </summary>
         Public Function Storno(ByVal ID As Integer) As Boolean Implements IxlezaInterface_Doklady.Storno
 
-            If Not Uzivatele.Opravneni.OveritOpravneni(364) Then Return Nothing
+            If Not Core.Uzivatele.Opravneni.OveritOpravneni(364) Then Return Nothing
 
             If Me.IDApproving(ID) > CurrentConnection.mdCurrent.User.IDApproving Then
                 MsgBox(Translator.LocalizedStringByKey("<LS:2458#>"), MsgBoxStyle.Information)
@@ -1408,7 +1408,7 @@ Namespace NETCore.Doklady.Vydane
                 "           " & "ID_Kontakt=" & IDPartner & ", " & _
                 "           " & "ID_Objednatel=" & IDPartner & ", " & _
                 "           " & "ID_Prijemce=" & IDPrijemce & ", " & _
-                "           " & "ID_TypDokladu=" & CStr(Core.Doklady.Enums.Doklady.dokladFaktura_vydana) & ", " & _
+                "           " & "ID_TypDokladu=" & CStr(Core.Doklady.Enums.Typy.Vydany) & ", " & _
                 "           " & "ID_DruhDokladu=" & CStr(DruhDokladu) & ", " & _
                 "           " & "ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", " & _
                 "           " & "ID_Doprava=" & Dopravy.Doprava.DopravakDopravniSluzbe(IDDoprava, CType(IDFormaUhrady, Core.Enums.FormyUhrady)) & ", " & _
@@ -1479,7 +1479,7 @@ Namespace NETCore.Doklady.Vydane
 
         Public Shared Function CreatePenaltyInvoice(ByVal IDSourceInvoice As Integer, ByVal ShowPercentDialog As Boolean) As Integer
 
-            If Not Uzivatele.Opravneni.OveritOpravneni(346) Then Return -1
+            If Not Core.Uzivatele.Opravneni.OveritOpravneni(346) Then Return -1
 
             ' A penalty invoice is only allowed once the source invoice is fully paid. The overdue
             ' days are then measured from the recorded payments.
@@ -1569,9 +1569,9 @@ Namespace NETCore.Doklady.Vydane
             ' Cancellation copies need permission 364, the same one Storno checks. Ordinary copies
             ' need permission 346, the same one Add checks.
             If StornoDoklad Then
-                If Not Uzivatele.Opravneni.OveritOpravneni(364) Then Return -1
+                If Not Core.Uzivatele.Opravneni.OveritOpravneni(364) Then Return -1
             Else
-                If Not Uzivatele.Opravneni.OveritOpravneni(346) Then Return -1
+                If Not Core.Uzivatele.Opravneni.OveritOpravneni(346) Then Return -1
             End If
 
             'Pokud je zdrojovy doklad storno, nelze z nej kopirovat
@@ -1748,7 +1748,7 @@ Namespace NETCore.Doklady.Vydane
                     Return Nothing
                 End If
 
-                If Not Uzivatele.Opravneni.OveritOpravneni(348) Then Return Nothing
+                If Not Core.Uzivatele.Opravneni.OveritOpravneni(348) Then Return Nothing
 
                 If IDApproving(ID) > CurrentConnection.mdCurrent.User.IDApproving Then
                     MsgBox(Translator.LocalizedStringByKey("<LS:2480#>"), MsgBoxStyle.Information)

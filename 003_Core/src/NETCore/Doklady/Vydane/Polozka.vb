@@ -145,7 +145,7 @@ Public Class Polozka
                                     & "           ID_DodaciList=" & -1 & ", " _
                                     & "           ID_Produkt=" & IDProdukt & ", " _
                                     & "           ID_SkladKarta=" & IDSkladKarta & ", " _
-                                    & "           ID_DruhPohybu=" & enums_DruhPohybuZbozi.dp_ZakaznickyVydej & ", " _
+                                    & "           ID_DruhPohybu=" & CoreOld.enums_DruhPohybuZbozi.dp_ZakaznickyVydej & ", " _
                                     & "           ID_MJednotka=" & IDMJednotka & ", " _
                                     & "           ID_Vyrobek=" & IDVyrobek & ", " _
                                     & "           ID_PolozkaZdroj = " & IDParentItem & " , " _
@@ -166,9 +166,9 @@ Public Class Polozka
             SQL &= "Cena_Celkem_Cizi = " & cSQLnum(CenaMJ_Pult * Mnozstvi / Kurz) & ", "
             ' IIf evaluates both arms, so the VAT calculation and DPH.Sazba are evaluated even
             ' when BezDPH is set. DPH must therefore resolve for every product passed in.
-            SQL &= "Cena_MJ_DPH = " & cSQLnum(IIf(Not BezDPH, NUMERIC_DPH_Vypocet(CenaMJ, DPH.Sazba, enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda).DPHCastka, 0)) & ", "
-            SQL &= "Cena_Celkem_DPH = " & cSQLnum(IIf(Not BezDPH, NUMERIC_DPH_Vypocet(CenaMJ, DPH.Sazba, enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda).DPHCastka, 0) * Mnozstvi) & ", "
-            SQL &= "Cena_Celkem_DPH_Cizi=" & cSQLnum(IIf(Not BezDPH, NUMERIC_DPH_Vypocet(CenaMJ, DPH.Sazba, enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda).DPHCastka, 0) * Mnozstvi / Kurz) & ", "
+            SQL &= "Cena_MJ_DPH = " & cSQLnum(IIf(Not BezDPH, CoreOld.NUMERIC_DPH_Vypocet(CenaMJ, DPH.Sazba, CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda).DPHCastka, 0)) & ", "
+            SQL &= "Cena_Celkem_DPH = " & cSQLnum(IIf(Not BezDPH, CoreOld.NUMERIC_DPH_Vypocet(CenaMJ, DPH.Sazba, CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda).DPHCastka, 0) * Mnozstvi) & ", "
+            SQL &= "Cena_Celkem_DPH_Cizi=" & cSQLnum(IIf(Not BezDPH, CoreOld.NUMERIC_DPH_Vypocet(CenaMJ, DPH.Sazba, CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda).DPHCastka, 0) * Mnozstvi / Kurz) & ", "
             SQL &= "Cena_MJ_PoSleve = " & cSQLnum(CenaMJ) & ", "
             SQL &= "Cena_MJ_PoSleve_Cizi=" & cSQLnum(CenaMJ / Kurz) & ", "
             SQL &= "Cena_Celkem_PoSleve = " & cSQLnum(CenaMJ * Mnozstvi) & ", "
@@ -252,7 +252,7 @@ Public Class Polozka
             End If
 
             ' VAT is computed from the discounted price.
-            Dim tmpDPH As structure_DPH = NUMERIC_DPH_Vypocet(CenaPoSleve.CenaProdejni, DPH.Sazba, enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
+            Dim tmpDPH As CoreOld.structure_DPH = CoreOld.NUMERIC_DPH_Vypocet(CenaPoSleve.CenaProdejni, DPH.Sazba, CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
 
             Dim IDMJednotka As Integer = Produkty.Sluzba.MernaJednotka_Zakladni(IDSluzba)
 
@@ -264,7 +264,7 @@ Public Class Polozka
             SQL &= "SET "
             SQL &= "ID_Produkt = " & IDSluzba & ", "
             SQL &= "ID_Doklad = " & IDDoklad & ", "
-            SQL &= "ID_DruhPohybu = " & enums_DruhPohybuZbozi.dp_ZakaznickyVydej & ", "
+            SQL &= "ID_DruhPohybu = " & CoreOld.enums_DruhPohybuZbozi.dp_ZakaznickyVydej & ", "
             SQL &= "ID_MJednotka = " & IDMJednotka & ", "
             SQL &= "ID_DPH = " & DPH.IDSazba & ", "
             SQL &= "ID_PolozkaZdroj = " & IDParentItem & " , "
@@ -292,7 +292,7 @@ Public Class Polozka
             SQL &= "DPHSazba = " & cSQLnum(DPH.Sazba) & ", "
             SQL &= "Cena_MJ_Nakupni = 0.0, "
             SQL &= "Je_Zaokrouhleni = 0, "
-            SQL &= "ID_Typ = " & enums_TypyPohybuZbozi.poh_Vydej & ", "
+            SQL &= "ID_Typ = " & CoreOld.enums_TypyPohybuZbozi.poh_Vydej & ", "
             SQL &= "ID_Pripad = -1 "
 
             SQL &= "WHERE      ID=" & IDItem
@@ -359,7 +359,7 @@ Public Class Polozka
                 IDDPH = Ucto.DPH.UI.GetDPHIDByValue(0)
                 DPH = 0
             End If
-            Dim tmpDPH As structure_DPH = NUMERIC_DPH_Vypocet(CenaMJ, DPH, enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
+            Dim tmpDPH As CoreOld.structure_DPH = CoreOld.NUMERIC_DPH_Vypocet(CenaMJ, DPH, CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
             Dim SQL As String = ""
             SQL &= "UPDATE  DOKLADY_Polozky "
             SQL &= "SET "
@@ -367,7 +367,7 @@ Public Class Polozka
             ' sold price are both CenaMJ.
             SQL &= "ID_Produkt = " & -1 & ", "
             SQL &= "ID_Doklad = " & IDDoklad & ", "
-            SQL &= "ID_DruhPohybu = " & enums_DruhPohybuZbozi.dp_ZakaznickyVydej & ", "
+            SQL &= "ID_DruhPohybu = " & CoreOld.enums_DruhPohybuZbozi.dp_ZakaznickyVydej & ", "
             SQL &= "ID_MJednotka = " & -1 & ", "
             SQL &= "ID_ASTKarta = " & IDParentItemIDProdukt & " , "
             SQL &= "ID_PolozkaZdroj = " & IDParentItem & " , "
@@ -395,7 +395,7 @@ Public Class Polozka
             SQL &= "DPHSazba = " & cSQLnum(DPH) & ", "
             SQL &= "Cena_MJ_Nakupni = 0.0, "
             SQL &= "Je_Zaokrouhleni = 0, "
-            SQL &= "ID_Typ = " & enums_TypyPohybuZbozi.poh_NakladovaObjednavka & ", "
+            SQL &= "ID_Typ = " & CoreOld.enums_TypyPohybuZbozi.poh_NakladovaObjednavka & ", "
             SQL &= "ID_Pripad = -1 "
             SQL &= "WHERE      ID=" & IDItem
             oCmd.CommandText = SQL

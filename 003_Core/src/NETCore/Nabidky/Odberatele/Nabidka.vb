@@ -162,7 +162,7 @@ Namespace NETCore.Nabidky.Odberatele
         ''' </summary>
         ''' <returns>Vrací ID polozky</returns>
         Public Shared Function CreateItem( _
-        ByVal ID_Typ As Doklady.Enums.TypPolozky, _
+        ByVal ID_Typ As Core.Doklady.Enums.TypPolozky, _
         ByVal ID_Nabidka As Integer, _
         ByVal ID_Produkt As Integer, _
         ByVal Popis As String, _

@@ -69,7 +69,7 @@ Public Class Objednavka
             Dim ID As Integer = NewID("OBJEDNAVKY")
             ' The UPDATE only fills in a row that already carries this ID. If no such row exists,
             ' nothing is written but the ID is still returned.
-            Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand("UPDATE OBJEDNAVKY SET Datum=getdate() , ID_Kontakt=" & IDDodavatel & ", ID_Typ=" & 2 & ", ID_Stredisko=" & IDStredisko & ", ID_Sklad=" & IDSklad & ", Cislo_Objednavky='" & CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_Objednavka_Dodavatele) & "', ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", ID_Mena=" & Setting.SettingForMenaKurz.HlavniObchodniMena & ", ID_MenaCizi=" & IDMena & ", Skupina_Objednavek='" & Database.CorrectSQLString(SkupinaObjednavek, 10) & "' , Termin=" & cSQLDat(Now.AddDays(Partneri.Dodavatel.Dodavatel.DeliveryTermDays(IDDodavatel)).AddHours(Partneri.Dodavatel.Dodavatel.DeliveryTermDays(IDDodavatel))) & ", Kurz=" & Database.cSQLnum(Kurz) & " WHERE ID=" & ID, Database.Connection)
+            Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand("UPDATE OBJEDNAVKY SET Datum=getdate() , ID_Kontakt=" & IDDodavatel & ", ID_Typ=" & 2 & ", ID_Stredisko=" & IDStredisko & ", ID_Sklad=" & IDSklad & ", Cislo_Objednavky='" & CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_Objednavka_Dodavatele) & "', ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", ID_Mena=" & Setting.SettingForMenaKurz.HlavniObchodniMena & ", ID_MenaCizi=" & IDMena & ", Skupina_Objednavek='" & Database.CorrectSQLString(SkupinaObjednavek, 10) & "' , Termin=" & cSQLDat(Now.AddDays(Partneri.Dodavatel.Dodavatel.DeliveryTermDays(IDDodavatel)).AddHours(Partneri.Dodavatel.Dodavatel.DeliveryTermDays(IDDodavatel))) & ", Kurz=" & Database.cSQLnum(Kurz) & " WHERE ID=" & ID, Database.Connection)
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
             Return ID
@@ -206,7 +206,7 @@ Public Class Objednavka
             If pocet > 0 Then
                 ' An order with at least one line gets its final number and the function returns
                 ' True.
-                cmd = New SqlClient.SqlCommand("UPDATE OBJEDNAVKY SET Cislo_Objednavky='" & CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_Objednavka_Dodavatele) & "' WHERE ID=" & ID, Database.Connection)
+                cmd = New SqlClient.SqlCommand("UPDATE OBJEDNAVKY SET Cislo_Objednavky='" & CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_Objednavka_Dodavatele) & "' WHERE ID=" & ID, Database.Connection)
                 FinishOrder = True
             Else
                 ' An order with no lines is deleted and the function returns False.

@@ -112,7 +112,7 @@ Public Class Exporter
                 File.Close()
                 MsgBox(Translator.LocalizedStringByKey("<LS:2598#>"), MsgBoxStyle.Information)
             Catch
-                UI.RaiseErr(Translator.LocalizedStringByKey("<LS:2599#>") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
+                UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:2599#>") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
             End Try
 
         End If
@@ -201,7 +201,7 @@ Public Class Exporter
                 File.Close()
                 MsgBox(Translator.LocalizedStringByKey("<LS:2598#>"), MsgBoxStyle.Information)
             Catch
-                UI.RaiseErr(Translator.LocalizedStringByKey("<LS:2600#>") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
+                UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:2600#>") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
             End Try
 
         End If
@@ -288,7 +288,7 @@ Public Class Exporter
                 File.Close()
                 MsgBox(Translator.LocalizedStringByKey("<LS:2598#>"), MsgBoxStyle.Information)
             Catch
-                UI.RaiseErr(Translator.LocalizedStringByKey("Nastala chyba při exportu dat do formátu HART!") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
+                UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("Nastala chyba při exportu dat do formátu HART!") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
             End Try
 
         End If
@@ -364,7 +364,7 @@ Public Class Exporter
                 File.Close()
                 MsgBox(Translator.LocalizedStringByKey("<LS:2598#>"), MsgBoxStyle.Information)
             Catch
-                UI.RaiseErr(Translator.LocalizedStringByKey("Nastala chyba při exportu dat do formátu Ixleza WEB2!") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
+                UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("Nastala chyba při exportu dat do formátu Ixleza WEB2!") & " " & Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
             End Try
 
         End If

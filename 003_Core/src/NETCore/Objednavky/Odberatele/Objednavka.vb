@@ -5,7 +5,7 @@ Namespace NETCore.Objednavky.Odberatele
 ''' and write OBJEDNAVKY and OBJEDNAVKY_Polozky directly.
 ''' </summary>
 Public Class Objednavka
-    Implements Objednavky.IxlezaInterface_Objednavky
+    Implements IxlezaInterface_Objednavky
 #Region "General"
 #Region "Instace přístup k modulu Objednávek"
     ''' <summary>
@@ -42,7 +42,7 @@ Public Class Objednavka
     ''' </summary>
     ''' <param name="IDPartner">naskenujete dodavatele, pokud je objednávka zadávána jako odběratelská</param>
     ''' <returns></returns>
-    Public Function Add(ByVal IDPartner As Integer) As Integer Implements Objednavky.IxlezaInterface_Objednavky.Add
+    Public Function Add(ByVal IDPartner As Integer) As Integer Implements IxlezaInterface_Objednavky.Add
         If Core.Uzivatele.Opravneni.OveritOpravneni(388) = False Then Return -1
         Return IxlezaInterfaceClass_ObjednavkaOdberatele.iInterfaceClass_ObjednavkaOdberatele.Add(IDPartner)
     End Function
@@ -51,7 +51,7 @@ Public Class Objednavka
     ''' </summary>
     ''' <param name="ID"></param>
     ''' <returns></returns>
-    Public Function Delete(ByVal ID As Integer) As Boolean Implements IxlezaInterface_Objednavky.Delete
+    Public Function Delete(ByVal ID As Integer) As Boolean
         ' Delete checks its own permission and returns False both when it is denied and when a
         ' statement fails, so callers cannot tell the two apart.
         If Core.Uzivatele.Opravneni.OveritOpravneni(390) = False Then Return False
@@ -169,7 +169,7 @@ Public Class Objednavka
                                 "       OBJEDNAVKY SET " & _
                                 "             ID_Typ=" & 1 & "," & _
                                 "           Datum=GetDate() ," & _
-                                "            Cislo_Objednavky='" & CislenaRada_Konecna(enums_DokladyDruhy.doklad_Objednavka_Odberatele) & "'," & _
+                                "            Cislo_Objednavky='" & CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_Objednavka_Odberatele) & "'," & _
                                 "            ID_Kontakt=" & IDKontakt & "," & _
                                 "            ID_Objednatel=" & IDKontakt & "," & _
                                 "            ID_Prijemce=" & IDPrijemce & "," & _
@@ -222,7 +222,7 @@ Public Class Objednavka
                                 "       OBJEDNAVKY SET " & _
                                 "             ID_Typ=" & 1 & "," & _
                                 "           Datum=GetDate() ," & _
-                                "            Cislo_Objednavky='" & CislenaRada_Konecna(enums_DokladyDruhy.doklad_Objednavka_Odberatele) & "'," & _
+                                "            Cislo_Objednavky='" & CoreOld.CislenaRada_Konecna(CoreOld.enums_DokladyDruhy.doklad_Objednavka_Odberatele) & "'," & _
                                 "            ID_Kontakt=" & -1 & "," & _
                                 "            ID_Objednatel=" & -1 & "," & _
                                 "            ID_Prijemce=" & -1 & "," & _

@@ -191,7 +191,7 @@ Public Class Polozka_Sluzba
             ' matches, and the pick list opens when there is more than one.
             cmd = New SqlClient.SqlCommand("SELECT Count(ID) as Pocet from SKLAD_Produkty with (nolock) where " & _
             "ID_Typ=" & 2 & " " & _
-            IIf(Me.TxtKodZbozi.TextLength > 0, " AND Kod_Zbozi like '%' + @KodZbozi + '%'  ", ""), Connection)
+            IIf(Me.TxtKodZbozi.TextLength > 0, " AND Kod_Zbozi like '%' + @KodZbozi + '%'  ", ""), Database.Connection)
             cmd.Parameters.AddWithValue("@KodZbozi", TxtKodZbozi.Text)
             Dim pocet As Integer = Val(cmd.ExecuteScalar & "")
             Close(cmd)
@@ -201,7 +201,7 @@ Public Class Polozka_Sluzba
                 If pocet = 1 Then
                     cmd = New SqlClient.SqlCommand("SELECT ID,Cena_IndividualniNastaveni  from SKLAD_Produkty with (nolock) where " & _
                     "ID_Typ=" & 2 & " " & _
-                    IIf(Me.TxtKodZbozi.TextLength > 0, " AND Kod_Zbozi like '%' + @KodZbozi + '%'  ", ""), Connection)
+                    IIf(Me.TxtKodZbozi.TextLength > 0, " AND Kod_Zbozi like '%' + @KodZbozi + '%'  ", ""), Database.Connection)
                     cmd.Parameters.AddWithValue("@KodZbozi", TxtKodZbozi.Text)
                     Dim Dr As SqlClient.SqlDataReader = cmd.ExecuteReader
                     If Dr.Read Then

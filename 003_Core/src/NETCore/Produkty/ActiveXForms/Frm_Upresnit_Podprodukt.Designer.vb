@@ -13,7 +13,7 @@ Partial Class Frm_Upresnit_Podprodukt
     End Sub
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents InfoLabel1 As Core.NETCore.InfoLabel
+    Friend WithEvents InfoLabel1 As Core.InfoLabel
     Friend WithEvents InboxControlStyler1 As Infragistics.Win.AppStyling.Runtime.InboxControlStyler
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -28,10 +28,10 @@ Partial Class Frm_Upresnit_Podprodukt
         Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Me.BtnOK = New Infragistics.Win.Misc.UltraButton()
         Me.BtnStorno = New Infragistics.Win.Misc.UltraButton()
-        Me.Grd = New Core.NETCore.IxleZaGrid()
+        Me.Grd = New Core.IxleZaGrid()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel()
-        Me.InfoLabel1 = New Core.NETCore.InfoLabel()
+        Me.InfoLabel1 = New Core.InfoLabel()
         Me.InboxControlStyler1 = New Infragistics.Win.AppStyling.Runtime.InboxControlStyler(Me.components)
         CType(Me.Grd, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel3.SuspendLayout()
@@ -108,7 +108,7 @@ Partial Class Frm_Upresnit_Podprodukt
         Me.InfoLabel1.AccessibleRole = System.Windows.Forms.AccessibleRole.ToolBar
         Me.InfoLabel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.InfoLabel1.InfoKey = ""
-        Me.InfoLabel1.InfoType = Core.NETCore.InfoLabel.InfoLabelType.INFO
+        Me.InfoLabel1.InfoType = Core.InfoLabel.InfoLabelType.INFO
         Me.InfoLabel1.Location = New System.Drawing.Point(0, 0)
         Me.InfoLabel1.Name = "InfoLabel1"
         Me.InfoLabel1.Size = New System.Drawing.Size(679, 22)
@@ -142,6 +142,6 @@ Partial Class Frm_Upresnit_Podprodukt
     End Sub
     Friend WithEvents BtnOK As Infragistics.Win.Misc.UltraButton
     Friend WithEvents BtnStorno As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents Grd As Core.NETCore.IxleZaGrid
+    Friend WithEvents Grd As Core.IxleZaGrid
 End Class
 End Namespace

@@ -35,7 +35,7 @@ Partial Class AX_SeznamPozic
         Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
-        Me.AxFindBar1 = New Core.NETCore.AXFindBar()
+        Me.AxFindBar1 = New Core.AXFindBar()
         Me.grd = New Infragistics.Win.UltraWinGrid.UltraGrid()
         CType(Me.grd, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -66,7 +66,7 @@ Partial Class AX_SeznamPozic
         Me.AxFindBar1.Size = New System.Drawing.Size(812, 26)
         Me.AxFindBar1.SwitchDateButtonVisible = False
         Me.AxFindBar1.TabIndex = 0
-        Me.AxFindBar1.TOPValue = Core.NETCore.AXFindBar.TopSelectEnum.Top_5000
+        Me.AxFindBar1.TOPValue = Core.AXFindBar.TopSelectEnum.Top_5000
         Me.AxFindBar1.UCTCtvrtleti = 1
         Me.AxFindBar1.UCTCtvrtletiChecked = False
         Me.AxFindBar1.UCTCtvrtletiCheckVisible = False
@@ -160,7 +160,7 @@ Partial Class AX_SeznamPozic
 
     End Sub
 
-    Friend WithEvents AxFindBar1 As Core.NETCore.AXFindBar
+    Friend WithEvents AxFindBar1 As Core.AXFindBar
     Friend WithEvents grd As Infragistics.Win.UltraWinGrid.UltraGrid
 End Class
 End Namespace

@@ -83,7 +83,7 @@ Public Class Add_CiselnaRada
     End Sub
     Private Sub BtnStorno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStorno.Click
         If AddNewMode = True Then
-            Database.RecordControl.DeleteRecord("GLOBAL_CiselneRady", Val(Me.Tag), False, "Opravdu odstranit vybraný záznam?")
+            Database.RecordControl.DefaultInstance.DeleteRecord("GLOBAL_CiselneRady", Val(Me.Tag), False, "Opravdu odstranit vybraný záznam?")
         End If
         ' Required before Close, or the Closing handler would keep the form open.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -120,7 +120,7 @@ Public Class Add_CiselnaRada
     Private Sub Nahled()
         ' The preview always formats the number 1, not nmDalsiCislo, so changing the next number
         ' does not refresh it.
-        LblNahled.Text = TxtPrefix.Text & NUMERIC_FormatInt(1, nm_PocetMist.Value) & TxtSufix.Text
+        LblNahled.Text = TxtPrefix.Text & CoreOld.NUMERIC_FormatInt(1, nm_PocetMist.Value) & TxtSufix.Text
     End Sub
 
     Private Sub nm_PocetMist_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nm_PocetMist.ValueChanged

@@ -48,7 +48,7 @@ Public Class Add_Kontakt
     Public Sub Nacist()
         ' The lists must be filled first, because FindStringExact below searches only the loaded
         ' items.
-        MD.dg_DB_GetCiselnik(31, CboTypKontaktu, CboTypKontaktuID, 1, Val(CboTypKontaktuID.Text & ""))
+        MdCore.df.dg_DB_GetCiselnik(31, CboTypKontaktu, CboTypKontaktuID, 1, Val(CboTypKontaktuID.Text & ""))
 
         Dim rst As New ADODB.Recordset
         rst.Open("SELECT * from [SYSTEM_Kontakty_SeznamKontaktu] where ID=" & Me.cItemID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)

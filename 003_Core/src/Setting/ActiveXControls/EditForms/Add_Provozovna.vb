@@ -100,12 +100,12 @@ Public Class Add_Provozovna
     Private Function ValidateForm() As Boolean
         ' Only Cislo and Nazev are required. Text that is blank after trimming counts as empty.
         If Len(Trim(txtCislo.Text)) = 0 Then
-            MsgBox(Translator.GetLanguageString("<LS:1642#>"))
+            MsgBox(Translator.LocalizedStringByKey("<LS:1642#>"))
             txtCislo.Focus()
             Return False
         End If
         If Len(Trim(txtNazev.Text)) = 0 Then
-            MsgBox(Translator.GetLanguageString("<LS:1643#>"))
+            MsgBox(Translator.LocalizedStringByKey("<LS:1643#>"))
             txtNazev.Focus()
             Return False
         End If

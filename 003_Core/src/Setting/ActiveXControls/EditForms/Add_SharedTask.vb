@@ -326,7 +326,7 @@ Public Class Add_SharedTask
     ''' Monday-first numbering, unlike DayOfWeek where Sunday is 0. For example, Sunday gives 7 and
     ''' Monday gives 1.
     ''' </summary>
-    Private Function GetDayIndexInWeek(ByVal Datum As DateTime) As Integer
+    Private Function GetDayIndexInWeek(ByVal Datum As Global.System.DateTime) As Integer
         Select Case Datum.DayOfWeek
             Case DayOfWeek.Monday
                 Return 1

@@ -116,10 +116,10 @@ Public Class Add_Vazba_DOP_UHR
     Private Sub NacistFormyUhrady(ByVal ID As Integer)
         CboFormaUhrady.Items.Add(-1, Translator.LocalizedStringByKey("<LS:2106#>"))
 
-        ' These choices come from Enums.FormyUhrady, not from the database, so they must match the
+        ' These choices come from Core.Enums.FormyUhrady, not from the database, so they must match the
         ' values stored in ID_FormaUhrady.
-        CboFormaUhrady.Items.Add(Enums.FormyUhrady.Uhrada_Hotove, Translator.LocalizedStringByKey("<LS:2107#>"))
-        CboFormaUhrady.Items.Add(Enums.FormyUhrady.Uhrada_Prevodem, Translator.LocalizedStringByKey("<LS:2108#>"))
+        CboFormaUhrady.Items.Add(Core.Enums.FormyUhrady.Uhrada_Hotove, Translator.LocalizedStringByKey("<LS:2107#>"))
+        CboFormaUhrady.Items.Add(Core.Enums.FormyUhrady.Uhrada_Prevodem, Translator.LocalizedStringByKey("<LS:2108#>"))
 
         Dim i As Integer
         For i = 0 To CboFormaUhrady.Items.Count - 1

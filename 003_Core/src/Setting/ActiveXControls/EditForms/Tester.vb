@@ -10,7 +10,7 @@ Imports Core.NETCore.UserInterface
 Namespace Setting.ActiveXControls.EditForms
 Public Class Tester
     Sub Nacist()
-        Doprava.ListOfDopravy(cboDoprava, -1, True, Translator.LocalizedStringByKey("<LS:1308#>"))
+        NETCore.Dopravy.Doprava.ListOfDopravy(cboDoprava, -1, True, Translator.LocalizedStringByKey("<LS:1308#>"))
         df.CISELNIK_GetCiselnik(5, CboStat, 1, -1, True, Translator.LocalizedStringByKey("<LS:1309#>"), enums_CntrSortType.OrderBy_SortIndex, enums_CntrSortOrder.Order_Asc)
         nm_CastkaOd.Value = 0
     End Sub
@@ -290,11 +290,11 @@ Public Class Tester
                 rs1.Fields("ID_DodaciList").Value = -1
                 rs1.Fields("ID_Produkt").Value = ID_Produkt
                 rs1.Fields("ID_SkladKarta").Value = -1
-                rs1.Fields("ID_DruhPohybu").Value = enums_DruhPohybuZbozi.DD_ProdejSluzeb
+                rs1.Fields("ID_DruhPohybu").Value = enums_DruhPohybuZbozi.dp_ZakaznickyVydej
                 rs1.Fields("ID_MJednotka").Value = ID_MJednotka
                 rs1.Fields("ID_DPH").Value = Produkty.Skupina.DPHSazba(ID_Produkt).IDSazba
                 rs1.Fields("DPHSazba").Value = Produkty.Skupina.DPHSazba(ID_Produkt).Sazba
-                rs1.Fields("ID_Typ").Value = enums_TypPolozkyDokladu.PD_Sluzba
+                rs1.Fields("ID_Typ").Value = Doklady.Enums.TypPolozky.Sluzba
                 rs1.Fields("Mnozstvi_Vydej").Value = Mnozstvi
                 rs1.Fields("Cizi_Nazev").Value = ""
                 rs1.Fields("Cizi_Kod").Value = ""
@@ -328,7 +328,7 @@ Public Class Tester
             End If
             rs1.Close()
         Catch
-            UI.RaiseErr(Translator.LocalizedStringByKey("<LS:1312#>") & Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+            NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:1312#>") & Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
             Return -1
         End Try
 

@@ -200,7 +200,7 @@ Public Class frmNastaveni
         'Telefonie
         '===========================
 
-        If CurrentConnection.mdCurrent.Licence.ServerSide.PhoneServer.Allowed And Setting.SettingForPBX.UsedPBXInterfaceType <> hardware.PBX.PBXInterfaceType.None Then
+        If CurrentConnection.mdCurrent.Licence.ServerSide.PhoneServer.Allowed And Global.Core.Setting.SettingForPBX.UsedPBXInterfaceType <> hardware.PBX.PBXInterfaceType.None Then
             AX_UserVisiblePhoneLines1.Enabled = True
             AX_UserVisiblePhoneLines1.Nacist(iIDUzivatel)
 

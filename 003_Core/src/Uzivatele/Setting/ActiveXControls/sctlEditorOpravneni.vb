@@ -412,7 +412,7 @@ Namespace Uzivatele.Setting.ActiveXControls
             Catch ex As Exception
 
                 ' An error stops loading, and the tree keeps the levels loaded so far.
-                UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
+                NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
 
             End Try
 
@@ -816,7 +816,7 @@ Namespace Uzivatele.Setting.ActiveXControls
 
             Catch ex As Exception
 
-                UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
+                NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
 
             End Try
         End Sub
@@ -940,7 +940,7 @@ Namespace Uzivatele.Setting.ActiveXControls
 
             Catch ex As Exception
 
-                UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
+                NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
 
             End Try
 

@@ -15,12 +15,12 @@ Namespace Uzivatele.Setting.ActiveXControls
         'Required by the Windows Form Designer
         Private components As System.ComponentModel.IContainer
 
-        Friend WithEvents Synaptic_Uzivatele1 As Core.Setting.ActiveXControls.sctlUzivatele
+        Friend WithEvents Synaptic_Uzivatele1 As Core.Uzivatele.Setting.ActiveXControls.sctlUzivatele
         'This method is required by the Windows Form Designer.
         'Do not modify it using the code editor.
         <System.Diagnostics.DebuggerStepThrough()> _
         Private Sub InitializeComponent()
-            Me.Synaptic_Uzivatele1 = New Core.Setting.ActiveXControls.sctlUzivatele
+            Me.Synaptic_Uzivatele1 = New Core.Uzivatele.Setting.ActiveXControls.sctlUzivatele
             Me.SuspendLayout()
             '
             'Synaptic_Uzivatele1

@@ -15,12 +15,12 @@ Namespace Uzivatele.Setting.ActiveXControls
         'Required by the Windows Form Designer
         Private components As System.ComponentModel.IContainer
 
-        Friend WithEvents Synaptic_Uzivatele_Skupiny1 As Core.sctlSkupinyUzivatelu
+        Friend WithEvents Synaptic_Uzivatele_Skupiny1 As Core.Uzivatele.Setting.ActiveXControls.sctlSkupinyUzivatelu
         'This method is required by the Windows Form Designer.
         'Do not modify it using the code editor.
         <System.Diagnostics.DebuggerStepThrough()> _
         Private Sub InitializeComponent()
-            Me.Synaptic_Uzivatele_Skupiny1 = New Core.sctlSkupinyUzivatelu
+            Me.Synaptic_Uzivatele_Skupiny1 = New Core.Uzivatele.Setting.ActiveXControls.sctlSkupinyUzivatelu
             Me.SuspendLayout()
             '
             'Synaptic_Uzivatele_Skupiny1

@@ -11,7 +11,7 @@ Public Class sctlSkupinyUzivatelu
     End Sub
     Public Sub Nacist()
 
-        MainForm.GetNew.RaiseProgress(2, 1, LocalizedStringByKey("<LS:1955#>"))
+        NETCore.UserInterface.MainForm.GetNew.RaiseProgress(2, 1, Translator.LocalizedStringByKey("<LS:1955#>"))
 
         Try
             Dim mSQL As String
@@ -35,15 +35,15 @@ Public Class sctlSkupinyUzivatelu
 
         Catch ex As Exception
             ' Priv interfaces log the error to the event list instead of showing a message box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Priv Then
-                UI.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Priv Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
 
         End Try
         ' This sits outside the Try, so the progress indicator is reset even when loading fails.
-        MainForm.GetNew.RaiseProgress()
+        NETCore.UserInterface.MainForm.GetNew.RaiseProgress()
 
     End Sub
 
@@ -57,10 +57,10 @@ Public Class sctlSkupinyUzivatelu
             e.Layout.Bands(0).Columns(1).Hidden = True
             e.Layout.Bands(0).Columns(2).Hidden = True
 
-            e.Layout.Bands(0).Columns("Nazev").Header.Caption = LocalizedStringByKey("<LS:1956#>")
-            e.Layout.Bands(0).Columns("Popis").Header.Caption = LocalizedStringByKey("<LS:1957#>")
-            e.Layout.Bands(0).Columns("PocetUctu").Header.Caption = LocalizedStringByKey("<LS:1958#>")
-            e.Layout.Bands(0).Columns("UrovenOpravneni").Header.Caption = LocalizedStringByKey("<LS:1959#>")
+            e.Layout.Bands(0).Columns("Nazev").Header.Caption = Translator.LocalizedStringByKey("<LS:1956#>")
+            e.Layout.Bands(0).Columns("Popis").Header.Caption = Translator.LocalizedStringByKey("<LS:1957#>")
+            e.Layout.Bands(0).Columns("PocetUctu").Header.Caption = Translator.LocalizedStringByKey("<LS:1958#>")
+            e.Layout.Bands(0).Columns("UrovenOpravneni").Header.Caption = Translator.LocalizedStringByKey("<LS:1959#>")
 
             e.Layout.Bands(0).Columns("Nazev").Width = 200
             e.Layout.Bands(0).Columns("Popis").Width = 400
@@ -122,7 +122,7 @@ Public Class sctlSkupinyUzivatelu
             Case "Aktualizovat"
                 Call Nacist()
             Case "Export"
-                Call DataExporter.ExportGrid(Grd, "", ExportVyber.Vse)
+                Call NETCore.Exporting.DataExporter.ExportGrid(Grd, "", ExportVyber.Vse)
 
         End Select
 
@@ -130,7 +130,7 @@ Public Class sctlSkupinyUzivatelu
 
     Private Sub Add()
         Try
-            If Not OveritOpravneni(264) Then Exit Sub
+            If Not Opravneni.OveritOpravneni(264) Then Exit Sub
             ' The new ID is generated before the dialog opens. The list reloads only when the
             ' dialog returns OK.
             Dim mNewItem As New Add_Skupina(Database.NewID("UZIVATELE_Ucty"), True)
@@ -138,8 +138,8 @@ Public Class sctlSkupinyUzivatelu
                 Call Nacist()
             End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Priv Then
-                UI.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Priv Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
@@ -149,7 +149,7 @@ Public Class sctlSkupinyUzivatelu
     Private Sub Edit()
         ' The permission check runs before the Try, so a refused user gets no dialog and no error
         ' message.
-        If Not OveritOpravneni(265) Then Exit Sub
+        If Not Opravneni.OveritOpravneni(265) Then Exit Sub
         Try
             ' Only the first selected row is opened, even when several are selected.
             Dim mNewItem As New Add_Skupina(CInt(Me.Grd.Selected.Rows(0).Cells("ID").Value), False)
@@ -157,8 +157,8 @@ Public Class sctlSkupinyUzivatelu
                 Call Nacist()
             End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Priv Then
-                UI.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Priv Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
@@ -167,20 +167,20 @@ Public Class sctlSkupinyUzivatelu
     End Sub
 
     Private Sub Delete()
-        If Not OveritOpravneni(266) Then Exit Sub
+        If Not Opravneni.OveritOpravneni(266) Then Exit Sub
 
         Try
             ' This counts every account in the group, archived users included, while the grid
             ' counts only active ones. A group showing 0 active accounts can therefore still be
             ' refused.
             If Not ValidateDelete(CInt(Me.Grd.Selected.Rows(0).Cells("ID").Value)) Then
-                MsgBox(LocalizedStringByKey("<LS:1960#>"), MsgBoxStyle.Information)
+                MsgBox(Translator.LocalizedStringByKey("<LS:1960#>"), MsgBoxStyle.Information)
                 Exit Sub
             End If
 
             ' Confirmation is asked only after the membership check passes, so a refused delete
             ' never shows the Yes/No prompt.
-            If MsgBox(LocalizedStringByKey("<LS:1961#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+            If MsgBox(Translator.LocalizedStringByKey("<LS:1961#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
 
             Dim sCmd As SqlClient.SqlCommand
             ' The ID passes through CInt, so only an integer is concatenated into the statement.

@@ -79,8 +79,8 @@ Public Class sctlUctyUzivatele
         Grd.DisplayLayout.Bands(0).Columns(1).Hidden = True
         Grd.DisplayLayout.Bands(0).Columns(2).Hidden = True
 
-        Grd.DisplayLayout.Bands(0).Columns("Login").Header.Caption = Translator.GetString("<LS:2035#>")
-        Grd.DisplayLayout.Bands(0).Columns("Skupina").Header.Caption = Translator.GetString("<LS:2036#>")
+        Grd.DisplayLayout.Bands(0).Columns("Login").Header.Caption = Translator.LocalizedStringByKey("<LS:2035#>")
+        Grd.DisplayLayout.Bands(0).Columns("Skupina").Header.Caption = Translator.LocalizedStringByKey("<LS:2036#>")
 
         Grd.DisplayLayout.Bands(0).ColHeadersVisible = False
 
@@ -210,7 +210,7 @@ Public Class sctlUctyUzivatele
         If Not Opravneni.OveritOpravneni(260) Then Exit Sub
 
         Dim b As Boolean
-        b = Database.RecordControl.DefaultInstance.DeleteRecord("UZIVATELE_Ucty", CInt(Grd.Selected.Rows(0).Cells("ID").Value), True, Translator.GetString("<LS:2037#>"))
+        b = Database.RecordControl.DefaultInstance.DeleteRecord("UZIVATELE_Ucty", CInt(Grd.Selected.Rows(0).Cells("ID").Value), True, Translator.LocalizedStringByKey("<LS:2037#>"))
         ' Linked UZIVATELE_IDMedia rows are removed only when DeleteRecord reports that the
         ' account row was deleted.
         If b Then

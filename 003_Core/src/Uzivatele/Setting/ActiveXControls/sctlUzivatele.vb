@@ -63,7 +63,7 @@ Public Class sctlUzivatele
             ' The error is reported but not rethrown, so the cursor reset below runs on both
             ' paths.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Nextensio Then
-                UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
@@ -118,7 +118,7 @@ Public Class sctlUzivatele
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Nextensio Then
-                UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
@@ -249,7 +249,7 @@ Public Class sctlUzivatele
 #Region "Modulove tlačítka"
     Private Sub btnPrava_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrava.Click
         Try
-            If Opravneni.OveritOpravneni(enumBasePrivilege.pDial_Aktiv_PravaUzivatel) = False Then Exit Sub
+            If Opravneni.OveritOpravneni(Enums.enumBasePrivilege.pDial_Aktiv_PravaUzivatel) = False Then Exit Sub
 
             ' If extended permissions are off, the dialog opens only after the user agrees to
             ' switch them on. The flag is set before the dialog opens.
@@ -266,7 +266,7 @@ Public Class sctlUzivatele
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Nextensio Then
-                UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
@@ -274,7 +274,7 @@ Public Class sctlUzivatele
     End Sub
 
     Private Sub btnHesla_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHesla.Click
-        If Opravneni.OveritOpravneni(enumBasePrivilege.pDial_Aktiv_HeslaKarty) = False Then Exit Sub
+        If Opravneni.OveritOpravneni(Enums.enumBasePrivilege.pDial_Aktiv_HeslaKarty) = False Then Exit Sub
         ' The dialog gets both the selected account and the grid's selected user ID. The list
         ' reloads only on OK.
         Dim Hes As New Hesla(Me.cboUcty.SelectedItem.DataValue, Grd.SelectedID)
@@ -286,14 +286,14 @@ Public Class sctlUzivatele
 
 
     Private Sub btnModuly_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnModuly.Click
-        If Opravneni.OveritOpravneni(enumBasePrivilege.pDial_Aktiv_PravaUzivatel) = False Then Exit Sub
+        If Opravneni.OveritOpravneni(Enums.enumBasePrivilege.pDial_Aktiv_PravaUzivatel) = False Then Exit Sub
         Dim frm As New Frm_PristupModuly(Me.cboUcty.SelectedItem.DataValue())
         frm.ShowDialog()
 
     End Sub
 
     Private Sub btnKarty_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnKarty.Click
-        If Opravneni.OveritOpravneni(enumBasePrivilege.pDial_Aktiv_HeslaKarty) = False Then Exit Sub
+        If Opravneni.OveritOpravneni(Enums.enumBasePrivilege.pDial_Aktiv_HeslaKarty) = False Then Exit Sub
 
         Dim frm As New Karty(Me.cboUcty.SelectedItem.DataValue())
         frm.ShowDialog()

@@ -1,0 +1,720 @@
+-- Documents, orders, offers, complaints, returns (003 Core, helper c15): the tables that
+-- NETCore/Doklady (issued, received, other, imports), NETCore/Objednavky, NETCore/Nabidky,
+-- NETCore/Reklamace, NETCore/ZpetneListy, the root Doklady/Nabidky/Poptavky/Objednavky folders
+-- and the document forms read and write (SQL Server dialect). Columns are the ones their SQL
+-- names. Rows are made by Database.NewID (INSERT (ID) SELECT MAX(ID)+1) and then filled by an
+-- UPDATE ... WHERE ID=, so every column but ID is nullable; amounts and flags default to 0.
+
+CREATE TABLE DOKLADY (
+    ID int NOT NULL PRIMARY KEY,
+    Adresa_DOD_DIC nvarchar(255) NULL,
+    Adresa_DOD_ICDPH nvarchar(255) NULL,
+    Adresa_DOD_ICO nvarchar(255) NULL,
+    Adresa_DOD_Kraj nvarchar(255) NULL,
+    Adresa_DOD_Mesto nvarchar(255) NULL,
+    Adresa_DOD_Nazev nvarchar(255) NULL,
+    Adresa_DOD_Okres nvarchar(255) NULL,
+    Adresa_DOD_PSC nvarchar(255) NULL,
+    Adresa_DOD_Spis nvarchar(255) NULL,
+    Adresa_DOD_Stat nvarchar(255) NULL,
+    Adresa_DOD_Ulice nvarchar(255) NULL,
+    Adresa_ODB_DIC nvarchar(255) NULL,
+    Adresa_ODB_ICDPH nvarchar(255) NULL,
+    Adresa_ODB_ICO nvarchar(255) NULL,
+    Adresa_ODB_Kraj nvarchar(255) NULL,
+    Adresa_ODB_Mesto nvarchar(255) NULL,
+    Adresa_ODB_Nazev nvarchar(255) NULL,
+    Adresa_ODB_Okres nvarchar(255) NULL,
+    Adresa_ODB_PSC nvarchar(255) NULL,
+    Adresa_ODB_Stat nvarchar(255) NULL,
+    Adresa_ODB_Ulice nvarchar(255) NULL,
+    Adresa_PRJ_DIC nvarchar(255) NULL,
+    Adresa_PRJ_ICO nvarchar(255) NULL,
+    Adresa_PRJ_Kraj nvarchar(255) NULL,
+    Adresa_PRJ_Mesto nvarchar(255) NULL,
+    Adresa_PRJ_Nazev nvarchar(255) NULL,
+    Adresa_PRJ_Okres nvarchar(255) NULL,
+    Adresa_PRJ_PSC nvarchar(255) NULL,
+    Adresa_PRJ_Stat nvarchar(255) NULL,
+    Adresa_PRJ_Ulice nvarchar(255) NULL,
+    BonusPointsEnabled int NULL DEFAULT 0,
+    Castka float NULL DEFAULT 0,
+    Castka_Celkem float NULL DEFAULT 0,
+    Castka_Celkem_Cizi float NULL DEFAULT 0,
+    Castka_Cizi float NULL DEFAULT 0,
+    Castka_DPH float NULL DEFAULT 0,
+    Castka_DPH_Cizi float NULL DEFAULT 0,
+    Castka_Zaklad float NULL DEFAULT 0,
+    Castka_Zaklad_Cizi float NULL DEFAULT 0,
+    Castka_Zaloha float NULL DEFAULT 0,
+    Castka_Zaloha_Cizi float NULL DEFAULT 0,
+    Castka_Zaokrouhleni float NULL DEFAULT 0,
+    Castka_Zaokrouhleni_Cizi float NULL DEFAULT 0,
+    Cislo_Dokladu nvarchar(255) NULL,
+    Cislo_Interni int NULL,
+    Datum datetime NULL,
+    Datum_Prijeti datetime NULL,
+    Datum_Splatnost datetime NULL,
+    Datum_Vytvoreni datetime NULL,
+    Datum_ZdanPlneni datetime NULL,
+    DOD_Banka_Nazev nvarchar(255) NULL,
+    DOD_Banka_Ucet nvarchar(255) NULL,
+    DOD_Email nvarchar(255) NULL,
+    DOD_Fax nvarchar(255) NULL,
+    DOD_Mobil nvarchar(255) NULL,
+    DOD_Telefon nvarchar(255) NULL,
+    DOD_Www nvarchar(255) NULL,
+    ID_Doprava int NULL,
+    ID_DruhDokladu int NULL,
+    ID_FormaUhrady int NULL,
+    ID_Kontakt int NULL,
+    ID_Mena int NULL,
+    ID_Mena_Cizi int NULL,
+    ID_Objednatel int NULL,
+    ID_Obsah int NULL,
+    ID_Obsah_Stav int NULL,
+    ID_Pohledavka int NULL,
+    ID_Prijemce int NULL,
+    ID_Pripad int NULL,
+    ID_Provereni int NULL,
+    ID_Sklad int NULL,
+    ID_Smlouva int NULL,
+    ID_Stredisko int NULL,
+    ID_TypCeny int NULL,
+    ID_TypDokladu int NULL,
+    ID_Uzivatel int NULL,
+    ID_Zamestnanec int NULL,
+    ID_Zarazeni int NULL,
+    Je_Storno int NULL DEFAULT 0,
+    Je_Zahranicni int NULL DEFAULT 0,
+    Kurz float NULL DEFAULT 0,
+    Kurz2 float NULL DEFAULT 0,
+    Kurz_Ucto float NULL DEFAULT 0,
+    Kurz_Ucto2 float NULL DEFAULT 0,
+    LevelLock int NULL DEFAULT 0,
+    ODB_Banka_Nazev nvarchar(255) NULL,
+    ODB_Banka_Ucet nvarchar(255) NULL,
+    ODB_Email nvarchar(255) NULL,
+    ODB_Fax nvarchar(255) NULL,
+    ODB_Mobil nvarchar(255) NULL,
+    ODB_Telefon nvarchar(255) NULL,
+    ODB_Www nvarchar(255) NULL,
+    Podpis_LEVEL1 int NULL DEFAULT 0,
+    Podpis_LEVEL1_Datum datetime NULL,
+    Podpis_LEVEL1_IDUzivatel int NULL,
+    Podpis_LEVEL2 int NULL DEFAULT 0,
+    Podpis_LEVEL2_Datum datetime NULL,
+    Podpis_LEVEL2_IDUzivatel int NULL,
+    Podpis_LEVEL3 int NULL DEFAULT 0,
+    Podpis_LEVEL3_Datum datetime NULL,
+    Podpis_LEVEL3_IDUzivatel int NULL,
+    Podpis_LEVEL4 int NULL DEFAULT 0,
+    Podpis_LEVEL4_Datum datetime NULL,
+    Podpis_LEVEL4_IDUzivatel int NULL,
+    Podpis_LEVEL5 int NULL DEFAULT 0,
+    Podpis_LEVEL5_Datum datetime NULL,
+    Podpis_LEVEL5_IDUzivatel int NULL,
+    Podpis_LEVEL6 int NULL DEFAULT 0,
+    Podpis_LEVEL6_Datum datetime NULL,
+    Podpis_LEVEL6_IDUzivatel int NULL,
+    Podpis_LEVEL7 int NULL DEFAULT 0,
+    Podpis_LEVEL7_Datum datetime NULL,
+    Podpis_LEVEL7_IDUzivatel int NULL,
+    Podpis_LEVEL8 int NULL DEFAULT 0,
+    Podpis_LEVEL8_Datum datetime NULL,
+    Podpis_LEVEL8_IDUzivatel int NULL,
+    Poznamka nvarchar(max) NULL,
+    Printed int NULL DEFAULT 0,
+    PrintedOnFiskal int NULL DEFAULT 0,
+    PRJ_Banka_Nazev nvarchar(255) NULL,
+    PRJ_Banka_Ucet nvarchar(255) NULL,
+    PRJ_Email nvarchar(255) NULL,
+    PRJ_Fax nvarchar(255) NULL,
+    PRJ_Mobil nvarchar(255) NULL,
+    PRJ_Telefon nvarchar(255) NULL,
+    PRJ_Www nvarchar(255) NULL,
+    Rozvoz int NULL DEFAULT 0,
+    Rozvoz_IDRidic int NULL,
+    StornoDoklad int NULL DEFAULT 0,
+    StornoDoklad_IDOrigin int NULL,
+    UCT_Mesic int NULL,
+    UCT_Rok int NULL,
+    UCT_Zamek int NULL DEFAULT 0,
+    VariabilniSymbol int NULL,
+    Zaokrouhleni_Styl int NULL,
+    Zaokrouhleni_Typ int NULL
+);
+
+CREATE TABLE DOKLADY_CIS_Druhy (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_CIS_Druh_Prijmu (
+    ID int NOT NULL PRIMARY KEY,
+    Popis nvarchar(255) NULL,
+    Statistiky nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_CIS_FormyUhrady (
+    ID int NOT NULL PRIMARY KEY,
+    FormaUhrady nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_CIS_Typy (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_CustomInfo (
+    ID int NOT NULL PRIMARY KEY,
+    BonusoveBody nvarchar(255) NULL,
+    ID_Doklad int NULL,
+    PohledavkyDL nvarchar(255) NULL,
+    PohledavkyFA nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_DPH (
+    ID int NOT NULL PRIMARY KEY,
+    Dan nvarchar(255) NULL,
+    Dan_Cizi nvarchar(255) NULL,
+    ID_Doklad int NULL,
+    Sazba nvarchar(255) NULL,
+    Sazba_Nazev nvarchar(255) NULL,
+    SDani nvarchar(255) NULL,
+    SDani_Cizi nvarchar(255) NULL,
+    Zaklad nvarchar(255) NULL,
+    Zaklad_Cizi nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_Factoring (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Doklad int NULL
+);
+
+CREATE TABLE DOKLADY_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    AST_Zaloha_Dodano int NULL DEFAULT 0,
+    Cena float NULL DEFAULT 0,
+    Cena_Celkem float NULL DEFAULT 0,
+    Cena_Celkem_Cenik float NULL DEFAULT 0,
+    Cena_Celkem_Cizi float NULL DEFAULT 0,
+    Cena_Celkem_DPH float NULL DEFAULT 0,
+    Cena_Celkem_DPH_Cizi float NULL DEFAULT 0,
+    Cena_Celkem_PoSleve float NULL DEFAULT 0,
+    Cena_Celkem_PoSleve_Cizi float NULL DEFAULT 0,
+    Cena_MJ float NULL DEFAULT 0,
+    Cena_MJ_cizi float NULL DEFAULT 0,
+    Cena_MJ_DPH float NULL DEFAULT 0,
+    Cena_MJ_Nakupni float NULL DEFAULT 0,
+    Cena_MJ_PoSleve float NULL DEFAULT 0,
+    Cena_MJ_PoSleve_Cizi float NULL DEFAULT 0,
+    Cena_MJ_Pult float NULL DEFAULT 0,
+    Cena_MJ_Skladova float NULL DEFAULT 0,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    Cizi_Znacka nvarchar(255) NULL,
+    DPHSazba float NULL DEFAULT 0,
+    GUID nvarchar(100) NULL,
+    GUIDSource nvarchar(100) NULL,
+    ID_ASTKarta int NULL,
+    ID_DodaciList int NULL,
+    ID_Doklad int NULL,
+    ID_Doklad_2 int NULL,
+    ID_DPH int NULL,
+    ID_DruhPohybu int NULL,
+    ID_Mena int NULL,
+    ID_MJednotka int NULL,
+    ID_Objednavka int NULL,
+    ID_OriginItem int NULL,
+    ID_PolozkaZdroj int NULL,
+    ID_Prijemka int NULL,
+    ID_Pripad int NULL,
+    ID_Prodejce int NULL,
+    ID_Produkt int NULL,
+    ID_SkladKarta int NULL,
+    ID_Skupina int NULL,
+    ID_Typ int NULL,
+    ID_TypKorekce int NULL,
+    ID_Vyrobek int NULL,
+    Je_Zaokrouhleni int NULL DEFAULT 0,
+    Kurz float NULL DEFAULT 0,
+    Mnozstvi float NULL DEFAULT 0,
+    Mnozstvi_Dodane float NULL DEFAULT 0,
+    Mnozstvi_Prijem float NULL DEFAULT 0,
+    Mnozstvi_Vydane float NULL DEFAULT 0,
+    Mnozstvi_Vydej float NULL DEFAULT 0,
+    Mnozstvi_Zakaznici float NULL DEFAULT 0,
+    Nazev nvarchar(255) NULL,
+    Nazev_2 nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    PrijmoutNaSklad int NULL DEFAULT 0,
+    PrijmutoNaSklad int NULL DEFAULT 0,
+    Sleva_Castka float NULL DEFAULT 0,
+    Sleva_Castka_Cizi float NULL DEFAULT 0,
+    Sleva_Procenta float NULL DEFAULT 0,
+    Zaruka_Dny int NULL,
+    Zaruka_Mesice int NULL,
+    Zaruka_Roky int NULL
+);
+
+CREATE TABLE DOKLADY_Polozky_Sernum (
+    ID int NOT NULL PRIMARY KEY,
+    Cislo nvarchar(255) NULL,
+    ID_Doklad_In int NULL,
+    ID_Polozka_In int NULL,
+    ID_Polozka_Out int NULL,
+    ID_SkladKarta int NULL
+);
+
+CREATE TABLE DOKLADY_Polozky_Storno (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_Celkem float NULL DEFAULT 0,
+    Cena_Celkem_Cenik float NULL DEFAULT 0,
+    Cena_Celkem_Cizi float NULL DEFAULT 0,
+    Cena_Celkem_DPH float NULL DEFAULT 0,
+    Cena_Celkem_DPH_Cizi float NULL DEFAULT 0,
+    Cena_Celkem_PoSleve float NULL DEFAULT 0,
+    Cena_Celkem_PoSleve_Cizi float NULL DEFAULT 0,
+    Cena_MJ float NULL DEFAULT 0,
+    Cena_MJ_Cizi float NULL DEFAULT 0,
+    Cena_MJ_DPH float NULL DEFAULT 0,
+    Cena_MJ_Nakupni float NULL DEFAULT 0,
+    Cena_MJ_PoSleve float NULL DEFAULT 0,
+    Cena_MJ_PoSleve_Cizi float NULL DEFAULT 0,
+    Cena_MJ_Pult float NULL DEFAULT 0,
+    Cena_MJ_Skladova float NULL DEFAULT 0,
+    Deleted_Date datetime NULL,
+    Deleted_IDAction int NULL,
+    Deleted_IDUzivatel int NULL,
+    DPHSazba float NULL DEFAULT 0,
+    ID_Doklad int NULL,
+    ID_Doklad_2 int NULL,
+    ID_DPH int NULL,
+    ID_MJednotka int NULL,
+    ID_Objednavka int NULL,
+    ID_Origin int NULL,
+    ID_PolozkaZdroj int NULL,
+    ID_Prijemka int NULL,
+    ID_Prodejce int NULL,
+    ID_Produkt int NULL,
+    ID_SkladKarta int NULL,
+    ID_Skupina int NULL,
+    ID_Typ int NULL,
+    ID_TypKorekce int NULL,
+    Kurz float NULL DEFAULT 0,
+    Mnozstvi_Prijem float NULL DEFAULT 0,
+    Mnozstvi_Vydej float NULL DEFAULT 0,
+    Nazev_2 nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    Sleva_Castka float NULL DEFAULT 0,
+    Sleva_Castka_Cizi float NULL DEFAULT 0,
+    Sleva_Procenta float NULL DEFAULT 0
+);
+
+CREATE TABLE DOKLADY_Polozky_Typy (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_Prejimka (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_Cenik float NULL DEFAULT 0,
+    Cena_Fakturace float NULL DEFAULT 0,
+    Cena_Rozdil float NULL DEFAULT 0,
+    ID_Doklad int NULL,
+    ID_Polozka int NULL,
+    ID_Produkt int NULL,
+    MJ_Dodano nvarchar(255) NULL,
+    MJ_Fakturace nvarchar(255) NULL,
+    MJ_Objednano nvarchar(255) NULL,
+    MJ_Rozdil nvarchar(255) NULL,
+    MJ_RozdilObjednavka nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_Prejimka_BarCodeDetails (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Polozka int NULL
+);
+
+CREATE TABLE DOKLADY_Prijemky (
+    ID int NOT NULL PRIMARY KEY,
+    Adresa_ODB_DIC nvarchar(255) NULL,
+    Adresa_ODB_ICDPH nvarchar(255) NULL,
+    Adresa_ODB_ICO nvarchar(255) NULL,
+    Adresa_ODB_Kraj nvarchar(255) NULL,
+    Adresa_ODB_Mesto nvarchar(255) NULL,
+    Adresa_ODB_Nazev nvarchar(255) NULL,
+    Adresa_ODB_Okres nvarchar(255) NULL,
+    Adresa_ODB_PSC nvarchar(255) NULL,
+    Adresa_ODB_Stat nvarchar(255) NULL,
+    Adresa_ODB_Ulice nvarchar(255) NULL,
+    Adresa_PRJ_DIC nvarchar(255) NULL,
+    Adresa_PRJ_ICO nvarchar(255) NULL,
+    Adresa_PRJ_Kraj nvarchar(255) NULL,
+    Adresa_PRJ_Mesto nvarchar(255) NULL,
+    Adresa_PRJ_Nazev nvarchar(255) NULL,
+    Adresa_PRJ_Okres nvarchar(255) NULL,
+    Adresa_PRJ_PSC nvarchar(255) NULL,
+    Adresa_PRJ_Stat nvarchar(255) NULL,
+    Adresa_PRJ_Ulice nvarchar(255) NULL,
+    Cislo nvarchar(255) NULL,
+    Datum datetime NULL,
+    Datum_Expedice datetime NULL,
+    DocGroup nvarchar(255) NULL,
+    DOKLADY_Prijemky nvarchar(255) NULL,
+    ID_Dodavatel int NULL,
+    ID_Doklad int NULL,
+    ID_Doprava int NULL,
+    ID_DruhPrijmu int NULL,
+    ID_DruhVydeje int NULL,
+    ID_FormaUhrady int NULL,
+    ID_Mena int NULL,
+    ID_Mena_Cizi int NULL,
+    ID_Objednatel int NULL,
+    ID_Objednavka int NULL,
+    ID_Prijemce int NULL,
+    ID_Pripad int NULL,
+    ID_Sklad int NULL,
+    ID_Stredisko int NULL,
+    ID_Typ int NULL,
+    ID_Uzivatel int NULL,
+    Je_Interni int NULL DEFAULT 0,
+    Je_Storno int NULL DEFAULT 0,
+    Je_Storno_Datum datetime NULL,
+    Je_Storno_Duvod int NULL DEFAULT 0,
+    Je_Storno_Uzivatel int NULL DEFAULT 0,
+    Kurz float NULL DEFAULT 0,
+    ODB_Email nvarchar(255) NULL,
+    ODB_Fax nvarchar(255) NULL,
+    ODB_Mobil nvarchar(255) NULL,
+    ODB_Telefon nvarchar(255) NULL,
+    ODB_Www nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    Printed int NULL DEFAULT 0,
+    Printed_Date datetime NULL,
+    Printed_IDUzivatel int NULL,
+    PRJ_Email nvarchar(255) NULL,
+    PRJ_Fax nvarchar(255) NULL,
+    PRJ_Mobil nvarchar(255) NULL,
+    PRJ_Telefon nvarchar(255) NULL,
+    PRJ_Www nvarchar(255) NULL,
+    StornoDocument nvarchar(255) NULL,
+    StornoDocument_IDOrigin int NULL
+);
+
+CREATE TABLE DOKLADY_Uhrady (
+    ID int NOT NULL PRIMARY KEY,
+    Castka float NULL DEFAULT 0,
+    Castka_Cizi float NULL DEFAULT 0,
+    Cislo_Dokladu nvarchar(255) NULL,
+    Datum datetime NULL,
+    Datum_Splatnost datetime NULL,
+    Datum_Vytvoreni datetime NULL,
+    Datum_ZdanPlneni datetime NULL,
+    FormaUhrady nvarchar(255) NULL,
+    ID_Doklad int NULL,
+    ID_DruhDokladu int NULL,
+    ID_Kontakt int NULL,
+    ID_Sklad int NULL,
+    ID_Stredisko int NULL,
+    ID_TypDokladu int NULL,
+    Je_Storno int NULL DEFAULT 0,
+    Nazev nvarchar(255) NULL,
+    Val_2 nvarchar(255) NULL
+);
+
+CREATE TABLE DOKLADY_VAZBY_DodaciListy (
+    ID int NOT NULL PRIMARY KEY,
+    Datum datetime NULL,
+    ID_DodaciList int NULL,
+    ID_Doklad int NULL,
+    Poznamka nvarchar(max) NULL
+);
+
+CREATE TABLE DOKLADY_Zapocty (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Doklad int NULL
+);
+
+CREATE TABLE NABIDKY (
+    ID int NOT NULL PRIMARY KEY,
+    Adresa_DOD_DIC nvarchar(255) NULL,
+    Adresa_DOD_ICO nvarchar(255) NULL,
+    Adresa_DOD_Kraj nvarchar(255) NULL,
+    Adresa_DOD_Mesto nvarchar(255) NULL,
+    Adresa_DOD_Nazev nvarchar(255) NULL,
+    Adresa_DOD_Okres nvarchar(255) NULL,
+    Adresa_DOD_PSC nvarchar(255) NULL,
+    Adresa_DOD_Stat nvarchar(255) NULL,
+    Adresa_DOD_Ulice nvarchar(255) NULL,
+    Adresa_ODB_DIC nvarchar(255) NULL,
+    Adresa_ODB_ICO nvarchar(255) NULL,
+    Adresa_ODB_Kraj nvarchar(255) NULL,
+    Adresa_ODB_Mesto nvarchar(255) NULL,
+    Adresa_ODB_Nazev nvarchar(255) NULL,
+    Adresa_ODB_Okres nvarchar(255) NULL,
+    Adresa_ODB_PSC nvarchar(255) NULL,
+    Adresa_ODB_Stat nvarchar(255) NULL,
+    Adresa_ODB_Tel nvarchar(255) NULL,
+    Adresa_ODB_Ulice nvarchar(255) NULL,
+    Adresa_PRJ_DIC nvarchar(255) NULL,
+    Adresa_PRJ_ICO nvarchar(255) NULL,
+    Adresa_PRJ_Kraj nvarchar(255) NULL,
+    Adresa_PRJ_Mesto nvarchar(255) NULL,
+    Adresa_PRJ_Nazev nvarchar(255) NULL,
+    Adresa_PRJ_Okres nvarchar(255) NULL,
+    Adresa_PRJ_PSC nvarchar(255) NULL,
+    Adresa_PRJ_Stat nvarchar(255) NULL,
+    Adresa_PRJ_Ulice nvarchar(255) NULL,
+    Cislo nvarchar(255) NULL,
+    Cislo_2 nvarchar(255) NULL,
+    Datum datetime NULL,
+    DOD_Banka_Nazev nvarchar(255) NULL,
+    DOD_Banka_Ucet nvarchar(255) NULL,
+    ID_Mena int NULL,
+    ID_Mena_Cizi int NULL,
+    ID_Odberatel int NULL,
+    ID_Prijemce int NULL,
+    ID_Pripad int NULL,
+    ID_Stredisko int NULL,
+    ID_Typ int NULL,
+    ID_Vyrizuje int NULL,
+    ID_Zavedl int NULL,
+    Kurz float NULL DEFAULT 0,
+    ODB_Banka_Nazev nvarchar(255) NULL,
+    ODB_Banka_Ucet nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    Printed int NULL DEFAULT 0,
+    PRJ_Telefon nvarchar(255) NULL
+);
+
+CREATE TABLE NABIDKY_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_Celkem float NULL DEFAULT 0,
+    Cena_Celkem_PoSleve float NULL DEFAULT 0,
+    Cena_MJ float NULL DEFAULT 0,
+    Cena_MJ_PoSleve float NULL DEFAULT 0,
+    ID_Mena int NULL,
+    ID_MJednotka int NULL,
+    ID_Nabidka int NULL,
+    ID_Pripad int NULL,
+    ID_Produkt int NULL,
+    ID_Typ int NULL,
+    Mnozstvi float NULL DEFAULT 0,
+    Popis nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    Sleva_Castka float NULL DEFAULT 0,
+    Sleva_Procenta float NULL DEFAULT 0
+);
+
+CREATE TABLE OBJEDNAVKY (
+    ID int NOT NULL PRIMARY KEY,
+    Adresa_DOD_DIC nvarchar(255) NULL,
+    Adresa_DOD_ICDPH nvarchar(255) NULL,
+    Adresa_DOD_ICO nvarchar(255) NULL,
+    Adresa_DOD_Kraj nvarchar(255) NULL,
+    Adresa_DOD_Mesto nvarchar(255) NULL,
+    Adresa_DOD_Nazev nvarchar(255) NULL,
+    Adresa_DOD_Okres nvarchar(255) NULL,
+    Adresa_DOD_PSC nvarchar(255) NULL,
+    Adresa_DOD_Stat nvarchar(255) NULL,
+    Adresa_DOD_Ulice nvarchar(255) NULL,
+    Adresa_ODB_DIC nvarchar(255) NULL,
+    Adresa_ODB_ICDPH nvarchar(255) NULL,
+    Adresa_ODB_ICO nvarchar(255) NULL,
+    Adresa_ODB_Kraj nvarchar(255) NULL,
+    Adresa_ODB_Mesto nvarchar(255) NULL,
+    Adresa_ODB_Nazev nvarchar(255) NULL,
+    Adresa_ODB_Okres nvarchar(255) NULL,
+    Adresa_ODB_PSC nvarchar(255) NULL,
+    Adresa_ODB_Stat nvarchar(255) NULL,
+    Adresa_ODB_Ulice nvarchar(255) NULL,
+    Adresa_PRJ_DIC nvarchar(255) NULL,
+    Adresa_PRJ_ICO nvarchar(255) NULL,
+    Adresa_PRJ_Kraj nvarchar(255) NULL,
+    Adresa_PRJ_Mesto nvarchar(255) NULL,
+    Adresa_PRJ_Nazev nvarchar(255) NULL,
+    Adresa_PRJ_Okres nvarchar(255) NULL,
+    Adresa_PRJ_PSC nvarchar(255) NULL,
+    Adresa_PRJ_Stat nvarchar(255) NULL,
+    Adresa_PRJ_Ulice nvarchar(255) NULL,
+    Castka float NULL DEFAULT 0,
+    Castka_Cizi float NULL DEFAULT 0,
+    Cislo_Objednavky nvarchar(255) NULL,
+    Cislo_Objednavky_Odberatele nvarchar(255) NULL,
+    Datum datetime NULL,
+    Datum_Odeslani datetime NULL,
+    DOD_Banka_Nazev nvarchar(255) NULL,
+    DOD_Banka_Ucet nvarchar(255) NULL,
+    DOD_Email nvarchar(255) NULL,
+    DOD_Fax nvarchar(255) NULL,
+    DOD_Mobil nvarchar(255) NULL,
+    DOD_Telefon nvarchar(255) NULL,
+    DOD_Www nvarchar(255) NULL,
+    ID_Doprava int NULL,
+    ID_Kontakt int NULL,
+    ID_Mena int NULL,
+    ID_MenaCizi int NULL,
+    ID_Objednatel int NULL,
+    ID_Prijemce int NULL,
+    ID_Pripad int NULL,
+    ID_Sklad int NULL,
+    ID_SkladZdroj int NULL,
+    ID_Stredisko int NULL,
+    ID_StrediskoZdroj int NULL,
+    ID_Typ int NULL,
+    ID_Uzivatel int NULL,
+    Je_Odeslano int NULL DEFAULT 0,
+    Je_Vyrizeno int NULL DEFAULT 0,
+    Kurz float NULL DEFAULT 0,
+    Meziskladova int NULL DEFAULT 0,
+    ODB_Banka_Nazev nvarchar(255) NULL,
+    ODB_Banka_Ucet nvarchar(255) NULL,
+    ODB_Email nvarchar(255) NULL,
+    ODB_Fax nvarchar(255) NULL,
+    ODB_Mobil nvarchar(255) NULL,
+    ODB_Telefon nvarchar(255) NULL,
+    ODB_Www nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    Printed int NULL DEFAULT 0,
+    PRJ_Banka_Nazev nvarchar(255) NULL,
+    PRJ_Banka_Ucet nvarchar(255) NULL,
+    PRJ_Email nvarchar(255) NULL,
+    PRJ_Fax nvarchar(255) NULL,
+    PRJ_Mobil nvarchar(255) NULL,
+    PRJ_Telefon nvarchar(255) NULL,
+    PRJ_Www nvarchar(255) NULL,
+    Skupina_Objednavek nvarchar(255) NULL,
+    Termin datetime NULL
+);
+
+CREATE TABLE OBJEDNAVKY_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_Celkem float NULL DEFAULT 0,
+    Cena_Celkem_Cizi float NULL DEFAULT 0,
+    Cena_Celkem_PoSleve float NULL DEFAULT 0,
+    Cena_MJ float NULL DEFAULT 0,
+    Cena_MJ_PoSleve float NULL DEFAULT 0,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    Cizi_Znacka nvarchar(255) NULL,
+    CustomerCode nvarchar(255) NULL,
+    CustomerCodeBrand nvarchar(255) NULL,
+    CustomerInfo1 nvarchar(255) NULL,
+    CustomerInfo2 nvarchar(255) NULL,
+    CustomerInfo3 nvarchar(255) NULL,
+    ID_Formular int NULL,
+    ID_MJednotka int NULL,
+    ID_Objednavka int NULL,
+    ID_Pripad int NULL,
+    ID_Produkt int NULL,
+    ID_SkladKarta int NULL,
+    ID_TypPolozky int NULL,
+    Mnozstvi float NULL DEFAULT 0,
+    Mnozstvi_Dodano float NULL DEFAULT 0,
+    Mnozstvi_Expedovat float NULL DEFAULT 0,
+    Mnozstvi_Odecet float NULL DEFAULT 0,
+    Mnozstvi_Zakaznici float NULL DEFAULT 0,
+    Mnozstvi_Zruseno float NULL DEFAULT 0,
+    Neobjednavat nvarchar(255) NULL,
+    Nerezervovat nvarchar(255) NULL,
+    Poznamka nvarchar(max) NULL,
+    Sleva_Castka float NULL DEFAULT 0,
+    Sleva_Procenta float NULL DEFAULT 0,
+    Termin datetime NULL,
+    Vychystano nvarchar(255) NULL
+);
+
+CREATE TABLE OBJEDNAVKY_Polozky_Odecty (
+    ID int NOT NULL PRIMARY KEY,
+    ID_PolozkaObjednavky int NULL,
+    Mnozstvi float NULL DEFAULT 0
+);
+
+CREATE TABLE OBJEDNAVKY_Polozky_Vazby (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_Celkem_PoSleve float NULL DEFAULT 0,
+    Cena_MJ_PoSleve float NULL DEFAULT 0,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    ID_Objednavka int NULL,
+    ID_Polozka int NULL,
+    ID_PolozkaOdberatele int NULL,
+    ID_Produkt int NULL,
+    ID_SkladKarta int NULL,
+    ID_TypPolozky int NULL,
+    Kod_Zbozi nvarchar(255) NULL,
+    Maximum_MJ nvarchar(255) NULL,
+    Minimum_MJ nvarchar(255) NULL,
+    MJ_FIFO nvarchar(255) NULL,
+    Mnozstvi float NULL DEFAULT 0,
+    Nazev_Polozky nvarchar(255) NULL
+);
+
+CREATE TABLE POPTAVKY (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Pripad int NULL
+);
+
+CREATE TABLE POPTAVKY_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Pripad int NULL,
+    ID_Typ int NULL
+);
+
+CREATE TABLE REKLAMACE (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Pripad int NULL,
+    ID_Vydejka int NULL
+);
+
+CREATE TABLE VRACENKY (
+    ID int NOT NULL PRIMARY KEY,
+    Cislo nvarchar(255) NULL,
+    Datum datetime NULL,
+    ID_Kontakt int NULL,
+    ID_Stredisko int NULL,
+    ID_Uzivatel int NULL,
+    Poznamka nvarchar(max) NULL
+);
+
+CREATE TABLE VRACENKY_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    DT_Prijeti nvarchar(255) NULL,
+    ID_Posouzeni int NULL,
+    ID_Prijemka int NULL,
+    ID_Pripad int NULL,
+    ID_Reseni int NULL,
+    ID_Vracenka int NULL,
+    ID_Vydejka int NULL,
+    Kulance_Spoluucast nvarchar(255) NULL,
+    RS_Dobropis_ID int NULL,
+    STAV_IDStav nvarchar(255) NULL
+);
+
+CREATE TABLE VRACENKY_Pravidla (
+    ID int NOT NULL PRIMARY KEY,
+    IDReseni int NULL,
+    Pravidlo nvarchar(255) NULL,
+    VratitDodavateli nvarchar(255) NULL
+);
+
+-- Code lists the documents show by ID (Doklady.Enums.Typy, Doklady.Enums.Druhy, FormaUhrady).
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Typy WHERE ID=1) INSERT INTO DOKLADY_CIS_Typy (ID, Nazev) VALUES (1, N'Přijatý');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Typy WHERE ID=2) INSERT INTO DOKLADY_CIS_Typy (ID, Nazev) VALUES (2, N'Vydaný');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Typy WHERE ID=3) INSERT INTO DOKLADY_CIS_Typy (ID, Nazev) VALUES (3, N'Neutrální');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Typy WHERE ID=8) INSERT INTO DOKLADY_CIS_Typy (ID, Nazev) VALUES (8, N'Interní');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druhy WHERE ID=1) INSERT INTO DOKLADY_CIS_Druhy (ID, Nazev) VALUES (1, N'Faktura');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druhy WHERE ID=6) INSERT INTO DOKLADY_CIS_Druhy (ID, Nazev) VALUES (6, N'Paragon');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druhy WHERE ID=8) INSERT INTO DOKLADY_CIS_Druhy (ID, Nazev) VALUES (8, N'Dobropis');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druhy WHERE ID=14) INSERT INTO DOKLADY_CIS_Druhy (ID, Nazev) VALUES (14, N'Zálohová faktura');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druhy WHERE ID=15) INSERT INTO DOKLADY_CIS_Druhy (ID, Nazev) VALUES (15, N'Dodací list');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_FormyUhrady WHERE ID=1) INSERT INTO DOKLADY_CIS_FormyUhrady (ID, FormaUhrady) VALUES (1, N'Hotově');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_FormyUhrady WHERE ID=2) INSERT INTO DOKLADY_CIS_FormyUhrady (ID, FormaUhrady) VALUES (2, N'Převodem');
+-- Kinds of stock issue slips (Sklad.Enums.DruhVydeje; DOKLADY_Prijemky.ID_DruhVydeje).
+CREATE TABLE DOKLADY_CIS_Druh_Vydeje (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL
+);
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Vydeje WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Vydeje (ID, Nazev) VALUES (1, N'Běžný výdej');

@@ -1,0 +1,785 @@
+-- c16 (stock, products, prices, partners, e-shop, import, transport): the tables this area reads and
+-- writes (SQL Server dialect). Columns are those the area's queries name; every column but ID is
+-- nullable because Database.NewID makes the row with its ID alone and the callers fill it by UPDATE.
+
+CREATE TABLE a_Ciselnik (
+    ID int NOT NULL PRIMARY KEY,
+    CiselnikID int NULL,
+    Val_ nvarchar(255) NULL,
+    Val_1 nvarchar(255) NULL,
+    Val_2 nvarchar(255) NULL,
+    Val_3 nvarchar(255) NULL,
+    Val_4 nvarchar(255) NULL
+);
+GO
+CREATE TABLE CROSS_Connection (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Import int NULL,
+    ID_Oem int NULL,
+    ID_Produkt int NULL
+);
+GO
+CREATE TABLE CROSS_Import (
+    ID int NOT NULL PRIMARY KEY,
+    Datum datetime NULL,
+    ID_Uzivatel int NULL,
+    Konec nvarchar(255) NULL,
+    Nazev nvarchar(255) NULL,
+    Poznamka nvarchar(255) NULL,
+    Report nvarchar(255) NULL,
+    Soubor nvarchar(255) NULL,
+    Zacatek nvarchar(255) NULL,
+    Zruseno nvarchar(255) NULL,
+    Zruseno_Datum datetime NULL
+);
+GO
+CREATE TABLE CROSS_Oem (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Import int NULL,
+    ID_Oem int NULL,
+    ID_Produkt int NULL,
+    ID_Vyrobce int NULL,
+    JO nvarchar(255) NULL,
+    Nazev_2 nvarchar(255) NULL,
+    OEM_Cislo nvarchar(255) NULL,
+    OEM_Cislo_EX1 nvarchar(255) NULL
+);
+GO
+CREATE TABLE CROSS_PD_Nazvy (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev_Original nvarchar(255) NULL,
+    Nazev_Spravny nvarchar(255) NULL
+);
+GO
+CREATE TABLE CROSS_Rozklady (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Celek int NULL,
+    ID_Dil int NULL,
+    ID_Typ_Celek int NULL,
+    ID_Typ_Dil int NULL,
+    Privlastek nvarchar(255) NULL
+);
+GO
+CREATE TABLE CROSS_Vyrobci (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Vyrobce int NULL,
+    Nazev nvarchar(255) NULL
+);
+GO
+CREATE TABLE DOPRAVA_CIS_Dopravci (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE DOPRAVA_CIS_SeznamDoprav (
+    ID int NOT NULL PRIMARY KEY,
+    CP_CenaDobirka float NULL,
+    CP_CenaPrevodem float NULL,
+    CP_DruhCarKodu nvarchar(255) NULL,
+    CP_DruhZasilky nvarchar(255) NULL,
+    CP_KodAviza nvarchar(255) NULL,
+    CP_KodSluzebDobirka nvarchar(255) NULL,
+    CP_KodSluzebPrevodem nvarchar(255) NULL,
+    CP_Podavatel nvarchar(255) NULL,
+    CP_PoradiExportu nvarchar(255) NULL,
+    CP_SbernaPosta nvarchar(255) NULL,
+    CP_UdanaCena float NULL,
+    DOPRAVA_CIS_SeznamDoprav nvarchar(255) NULL,
+    DotazNa_CarovyKod nvarchar(255) NULL,
+    NazevDopravy nvarchar(255) NULL,
+    Pop nvarchar(255) NULL,
+    Popis nvarchar(255) NULL,
+    Rozvoz nvarchar(255) NULL,
+    Rozvoz_IDRidic nvarchar(255) NULL,
+    RT_Depo_Svoz nvarchar(255) NULL,
+    RT_Kod_Zeme_Start nvarchar(255) NULL,
+    RT_Trasa_Svoz nvarchar(255) NULL,
+    s_CarKod_Konec nvarchar(255) NULL,
+    s_CarKod_PocetMist nvarchar(255) NULL,
+    s_CarKod_Upozornit nvarchar(255) NULL,
+    s_CarKod_Vyuzito nvarchar(255) NULL,
+    s_CarKod_ZnakyPred nvarchar(255) NULL,
+    s_CarKod_ZnakyZa nvarchar(255) NULL,
+    SkupinaID int NULL,
+    Sledovani nvarchar(255) NULL,
+    Sledovani_Adresa nvarchar(255) NULL,
+    Tisknout_Slozenku nvarchar(255) NULL,
+    Tisknout_Stitek nvarchar(255) NULL,
+    Tiskopis_ID int NULL,
+    Tiskopis_ID_Slozenka nvarchar(255) NULL,
+    Tiskopis_ID_Stitek nvarchar(255) NULL,
+    UseBarCode int NULL
+);
+GO
+CREATE TABLE DOPRAVA_CIS_SkupinyDoprav (
+    ID int NOT NULL PRIMARY KEY,
+    HideOnEshop nvarchar(255) NULL,
+    IDSkupinaDoprav int NULL,
+    NazevDopravy nvarchar(255) NULL,
+    Uhrada_Hotove nvarchar(255) NULL,
+    Uhrada_Prevodem nvarchar(255) NULL,
+    Zakazat nvarchar(255) NULL
+);
+GO
+CREATE TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE DOPRAVA_NakladoveListy (
+    ID int NOT NULL PRIMARY KEY,
+    Hmotnost_Zasilky nvarchar(255) NULL
+);
+GO
+CREATE TABLE DOPRAVA_Prevodnik (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Doprava int NULL,
+    ID_DopravniSluzba int NULL,
+    ID_FormaUhrady int NULL
+);
+GO
+CREATE TABLE GLOBAL_CenoveHladiny (
+    ID int NOT NULL PRIMARY KEY,
+    IDDodavatel int NULL,
+    Nazev nvarchar(255) NULL,
+    Rabat_Procenta float NULL,
+    RALMETEC nvarchar(255) NULL,
+    Referencni int NULL
+);
+GO
+CREATE TABLE GLOBAL_PriceAreas (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL,
+    Pop nvarchar(255) NULL,
+    Popis nvarchar(255) NULL
+);
+GO
+CREATE TABLE IMPORT_KartySkupin (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Cena_Nakupni float NULL,
+    ID_Import int NULL,
+    ID_Nazev int NULL DEFAULT (-1),
+    ID_Produkt int NULL DEFAULT (-1),
+    ID_Skupina int NULL DEFAULT (-1),
+    IMPORT_KartySkup nvarchar(255) NULL,
+    Kod_Objednaci nvarchar(255) NULL,
+    Kod_TecDoc nvarchar(255) NULL,
+    Kod_Zbozi nvarchar(255) NULL,
+    Nazev nvarchar(255) NULL,
+    Nazev2 nvarchar(255) NULL,
+    New int NULL DEFAULT (1),
+    ObjednaciBarkod nvarchar(255) NULL,
+    ObjednaciMnozstvi float NULL,
+    ObjednaciNazev nvarchar(255) NULL,
+    ObjednaciZnacka nvarchar(255) NULL,
+    Poznamka nvarchar(255) NULL,
+    ProduktovaPodskupina nvarchar(255) NULL,
+    ProduktovaSkupina nvarchar(255) NULL,
+    Sortiment nvarchar(255) NULL,
+    TecDocBrandID int NULL,
+    Znacka nvarchar(255) NULL
+);
+GO
+CREATE TABLE PROVOZOVNY_CIS_SKLADY (
+    ID int NOT NULL PRIMARY KEY,
+    Archivace int NULL,
+    EshopFictiveState nvarchar(255) NULL,
+    EshopFictiveStateShow nvarchar(255) NULL,
+    EshopView nvarchar(255) NULL,
+    ID_Level int NULL,
+    ID_Parent int NULL,
+    ID_Prijemka int NULL,
+    ID_Provozovna int NULL,
+    ID_Sklad int NULL,
+    ID_Stredisko int NULL,
+    ID_Vydejka int NULL,
+    Locked nvarchar(255) NULL,
+    Ma nvarchar(255) NULL,
+    Name nvarchar(255) NULL,
+    NameEshop nvarchar(255) NULL,
+    Number nvarchar(255) NULL,
+    Pop nvarchar(255) NULL,
+    Popis nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_CIS_Nazvy (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Import int NULL,
+    ID_Sortiment int NULL,
+    Je_Spravny int NULL,
+    nazev nvarchar(255) NULL,
+    Pop nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_CIS_Nazvy_Spravne (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE SKLAD_CIS_Pozice (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Sklad int NULL,
+    Oddil nvarchar(255) NULL,
+    OddilPolice nvarchar(255) NULL,
+    Patro nvarchar(255) NULL,
+    Police nvarchar(255) NULL,
+    rada nvarchar(255) NULL,
+    regal nvarchar(255) NULL,
+    Ulice nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_CIS_ProduktoveSkupiny (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Import int NULL,
+    ID_Level int NULL,
+    ID_Parent int NULL,
+    IDRCRule int NULL,
+    Nazev nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_CIS_Sortimenty (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Import int NULL,
+    ID_Level int NULL,
+    ID_Parent int NULL,
+    ID_Skupina int NULL,
+    ID_Sortiment int NULL,
+    IDRCRule int NULL,
+    JO nvarchar(255) NULL,
+    Nazev nvarchar(255) NULL,
+    Sazba float NULL
+);
+GO
+CREATE TABLE SKLAD_CIS_Sortimenty_Umisteni (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Sklad int NULL,
+    ID_Sortiment int NULL,
+    Poradi int NULL
+);
+GO
+CREATE TABLE SKLAD_Karty (
+    ID int NOT NULL PRIMARY KEY,
+    Created_Date datetime NULL,
+    FIFO_Cena float NULL,
+    FIFO_Hodnota float NULL,
+    ID_Pozice int NULL,
+    ID_Produkt int NULL,
+    ID_Sklad int NULL,
+    ID_SkladKarta int NULL,
+    Is_Archived int NULL,
+    Is_Deleted int NULL,
+    Maximum_MJ nvarchar(255) NULL,
+    Minimum_MJ nvarchar(255) NULL,
+    MJ_FIFO nvarchar(255) NULL,
+    MJ_Prijem nvarchar(255) NULL,
+    MJ_Rezervace nvarchar(255) NULL,
+    MJ_Vydej nvarchar(255) NULL,
+    Pozice_Zjednodusena nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Karty_ChangeHistory (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_SkladKarta int NULL,
+    ID_Uzivatel int NULL,
+    ID_Zpusob int NULL,
+    New_Max float NULL,
+    New_Min float NULL
+);
+GO
+CREATE TABLE SKLAD_Karty_FIFO (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DateOut datetime NULL,
+    ID_SkladKArta int NULL,
+    ItemID int NULL,
+    ItemIDIn nvarchar(255) NULL,
+    ItemIDOut nvarchar(255) NULL,
+    Items nvarchar(255) NULL,
+    ItemVal nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Karty_Pozice (
+    ID int NOT NULL PRIMARY KEY,
+    Created_Date datetime NULL,
+    Created_IDUser nvarchar(255) NULL,
+    Deleted nvarchar(255) NULL,
+    Deleted_Date datetime NULL,
+    Deleted_IDUser nvarchar(255) NULL,
+    ID_Pozice int NULL,
+    ID_SkladKarta int NULL
+);
+GO
+CREATE TABLE SKLAD_Kosik (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Objednavka int NULL,
+    ID_Produkt int NULL,
+    ID_SklKarta int NULL,
+    ID_Stav int NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty (
+    ID int NOT NULL PRIMARY KEY,
+    Archivace int NULL,
+    BonusSystem_HodnotaDobropis float NULL,
+    BonusSystem_HodnotaFaktura float NULL,
+    BonusSystem_Individual int NULL,
+    CarovyKod nvarchar(255) NULL,
+    Cena float NULL,
+    Cena_IndividualniNastaveni float NULL,
+    Cena_MJ float NULL,
+    Cena_Nakupni float NULL,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    Datum_Vytvoreni datetime NULL,
+    Eshop_Popis nvarchar(255) NULL,
+    ExtraIndivCeny nvarchar(255) NULL,
+    Has_Replacing int NULL,
+    ID_Cenik int NULL,
+    ID_Dodavatel int NULL,
+    ID_Import int NULL,
+    ID_Kontakt int NULL,
+    ID_LABEL int NULL,
+    ID_Level int NULL,
+    ID_MJ_Nakupni int NULL,
+    ID_MJ_Prodejni int NULL,
+    ID_MJ_Zakladni int NULL,
+    ID_Nazev int NULL,
+    ID_Parent int NULL,
+    ID_Podskupina int NULL,
+    ID_Produkt int NULL,
+    ID_SazbaDPH int NULL,
+    ID_SkladKarta int NULL,
+    ID_Skupina int NULL,
+    ID_Sortiment int NULL,
+    ID_Typ int NULL,
+    IdentifA nvarchar(255) NULL,
+    IdentifC nvarchar(255) NULL,
+    IDRCRule int NULL,
+    IS_Archived int NULL,
+    IsNew int NULL,
+    Je_Aktualni int NULL,
+    Je_Sluzba int NULL,
+    Katalog_Nazev nvarchar(255) NULL,
+    Kod_Zbozi nvarchar(255) NULL,
+    Nazev nvarchar(255) NULL,
+    Nazev_2 nvarchar(255) NULL,
+    Nazev_Tisk nvarchar(255) NULL,
+    Popis nvarchar(255) NULL,
+    Poznamka_Cenovka nvarchar(255) NULL,
+    Price_Locked int NULL,
+    Price_Locked_Date datetime NULL,
+    Price_Locked_IDUser int NULL,
+    Price_MarzeLocked float NULL,
+    Priplatek1 nvarchar(255) NULL,
+    Priplatek1Castka float NULL,
+    Priplatek1Popis nvarchar(255) NULL,
+    Priplatek2 nvarchar(255) NULL,
+    Priplatek2Castka float NULL,
+    Priplatek2Popis nvarchar(255) NULL,
+    Priplatek3 nvarchar(255) NULL,
+    Priplatek3Castka float NULL,
+    Priplatek3Popis nvarchar(255) NULL,
+    RALMETEC nvarchar(255) NULL,
+    TecDoc_BrandID int NULL,
+    TecDoc_BrandName nvarchar(255) NULL,
+    TecDoc_Kod nvarchar(255) NULL,
+    TecDoc_Kod_Pair nvarchar(255) NULL,
+    Tisk1ksSkladovehoStitku nvarchar(255) NULL,
+    IdentifB nvarchar(255) NULL,
+    Datum_Aktualizace datetime NULL,
+    Kod_OE nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Akce (
+    ID int NOT NULL PRIMARY KEY,
+    Datum_Do datetime NULL,
+    Datum_Od datetime NULL,
+    DestUserType nvarchar(255) NULL,
+    DisableMinProfit nvarchar(255) NULL,
+    Nazev nvarchar(255) NULL,
+    Potvrdit_Dodavatele nvarchar(255) NULL,
+    Potvrdit_Odberatele nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Akce_Dodavatele (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Akce int NULL,
+    ID_Kontakt int NULL,
+    Stav int NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Akce_Odberatele (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Akce int NULL,
+    ID_Kontakt int NULL,
+    Stav int NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Akce_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    Cena float NULL,
+    ID_Akce int NULL,
+    ID_Produkt int NULL,
+    ID_Typ int NULL,
+    Sleva float NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_CIS_Meziskupiny (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL,
+    Pop nvarchar(255) NULL,
+    Popis nvarchar(255) NULL,
+    Rabat float NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Cena_RCRules (
+    ID int NOT NULL PRIMARY KEY,
+    RuleName nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Ceny (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_Prodejni float NULL,
+    ID_Area int NULL,
+    ID_Hladina int NULL,
+    ID_Produkt int NULL,
+    Marze_Castka float NULL,
+    Marze_Procenta float NULL,
+    Rabat_Castka float NULL,
+    Rabat_Procenta float NULL,
+    Zmena_Datum datetime NULL,
+    Zmena_IDUzivatel nvarchar(255) NULL,
+    Zmena_Zpusob nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Meziskupiny (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_Meziskupina int NULL,
+    ID_Partner int NULL,
+    ID_Skupina int NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_MinMax (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Sklad int NULL,
+    ID_Skupina int NULL,
+    IF nvarchar(255) NULL,
+    MJ_Max float NULL,
+    MJ_Min float NULL,
+    ModifiedDate datetime NULL,
+    ModifiedIDUser nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Nahrady (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Import int NULL,
+    ID_Nahrada int NULL,
+    ID_Produkt int NULL,
+    ID_TypNahrady int NULL,
+    Poznamka nvarchar(255) NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_Obrazky (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Produkt int NULL
+);
+GO
+CREATE TABLE SKLAD_Produkty_VazaneProdukty (
+    ID int NOT NULL PRIMARY KEY,
+    Cena float NULL,
+    Eshop nvarchar(255) NULL,
+    ID_Produkt int NULL,
+    ID_Produkt_Vazany int NULL,
+    ID_Typ int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty (
+    ID int NOT NULL PRIMARY KEY,
+    Archivace int NULL,
+    BarCode_NZ_Konec nvarchar(255) NULL,
+    BarCode_NZ_Pocatek nvarchar(255) NULL,
+    BonusSystem_HodnotaDobrop float NULL,
+    BonusSystem_HodnotaDobropis float NULL,
+    BonusSystem_HodnotaFaktura float NULL,
+    BonusSystem_Individual nvarchar(255) NULL,
+    CenovaSkupina nvarchar(255) NULL,
+    DatumZavedeni datetime NULL,
+    DIC nvarchar(20) NULL,
+    DIC_2 nvarchar(255) NULL,
+    Dodavatel_DobaDodaniDny nvarchar(255) NULL,
+    Dodavatel_DobaDodaniHodiny nvarchar(255) NULL,
+    Dodavatel_ImportFields nvarchar(255) NULL,
+    Dodavatel_MinMarze float NULL,
+    Dodavatel_MinMarze_Hodnota float NULL,
+    Dodavatel_PouzivatVyrobce nvarchar(255) NULL,
+    Dodavatel_Procenta float NULL,
+    Doprava_Ostatni_Val nvarchar(255) NULL,
+    Eshop_IDSklad nvarchar(255) NULL,
+    Eshop_IDStredisko nvarchar(255) NULL,
+    Eshop_IndividualniZamykaniUctu nvarchar(255) NULL,
+    Eshop_LockDayDiscount nvarchar(255) NULL,
+    Eshop_PriceViewType nvarchar(255) NULL,
+    Eshop_PristupAutoelektrika nvarchar(255) NULL,
+    Eshop_PristupMechanika nvarchar(255) NULL,
+    Eshop_StockViewType nvarchar(255) NULL,
+    Eshop_ViewBonusInfo int NULL,
+    Eshop_ViewDiscount int NULL,
+    Eshop_ViewGroupNumber int NULL,
+    Eshop_ViewInvoices int NULL,
+    Eshop_ViewMechanicItemDetails int NULL,
+    Eshop_ViewOrders int NULL,
+    Eshop_ViewSellInfo int NULL,
+    Eshop_ZamykaniUctu_Hodnota float NULL,
+    EshopEmails nvarchar(255) NULL,
+    Folders_IDs nvarchar(255) NULL,
+    Folders_Names nvarchar(255) NULL,
+    FormaOrganizace nvarchar(255) NULL,
+    FormaPravOsoby nvarchar(255) NULL,
+    Fyzicka_Pomlcka nvarchar(255) NULL,
+    ICO nvarchar(20) NULL,
+    ID_Area int NULL,
+    ID_Centraly int NULL,
+    ID_Provereni int NULL,
+    ID_RidiciDodavatel int NULL,
+    ID_Slozka int NULL,
+    ID_Status int NULL,
+    ID_Vlastnik int NULL,
+    ID_Zavedl int NULL,
+    IDOtherIs int NULL,
+    IDPartner int NULL,
+    Je_Provozovna int NULL,
+    JeDodavatel int NULL,
+    JeDodavatel_Zbozi int NULL,
+    JeDodavatel_Zkratka nvarchar(20) NULL,
+    JeKonkurence int NULL,
+    JeOdberatel int NULL,
+    Kraj nvarchar(255) NULL,
+    KrestniJmeno nvarchar(255) NULL,
+    Log nvarchar(255) NULL,
+    ma nvarchar(255) NULL,
+    Mesto nvarchar(255) NULL,
+    Nazev nvarchar(255) NULL,
+    NazevFirmy nvarchar(255) NULL,
+    Objednavky_Skupina nvarchar(255) NULL,
+    Okres nvarchar(255) NULL,
+    OtherEmails nvarchar(255) NULL,
+    PlatceDPH nvarchar(255) NULL,
+    Poznamka_1 nvarchar(255) NULL,
+    Price_GlobalPricing nvarchar(255) NULL,
+    Pridomek nvarchar(255) NULL,
+    Prijmeni nvarchar(255) NULL,
+    PSC nvarchar(255) NULL,
+    Stat nvarchar(255) NULL,
+    SyncIDCentralSystem nvarchar(255) NULL,
+    TitulPredJmenem nvarchar(255) NULL,
+    TitulZaJmenem nvarchar(255) NULL,
+    TvorbaCen_DeditSlevy nvarchar(255) NULL,
+    TvorbaCen_DeditSlevy_Zakladni nvarchar(255) NULL,
+    TvorbaCen_Podle nvarchar(255) NULL,
+    TvorbaCen_RidiciDodavatel nvarchar(255) NULL,
+    TypKontaktu int NULL,
+    Ulice nvarchar(255) NULL,
+    UseWEB2_EDI int NULL,
+    VychoziFormaUhrady nvarchar(255) NULL,
+    WEB2_Log nvarchar(255) NULL,
+    WEB2_Login nvarchar(255) NULL,
+    WEB2_Pass nvarchar(255) NULL,
+    WEB2_URL nvarchar(255) NULL,
+    ZaraditJako nvarchar(255) NULL,
+    CenovyRezim int NULL DEFAULT (0),
+    Refakturace int NULL,
+    Refakturace_Procenta float NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Emailing (
+    ID int NOT NULL PRIMARY KEY,
+    EshopEmails nvarchar(255) NULL,
+    ID_Centraly int NULL,
+    ID_Kontakt int NULL,
+    IDKontakt int NULL,
+    JO nvarchar(255) NULL,
+    KontaktID int NULL,
+    OtherEmails nvarchar(255) NULL,
+    TypKontaktuID int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_BonusPoints (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Date datetime NULL,
+    ID_Document int NULL,
+    ID_Partner int NULL,
+    Points float NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_BonusPointsUsing (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Date datetime NULL,
+    ID_Document int NULL,
+    ID_DocumentItem int NULL,
+    ID_Partner int NULL,
+    InfoText nvarchar(255) NULL,
+    Points float NULL,
+    UserID int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Cenik (
+    ID int NOT NULL PRIMARY KEY,
+    Cena float NULL,
+    CenaZM float NULL,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    Datum datetime NULL,
+    Datum_Akt datetime NULL,
+    ID_Kontakt int NULL,
+    ID_Mena int NULL,
+    Mena nvarchar(255) NULL,
+    MinMnozstvi float NULL,
+    Znacka nvarchar(255) NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Ceniky (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Kontakt int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Ceniky_Polozky (
+    ID int NOT NULL PRIMARY KEY,
+    Cena_MJ float NULL,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    ID_Cenik int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Ceny (
+    ID int NOT NULL PRIMARY KEY,
+    cid nvarchar(255) NULL,
+    ID_Area int NULL,
+    ID_Hladina int NULL,
+    ID_Kontakt int NULL,
+    ID_Skupina int NULL,
+    ID_Skupina_Typ int NULL,
+    Marze_Procenta_Min float NULL,
+    Rabat_Procenta float NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Ceny_Marze (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Kontakt int NULL,
+    ID_Skupina int NULL,
+    ID_Skupina_Typ int NULL,
+    Marze_Procenta float NULL,
+    Marze_Procenta_Max float NULL,
+    Marze_Procenta_Min float NULL,
+    TypSlevy int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_ConcurencyPriceList (
+    ID int NOT NULL PRIMARY KEY,
+    Cena float NULL,
+    Cena_Cizi float NULL,
+    Datum datetime NULL,
+    Dodavatel nvarchar(255) NULL,
+    ID_Partner int NULL,
+    ID_Skupina int NULL,
+    ID_Uzivatel int NULL,
+    Kod_Polozky nvarchar(255) NULL,
+    Kurz float NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Cross (
+    ID int NOT NULL PRIMARY KEY,
+    BarCode nvarchar(255) NULL,
+    Cizi_Kod nvarchar(255) NULL,
+    Cizi_Nazev nvarchar(255) NULL,
+    ID_Kontakt int NULL,
+    ID_Oem int NULL,
+    ID_Produkt int NULL,
+    IS_True int NULL,
+    it nvarchar(255) NULL,
+    Znacka nvarchar(255) NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Dodavatele_StavSkladu (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_Partner int NULL,
+    ID_Produkt int NULL,
+    ID_Skupina int NULL,
+    Kod_Zbozi nvarchar(255) NULL,
+    MJ_Skladem nvarchar(255) NULL,
+    Pobocka nvarchar(255) NULL,
+    Znacka nvarchar(255) NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_EDISettings (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Indivceny (
+    ID int NOT NULL PRIMARY KEY,
+    Cena float NULL,
+    ID_Kontakt int NULL,
+    ID_Podprodukt int NULL,
+    ID_Skupina int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Indivceny_Ms (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Osoby (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Kontakt int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Osoby_SeznamKontaktu (
+    ID int NOT NULL PRIMARY KEY,
+    ObsahKontaktu_Unicode nvarchar(255) NULL,
+    OsobaID int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Settings (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    EDIDefaultImportType nvarchar(255) NULL,
+    EDIDontUseMinicross nvarchar(255) NULL,
+    EDIUseStrediskoLogin nvarchar(255) NULL,
+    EDIUseSupplierInternalCode nvarchar(255) NULL,
+    IDPartner int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_SeznamKontaktu (
+    ID int NOT NULL PRIMARY KEY,
+    KontaktID int NULL,
+    ObsahKontaktu nvarchar(255) NULL,
+    ObsahKontaktu_Unicode nvarchar(255) NULL,
+    TypKontaktuID int NULL
+);
+GO
+CREATE TABLE SYSTEM_Kontakty_Slevy (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Dodavatel int NULL,
+    ID_Hladina int NULL,
+    ID_Skupina int NULL,
+    ID_Skupina_Typ int NULL,
+    ID_Zakaznik int NULL,
+    Marze_Procenta float NULL,
+    Marze_Procenta_Min float NULL,
+    Rabat_Procenta float NULL,
+    Rabat_Procenta_Min float NULL,
+    ValidTo nvarchar(255) NULL
+);
+GO
+CREATE TABLE a_Ciselnik_AnoNe (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE a_Ciselnik_CIS_SkupinyStatu (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL
+);
+GO
+CREATE TABLE a_Ciselnik_Staty_Meny (
+    ID int NOT NULL PRIMARY KEY
+);
+GO
+CREATE TABLE a_Ciselnik_Staty_Skupiny (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Skupina int NULL,
+    ID_Stat int NULL
+);
+GO

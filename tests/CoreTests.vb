@@ -1,0 +1,114 @@
+' Tests of 003 Core's foundation: data access (Database), texts (Translator) and the grid
+' (IxleZaGrid), through Core's own code against the SQL Server stand-in (env IXLEZA_SQL,
+' IXLEZA_SQL_DB; login from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa).
+Imports Xunit
+Imports Core
+Imports Core.NETCore
+
+Namespace Tests
+
+    Public Class CoreTests
+
+        Private Shared ReadOnly Lock As New Object
+        Private Shared Connected As Boolean = False
+
+        ''' <summary>
+        ''' Hands Core its connection the way the program does: mdCurrent.SetConnection with an ADO
+        ''' connection and the connect file.
+        ''' </summary>
+        Private Shared Sub Connect()
+            SyncLock Lock
+                If Connected Then Return
+                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
+                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
+                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
+                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
+                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
+                cf.DBServerName = Server
+                cf.DBDatabaseName = Db
+                cf.DBUserName = User
+                cf.DBUserPwd = Pwd
+                Dim Ado As New ADODB.Connection
+                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
+                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
+                Connected = True
+            End SyncLock
+        End Sub
+
+        Private Shared Function Scalar(ByVal Sql As String) As Object
+            Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
+            Try
+                Return cmd.ExecuteScalar()
+            Finally
+                Database.Close(cmd)
+            End Try
+        End Function
+
+        Private Shared Sub Execute(ByVal Sql As String)
+            Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                Database.Close(cmd)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub SqlLiteralsReadBackAsTheSameValues()
+            Connect()
+            Dim d As New Date(2024, 2, 29, 13, 45, 7)
+            Dim n As Double = 1234.5678
+            Dim s As String = "O'Brien [test] čšř"
+            Dim ID As Integer = 900000 + New Random().Next(1, 99999)
+            Execute("DELETE FROM _Sysevents WHERE ID_Event=" & ID)
+            Execute("INSERT INTO _Sysevents (ID_Event, Datum, UsersDestination) VALUES (" & ID & ", " & Database.cSQLDat(d) & ", '" & Database.CorrectSQLString(s) & "')")
+            Assert.Equal(d, CDate(Scalar("SELECT Datum FROM _Sysevents WHERE ID_Event=" & ID)))
+            ' CorrectSQLString doubles the quote and strips the brackets.
+            Assert.Equal("O'Brien test čšř", CStr(Scalar("SELECT UsersDestination FROM _Sysevents WHERE ID_Event=" & ID)))
+            Assert.Equal(n, CDbl(Scalar("SELECT " & Database.cSQLnum(n))), 6)
+            Assert.Equal(2.35, CDbl(Scalar("SELECT " & Database.cSQLnum(2.345678, 2))), 6)
+            Assert.Equal("Null", Database.cSQLDat(Nothing))
+            Execute("DELETE FROM _Sysevents WHERE ID_Event=" & ID)
+        End Sub
+
+        <Fact>
+        Public Sub NewIDGivesANewRow()
+            Connect()
+            Dim Before As Integer = CInt(Scalar("SELECT isnull(Max(ID),0) FROM GLOBAL_Seting_User"))
+            Dim ID As Integer = Database.NewID("GLOBAL_Seting_User")
+            Assert.Equal(Before + 1, ID)
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_Seting_User WHERE ID=" & ID)))
+            Dim ID2 As Integer = Database.NewID("GLOBAL_Seting_User")
+            Assert.Equal(ID + 1, ID2)
+            Execute("DELETE FROM GLOBAL_Seting_User WHERE ID IN (" & ID & "," & ID2 & ")")
+        End Sub
+
+        <Fact>
+        Public Sub LocalizedStringByKeyGivesDesignerTextOrPlaceholder()
+            ' Text 2 comes from 001's connect-file designer pair (Tag "<LS:2#>", Text "Název souboru :").
+            Assert.Equal("Název souboru :", Translator.LocalizedStringByKey("<LS:2#>"))
+            Assert.Equal("<nolabel:CZ>", Translator.LocalizedStringByKey("<LS:999999#>"))
+            Assert.Equal("<nolabel:CZ>", Translator.LocalizedStringByKey("not a key"))
+        End Sub
+
+        <Fact>
+        Public Sub IxleZaGridLoadsRowsFromAQuery()
+            Connect()
+            Dim Base As Integer = 910000 + New Random().Next(1, 9999) * 10
+            Execute("DELETE FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9))
+            For i = 0 To 2
+                Execute("INSERT INTO _Sysevents (ID_Event, Datum, UsersDestination) VALUES (" & (Base + i) & ", GetDate(), 'row" & i & "')")
+            Next
+            Using f As New System.Windows.Forms.Form
+                Dim g As New IxleZaGrid
+                f.Controls.Add(g)
+                g.LoadData("SELECT ID_Event, UsersDestination FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9) & " ORDER BY ID_Event", True)
+                Assert.Equal(3, g.Rows.Count)
+                Assert.Equal("row1", CStr(g.Rows(1).Cells("UsersDestination").Value))
+            End Using
+            Execute("DELETE FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9))
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,159 @@
+' Tests of 003 Core's printing, files, scanning, phone, mail and fiscal-template area (helper c17), one per job,
+' (the jobs that need Printing/ and the missed-call form are in PrintingIOTests.Printing.vb)
+' through Core's own classes against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login
+' IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa). Outside products are the stand-ins in stubs/: the report
+' renderer (CrystalDecisions: PDF via iTextSharp, "printing" into CRYSTAL_PRINT_FOLDER/<printer>), the WIA
+' scanner (a blank page), Chilkat mail (an .eml in CHILKAT_MAIL_OUTBOX). Each test makes its own rows.
+Imports System.IO
+Imports Xunit
+Imports Core
+Imports Core.NETCore
+
+Namespace Tests
+
+    Partial Public Class PrintingIOTests
+
+        Private Shared ReadOnly Lock As New Object
+        Private Shared Connected As Boolean = False
+        Private Shared ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "ixleza-c17-tests")
+
+        Private Shared Sub Connect()
+            SyncLock Lock
+                If Connected Then Return
+                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
+                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
+                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
+                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
+                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
+                cf.DBServerName = Server
+                cf.DBDatabaseName = Db
+                cf.DBUserName = User
+                cf.DBUserPwd = Pwd
+                Dim Ado As New ADODB.Connection
+                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
+                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
+                ' The attachments' files database is the same database here.
+                Dim AdoFiles As New ADODB.Connection
+                AdoFiles.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
+                CurrentConnection.mdCurrent.SetConnectionFiles(AdoFiles, New SqlClient.SqlConnection("Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd))
+                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Console, New Collection)
+                Directory.CreateDirectory(Work)
+                Environment.SetEnvironmentVariable("CRYSTAL_PRINT_FOLDER", Path.Combine(Work, "printed"))
+                Environment.SetEnvironmentVariable("CHILKAT_MAIL_OUTBOX", Path.Combine(Work, "outbox"))
+                Connected = True
+            End SyncLock
+        End Sub
+
+        Private Shared Function Scalar(ByVal Sql As String, ParamArray Values() As Object) As Object
+            Dim cmd As New SqlClient.SqlCommand(Sql, Core.NETCore.Database.Connection)
+            For i As Integer = 0 To Values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
+            Try
+                Return cmd.ExecuteScalar()
+            Finally
+                Core.NETCore.Database.Close(cmd)
+            End Try
+        End Function
+
+        Private Shared Sub Execute(ByVal Sql As String, ParamArray Values() As Object)
+            Dim cmd As New SqlClient.SqlCommand(Sql, Core.NETCore.Database.Connection)
+            For i As Integer = 0 To Values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                Core.NETCore.Database.Close(cmd)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub AttachFile_AndOpenItBack()
+            Connect()
+            Dim Src As String = Path.Combine(Work, "priloha-c17.txt")
+            File.WriteAllText(Src, "Obsah přílohy 9103")
+            Dim Files As New IO.Files.File
+            Files.Insert(Src, 1, IO.Files.Enums.AttachDocType.DOKLAD, 9103, False)
+            Dim IDFile As Integer = CInt(Scalar("SELECT MAX(ID) FROM FILES WHERE AttachDocID=9103 AND AttachDocType=@p0", CInt(IO.Files.Enums.AttachDocType.DOKLAD)))
+            Dim Back As MemoryStream = Files.LoadStream(IDFile)
+            Assert.Equal(File.ReadAllBytes(Src), Back.ToArray())
+            Assert.True(File.Exists(Src))
+        End Sub
+
+        <Fact>
+        Public Sub ScanPage_IntoPdfAttachment()
+            Connect()
+            Dim Scan = WiaScan.WiaScancl.ScanImageviaWIA(WIA.Scanner.StandInID, 100, WiaScan.colormode.ScanGray)
+            Assert.True(Scan.errstring)
+            Dim Doc As New iTextSharp.text.Document(iTextSharp.text.PageSize.A4)
+            Dim Ms As New MemoryStream
+            Dim Writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, Ms)
+            Doc.Open()
+            WiaScan.WiaScancl.SaveToPDF(WiaScan.WiaScancl.ConvertAndCompressBitmap(Scan.img, 75), Doc)
+            Doc.Close()
+            Dim Pdf As New MemoryStream(Ms.ToArray())
+            Dim Files As New IO.Files.File
+            Files.Insert(Pdf, "Sken 9104", "pdf", 1, IO.Files.Enums.AttachDocType.DOKLAD, 9104)
+            Dim IDFile As Integer = CInt(Scalar("SELECT MAX(ID) FROM FILES WHERE AttachDocID=9104"))
+            Dim Back As Byte() = Files.LoadStream(IDFile).ToArray()
+            Assert.Equal("%PDF", System.Text.Encoding.ASCII.GetString(Back, 0, 4))
+            Assert.Equal(1, New iTextSharp.text.pdf.PdfReader(Back).NumberOfPages)
+            ' A scanner that is not there gives no image.
+            Assert.False(WiaScan.WiaScancl.ScanImageviaWIA("{neni}\0009", 100, WiaScan.colormode.ScanGray).errstring)
+        End Sub
+
+        <Fact>
+        Public Sub DialRequest_OnPhoneLine()
+            Connect()
+            Dim IDLine As Integer = Database.NewID("NETCOM_PhoneLines")
+            Execute("UPDATE NETCOM_PhoneLines SET Line_Num='217', Line_Name='Recepce', PBXType=1 WHERE ID=@p0", IDLine)
+            Phone.UI.RequestDialNumber(IDLine, "+420 601 123 456")
+            Assert.Equal("+420 601 123 456", CStr(Scalar("SELECT RequestData FROM NETCOM_PhoneLines WHERE ID=@p0", IDLine)))
+            Assert.Equal(CInt(Phone.Enums.PBXRequest.MakeCall), CInt(Scalar("SELECT Request FROM NETCOM_PhoneLines WHERE ID=@p0", IDLine)))
+            ' A line that is not there: nothing is written.
+            Phone.UI.RequestDialNumber(-5, "111")
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM NETCOM_PhoneLines WHERE RequestData='111'")))
+        End Sub
+
+        <Fact>
+        Public Sub SendMail_WithAttachment_MessageInOutbox()
+            Connect()
+            Dim Pdf As String = Path.Combine(Work, "doklad-9106.pdf")
+            File.WriteAllText(Pdf, "%PDF-1.4 doklad 9106")
+            Dim Smtp As New Settings.SMTPSetting With {.SMTPServer = "127.0.0.1", .SMTPServerPort = 25, .SMTPServerMailFrom = "ucetni@firma.cz"}
+            Dim Before As Integer = If(Directory.Exists(Chilkat.MailMan.OutboxFolder), Directory.GetFiles(Chilkat.MailMan.OutboxFolder).Length, 0)
+            Assert.True(Communication.Mail.MailServices.sendmail(Smtp, "zakaznik@example.cz", "Protokol 9106", "V příloze posíláme protokol.", Pdf, False))
+            Dim Eml As String = Directory.GetFiles(Chilkat.MailMan.OutboxFolder).OrderBy(Function(x) x).Last()
+            Assert.Equal(Before + 1, Directory.GetFiles(Chilkat.MailMan.OutboxFolder).Length)
+            Dim Text As String = File.ReadAllText(Eml)
+            Assert.Contains("To: zakaznik@example.cz", Text)
+            Assert.Contains("filename=""" & Path.GetFileName(Pdf) & """", Text)
+            ' No recipient: nothing is sent.
+            Assert.False(Communication.Mail.MailServices.sendmail(Smtp, "", "x", "y", "none", False))
+        End Sub
+
+        <Fact>
+        Public Sub FiscalReceiptTemplate_EditAndSave()
+            Connect()
+            Dim Navrh = hardware.FM520_ParagonNavrh.LoadParagonDesign()
+            Navrh.Zahlavi_Text = "PRODEJNA C17<LF><CisloDokladu><LF>"
+            Navrh.DelkaNazvuPolozky = 18
+            hardware.FM520_ParagonNavrh.SaveParagonDesign(Navrh)
+            Dim Znovu = hardware.FM520_ParagonNavrh.LoadParagonDesign()
+            Assert.Equal("PRODEJNA C17<LF><CisloDokladu><LF>", Znovu.Zahlavi_Text)
+            Assert.Equal(18, Znovu.DelkaNazvuPolozky)
+            ' A negative width is refused and the saved template stays.
+            Znovu.ZarovnavatCastkyNaPocetZnaku = -1
+            Assert.Throws(Of ArgumentException)(Sub() hardware.FM520_ParagonNavrh.SaveParagonDesign(Znovu))
+            Assert.Equal(10, hardware.FM520_ParagonNavrh.LoadParagonDesign().ZarovnavatCastkyNaPocetZnaku)
+            ' The FT4000 module's deposit slip is kept the same way.
+            Dim Vklad = hardware.FT4000_VkladDoPokladnyNavrh.LoadVkladDesign()
+            Vklad.DelkaNazvuUcelu = 24
+            hardware.FT4000_VkladDoPokladnyNavrh.SaveVkladDesign(Vklad)
+            Assert.Equal(24, hardware.FT4000_VkladDoPokladnyNavrh.LoadVkladDesign().DelkaNazvuUcelu)
+        End Sub
+
+    End Class
+
+End Namespace

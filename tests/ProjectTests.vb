@@ -1,0 +1,210 @@
+' Tests of 005 (IxleZa.Project) against the SQL Server stand-in: the start's sign-in (ProjectUsers.LogIn)
+' and the jobs through 005's own classes as the program joins them. Address from IXLEZA_SQL (default
+' 127.0.0.1,14330), database from IXLEZA_SQL_DB (default IXLEZA); the seed holds the project user
+' admin/admin with every right.
+Imports System.Data.SqlClient
+Imports IxleZa.Project
+Imports Xunit
+
+Namespace Tests
+
+    <Collection("WinForms")>
+    Public Class ProjectTests
+
+        Private Const SeedLogin As String = "admin"
+        Private Const SeedPassword As String = "admin"
+
+        Private Shared Function Server() As String
+            Dim s = Environment.GetEnvironmentVariable("IXLEZA_SQL")
+            If String.IsNullOrEmpty(s) Then s = "127.0.0.1,14330"
+            Return s
+        End Function
+
+        Private Shared Function DatabaseName() As String
+            Dim s = Environment.GetEnvironmentVariable("IXLEZA_SQL_DB")
+            If String.IsNullOrEmpty(s) Then s = "IXLEZA"
+            Return s
+        End Function
+
+        ''' <summary>
+        ''' What the start does after 001's connect dialog: the connect file handed to mdCurrent, which
+        ''' Database.Connection builds its connections from.
+        ''' </summary>
+        Private Shared Sub Connect()
+            Dim cf As New Core.DBConnector.DBConnector.ConnectFile
+            cf.DBServerName = Server()
+            cf.DBDatabaseName = DatabaseName()
+            cf.DBUserName = "sa"
+            cf.DBUserPwd = "sa"
+            cf.DBFilesServerName = Server()
+            cf.DBFilesDatabaseName = DatabaseName()
+            cf.DBFilesUserName = "sa"
+            cf.DBFilesUserPwd = "sa"
+            Core.CurrentConnection.mdCurrent.SetConnection(Nothing, cf)
+        End Sub
+
+        Private Shared Sub SignIn()
+            Connect()
+            Assert.True(ProjectUsers.LogIn(SeedLogin, SeedPassword))
+            ProjectStart.SetCoreUser()
+        End Sub
+
+        Private Shared Function Scalar(ByVal Sql As String, ParamArray Pars() As Object) As Object
+            Dim cmd As New SqlCommand(Sql, Core.NETCore.Database.Connection)
+            Try
+                For i As Integer = 0 To Pars.Length - 1 Step 2
+                    cmd.Parameters.AddWithValue(CStr(Pars(i)), Pars(i + 1))
+                Next
+                Dim o = cmd.ExecuteScalar()
+                Return If(o Is DBNull.Value, Nothing, o)
+            Finally
+                Core.NETCore.Database.Close(cmd)
+            End Try
+        End Function
+
+        <Fact>
+        Public Sub LogInWithTheSeededUserSetsTheUserAndItsRights()
+            Connect()
+            ProjectVars.iIDUser = -1
+            Assert.True(ProjectUsers.LogIn(SeedLogin, SeedPassword))
+            Assert.True(ProjectUsers.IDUser > 0)
+            Assert.NotEqual("", ProjectUsers.UserName)
+            Assert.True(ProjectVars.iUserAllow_Projects)
+            Assert.True(ProjectVars.iUserAllow_TaskManager)
+            Assert.True(ProjectVars.iUserAllow_Charts)
+            Assert.True(ProjectVars.iUserAllow_Setting)
+            Assert.True(ProjectVars.iUserAllow_Users)
+            ProjectStart.SetCoreUser()
+            Assert.Equal(ProjectUsers.IDUser, Core.CurrentConnection.mdCurrent.User.ID)
+        End Sub
+
+        <Fact>
+        Public Sub LogInWithAWrongPasswordIsRefusedAndSetsNoUser()
+            Connect()
+            ProjectVars.iIDUser = -1
+            Assert.False(ProjectUsers.LogIn(SeedLogin, SeedPassword & "x"))
+            Assert.False(ProjectUsers.LogIn(SeedLogin, ""))
+            Assert.False(ProjectUsers.LogIn("nobody-" & Guid.NewGuid.ToString("N"), SeedPassword))
+            Assert.Equal(-1, ProjectUsers.IDUser)
+        End Sub
+
+        <Fact>
+        Public Sub InitProjectWSPointsTheClientAtTheGlobalSetting()
+            SignIn()
+            Dim Old As String = ProjectSetting.System.WebService.WebServiceURL
+            Try
+                ProjectSetting.System.WebService.WebServiceURL = "http://127.0.0.1:8731/"
+                InitProjectWS()
+                Assert.NotNull(ProjectCoreModule.ProjectEvents)
+                Dim ws As Object = ProjectCore.ProjectWS
+                Assert.Equal("http://127.0.0.1:8731/projectws.svc", ws.Endpoint.Address.Uri.ToString)
+                ProjectSetting.System.WebService.WebServiceURL = ""
+                InitProjectWS()
+                ws = ProjectCore.ProjectWS
+                Assert.Equal(ProjectCoreModule.DefaultWebServiceAddress.ToLower, ws.Endpoint.Address.Uri.ToString.ToLower)
+            Finally
+                ProjectSetting.System.WebService.WebServiceURL = Old
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub RecurrenceWritesOneRowPerOccurrenceAndFlagsTheTask()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U WHERE ID=@ID", "@N", "Recur test", "@U", ProjectUsers.IDUser, "@ID", ID)
+            Try
+                Dim Start As New Date(2026, 1, 31)
+                Assert.Equal(3, frmRecurrency.CreateRecurrence(ID, Start, frmRecurrency.RecurrenceType.Monthly, 1, 3))
+                Assert.Equal(3, frmRecurrency.RecurrenceCount(ID))
+                Assert.Equal(1, CInt(Scalar("SELECT isnull(Recurrence,0) FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(New Date(2026, 3, 31), CDate(Scalar("SELECT Max(RecurDate) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID", "@ID", ID)).Date)
+                ' A started occurrence stays when the recurrence is set again; the open ones are replaced.
+                Scalar("UPDATE PROJECT_Items_Recurrence SET TaskStarted=1 WHERE IDProjectItem=@ID AND RecurDate=(SELECT Min(RecurDate) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID)", "@ID", ID)
+                Assert.Equal(1, frmRecurrency.CreateRecurrence(ID, Start, frmRecurrency.RecurrenceType.Weekly, 1, 2))
+                Assert.Equal(2, frmRecurrency.RecurrenceCount(ID))
+                frmRecurrency.RemoveOpenOccurrences(ID)
+                frmRecurrency.SetRecurrenceFlag(ID)
+                Assert.Equal(1, frmRecurrency.RecurrenceCount(ID))
+                Assert.Equal(1, CInt(Scalar("SELECT isnull(Recurrence,0) FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+            Finally
+                Assert.True(ProjectCore.ProjectTasks.Delete(ID))
+            End Try
+            Assert.Equal(0, frmRecurrency.RecurrenceCount(ID))
+            Assert.Null(Scalar("SELECT ID FROM PROJECT_Items WHERE ID=@ID", "@ID", ID))
+        End Sub
+
+
+        <Fact>
+        Public Sub ANewTemplateLeftWithCancelIsDeletedWithItsSteps()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Templates")
+            Dim IDStep As Integer = Core.NETCore.Database.NewID("PROJECT_Templates_Items")
+            Scalar("UPDATE PROJECT_Templates_Items SET IDTemplate=@T, TaskName=@N WHERE ID=@ID", "@T", ID, "@N", "Krok", "@ID", IDStep)
+            Using f As New addTemplate(True, ID)
+                f.Show()
+                f.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                f.Close()
+            End Using
+            Assert.Null(Scalar("SELECT ID FROM PROJECT_Templates WHERE ID=@ID", "@ID", ID))
+            Assert.Null(Scalar("SELECT ID FROM PROJECT_Templates_Items WHERE ID=@ID", "@ID", IDStep))
+        End Sub
+
+        <Fact>
+        Public Sub AnEditedTemplateIsSavedOnOK()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Templates")
+            Scalar("UPDATE PROJECT_Templates SET Name=@N WHERE ID=@ID", "@N", "Stará", "@ID", ID)
+            Try
+                Using f As New addTemplate(False, ID)
+                    Assert.Equal("Stará", f.txtNazev.Text)
+                    f.Show()
+                    f.txtNazev.Text = "Zavedení systému"
+                    f.txtPopis.Text = "Kroky zavedení"
+                    f.DialogResult = System.Windows.Forms.DialogResult.OK
+                    f.Close()
+                End Using
+                Assert.Equal("Zavedení systému", CStr(Scalar("SELECT Name FROM PROJECT_Templates WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal("Kroky zavedení", CStr(Scalar("SELECT Description FROM PROJECT_Templates WHERE ID=@ID", "@ID", ID)))
+            Finally
+                Scalar("DELETE PROJECT_Templates WHERE ID=@ID", "@ID", ID)
+            End Try
+        End Sub
+
+        Private iChangedEvent As Integer = -1
+        Private Sub OnEventChange(ByVal EventID As Integer)
+            iChangedEvent = EventID
+        End Sub
+
+        <Fact>
+        Public Sub AnEventSavedOnOKTellsTheCalendarsAndANewOneCancelledIsDeleted()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Events")
+            AddHandler ProjectCore.ProjectEventsHandler.OnEventChange, AddressOf OnEventChange
+            Try
+                Using f As New frmAddEvent(ID, -1, True, New Date(2026, 5, 4, 9, 0, 0))
+                    f.Show()
+                    f.txtNazev.Text = "Porada"
+                    f.txtPartner.Text = "ACME"
+                    f.DialogResult = System.Windows.Forms.DialogResult.OK
+                    f.Close()
+                End Using
+                Assert.Equal(ID, iChangedEvent)
+                Assert.Equal("Porada", CStr(Scalar("SELECT EventName FROM PROJECT_Events WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(ProjectUsers.IDUser, CInt(Scalar("SELECT IDUserAssigned FROM PROJECT_Events WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(New Date(2026, 5, 4, 10, 0, 0), CDate(Scalar("SELECT DateFinish FROM PROJECT_Events WHERE ID=@ID", "@ID", ID)))
+            Finally
+                RemoveHandler ProjectCore.ProjectEventsHandler.OnEventChange, AddressOf OnEventChange
+                Assert.True(ProjectCore.ProjectEvents.Delete(ID))
+            End Try
+            Dim ID2 As Integer = Core.NETCore.Database.NewID("PROJECT_Events")
+            Using f As New frmAddEvent(ID2, -1, True, Now)
+                f.Show()
+                f.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                f.Close()
+            End Using
+            Assert.Null(Scalar("SELECT ID FROM PROJECT_Events WHERE ID=@ID", "@ID", ID2))
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,112 @@
+' Tests of 003 Core's settings and users area: a global setting written and read back through its
+' SettingFor* property, the right check Opravneni.OveritOpravneni for an account with and without the
+' right, and the blocked-module list written for an account and read back into 002's
+' UserSetting.GetUserBlockedModules. Against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB;
+' login from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa) with db/parts/c13.sql applied.
+Imports Xunit
+Imports Core
+
+Namespace Tests
+
+    Partial Public Class SettingsUsersTests
+
+        Private Shared ReadOnly Lock As New Object
+        Private Shared Connected As Boolean = False
+
+        ''' <summary>
+        ''' Hands Core its connection as the program does (mdCurrent.SetConnection), and logs in a
+        ''' plain, non-supervisor user so the right checks really look at the rights tables.
+        ''' </summary>
+        Private Shared Sub Connect()
+            SyncLock Lock
+                If Connected Then Return
+                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
+                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
+                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
+                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
+                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
+                cf.DBServerName = Server
+                cf.DBDatabaseName = Db
+                cf.DBUserName = User
+                cf.DBUserPwd = Pwd
+                Dim Ado As New ADODB.Connection
+                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
+                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
+                Connected = True
+            End SyncLock
+        End Sub
+
+        Private Shared Function Scalar(ByVal Sql As String) As Object
+            Dim cmd As New SqlClient.SqlCommand(Sql, NETCore.Database.Connection)
+            Try
+                Return cmd.ExecuteScalar()
+            Finally
+                NETCore.Database.Close(cmd)
+            End Try
+        End Function
+
+        Private Shared Sub Execute(ByVal Sql As String, ByVal ParamArray Values() As Object)
+            Dim cmd As New SqlClient.SqlCommand(Sql, NETCore.Database.Connection)
+            For i As Integer = 0 To Values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                NETCore.Database.Close(cmd)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' A user with an account in a new group of their own; returns the account's ID.
+        ''' </summary>
+        Private Shared Function NovyUcet(ByRef IDSkupina As Integer, ByRef IDUzivatel As Integer) As Integer
+            IDUzivatel = NETCore.Database.NewID("UZIVATELE")
+            Execute("UPDATE UZIVATELE SET Jmeno=@p0, Prijmeni=@p1, Archivace=0 WHERE ID=@p2", "Test", "Uživatel" & IDUzivatel, IDUzivatel)
+            IDSkupina = NETCore.Database.NewID("UZIVATELE_Ucty")
+            Execute("UPDATE UZIVATELE_Ucty SET Login=@p0, ID_Typ=2, Je_Supervisor=0 WHERE ID=@p1", "Skupina" & IDSkupina, IDSkupina)
+            Dim IDUcet As Integer = NETCore.Database.NewID("UZIVATELE_Ucty")
+            Execute("UPDATE UZIVATELE_Ucty SET ID_Uzivatel=@p0, ID_Skupina=@p1, Login=@p2, Heslo=@p3, ID_Typ=1, INDIV_RIGHTS=0, Je_Supervisor=0 WHERE ID=@p4",
+                    IDUzivatel, IDSkupina, "test" & IDUcet, "heslo", IDUcet)
+            Return IDUcet
+        End Function
+
+        Private Shared Sub Prihlasit(ByVal IDUzivatel As Integer, ByVal IDUcet As Integer, ByVal IDSkupina As Integer)
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(IDUzivatel, IDUcet, IDSkupina, "Test", "Skupina", False, "", 0, 0,
+                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
+                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+        End Sub
+
+        <Fact>
+        Public Sub GlobalSettingIsSavedAndReadBack()
+            Connect()
+            Dim Puvodni As Integer = Setting.SettingForUzivatele.DobaPlatnostiUctu
+            Dim Nova As Integer = If(Puvodni = 180, 90, 180)
+            Setting.SettingForUzivatele.DobaPlatnostiUctu = Nova
+            Assert.Equal(Nova, Setting.SettingForUzivatele.DobaPlatnostiUctu)
+            Assert.Equal(CStr(Nova), CStr(Scalar("SELECT SET_VALUE FROM Z_SYSTEM_GLOBAL_SETTING WHERE SET_ID=1")))
+            ' a stored 0 cannot be read back: the getter gives the default of 365 days
+            Setting.SettingForUzivatele.DobaPlatnostiUctu = 0
+            Assert.Equal(365, Setting.SettingForUzivatele.DobaPlatnostiUctu)
+            Setting.SettingForUzivatele.DobaPlatnostiUctu = Puvodni
+        End Sub
+
+        <Fact>
+        Public Sub BlockedModulesWrittenForAnAccountAreReadBackAsAList()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
+            Setting.SettingForUzivatele.BlokovaneModuly(IDUcet) = "UCTO_DENIK;MZDY_VYPLATY;;UCTO_DENIK;"
+            Dim Bloky As Collection = Core.Login.UserSetting.GetUserBlockedModules(Setting.SettingForUzivatele.BlokovaneModuly(IDUcet))
+            Assert.Equal(2, Bloky.Count)
+            Assert.True(Bloky.Contains("UCTO_DENIK"))
+            Assert.True(Bloky.Contains("MZDY_VYPLATY"))
+            Assert.False(Bloky.Contains("SKLAD_UMISTENI"))
+            ' an account with nothing stored blocks nothing
+            Setting.SettingForUzivatele.BlokovaneModuly(IDUcet) = ""
+            Assert.Equal(0, Core.Login.UserSetting.GetUserBlockedModules(Setting.SettingForUzivatele.BlokovaneModuly(IDUcet)).Count)
+        End Sub
+
+    End Class
+
+End Namespace
