@@ -1,7 +1,7 @@
 # Starts and stops the stand-in servers on loopback (sourced by tests/run.sh and start.sh).
 #   start_servers <work folder> <sql port> <projectws port>   (the solution must be built)
 #   stop_servers
-# Sets IXLEZA_SQL, IXLEZA_SQL_DB, IXLEZA_PWS, IXLEZA_PWS_OUTBOX.
+# Sets IXLEZA_SQL, IXLEZA_SQL_DB, IXLEZA_PWS, IXLEZA_PWS_OUTBOX, IXLEZA_CNB (ČNB rates stand-in on TEST_CNB_PORT, default 14480).
 SERVER_PIDS=()
 
 target_path() { dotnet msbuild "$1" -getProperty:TargetPath; }
@@ -27,6 +27,13 @@ start_servers() {
     --outbox "$dir/pws/outbox" --users-db "$dir/sql/IXLEZA.db" >"$dir/pws.log" 2>&1 &
   SERVER_PIDS+=($!)
   wait_for_line "$dir/pws.log" "ProjectWS ready" $! || return 1
+  # ČNB daily rates stand-in (not in the solution, so built here); port from TEST_CNB_PORT.
+  local cnbport=${TEST_CNB_PORT:-14480}
+  dotnet build stubs/CnbRates/CnbRates.vbproj -nologo -v q >"$dir/cnb-build.log" 2>&1 || { cat "$dir/cnb-build.log"; return 1; }
+  dotnet "$(target_path stubs/CnbRates/CnbRates.vbproj)" --port "$cnbport" >"$dir/cnb.log" 2>&1 &
+  SERVER_PIDS+=($!)
+  wait_for_line "$dir/cnb.log" "CnbRates ready" $! || return 1
+  export IXLEZA_CNB="http://127.0.0.1:$cnbport"
   export IXLEZA_SQL="127.0.0.1,$sqlport" IXLEZA_SQL_DB=IXLEZA
   export IXLEZA_PWS="http://127.0.0.1:$pwsport" IXLEZA_PWS_OUTBOX="$dir/pws/outbox"
 }

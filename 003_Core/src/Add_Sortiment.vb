@@ -71,7 +71,7 @@ Public Class Add_Sortiment
     Private Sub BtnStorno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStorno.Click
         If AddNewMode Then
             ' The id to delete is read from the form's Tag, not from iID.
-            Database.RecordControl.DeleteRecord("SKLAD_CIS_Sortimenty", Val(Me.Tag), False, "Opravdu odstranit vybraný záznam?")
+            Database.RecordControl.DefaultInstance.DeleteRecord("SKLAD_CIS_Sortimenty", Val(Me.Tag), False, "Opravdu odstranit vybraný záznam?")
         End If
         Me.Close()
     End Sub

@@ -268,7 +268,7 @@ Partial Public Class CoreOld
             rs.Open("DELETE SYSTEM_Kontakty WHERE ID=" & IDKontaktSpatny, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
         Catch
             ' Any failure is reported with the ADO error text appended.
-            RaiseErr(Translator.TranslateLabel("Problém ve funkci: CoreOld.KONTAKTY_SjednotitKontakty()") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
+            NETCore.UserInterface.UI.RaiseErr(Translator.TranslateLabel("Problém ve funkci: CoreOld.KONTAKTY_SjednotitKontakty()") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
         End Try
     End Sub
 

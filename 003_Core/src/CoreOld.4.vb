@@ -44,7 +44,7 @@ Partial Public Class CoreOld
             ' The number is the contact ID followed by the server time as ddMMyyyyhhmm, where hh
             ' is the 12-hour clock. For contact 42, 02:07 and 14:07 on the same day both end in
             ' "0207", so the two numbers are the same.
-            rec.Fields("Cislo").Value = IDKontakt & "" & Format(Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime(), "ddMMyyyyhhmm")
+            rec.Fields("Cislo").Value = IDKontakt & "" & Microsoft.VisualBasic.Format(Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime(), "ddMMyyyyhhmm")
             rec.Fields("ID_Uzivatel").Value = CurrentConnection.mdCurrent.User.ID
             rec.Fields("Je_Uzavrena").Value = 0
             rec.Update()
@@ -301,7 +301,7 @@ Partial Public Class CoreOld
 
             Catch
 
-                RaiseErr(Translator.LocalizedStringByKey("<LS:889#>") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
+                NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:889#>") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
                 Return -1
 
 
@@ -331,7 +331,7 @@ Partial Public Class CoreOld
 
             Catch
 
-                RaiseErr(Translator.LocalizedStringByKey("<LS:890#>") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
+                NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:890#>") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
                 Return -1
 
 

@@ -89,7 +89,7 @@ Partial Public Class CoreOld
         ' netreba
 
         'Pokud je na 1 urovni bere se i zde pocita se
-        IDProdukt = NETCore.Produkty.Produkt.get_IDSkupina(IDProdukt)
+        IDProdukt = NETCore.Produkty.Produkt.IDSkupina(IDProdukt)
 
         ' Only a positive price counts as found. A last receipt priced at 0 leaves TypCeny as
         ' Neni and Mena as Nothing.
@@ -109,8 +109,8 @@ Partial Public Class CoreOld
     Public Function PRODUKTY_GetCenaNakupni(ByVal IDPodProdukt As Integer) As NakupniCena
         ' Resolves the group and supplier from the sub-product. The other overload then maps
         ' the group ID through get_IDSkupina again.
-        Dim IDProdukt As Integer = NETCore.Produkty.Produkt.get_IDSkupina(IDPodProdukt)
-        Dim IDDodavatel As Integer = NETCore.Produkty.Produkt.get_IDDodavatel(IDPodProdukt)
+        Dim IDProdukt As Integer = NETCore.Produkty.Produkt.IDSkupina(IDPodProdukt)
+        Dim IDDodavatel As Integer = NETCore.Produkty.Produkt.IDDodavatel(IDPodProdukt)
         Dim cena As NakupniCena = PRODUKTY_GetCenaNakupni(IDProdukt, IDDodavatel)
         Return cena
     End Function

@@ -164,8 +164,8 @@ Partial Public Class CoreOld
             End If
 
 
-            Dim ID_Doprava As Integer = Core.NETCore.Doklady.Vydane.Doklad.get_IDDoprava(ID_Doklad)
-            Dim ID_Kontakt As Integer = Core.NETCore.Doklady.Vydane.Doklad.get_IDOdberatel(ID_Doklad)
+            Dim ID_Doprava As Integer = Core.NETCore.Doklady.Vydane.Doklad.IDDoprava(ID_Doklad)
+            Dim ID_Kontakt As Integer = Core.NETCore.Doklady.Vydane.Doklad.IDOdberatel(ID_Doklad)
             Dim ID_Stat As Integer = Core.NETCore.Partneri.Partner.get_IDCountry(ID_Kontakt)
 
             ' internal_GetCenaDokladuCelkem returns Integer, so the sum is rounded with halves

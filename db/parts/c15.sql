@@ -142,7 +142,11 @@ CREATE TABLE DOKLADY (
     UCT_Zamek int NULL DEFAULT 0,
     VariabilniSymbol int NULL,
     Zaokrouhleni_Styl int NULL,
-    Zaokrouhleni_Typ int NULL
+    Zaokrouhleni_Typ int NULL,
+    Castka_Rozcleneno float NULL DEFAULT 0,
+    UCT_Predkontovano int NULL DEFAULT 0,
+    UCT_Zamek_Datum datetime NULL,
+    UCT_Zamek_IDUzivatel int NULL
 );
 
 CREATE TABLE DOKLADY_CIS_Druhy (
@@ -400,7 +404,11 @@ CREATE TABLE DOKLADY_Prijemky (
     PRJ_Telefon nvarchar(255) NULL,
     PRJ_Www nvarchar(255) NULL,
     StornoDocument nvarchar(255) NULL,
-    StornoDocument_IDOrigin int NULL
+    StornoDocument_IDOrigin int NULL,
+    UCT_Predkontovano int NULL DEFAULT 0,
+    UCT_Zamek int NULL DEFAULT 0,
+    UCT_Zamek_Datum datetime NULL,
+    UCT_Zamek_IDUzivatel int NULL
 );
 
 CREATE TABLE DOKLADY_Uhrady (
@@ -421,7 +429,22 @@ CREATE TABLE DOKLADY_Uhrady (
     ID_TypDokladu int NULL,
     Je_Storno int NULL DEFAULT 0,
     Nazev nvarchar(255) NULL,
-    Val_2 nvarchar(255) NULL
+    Val_2 nvarchar(255) NULL,
+    Castka_Uhrady float NULL DEFAULT 0,
+    ID_Mena int NULL,
+    ID_Mena_Cizi int NULL,
+    ID_Mena_Uhrady int NULL,
+    ID_Uhrada int NULL,
+    ID_Uhrada_Druh int NULL,
+    ID_Uhrada_Typ int NULL,
+    ID_Uzivatel int NULL,
+    Kurz float NULL DEFAULT 1,
+    Mena nvarchar(10) NULL,
+    Poznamka nvarchar(255) NULL,
+    UCT_Predkontovano int NULL DEFAULT 0,
+    UCT_Zamek int NULL DEFAULT 0,
+    UCT_Zamek_Datum datetime NULL,
+    UCT_Zamek_IDUzivatel int NULL
 );
 
 CREATE TABLE DOKLADY_VAZBY_DodaciListy (

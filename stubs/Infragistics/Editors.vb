@@ -447,6 +447,12 @@ Namespace Infragistics.Win.UltraWinEditors
             Get
                 Dim i As Integer = MyBase.SelectedIndex
                 If i >= 0 AndAlso i < mItems.Count Then Return mItems(i)
+                ' An editable box whose text is an item's text stands on that item (Mono drops the index).
+                If MyBase.DropDownStyle = ComboBoxStyle.DropDown AndAlso Not String.IsNullOrEmpty(Text) Then
+                    For Each it As ValueListItem In mItems
+                        If it.DisplayText = Text Then Return it
+                    Next
+                End If
                 Return Nothing
             End Get
             Set(ByVal value As ValueListItem)
@@ -1019,6 +1025,16 @@ Namespace Infragistics.Win.UltraWinEditors
             End Try
         End Sub
 
+        ''' <summary>A number typed but not yet validated (focus still in the box) becomes the value.</summary>
+        Protected Sub CommitTypedText()
+            If UserEdit AndAlso Not String.IsNullOrWhiteSpace(MyBase.Text) Then
+                Try
+                    ValidateEditText()
+                Catch ex As FormatException
+                End Try
+            End If
+        End Sub
+
         Public Sub SelectAll()
             Dim tb As TextBox = Controls.OfType(Of TextBox)().FirstOrDefault()
             If tb IsNot Nothing Then tb.SelectAll() Else [Select](0, Text.Length)
@@ -1052,6 +1068,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Public Shadows Property Value As Object
             Get
+                CommitTypedText()
                 If IsNull Then Return If(Nullable, DBNull.Value, CObj(Nothing))
                 Dim d As Decimal = MyBase.Value
                 Select Case mNumericType
@@ -1080,6 +1097,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Public Shadows Property Value As Decimal
             Get
+                CommitTypedText()
                 Return MyBase.Value
             End Get
             Set(ByVal value As Decimal)

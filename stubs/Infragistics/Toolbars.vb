@@ -508,15 +508,16 @@ Namespace Infragistics.Win.UltraWinToolbars
             End If
             Select Case style
                 Case ToolDisplayStyle.TextOnlyAlways, ToolDisplayStyle.TextOnlyInMenus
-                    Return If(style = ToolDisplayStyle.TextOnlyInMenus AndAlso hasImage, ToolStripItemDisplayStyle.Image, ToolStripItemDisplayStyle.Text)
+                    ' The programs' art is blank placeholders here: an image-only button keeps its caption beside it.
+                    Return If(style = ToolDisplayStyle.TextOnlyInMenus AndAlso hasImage, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Text)
                 Case ToolDisplayStyle.ImageOnlyOnToolbars
-                    Return If(hasImage, ToolStripItemDisplayStyle.Image, ToolStripItemDisplayStyle.Text)
+                    Return If(hasImage, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Text)
                 Case ToolDisplayStyle.ImageAndText, ToolDisplayStyle.ImageAndTextOnRight, ToolDisplayStyle.ImageAndTextOnRightOnAllTools,
                      ToolDisplayStyle.ImageAndDefaultTextOnCustomize, ToolDisplayStyle.ImageOnlyOnMenus, ToolDisplayStyle.ImageOnlyOnPopups
                     Return If(hasImage, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Text)
                 Case Else
                     If DefaultShowsTextOnToolbar Then Return If(hasImage, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Text)
-                    Return If(hasImage, ToolStripItemDisplayStyle.Image, ToolStripItemDisplayStyle.Text)
+                    Return If(hasImage, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Text)
             End Select
         End Function
 

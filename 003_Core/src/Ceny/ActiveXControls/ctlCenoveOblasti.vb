@@ -193,7 +193,7 @@ Public Class ctlCenoveOblasti
                 MsgBox(Translator.LocalizedStringByKey("<LS:25#>") & CStr(Val(rst.Fields("cid").Value & "")) _
                        & Translator.LocalizedStringByKey("<LS:26#>"), MsgBoxStyle.Information)
             Else
-                Database.RecordControl.DeleteRecord("GLOBAL_PriceAreas", CType(Grd.Selected.Rows(0).Cells("ID").Value, Integer))
+                Database.RecordControl.DefaultInstance.DeleteRecord("GLOBAL_PriceAreas", CType(Grd.Selected.Rows(0).Cells("ID").Value, Integer))
                 Nacist()
             End If
         End If

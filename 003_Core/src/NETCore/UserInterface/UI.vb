@@ -187,7 +187,7 @@ Namespace NETCore.UserInterface
 #End Region
 
 
-        Public Shared Sub RaiseErr(ByVal ErrText As String, ByVal Method As System.Reflection.MethodBase, ByVal ShowDialog As Boolean)
+        Public Shared Sub RaiseErr(ByVal ErrText As String, ByVal Method As System.Reflection.MethodBase, Optional ByVal ShowDialog As Boolean = True)
 
             ' Reporting an error must never throw itself, for example when Method is Nothing.
             Try

@@ -226,7 +226,7 @@ Public Class Get_Nazev
             ' Every selected row is deleted by its ID, and the list is reloaded once after the
             ' loop.
             For index As Integer = 0 To Grd.Selected.Rows.Count - 1
-                RecordControl.DeleteRecord("SKLAD_CIS_Nazvy", Val(Grd.Selected.Rows(index).Cells("ID").Value))
+                Core.Database.RecordControl.DefaultInstance.DeleteRecord("SKLAD_CIS_Nazvy", Val(Grd.Selected.Rows(index).Cells("ID").Value))
             Next
             Nacist()
     End Sub
@@ -237,7 +237,7 @@ Public Class Get_Nazev
                 Case "Add" : Add()
                 Case "Edit" : Edit()
                 Case "Delete" : Delete()
-                Case "Export" : NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Enums.ExportVyber.Vse)
+                Case "Export" : NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Core.Enums.ExportVyber.Vse)
                 Case "Refresh" : Nacist()
             End Select
         Catch

@@ -229,7 +229,7 @@ Public Class ctlNazvy
                 Case "Refresh" : Nacist()
             End Select
         Catch
-            UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, False)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, False)
         End Try
 
     End Sub
