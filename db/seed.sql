@@ -6,8 +6,8 @@ IF NOT EXISTS (SELECT * FROM UZIVATELE WHERE ID = 1)
 GO
 -- group "Administratori" (a group is an account row whose Login is the group's name)
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Ucty WHERE ID = 1)
-    INSERT INTO UZIVATELE_Ucty (ID, ID_Uzivatel, ID_Skupina, Login, Heslo, Pin, Je_Supervisor, BlockedModules)
-    VALUES (1, NULL, NULL, N'Administratori', '', 0, 1, '')
+    INSERT INTO UZIVATELE_Ucty (ID, ID_Uzivatel, ID_Skupina, Login, Heslo, Pin, Je_Supervisor, BlockedModules, ID_Typ)
+    VALUES (1, NULL, NULL, N'Administratori', '', 0, 1, '', 2)
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Ucty WHERE ID = 2)
     INSERT INTO UZIVATELE_Ucty (ID, ID_Uzivatel, ID_Skupina, Login, Heslo, Pin, Je_Supervisor, BlockedModules)

@@ -27,9 +27,8 @@ start_servers() {
     --outbox "$dir/pws/outbox" --users-db "$dir/sql/IXLEZA.db" >"$dir/pws.log" 2>&1 &
   SERVER_PIDS+=($!)
   wait_for_line "$dir/pws.log" "ProjectWS ready" $! || return 1
-  # ČNB daily rates stand-in (not in the solution, so built here); port from TEST_CNB_PORT.
+  # ČNB daily rates stand-in; port from TEST_CNB_PORT.
   local cnbport=${TEST_CNB_PORT:-14480}
-  dotnet build stubs/CnbRates/CnbRates.vbproj -nologo -v q >"$dir/cnb-build.log" 2>&1 || { cat "$dir/cnb-build.log"; return 1; }
   dotnet "$(target_path stubs/CnbRates/CnbRates.vbproj)" --port "$cnbport" >"$dir/cnb.log" 2>&1 &
   SERVER_PIDS+=($!)
   wait_for_line "$dir/cnb.log" "CnbRates ready" $! || return 1

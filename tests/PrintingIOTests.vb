@@ -79,6 +79,14 @@ Namespace Tests
             Dim Back As MemoryStream = Files.LoadStream(IDFile)
             Assert.Equal(File.ReadAllBytes(Src), Back.ToArray())
             Assert.True(File.Exists(Src))
+            ' The attachments screen of the document lists it (its ImageLists load from the resx).
+            Using Host As New System.Windows.Forms.Form
+                Dim View As New FilesView
+                Host.Controls.Add(View)
+                View.Nacist(9103, IO.Files.Enums.AttachDocType.DOKLAD)
+                Dim Lst = CType(View.Controls.Find("LstFiles", True)(0), System.Windows.Forms.ListView)
+                Assert.Contains("priloha-c17", Lst.Items.Cast(Of System.Windows.Forms.ListViewItem).Select(Function(x) x.Text))
+            End Using
         End Sub
 
         <Fact>
@@ -152,6 +160,23 @@ Namespace Tests
             Vklad.DelkaNazvuUcelu = 24
             hardware.FT4000_VkladDoPokladnyNavrh.SaveVkladDesign(Vklad)
             Assert.Equal(24, hardware.FT4000_VkladDoPokladnyNavrh.LoadVkladDesign().DelkaNazvuUcelu)
+        End Sub
+
+        <Fact>
+        Public Sub FiscalReceiptTemplate_CzechLettersSurviveTheEditor()
+            Connect()
+            Dim Typed As String = "PRODEJNA U NÁDRAŽÍ ŘEČICE<LF><CisloDokladu><LF>"
+            Using Frm As New Setting.Forms.FrmSetFM520
+                Frm.Show()
+                CType(Frm.ctlNastaveni.Controls.Find("richZahlavi", True)(0), System.Windows.Forms.RichTextBox).Text = Typed
+                Frm.btnUlozit.PerformClick()
+            End Using
+            Assert.Equal(Typed, hardware.FM520_ParagonNavrh.LoadParagonDesign().Zahlavi_Text)
+            Using Frm As New Setting.Forms.FrmSetFM520
+                Frm.Show()
+                Dim Shown As String = CType(Frm.ctlNastaveni.Controls.Find("richZahlavi", True)(0), System.Windows.Forms.RichTextBox).Text
+                Assert.Equal(Typed, Shown.TrimEnd(ChrW(10)))
+            End Using
         End Sub
 
     End Class

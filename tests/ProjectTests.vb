@@ -205,6 +205,171 @@ Namespace Tests
             Assert.Null(Scalar("SELECT ID FROM PROJECT_Events WHERE ID=@ID", "@ID", ID2))
         End Sub
 
+        ''' <summary>The web service client at the stand-in's address (IXLEZA_PWS) as InitProjectWS makes it.</summary>
+        Private Shared Function PointWSAtStandIn() As String
+            Dim Old As String = ProjectSetting.System.WebService.WebServiceURL
+            Dim Url = Environment.GetEnvironmentVariable("IXLEZA_PWS")
+            If String.IsNullOrEmpty(Url) Then Url = "http://127.0.0.1:18731"
+            ProjectSetting.System.WebService.WebServiceURL = Url
+            InitProjectWS()
+            Return Old
+        End Function
+
+        <Fact>
+        Public Sub ANewProjectFromATemplateGetsItsStepsWithTheirPredecessor()
+            SignIn()
+            Dim IDT As Integer = Core.NETCore.Database.NewID("PROJECT_Templates")
+            Scalar("UPDATE PROJECT_Templates SET Name=@N WHERE ID=@ID", "@N", "Šablona " & IDT, "@ID", IDT)
+            Dim S1 As Integer = Core.NETCore.Database.NewID("PROJECT_Templates_Items")
+            Dim S2 As Integer = Core.NETCore.Database.NewID("PROJECT_Templates_Items")
+            Scalar("UPDATE PROJECT_Templates_Items SET IDTemplate=@T, TaskName='Analýza', TaskIndex=1, IDPredecessor=-1, Duration_Days=3 WHERE ID=@ID", "@T", IDT, "@ID", S1)
+            Scalar("UPDATE PROJECT_Templates_Items SET IDTemplate=@T, TaskName='Návrh', TaskIndex=2, IDPredecessor=@P, Duration_Days=5 WHERE ID=@ID", "@T", IDT, "@P", S1, "@ID", S2)
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT")
+            Try
+                Using f As New addProject(ID)
+                    For i As Integer = 0 To f.cboTemplate.Items.Count - 1
+                        If CInt(f.cboTemplate.Items(i).DataValue) = IDT Then f.cboTemplate.SelectedIndex = i
+                    Next
+                    f.txtNazev.Text = "Web ACME"
+                    f.SaveForm()
+                End Using
+                Assert.Equal("Web ACME", CStr(Scalar("SELECT Name FROM PROJECT WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(IDT, CInt(Scalar("SELECT IDTemplate FROM PROJECT WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(2, CInt(Scalar("SELECT Count(ID) FROM PROJECT_Items WHERE IDProject=@ID", "@ID", ID)))
+                Dim First As Integer = CInt(Scalar("SELECT ID FROM PROJECT_Items WHERE IDProject=@ID AND TaskName='Analýza'", "@ID", ID))
+                Assert.Equal(First, CInt(Scalar("SELECT IDPredecessor FROM PROJECT_Items WHERE IDProject=@ID AND TaskName='Návrh'", "@ID", ID)))
+            Finally
+                Scalar("DELETE PROJECT_Items WHERE IDProject=@ID", "@ID", ID)
+                Scalar("DELETE PROJECT WHERE ID=@ID", "@ID", ID)
+                Scalar("DELETE PROJECT_Templates_Items WHERE IDTemplate=@ID", "@ID", IDT)
+                Scalar("DELETE PROJECT_Templates WHERE ID=@ID", "@ID", IDT)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub AFreeTaskKeepsItsBillingPriceAndMovesIntoAProject()
+            SignIn()
+            ' The task window lists its files through the web service.
+            Dim OldUrl As String = PointWSAtStandIn()
+            Dim IDP As Integer = Core.NETCore.Database.NewID("PROJECT")
+            Scalar("UPDATE PROJECT SET Name=@N, DateStart=GetDate() WHERE ID=@ID", "@N", "Projekt " & IDP, "@ID", IDP)
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Try
+                Using f As New addFreeItem(ID, -1, True)
+                    f.Show()
+                    f.txtNazev.Text = "Oprava tiskárny"
+                    f.chkPlaceno.Checked = True
+                    f.nmPlanedHours.Value = 8
+                    f.nmHodinovaSazba.Value = 1150
+                    Assert.Equal(9200D, CDec(f.nmCena.Value))
+                    f.SaveForm()
+                    f.Hide()
+                End Using
+                Assert.Equal("Oprava tiskárny", CStr(Scalar("SELECT TaskName FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(1, CInt(Scalar("SELECT IsCharged FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(9200D, CDec(Scalar("SELECT ChargeTotal FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal(-1, CInt(Scalar("SELECT IDProject FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+                Using m As New frmMoveFreeTaskToProject(ID)
+                    m.Show()
+                    For i As Integer = 0 To m.cboProjekt.Items.Count - 1
+                        If CInt(m.cboProjekt.Items(i).DataValue) = IDP Then m.cboProjekt.SelectedIndex = i
+                    Next
+                    m.DialogResult = System.Windows.Forms.DialogResult.OK
+                    m.Close()
+                End Using
+                Assert.Equal(IDP, CInt(Scalar("SELECT IDProject FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+            Finally
+                ProjectSetting.System.WebService.WebServiceURL = OldUrl
+                Scalar("DELETE PROJECT_Items WHERE ID=@ID", "@ID", ID)
+                Scalar("DELETE PROJECT WHERE ID=@ID", "@ID", IDP)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub MergingPartnersMovesTheirTasksToTheFirstAndDeletesTheOther()
+            SignIn()
+            Dim P1 As Integer = Core.NETCore.Database.NewID("PROJECT_Partners")
+            Dim P2 As Integer = Core.NETCore.Database.NewID("PROJECT_Partners")
+            Scalar("UPDATE PROJECT_Partners SET PartnerName='ACME s.r.o.' WHERE ID=@ID", "@ID", P1)
+            Scalar("UPDATE PROJECT_Partners SET PartnerName='ACME sro' WHERE ID=@ID", "@ID", P2)
+            Dim T As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName='Úkol partnera', IDPartner=@P WHERE ID=@ID", "@P", P2, "@ID", T)
+            Try
+                Using f As New frmPartners
+                    ' The toolbar's "Merge" merges the later selected cards into the first one.
+                    Dim m = GetType(frmPartners).GetMethod("MergePartners", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    m.Invoke(f, New Object() {P1, P2})
+                End Using
+                Assert.Equal(P1, CInt(Scalar("SELECT IDPartner FROM PROJECT_Items WHERE ID=@ID", "@ID", T)))
+                Assert.Null(Scalar("SELECT ID FROM PROJECT_Partners WHERE ID=@ID", "@ID", P2))
+                Assert.NotNull(Scalar("SELECT ID FROM PROJECT_Partners WHERE ID=@ID", "@ID", P1))
+            Finally
+                Scalar("DELETE PROJECT_Items WHERE ID=@ID", "@ID", T)
+                Scalar("DELETE PROJECT_Partners WHERE ID=@A OR ID=@B", "@A", P1, "@B", P2)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub TwoFilesUploadedToATaskAreListedAndOneIsDeleted()
+            SignIn()
+            Dim Old As String = PointWSAtStandIn()
+            Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "pt-" & Guid.NewGuid.ToString("N"))
+            IO.Directory.CreateDirectory(Dir)
+            Dim IDItem As Integer = 900000 + New Random().Next(99999)
+            Try
+                IO.File.WriteAllText(IO.Path.Combine(Dir, "zadani.txt"), "první příloha")
+                IO.File.WriteAllBytes(IO.Path.Combine(Dir, "plan.bin"), New Byte(70000) {})
+                Dim up As New ctlFilesView.FileUploader(ProjectCore.ProjectWS)
+                up.UploadFile(-1, IDItem, ProjectUsers.IDUser, IO.Path.Combine(Dir, "zadani.txt"))
+                up.UploadFile(-1, IDItem, ProjectUsers.IDUser, IO.Path.Combine(Dir, "plan.bin"))
+                Dim FL = ProjectCore.ProjectWS.GetFileList(-1, IDItem)
+                Assert.Equal(2, FL.Items.Length)
+                Dim Big = FL.Items.First(Function(x) x.FileExt = "bin")
+                Assert.Equal(70001L, CLng(Big.FileSize))
+                Assert.Equal(0, ProjectCore.ProjectWS.DeleteFile(Big.ID).Status)
+                FL = ProjectCore.ProjectWS.GetFileList(-1, IDItem)
+                Assert.Equal(1, FL.Items.Length)
+                Assert.Equal("txt", FL.Items(0).FileExt)
+                ProjectCore.ProjectWS.DeleteFile(FL.Items(0).ID)
+            Finally
+                ProjectSetting.System.WebService.WebServiceURL = Old
+                IO.Directory.Delete(Dir, True)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ATaskNoticeToATickedColleagueReachesTheOutbox()
+            SignIn()
+            Dim Old As String = PointWSAtStandIn()
+            Dim Outbox = Environment.GetEnvironmentVariable("IXLEZA_PWS_OUTBOX")
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U, IDUserCreated=@U WHERE ID=@ID", "@N", "Oznámení " & ID, "@U", ProjectUsers.IDUser, "@ID", ID)
+            Try
+                Dim Before As Integer = If(String.IsNullOrEmpty(Outbox), 0, IO.Directory.GetFiles(Outbox).Length)
+                Using f As New frmConfirmEmailInfo(ID, ProjectCore.GetTaskRelatedUsers(ID), -1)
+                    f.Show()
+                    For Each itm As Infragistics.Win.UltraWinListView.UltraListViewItem In f.lstUsers.Items
+                        If CInt(itm.Key) = ProjectUsers.IDUser Then itm.CheckState = System.Windows.Forms.CheckState.Checked
+                    Next
+                    ' With nothing ticked OK asks for a recipient (a message box): close with Cancel then.
+                    Dim Ticked As Integer = f.lstUsers.CheckedItems.Count
+                    f.DialogResult = If(Ticked > 0, System.Windows.Forms.DialogResult.OK, System.Windows.Forms.DialogResult.Cancel)
+                    f.Close()
+                    Assert.Equal(1, Ticked)
+                End Using
+                If Not String.IsNullOrEmpty(Outbox) Then
+                    Dim Files = IO.Directory.GetFiles(Outbox)
+                    Assert.Equal(Before + 1, Files.Length)
+                    Dim Newest = Files.OrderBy(Function(x) IO.File.GetLastWriteTimeUtc(x)).Last()
+                    Assert.Contains("To: " & ProjectUsers.UserEmail(ProjectUsers.IDUser), IO.File.ReadAllText(Newest))
+                End If
+            Finally
+                ProjectSetting.System.WebService.WebServiceURL = Old
+                Scalar("DELETE PROJECT_Items_Recipient WHERE IDProjectItem=@ID", "@ID", ID)
+                Scalar("DELETE PROJECT_Items WHERE ID=@ID", "@ID", ID)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace

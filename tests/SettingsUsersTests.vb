@@ -107,6 +107,29 @@ Namespace Tests
             Assert.Equal(0, Core.Login.UserSetting.GetUserBlockedModules(Setting.SettingForUzivatele.BlokovaneModuly(IDUcet)).Count)
         End Sub
 
+        <Fact>
+        Public Sub UserListFromTheViewLeavesOutInactiveAndHiddenUsersUnlessArchiveIsAsked()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            NovyUcet(IDSkupina, IDUzivatel)
+            Execute("UPDATE UZIVATELE SET Je_Uzivatel=1, Je_Uzivatel_Aktivni=1, SystemHidden=0 WHERE ID=@p0", IDUzivatel)
+            Assert.True(ListObsahuje(Uzivatele.UI.GetList(Uzivatele.Enums.Typ.Uzivatel, False, False), IDUzivatel))
+            ' an inactive user is listed only with the archive
+            Execute("UPDATE UZIVATELE SET Je_Uzivatel_Aktivni=0 WHERE ID=@p0", IDUzivatel)
+            Assert.False(ListObsahuje(Uzivatele.UI.GetList(Uzivatele.Enums.Typ.Uzivatel, False, False), IDUzivatel))
+            Assert.True(ListObsahuje(Uzivatele.UI.GetList(Uzivatele.Enums.Typ.Uzivatel, True, False), IDUzivatel))
+            ' a hidden system account is never listed
+            Execute("UPDATE UZIVATELE SET SystemHidden=1 WHERE ID=@p0", IDUzivatel)
+            Assert.False(ListObsahuje(Uzivatele.UI.GetList(Uzivatele.Enums.Typ.Uzivatel, True, False), IDUzivatel))
+        End Sub
+
+        Private Shared Function ListObsahuje(ByVal Kolekce As Collection, ByVal ID As Integer) As Boolean
+            For Each Polozka As Object In Kolekce
+                If CInt(Polozka) = ID Then Return True
+            Next
+            Return False
+        End Function
+
     End Class
 
 End Namespace

@@ -325,9 +325,9 @@ Public Class AX_Doklad
             ' The list opens filtered from one month before today up to now. DateSerial rolls an
             ' out-of-range month or day over. In January, month 0 becomes December of the previous
             ' year. On 31 March, "31 February" rolls forward into early March.
-            iID = ListItem(iIDKontakt, Seznam_Doklady.FiltrKontaktu.All, iViewPrijateDoklady, iViewVydaneDoklady, iViewZapocty, iViewFactoring, iViewInterniDoklady, True, DateSerial(DateAndTime.Now.Year, DateAndTime.Now.Month - 1, DateAndTime.Now.Day), DateAndTime.Now, iViewStavUhrady, iViewPrijateDodaciListy)
+            iID = NETCore.Doklady.UI.ListItem(iIDKontakt, Seznam_Doklady.FiltrKontaktu.vsechno_, iViewPrijateDoklady, iViewVydaneDoklady, iViewZapocty, iViewFactoring, iViewInterniDoklady, True, DateSerial(DateAndTime.Now.Year, DateAndTime.Now.Month - 1, DateAndTime.Now.Day), DateAndTime.Now, iViewStavUhrady, iViewPrijateDodaciListy)
         Else
-            iID = ListItem(-1, Seznam_Doklady.FiltrKontaktu.All, iViewPrijateDoklady, iViewVydaneDoklady, iViewZapocty, iViewFactoring, iViewInterniDoklady, True, DateSerial(DateAndTime.Now.Year, DateAndTime.Now.Month - 1, DateAndTime.Now.Day), DateAndTime.Now, iViewStavUhrady, iViewPrijateDodaciListy)
+            iID = NETCore.Doklady.UI.ListItem(-1, Seznam_Doklady.FiltrKontaktu.vsechno_, iViewPrijateDoklady, iViewVydaneDoklady, iViewZapocty, iViewFactoring, iViewInterniDoklady, True, DateSerial(DateAndTime.Now.Year, DateAndTime.Now.Month - 1, DateAndTime.Now.Day), DateAndTime.Now, iViewStavUhrady, iViewPrijateDodaciListy)
         End If
 
         ' -1 from ListItem means nothing was chosen. Only then are the ID and the SelectDoklad

@@ -65,7 +65,7 @@ Public Class Add_ProduktovaPodskupina
     Private Sub NacistProdSkupiny(ByVal SelectedItem As Integer)
         Dim i As Integer
         ' The first entry carries -1, the ID_Parent value top-level groups store.
-        Me.CboPSkupina.Items.Add(-1, Translator.TranslateBundle.Language.GetLocalizedString("<LS:2778#>"))
+        Me.CboPSkupina.Items.Add(-1, Translator.LocalizedStringByKey("<LS:2778#>"))
         ''Načtení hlavnícj kategorií
         Dim mrs84 As New ADODB.Recordset
         ' Only level-1 groups are listed, so a subgroup never becomes a parent.

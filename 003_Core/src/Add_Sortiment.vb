@@ -78,7 +78,7 @@ Public Class Add_Sortiment
 
     Private Sub NacistProdPodSkupiny(ByVal SelectedItem As Integer)
         ' This -1 entry is always index 0, which the fallback at the end selects.
-        Me.CboPPodSkupina.Items.Add(-1, LocalizeLS(2788))
+        Me.CboPPodSkupina.Items.Add(-1, Translator.LocalizedString(2788))
 
         Dim TempConn As New ADODB.Recordset
         TempConn.Open("SELECT * from SKLAD_CIS_Produktoveskupiny where ID_Level=2 order by Nazev", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)

@@ -24,9 +24,9 @@ Public Class Editor_Nahrazení
     Private Sub Editor_Nahrazení_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Every handler reads SubItems(1) as the extra name and SubItems(2) as the preview, so
         ' each row needs all three cells in this order.
-        Grd.Columns.Add(Translator.LocalizedStringByKey("<LS:2658#>"), Grd.Width / 3, HorizontalAlignment.Left)
-        Grd.Columns.Add(Translator.LocalizedStringByKey("<LS:2659#>"), Grd.Width / 3, HorizontalAlignment.Left)
-        Grd.Columns.Add(Translator.LocalizedStringByKey("<LS:2660#>"), Grd.Width / 3, HorizontalAlignment.Left)
+        Grd.Columns.Add(Translator.LocalizedStringByKey("<LS:2658#>"), Grd.Width \ 3, HorizontalAlignment.Left)
+        Grd.Columns.Add(Translator.LocalizedStringByKey("<LS:2659#>"), Grd.Width \ 3, HorizontalAlignment.Left)
+        Grd.Columns.Add(Translator.LocalizedStringByKey("<LS:2660#>"), Grd.Width \ 3, HorizontalAlignment.Left)
     End Sub
 
 

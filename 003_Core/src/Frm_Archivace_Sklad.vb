@@ -18,7 +18,7 @@ Public Class Frm_Archivace_Sklad
             ' Appending "" turns a Null field into an empty string, and Val turns that into 0. A
             ' Null Archivace therefore counts as not archived.
             If Val(rst.Fields("Archivace").Value & "") = 1 Then
-                LblText.Text = Translator.GetString("1710") '"Sklad je archivován" 
+                LblText.Text = Translator.LocalizedString(1710) '"Sklad je archivován" 
                 LblUzivatel.Text = Uzivatele.Uzivatel.JmenoUzivatele(Val(rst.Fields("Archivace_IDUzivatel").Value & ""))
                 LblDatum.Text = Trim(rst.Fields("Archivace_Datum").Value & "")
                 iIDDuvod = Val(rst.Fields("Archivace_IDDuvod").Value & "")
@@ -26,9 +26,9 @@ Public Class Frm_Archivace_Sklad
                 BtnAktivace.Enabled = True
                 BtnArchivace.Enabled = False
             Else
-                LblText.Text = Translator.GetString("1711") '"Sklad není archivován" 
-                LblUzivatel.Text = Translator.GetString("1712") '"---"
-                LblDatum.Text = Translator.GetString("1712") '"---"
+                LblText.Text = Translator.LocalizedString(1711) '"Sklad není archivován" 
+                LblUzivatel.Text = Translator.LocalizedString(1712) '"---"
+                LblDatum.Text = Translator.LocalizedString(1712) '"---"
                 iIDDuvod = -1
 
                 BtnAktivace.Enabled = False
@@ -45,7 +45,7 @@ Public Class Frm_Archivace_Sklad
             rst.Fields("Archivace").Value = 1
             rst.Fields("Archivace_IDUzivatel").Value = CurrentConnection.mdCurrent.User.ID
             ' The server's time is used rather than the local clock.
-            rst.Fields("Archivace_Datum").Value = DateTime.mdDateTime.ServerDateTime.GetServerDateTime
+            rst.Fields("Archivace_Datum").Value = DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime
             ' This writes the reason loaded by Nacist, which is -1 whenever archiving is possible.
             rst.Fields("Archivace_IDDuvod").Value = iIDDuvod
             rst.Update()
@@ -81,7 +81,7 @@ Public Class Frm_Archivace_Sklad
         ' The supervisor check runs first, so users without supervisor rights never see the
         ' password prompt.
         If Not CurrentConnection.mdCurrent.User.IsSupervisor Then
-            MsgBox(Translator.GetString("1713")) '"Nemáte oprávnění odemknout tuto položku.	"
+            MsgBox(Translator.LocalizedString(1713)) '"Nemáte oprávnění odemknout tuto položku.	"
             Return False
         End If
 

@@ -111,7 +111,7 @@ Public Class Struktura_Seznam
         Grd.DisplayLayout.Bands(0).Override.CellAppearance.BorderColor = Color.WhiteSmoke
         Grd.DisplayLayout.Bands(0).Override.RowAppearance.BorderColor = Color.WhiteSmoke
 
-        Grd.DisplayLayout.Bands(0).Columns("Nazev").Header.Caption = TranslateText("<LS:2876#>")
+        Grd.DisplayLayout.Bands(0).Columns("Nazev").Header.Caption = Translator.LocalizedStringByKey("<LS:2876#>")
         Grd.DisplayLayout.Bands(0).Columns("Nazev").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Left
 
     End Sub
@@ -227,7 +227,7 @@ Public Class Struktura_Seznam
     Private Sub Delete()
 
         ' Nothing is deleted unless the user answers Yes.
-        If MsgBox(TranslateText("<LS:2877#>"), vbYesNo) <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox(Translator.LocalizedStringByKey("<LS:2877#>"), vbYesNo) <> MsgBoxResult.Yes Then Exit Sub
 
         Dim rst As New ADODB.Recordset
 

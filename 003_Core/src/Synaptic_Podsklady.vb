@@ -95,9 +95,9 @@ Public Class Synaptic_Podsklady
         Grd.DisplayLayout.Bands(0).Columns(1).Hidden = True
         Grd.DisplayLayout.Bands(0).Columns(2).Hidden = True
 
-        Grd.DisplayLayout.Bands(0).Columns("Number").Header.Caption = Translator.get_LocalizedStringByKey("<LS:1727#>")
-        Grd.DisplayLayout.Bands(0).Columns("Name").Header.Caption = Translator.get_LocalizedStringByKey("<LS:1728#>")
-        Grd.DisplayLayout.Bands(0).Columns("Popis").Header.Caption = Translator.get_LocalizedStringByKey("<LS:1729#>")
+        Grd.DisplayLayout.Bands(0).Columns("Number").Header.Caption = Translator.LocalizedStringByKey("<LS:1727#>")
+        Grd.DisplayLayout.Bands(0).Columns("Name").Header.Caption = Translator.LocalizedStringByKey("<LS:1728#>")
+        Grd.DisplayLayout.Bands(0).Columns("Popis").Header.Caption = Translator.LocalizedStringByKey("<LS:1729#>")
 
         Grd.DisplayLayout.Bands(0).Columns("Number").Width = 100
         Grd.DisplayLayout.Bands(0).Columns("Name").Width = 100
@@ -198,14 +198,14 @@ Public Class Synaptic_Podsklady
     End Sub
 
     Sub Delete()
-        If NETCore.Sklad.Sklady.JeUzamceny(CInt(Grd.Selected.Rows(0).Cells("ID").Value)) Then MsgBox(Translator.get_LocalizedStringByKey("<LS:1730#>"), MsgBoxStyle.Information) : Exit Sub
+        If NETCore.Sklad.Sklady.JeUzamceny(CInt(Grd.Selected.Rows(0).Cells("ID").Value)) Then MsgBox(Translator.LocalizedStringByKey("<LS:1730#>"), MsgBoxStyle.Information) : Exit Sub
         ' Delete runs three checks in order (locked, has own sub-warehouses, still holds
         ' stock), and the first that fails shows its message and stops before anything is
         ' removed.
-        If NETCore.Sklad.Sklady.MaPodsklady(CInt(Grd.Selected.Rows(0).Cells("ID").Value)) Then MsgBox(Translator.get_LocalizedStringByKey("<LS:1731#>"), MsgBoxStyle.Information) : Exit Sub '  Sklad nelze smazat dokud existuje jakýkoliv podsklad
-        If Not NETCore.Sklad.Sklady.JePrazdny(CInt(Grd.Selected.Rows(0).Cells("ID").Value)) Then MsgBox(Translator.get_LocalizedStringByKey("<LS:1732#>"), MsgBoxStyle.Information) : Exit Sub
+        If NETCore.Sklad.Sklady.MaPodsklady(CInt(Grd.Selected.Rows(0).Cells("ID").Value)) Then MsgBox(Translator.LocalizedStringByKey("<LS:1731#>"), MsgBoxStyle.Information) : Exit Sub '  Sklad nelze smazat dokud existuje jakýkoliv podsklad
+        If Not NETCore.Sklad.Sklady.JePrazdny(CInt(Grd.Selected.Rows(0).Cells("ID").Value)) Then MsgBox(Translator.LocalizedStringByKey("<LS:1732#>"), MsgBoxStyle.Information) : Exit Sub
 
-        Dim ret As Boolean = Core.Database.RecordControl.DefaultInstance.DeleteRecord("PROVOZOVNY_CIS_Sklady", CInt(Grd.Selected.Rows(0).Cells("ID").Value), True, Translator.get_LocalizedStringByKey("<LS:1733#>"))
+        Dim ret As Boolean = Core.Database.RecordControl.DefaultInstance.DeleteRecord("PROVOZOVNY_CIS_Sklady", CInt(Grd.Selected.Rows(0).Cells("ID").Value), True, Translator.LocalizedStringByKey("<LS:1733#>"))
         ' The grid is reloaded and the change event raised only when DeleteRecord reports
         ' success.
         If ret Then

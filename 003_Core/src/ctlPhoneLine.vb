@@ -319,7 +319,7 @@ Public Class ctlPhoneLine
                             LblProvozovna.Text = Translator.LocalizedStringByKey("<LS:295#>")
                         End If
                         If iIDOsoba > 0 Then
-                            LblOsoba.Text = NETCore.Partneri.Osoby.JmenoOsoby(iIDOsoba)
+                            LblOsoba.Text = NETCore.Partneri.Osoby.DefaultInstance.JmenoOsoby(iIDOsoba)
                         Else
                             LblOsoba.Text = ""
                         End If

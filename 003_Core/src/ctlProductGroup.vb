@@ -179,7 +179,7 @@ Public Class ctlProductGroup
     Private Function Hledej(ByVal Cislo As String) As Integer
         Dim ActiveXForm As New Produkty.ActiveXForms.Frm_Upresnit_Produkt
 
-        Hledej = ActiveXForm.GetID(Cislo, iSearchOptions, Produkty.Enums.FindOptions.ProductCode, True, , iIDSklad)
+        Hledej = ActiveXForm.GetID(Cislo, iSearchOptions, Produkty.Enums.FindOptions.ProductCode, True, False, iIDSklad)
         ' -2 means no match or several matches; the warning stays in the name label until the next
         ' DoplnInformace clears the image.
         If Hledej = -2 Then

@@ -383,7 +383,7 @@ Public Class ctlFilesView
 #Region "File transfer"
 
     Public Class FileUploader
-        Private iws As New pws.ProjectWSClient
+        Private iws As pws.ProjectWSClient
         Public Event TransferStart(FileName As String, Act As FileAction)
         Public Event TransferEnd(Act As FileAction)
         Public Event TransferProgress(PercentFinished As Integer, BytesFinished As Long, Speed As Integer, SecondsPast As Integer, SecondRemaining As Integer, FileName As String, Act As FileAction)
@@ -786,8 +786,13 @@ Public Class ctlFilesView
                 ' &H110, and adding SmallIcon gives &H111. LargeIcon adds 0.
                 Flags = Flags + IconSize
 
+                Try
                 SHGetFileInfo(TempFile, SHGFI_ICON, shinfo, cbFileInfo, Flags)
                 ico = Icon.FromHandle(shinfo.hIcon)
+                Catch ex As DllNotFoundException
+                    ' No Windows shell (Mono): the icon System.Drawing associates with the file.
+                    ico = Icon.ExtractAssociatedIcon(TempFile)
+                End Try
 
                 Dim fs As IO.FileStream
                 If SaveIconPath <> "" Then

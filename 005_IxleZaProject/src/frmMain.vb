@@ -185,13 +185,11 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' One step of an operation of unknown length: the bar runs as a marquee until the next
-    ''' RaiseProgress with Val &gt;= Max.
+    ''' The running operation has ended (Core's DataExporter calls it when an export is written):
+    ''' the bar and the cancel button go away.
     ''' </summary>
     Public Sub RaiseProgress() Implements IxlezaInterface_MainForm.RaiseProgress
-        prgMain.Style = ProgressBarStyle.Marquee
-        prgMain.Visible = True
-        Application.DoEvents()
+        RaiseProgress(0, 0, "")
     End Sub
 
     Public Sub RaiseProgress(ByVal level As Core.NETCore.UserInterface.ProgressLevel) Implements IxlezaInterface_MainForm.RaiseProgress

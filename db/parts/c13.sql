@@ -40,24 +40,26 @@ BEGIN
     ALTER TABLE UZIVATELE_Ucty ADD Heslo_3 nvarchar(50) NULL;
     ALTER TABLE UZIVATELE_Ucty ADD DefaultIDStredisko int NULL DEFAULT (-1);
 END
--- the user list the pickers show (Uzivatele.UI.GetList, VyberUzivatele). The SQL Server stand-in does not run
--- CREATE VIEW yet (it splits the batch before SELECT), so the view is kept here for the lead to enable:
--- CREATE VIEW v_UZIVATELE_Seznam AS
--- SELECT UZIVATELE.ID,
---        UZIVATELE.Date_Valid,
---        isnull(UZIVATELE.Je_Supervisor, 0) AS Je_Supervisor,
---        isnull(UZIVATELE.Je_Uzivatel, 1) AS Je_Uzivatel,
---        isnull(UZIVATELE.Je_Uzivatel_Aktivni, 1) AS Je_Uzivatel_Aktivni,
---        isnull(UZIVATELE.Je_Zamestnanec, 0) AS Je_Zamestnanec,
---        isnull(UZIVATELE.Je_Zamestnanec_Aktivni, 0) AS Je_Zamestnanec_Aktivni,
---        isnull(UZIVATELE.Is_Pokladna, 0) AS Is_Pokladna,
---        isnull(UZIVATELE.Prijmeni, '') + ' ' + isnull(UZIVATELE.Jmeno, '') AS Uzivatel,
---        isnull(UZIVATELE.SystemHidden, 0) AS SystemHidden
--- FROM UZIVATELE
+GO
+-- the user list the pickers show (Uzivatele.UI.GetList, VyberUzivatele)
+CREATE VIEW v_UZIVATELE_Seznam AS
+SELECT UZIVATELE.ID,
+       UZIVATELE.Date_Valid,
+       isnull(UZIVATELE.Je_Supervisor, 0) AS Je_Supervisor,
+       isnull(UZIVATELE.Je_Uzivatel, 1) AS Je_Uzivatel,
+       isnull(UZIVATELE.Je_Uzivatel_Aktivni, 1) AS Je_Uzivatel_Aktivni,
+       isnull(UZIVATELE.Je_Zamestnanec, 0) AS Je_Zamestnanec,
+       isnull(UZIVATELE.Je_Zamestnanec_Aktivni, 0) AS Je_Zamestnanec_Aktivni,
+       isnull(UZIVATELE.Is_Pokladna, 0) AS Is_Pokladna,
+       isnull(UZIVATELE.Prijmeni, '') + ' ' + isnull(UZIVATELE.Jmeno, '') AS Uzivatel,
+       isnull(UZIVATELE.SystemHidden, 0) AS SystemHidden
+FROM UZIVATELE
+GO
 
 
 -- ---- Rights: the permission tree, who holds which right, and the access log -------------------------------
--- the tree: labels (Is_Label=1) group the rights; ID is the right's number (OveritOpravneni(ID))
+-- the tree: labels (Is_Label=1) group the rights; ID is the right's number (OveritOpravneni(ID)); ID_Level counts
+-- from 1 with no gaps (sctlEditorOpravneni loads level 1 as roots, then each level under its ID_Parent)
 CREATE TABLE UZIVATELE_Opravneni_Seznam (
     ID int NOT NULL PRIMARY KEY,
     ID_Parent int NULL DEFAULT (-1),
@@ -482,80 +484,102 @@ IF NOT EXISTS (SELECT * FROM PRINT_Report_Skupiny WHERE ID = 5)
 GO
 -- the permission tree: labels 9001.., rights by their numbers
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 9001)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (9001, -1, 0, 1, N'Uživatelé')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (9001, -1, 1, 1, N'Uživatelé')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 9002)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (9002, -1, 0, 1, N'Nastavení')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (9002, -1, 1, 1, N'Nastavení')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 256)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (256, 9001, 1, 0, N'Změna skupiny účtu')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (256, 9001, 2, 0, N'Změna skupiny účtu')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 258)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (258, 9001, 1, 0, N'Nový účet')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (258, 9001, 2, 0, N'Nový účet')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 259)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (259, 9001, 1, 0, N'Úprava účtu')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (259, 9001, 2, 0, N'Úprava účtu')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 260)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (260, 9001, 1, 0, N'Odstranění účtu')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (260, 9001, 2, 0, N'Odstranění účtu')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 262)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (262, 9001, 1, 0, N'Pokladny uživatele')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (262, 9001, 2, 0, N'Pokladny uživatele')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 263)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (263, 9001, 1, 0, N'Prověření uživatele')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (263, 9001, 2, 0, N'Prověření uživatele')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 264)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (264, 9001, 1, 0, N'Nová skupina')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (264, 9001, 2, 0, N'Nová skupina')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 265)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (265, 9001, 1, 0, N'Úprava skupiny')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (265, 9001, 2, 0, N'Úprava skupiny')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 266)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (266, 9001, 1, 0, N'Odstranění skupiny')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (266, 9001, 2, 0, N'Odstranění skupiny')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 270)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (270, 9001, 1, 0, N'Čipové karty a hesla')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (270, 9001, 2, 0, N'Čipové karty a hesla')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 340)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (340, 9001, 1, 0, N'Nový uživatel')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (340, 9001, 2, 0, N'Nový uživatel')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 341)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (341, 9001, 1, 0, N'Úprava uživatele')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (341, 9001, 2, 0, N'Úprava uživatele')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 342)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (342, 9001, 1, 0, N'Archivace uživatele')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (342, 9001, 2, 0, N'Archivace uživatele')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 343)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (343, 9001, 1, 0, N'Úprava vlastního záznamu')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (343, 9001, 2, 0, N'Úprava vlastního záznamu')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 344)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (344, 9001, 1, 0, N'Práva uživatele')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (344, 9001, 2, 0, N'Práva uživatele')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 345)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (345, 9001, 1, 0, N'Hesla a karty uživatele')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (345, 9001, 2, 0, N'Hesla a karty uživatele')
+GO
+-- the stock-slip rights (Opravneni.enum_Opravneni, used by NETCore.Sklad.Vydejka)
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 9003)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (9003, -1, 1, 1, N'Sklad')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 701)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (701, 9003, 2, 0, N'Odstranění skladového dokladu')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 702)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (702, 9003, 2, 0, N'Nová položka skladového dokladu')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 703)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (703, 9003, 2, 0, N'Zobrazení položky skladového dokladu')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 704)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (704, 9003, 2, 0, N'Odstranění položky skladového dokladu')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 705)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (705, 9003, 2, 0, N'Vyprázdnění položky skladového dokladu (inventura)')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 706)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (706, 9003, 2, 0, N'Protizápis položky skladového dokladu')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 283)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (283, 9002, 1, 0, N'Číselné řady')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (283, 9002, 2, 0, N'Číselné řady')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 282)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (282, 9002, 1, 0, N'Licence')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (282, 9002, 2, 0, N'Licence')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 287)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (287, 9002, 1, 0, N'Sídlo firmy')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (287, 9002, 2, 0, N'Sídlo firmy')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 288)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (288, 9002, 1, 0, N'Provozovny')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (288, 9002, 2, 0, N'Provozovny')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 289)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (289, 9002, 1, 0, N'Střediska')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (289, 9002, 2, 0, N'Střediska')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 322)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (322, 9002, 1, 0, N'Seznam uživatelů')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (322, 9002, 2, 0, N'Seznam uživatelů')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 323)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (323, 9002, 1, 0, N'Skupiny uživatelů')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (323, 9002, 2, 0, N'Skupiny uživatelů')
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 324)
-    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (324, 9002, 1, 0, N'Uživatelské předvolby')
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (324, 9002, 2, 0, N'Uživatelské předvolby')
 GO

@@ -28,8 +28,8 @@ CREATE TABLE UCTO_Predkontace_CIS_Typy (ID int NOT NULL PRIMARY KEY, Nazev nvarc
 CREATE TABLE UCTO_Predkontace_CIS_Druhy (ID int NOT NULL PRIMARY KEY, Nazev nvarchar(255) NULL, ID_Typ int NULL);
 CREATE TABLE UCTO_Predkontace_CIS_Poddruhy (ID int NOT NULL PRIMARY KEY, Nazev nvarchar(255) NULL, ID_Druh int NULL);
 -- Balance-sheet and P/L line lists that an account is assigned to.
-CREATE TABLE UCTO_SBL_Rozvaha (ID int NOT NULL PRIMARY KEY, Radek int NULL, Nazev nvarchar(255) NULL);
-CREATE TABLE UCTO_SBL_Vysledovka (ID int NOT NULL PRIMARY KEY, Radek int NULL, Nazev nvarchar(255) NULL);
+CREATE TABLE UCTO_SBL_Rozvaha (ID int NOT NULL PRIMARY KEY, Radek int NULL, Nazev nvarchar(255) NULL, S_1 nvarchar(20) NULL, S_2 nvarchar(20) NULL, S_3 nvarchar(20) NULL);
+CREATE TABLE UCTO_SBL_Vysledovka (ID int NOT NULL PRIMARY KEY, Radek int NULL, Nazev nvarchar(255) NULL, S_1 nvarchar(20) NULL, S_2 nvarchar(20) NULL, S_3 nvarchar(20) NULL);
 -- Classification (zařazení) and action (akce) code lists used in postings (Ucto_Zarazeni, Ucto_Akce, ShowPredkontace).
 CREATE TABLE UCTO_Zarazeni (ID int NOT NULL PRIMARY KEY, Cislo nvarchar(20) NULL, Nazev nvarchar(255) NULL, Popis nvarchar(max) NULL, ID_Level int NULL DEFAULT 0);
 CREATE TABLE UCTO_Akce (ID int NOT NULL PRIMARY KEY, Cislo nvarchar(20) NULL, Nazev nvarchar(255) NULL, Popis nvarchar(max) NULL, Locked int NULL DEFAULT 0);
@@ -234,6 +234,7 @@ CREATE TABLE GLOBAL_KurzyMen (
     ID_Mena int NULL DEFAULT -1,
     Kurz float NULL DEFAULT 0,
     Kurz_Mnozstvi int NULL DEFAULT 1,
+    Mena nvarchar(10) NULL,
     Vznik_Datum datetime NULL,
     Vznik_Zpusob int NULL DEFAULT 0
 );

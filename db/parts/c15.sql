@@ -7,6 +7,7 @@
 
 CREATE TABLE DOKLADY (
     ID int NOT NULL PRIMARY KEY,
+    Mena int NULL,
     Adresa_DOD_DIC nvarchar(255) NULL,
     Adresa_DOD_ICDPH nvarchar(255) NULL,
     Adresa_DOD_ICO nvarchar(255) NULL,
@@ -179,7 +180,7 @@ CREATE TABLE DOKLADY_CustomInfo (
 );
 
 CREATE TABLE DOKLADY_DPH (
-    ID int NOT NULL PRIMARY KEY,
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Dan nvarchar(255) NULL,
     Dan_Cizi nvarchar(255) NULL,
     ID_Doklad int NULL,
@@ -198,6 +199,7 @@ CREATE TABLE DOKLADY_Factoring (
 
 CREATE TABLE DOKLADY_Polozky (
     ID int NOT NULL PRIMARY KEY,
+    ID_Objednavka_Polozka int NULL,
     AST_Zaloha_Dodano int NULL DEFAULT 0,
     Cena float NULL DEFAULT 0,
     Cena_Celkem float NULL DEFAULT 0,
@@ -741,3 +743,15 @@ CREATE TABLE DOKLADY_CIS_Druh_Vydeje (
     Nazev nvarchar(255) NULL
 );
 IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Vydeje WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Vydeje (ID, Nazev) VALUES (1, N'Běžný výdej');
+
+-- The VAT rate a document line takes from its product group (Produkty.Skupina: GLOBAL_DPH_Sazby.Sazba)
+-- and the currency of a partner's country (WorldRegions.Country.DefaultCurrency: a_Ciselnik_Staty_Meny.ID_Stat/ID_Mena).
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'GLOBAL_DPH_Sazby' AND COLUMN_NAME = 'Sazba')
+    ALTER TABLE GLOBAL_DPH_Sazby ADD Sazba float NULL DEFAULT (0);
+GO
+CREATE TABLE a_Ciselnik_Staty_Meny (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Stat int NULL,
+    ID_Mena int NULL
+);
+GO

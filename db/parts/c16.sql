@@ -535,6 +535,7 @@ CREATE TABLE SYSTEM_Kontakty (
     ICO nvarchar(20) NULL,
     ID_Area int NULL,
     ID_Centraly int NULL,
+    Kredit money NULL DEFAULT 0,
     ID_Provereni int NULL,
     ID_RidiciDodavatel int NULL,
     ID_Slozka int NULL,
@@ -782,4 +783,26 @@ CREATE TABLE a_Ciselnik_Staty_Skupiny (
     ID_Skupina int NULL,
     ID_Stat int NULL
 );
+GO
+-- the shared tasks that import the suppliers' stock feeds (NETCore/Partneri/Dodavatel/GlobalTaskType.vb);
+-- GLOBAL_TaskList itself is created in c13.sql
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1601) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1601, N'Stavy skladu dodavatele Gorecki', 'StavySkladuDodavatelGoreckiImport');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1602) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1602, N'Stavy skladu dodavatele AutoPartner', 'StateOfStockImportAutoPartner');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1603) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1603, N'Stavy skladu dodavatele Dorvonia', 'StavySkladuDodavatelDorvoniaImport');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1604) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1604, N'Stavy skladu dodavatele NSG', 'StavySkladuDodavatelNSGImport');
+GO
+-- partners' bank accounts (CoreOld KONTAKTY_FindByUcet, CoreOld.3 merging) and the main account the partner
+-- list shows (NETCore/Partneri/AX/SeznamPartneri.vb: v_KONTAKTY_Hlavnibankucet.ID_Kontakt, Ucet, Mena)
+CREATE TABLE SYSTEM_Kontakty_CislaUctu (
+    ID int NOT NULL PRIMARY KEY,
+    KontaktID int NULL,
+    CisloUctu_Text nvarchar(50) NULL,
+    Mena nvarchar(10) NULL,
+    Hlavni int NULL DEFAULT 0
+);
+GO
+CREATE VIEW v_KONTAKTY_Hlavnibankucet AS
+SELECT KontaktID AS ID_Kontakt, CisloUctu_Text AS Ucet, Mena
+FROM SYSTEM_Kontakty_CislaUctu
+WHERE isnull(Hlavni, 0) = 1
 GO

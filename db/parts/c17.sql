@@ -8,6 +8,10 @@
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'PRINT_Report') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PRINT_Report' AND COLUMN_NAME = 'Report')
     ALTER TABLE PRINT_Report ADD Report varbinary(max) NULL
 GO
+-- PRINT_Report (c13.sql): Printing.IO.SaveReport stamps the template's upload time in Datum.
+IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'PRINT_Report') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PRINT_Report' AND COLUMN_NAME = 'Datum')
+    ALTER TABLE PRINT_Report ADD Datum datetime NULL
+GO
 -- PRINT_Report_Subreports (c13.sql): Printing.Print names each subreport by Report_Name.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'PRINT_Report_Subreports') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PRINT_Report_Subreports' AND COLUMN_NAME = 'Report_Name')
     ALTER TABLE PRINT_Report_Subreports ADD Report_Name nvarchar(150) NULL
@@ -261,8 +265,12 @@ CREATE TABLE FILES_Slozky (
     ID_Parent int NULL DEFAULT (0),
     ID_Uzivatel int NULL,
     Nazev nvarchar(255) NULL,
+    Popis nvarchar(255) NULL,
+    AttachID int NULL,
+    AttachType int NULL,
     Deleted int NULL DEFAULT (0),
-    Datum datetime NULL
+    Datum datetime NULL,
+    Datum_Delete datetime NULL
 )
 GO
 CREATE TABLE FILES_BackUp (

@@ -15,7 +15,7 @@ CREATE TABLE GLOBAL_Setting_User (
     SET_ID int NOT NULL,
     SET_IDUser int NOT NULL,
     SET_VALUE nvarchar(max) NULL,
-    SET_VALUE_N float NULL
+    SET_VALUE_N nvarchar(max) NULL
 );
 
 -- System events polled by EventsWatcher (one row per event id, last time raised).

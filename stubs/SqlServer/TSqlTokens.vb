@@ -426,6 +426,7 @@ Public Class BatchParser
         Dim isCreate = (first = "CREATE" OrElse first = "ALTER")
         Dim isTran = (first = "BEGIN" OrElse first = "COMMIT" OrElse first = "ROLLBACK" OrElse first = "SAVE")
         Dim cteNeedsBody = (first = "WITH")
+        Dim viewNeedsBody = isCreate AndAlso p + 1 < t.Count AndAlso t(p + 1).IsWord("VIEW")
         r.Add(t(p))
         p += 1
         While p < t.Count
@@ -445,6 +446,7 @@ Public Class BatchParser
                     Continue While
                 End If
                 If u = "SELECT" AndAlso insertNeedsSource Then cont = True
+                If u = "SELECT" AndAlso viewNeedsBody AndAlso prev.IsWord("AS") Then cont = True : viewNeedsBody = False ' CREATE VIEW v AS SELECT ...
                 If u = "SELECT" AndAlso (prev.IsWord("UNION") OrElse prev.IsWord("ALL") OrElse prev.IsWord("EXCEPT") OrElse prev.IsWord("INTERSECT")) Then cont = True
                 If u = "SET" AndAlso updateNeedsSet Then cont = True
                 If u = "WITH" Then cont = True ' table hints, WITH TIES, WITH (options)

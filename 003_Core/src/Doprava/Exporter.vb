@@ -350,11 +350,11 @@ Public Class Exporter
 
         'Konto Dobirky
         'Kod banky
-        Dim BankovniUcet As Setting.Structures.NastaveniBankovnihoUctu
+        Dim BankovniUcet As Core.Setting.Structures.NastaveniBankovnihoUctu
         Dim Ucet_predcisli As String, Ucet_Cislo As String, Ucet_KodBanky As String
 
         ' The account of the main trading currency is read once and repeated on every record.
-        BankovniUcet = Setting.SettingForBankaPokladnaUhrady.BankovniUcet(Setting.SettingForMenaKurz.HlavniObchodniMena)
+        BankovniUcet = Core.Setting.SettingForBankaPokladnaUhrady.BankovniUcet(Core.Setting.SettingForMenaKurz.HlavniObchodniMena)
         Ucet_predcisli = BankovniUcet.Ucet_Predcisli
         Ucet_Cislo = MdCore.df.STRING_ExtractNumbers(BankovniUcet.Ucet_Cislo, False)
         Ucet_KodBanky = MdCore.df.STRING_ExtractNumbers(BankovniUcet.KodBanky, False)
@@ -553,7 +553,7 @@ Public Class Exporter
         Dim iPrijemce_Mesto As String, iPrijemce_ID_Sidla As Integer
         Dim iHmotnost As String, iCisloRady As String
 
-        Dim BankovniUcet As Setting.Structures.NastaveniBankovnihoUctu
+        Dim BankovniUcet As Core.Setting.Structures.NastaveniBankovnihoUctu
         Dim Ucet_predcisli As String, Ucet_Cislo As String, Ucet_KodBanky As String
 
         'TNT INNIGHT
@@ -561,7 +561,7 @@ Public Class Exporter
         RS = New Recordset
         TMP_ID = ""
 
-        BankovniUcet = Setting.SettingForBankaPokladnaUhrady.BankovniUcet(Setting.SettingForMenaKurz.HlavniObchodniMena)
+        BankovniUcet = Core.Setting.SettingForBankaPokladnaUhrady.BankovniUcet(Core.Setting.SettingForMenaKurz.HlavniObchodniMena)
         Ucet_predcisli = BankovniUcet.Ucet_Predcisli
         Ucet_Cislo = MdCore.df.STRING_ExtractNumbers(BankovniUcet.Ucet_Cislo, False)
         Ucet_KodBanky = MdCore.df.STRING_ExtractNumbers(BankovniUcet.KodBanky, False)
@@ -633,7 +633,7 @@ Public Class Exporter
         Dim iPrijemce_Mesto As String, iPrijemce_ID_Sidla As Integer
         Dim iHmotnost As String, iCisloRady As String
 
-        Dim BankovniUcet As Setting.Structures.NastaveniBankovnihoUctu
+        Dim BankovniUcet As Core.Setting.Structures.NastaveniBankovnihoUctu
         Dim Ucet_predcisli As String, Ucet_Cislo As String, Ucet_KodBanky As String
 
         'TNT INNIGHT
@@ -641,7 +641,7 @@ Public Class Exporter
         RS = New Recordset
         TMP_ID = ""
 
-        BankovniUcet = Setting.SettingForBankaPokladnaUhrady.BankovniUcet(Setting.SettingForMenaKurz.HlavniObchodniMena)
+        BankovniUcet = Core.Setting.SettingForBankaPokladnaUhrady.BankovniUcet(Core.Setting.SettingForMenaKurz.HlavniObchodniMena)
         Ucet_predcisli = BankovniUcet.Ucet_Predcisli
         Ucet_Cislo = MdCore.df.STRING_ExtractNumbers(BankovniUcet.Ucet_Cislo, False)
         Ucet_KodBanky = MdCore.df.STRING_ExtractNumbers(BankovniUcet.KodBanky, False)

@@ -1,8 +1,18 @@
-' Written from its callers (Uzivatele.Uzivatel.Add): named rights of UZIVATELE_Opravneni.ID_Opravneni.
+' Written from its callers (Uzivatele.Uzivatel.Add, NETCore.Sklad.Vydejka): named rights of UZIVATELE_Opravneni.ID_Opravneni.
 Namespace Uzivatele
     Partial Public Class Opravneni
         Public Enum RightsEnum As Integer
             audit_Uzivatele_Pridani = 340
+        End Enum
+        ' Written from its callers (NETCore.Sklad.Vydejka): the stock-slip rights, numbered in a free range
+        ' and listed in the permission tree under "Sklad" (db/parts/c13.sql).
+        Public Enum enum_Opravneni As Integer
+            op_SkladoveDoklady_Delete = 701
+            op_SkladoveDoklady_Polozka_Insert = 702
+            op_SkladoveDoklady_Polozka_View = 703
+            op_SkladoveDoklady_Polozka_Delete = 704
+            op_SkladoveDoklady_Polozka_Clear = 705
+            op_SkladoveDoklady_Polozka_ContraEntry_UI = 706
         End Enum
     End Class
 End Namespace

@@ -69,17 +69,17 @@ Namespace hardware
             If (d.Polozky_Text & "").Trim = "" Then Throw New ArgumentException("Návrh účtenky musí mít řádek položky.")
             Dim v As New Dictionary(Of String, String)
             v("Zahlavi_Text") = d.Zahlavi_Text
-            v("Zahlavi_RTF") = d.Zahlavi_RTF
+            v("Zahlavi_RTF") = FiskalniNavrhStore.RtfForSave(d.Zahlavi_RTF, d.Zahlavi_Text)
             v("Polozky_Text") = d.Polozky_Text
-            v("Polozky_RTF") = d.Polozky_RTF
+            v("Polozky_RTF") = FiskalniNavrhStore.RtfForSave(d.Polozky_RTF, d.Polozky_Text)
             v("SouhrnDPH_Text") = d.SouhrnDPH_Text
-            v("SouhrnDPH_RTF") = d.SouhrnDPH_RTF
+            v("SouhrnDPH_RTF") = FiskalniNavrhStore.RtfForSave(d.SouhrnDPH_RTF, d.SouhrnDPH_Text)
             v("CelkovySoucet_TextPred") = d.CelkovySoucet_TextPred
-            v("CelkovySoucet_TextPred_RTF") = d.CelkovySoucet_TextPred_RTF
+            v("CelkovySoucet_TextPred_RTF") = FiskalniNavrhStore.RtfForSave(d.CelkovySoucet_TextPred_RTF, d.CelkovySoucet_TextPred)
             v("CelkovySoucet_TextPo") = d.CelkovySoucet_TextPo
-            v("CelkovySoucet_TextPo_RTF") = d.CelkovySoucet_TextPo_RTF
+            v("CelkovySoucet_TextPo_RTF") = FiskalniNavrhStore.RtfForSave(d.CelkovySoucet_TextPo_RTF, d.CelkovySoucet_TextPo)
             v("Zapati_Text") = d.Zapati_Text
-            v("Zapati_RTF") = d.Zapati_RTF
+            v("Zapati_RTF") = FiskalniNavrhStore.RtfForSave(d.Zapati_RTF, d.Zapati_Text)
             v("PocetRidicichZnakuProOdtrzeni") = d.PocetRidicichZnakuProOdtrzeni.ToString
             v("ZarovnavatCastkyNaPocetZnaku") = d.ZarovnavatCastkyNaPocetZnaku.ToString
             v("DelkaNazvuPolozky") = d.DelkaNazvuPolozky.ToString

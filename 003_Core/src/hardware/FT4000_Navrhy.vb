@@ -41,9 +41,9 @@ Namespace hardware
             If d.ZarovnavatCastkyNaPocetZnaku < 0 Then Throw New ArgumentException("Délky a počty v návrhu dokladu nesmí být záporné.")
             Dim v As New Dictionary(Of String, String)
             v("Zahlavi_Text") = d.Zahlavi_Text
-            v("Zahlavi_RTF") = d.Zahlavi_RTF
+            v("Zahlavi_RTF") = FiskalniNavrhStore.RtfForSave(d.Zahlavi_RTF, d.Zahlavi_Text)
             v("Zapati_Text") = d.Zapati_Text
-            v("Zapati_RTF") = d.Zapati_RTF
+            v("Zapati_RTF") = FiskalniNavrhStore.RtfForSave(d.Zapati_RTF, d.Zapati_Text)
             v("ZarovnavatCastkyNaPocetZnaku") = d.ZarovnavatCastkyNaPocetZnaku.ToString
             v("OdstranitDiakritiku") = If(d.OdstranitDiakritiku, "1", "0")
             Return v
@@ -122,7 +122,7 @@ Namespace hardware
             If DelkaNazvu < 0 OrElse ZarovnatKusy < 0 Then Throw New ArgumentException("Délky a počty v návrhu dokladu nesmí být záporné.")
             Dim v = Values(d)
             v("Polozky_Text") = Text
-            v("Polozky_RTF") = Rtf
+            v("Polozky_RTF") = FiskalniNavrhStore.RtfForSave(Rtf, Text)
             v("DelkaNazvuPolozky") = DelkaNazvu.ToString
             v("ZarovnavatKusyNaPocetZnaku") = ZarovnatKusy.ToString
             Return v

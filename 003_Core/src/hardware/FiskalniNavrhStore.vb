@@ -86,6 +86,36 @@ Namespace hardware
             Return sb.ToString
         End Function
 
+        ''' <summary>The RTF of a template as it is stored. Mono's RichTextBox writes every character above
+        ''' 127 as \' followed by the hex of its code, which is right up to U+00FF but reads back wrong above it
+        ''' (Ž, U+017D, becomes \'17D: \'17 and a "D"). Each such escape is matched, in order, with the
+        ''' template's own text and written as \uN? instead; formatting stays. An RTF that does not match its
+        ''' text is replaced by the text as plain RTF.</summary>
+        Public Shared Function RtfForSave(ByVal Rtf As String, ByVal Text As String) As String
+            If String.IsNullOrEmpty(Rtf) Then Return TextToRtf(Text)
+            If Rtf.IndexOf("Mono RichTextBox", StringComparison.Ordinal) < 0 Then Return Rtf
+            Dim Wide As New Queue(Of Char)(If(Text, "").Where(Function(c) AscW(c) > 127))
+            Dim sb As New System.Text.StringBuilder
+            Dim i As Integer = 0
+            While i < Rtf.Length
+                If Rtf(i) = "\"c AndAlso i + 1 < Rtf.Length AndAlso Rtf(i + 1) = "\"c Then
+                    sb.Append("\\")
+                    i += 2
+                ElseIf Rtf(i) = "\"c AndAlso i + 1 < Rtf.Length AndAlso Rtf(i + 1) = "'"c Then
+                    If Wide.Count = 0 Then Return TextToRtf(Text)
+                    Dim c As Char = Wide.Dequeue()
+                    Dim Hex As String = AscW(c).ToString("X2")
+                    If String.Compare(Rtf, i + 2, Hex, 0, Hex.Length, StringComparison.OrdinalIgnoreCase) <> 0 Then Return TextToRtf(Text)
+                    sb.Append("\u").Append(CShort(AscW(c))).Append("?")
+                    i += 2 + Hex.Length
+                Else
+                    sb.Append(Rtf(i))
+                    i += 1
+                End If
+            End While
+            Return sb.ToString
+        End Function
+
         ''' <summary>An amount right-aligned to Width characters (two decimals).</summary>
         Public Shared Function Castka(ByVal Value As Double, ByVal Width As Integer) As String
             Return Value.ToString("0.00").PadLeft(Math.Max(0, Width))

@@ -195,5 +195,25 @@ Namespace NETCore.Partneri
             Return info
         End Function
 
+        Public Structure RefakturaceNastaveni
+            Dim Aktivni As Boolean
+            Dim Procenta As Double
+        End Structure
+
+        ''' <summary>
+        ''' Re-invoicing of a received document (from supplier IDDodavatel) to the customer IDKontakt
+        ''' (frmCopyDokladOptions2): active when the customer has re-invoicing on
+        ''' (SYSTEM_Kontakty.Refakturace) and the document has a supplier other than the customer;
+        ''' the surcharge is the customer's Refakturace_Procenta.
+        ''' </summary>
+        Public Shared ReadOnly Property Refakturace(ByVal IDKontakt As Integer, ByVal IDDodavatel As Integer) As RefakturaceNastaveni
+            Get
+                Dim r As New RefakturaceNastaveni
+                r.Aktivni = IDDodavatel > 0 AndAlso IDDodavatel <> IDKontakt AndAlso Refakturace(IDKontakt)
+                If r.Aktivni Then r.Procenta = RefakturaceProcenta(IDKontakt)
+                Return r
+            End Get
+        End Property
+
     End Class
 End Namespace

@@ -844,7 +844,7 @@ Namespace NETCore.Sklad
                 End If
 
 
-                Dim CopyDokladOptions As New Core.NETCore.Sklad.frmCopyDokladOptions(ID, NETCore.Sklad.frmCopyDokladOptions.CopyItemsSourceType.skladovydoklad, True, True, True)
+                Dim CopyDokladOptions As New Core.frmCopyDokladOptions(ID, Core.frmCopyDokladOptions.CopyItemsSourceType.skladovydoklad, True, True, True)
 
                 If CopyDokladOptions.ShowDialog = Windows.Forms.DialogResult.OK Then
                     If ID > 0 Then
@@ -975,7 +975,7 @@ Namespace NETCore.Sklad
 
 
                 If ItemSelection Then
-                    Dim CopyDokladOptions As New NETCore.Sklad.frmCopyDokladOptions(ID, NETCore.Sklad.frmCopyDokladOptions.CopyItemsSourceType.skladovydoklad, Negate, StornoDocument, True)
+                    Dim CopyDokladOptions As New Core.frmCopyDokladOptions(ID, Core.frmCopyDokladOptions.CopyItemsSourceType.skladovydoklad, Negate, StornoDocument, True)
 
                     If CopyDokladOptions.ShowDialog = Windows.Forms.DialogResult.OK Then
                         If IDNewDoklad > 0 Then

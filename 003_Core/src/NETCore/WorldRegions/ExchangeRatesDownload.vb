@@ -40,16 +40,16 @@ Public Class ExchangeRatesDownload
               SaveKurz(ID_Mena, Kurz, Mnozstvi, Datum)
             End If
           Catch
-            Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, Translator.get_LocalizedStringByKey("<LS:2575#>") & CType(Datum, String) & "")
+            Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, Translator.LocalizedStringByKey("<LS:2575#>") & CType(Datum, String) & "")
           End Try
         Next Row
       Else
         '--- nejsou kurzy
-        Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, Translator.get_LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.get_LocalizedStringByKey("<LS:2577#>"))
+        Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, Translator.LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.LocalizedStringByKey("<LS:2577#>"))
         Exit Sub
       End If
       ' This is logged even when some rows failed.
-      Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, Translator.get_LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.get_LocalizedStringByKey("<LS:2578#>"))
+      Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, Translator.LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.LocalizedStringByKey("<LS:2578#>"))
 
     Catch
       Core.NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)
@@ -123,7 +123,7 @@ Public Class ExchangeRatesDownload
       End With
       rec = Nothing
     Catch
-      Core.NETCore.UserInterface.UI.RaiseErr(Translator.get_LocalizedStringByKey("<LS:2574#>") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)
+      Core.NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:2574#>") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)
     End Try
   End Sub
 

@@ -130,7 +130,7 @@ Namespace NETCore.Ceny.Nakupni
 
                 Catch ex As Exception
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
-                        AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+                        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
                     End If
@@ -174,7 +174,7 @@ Namespace NETCore.Ceny.Nakupni
         ''' nothing.
         ''' </summary>
         Public Shared Sub UpdateRefferencePrices(ByVal IDGroup As Integer, ByVal IDGroupLevel As NETCore.Produkty.Enums.UrovenSkladu, ByVal AlternativniPravidlo As Integer, ByVal GenerateEvents As Boolean)
-            AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Zahájení výpočtu referenčních cen.")
+            NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Zahájení výpočtu referenčních cen.")
             Try
                 Select Case IDGroupLevel
                     Case NETCore.Produkty.Enums.UrovenSkladu._unknown
@@ -190,10 +190,10 @@ Namespace NETCore.Ceny.Nakupni
                 ' With GenerateEvents, only the message goes to the event log. Otherwise the full
                 ' exception is logged under WCF or shown in a message box.
                 If GenerateEvents Then
-                    AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, ex.Message.ToString)
+                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, ex.Message.ToString)
                 Else
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
-                        AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+                        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
                     End If
@@ -201,7 +201,7 @@ Namespace NETCore.Ceny.Nakupni
             Finally
                 ' Logged even after a failure, so the event log always pairs the start and end
                 ' entries.
-                AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Dokončení výpočtu referenčních cen.")
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Dokončení výpočtu referenčních cen.")
             End Try
         End Sub
 
@@ -651,7 +651,7 @@ Namespace NETCore.Ceny.Nakupni
                 Close(comm)
                 ' Runs after a rethrown exception too, so this entry does not by itself mean the
                 ' update succeeded.
-                AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Procedura přepočtu dokončena: OK")
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Procedura přepočtu dokončena: OK")
             End Try
         End Sub
 
@@ -893,7 +893,7 @@ Namespace NETCore.Ceny.Nakupni
                 Return cSysnum(comm.ExecuteScalar & "")
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
-                    AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
                 End If
@@ -1038,7 +1038,7 @@ Namespace NETCore.Ceny.Nakupni
                     End If
                 Catch ex As Exception
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
-                        AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+                        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
                     End If

@@ -305,38 +305,38 @@ Public Class SeznamPartneri
             Grd.DisplayLayout.Bands(0).Columns(6).Hidden = True
             Grd.DisplayLayout.Bands(0).Columns("ID_Vlastnik").Hidden = True
 
-            Grd.DisplayLayout.Bands(0).Columns("Nazev_Firmy").Header.Caption = Translate.GetLocalizedStringByKey("<LS:933#>")
-            Grd.DisplayLayout.Bands(0).Columns("Zaradit_Jako").Header.Caption = Translate.GetLocalizedStringByKey("<LS:934#>")
-            Grd.DisplayLayout.Bands(0).Columns("Adresa_Ulice").Header.Caption = Translate.GetLocalizedStringByKey("<LS:935#>")
-            Grd.DisplayLayout.Bands(0).Columns("Adresa_PSC").Header.Caption = Translate.GetLocalizedStringByKey("<LS:936#>")
-            Grd.DisplayLayout.Bands(0).Columns("Adresa_Mesto").Header.Caption = Translate.GetLocalizedStringByKey("<LS:937#>")
-            Grd.DisplayLayout.Bands(0).Columns("Adresa_Okres").Header.Caption = Translate.GetLocalizedStringByKey("<LS:938#>")
-            Grd.DisplayLayout.Bands(0).Columns("Adresa_Kraj").Header.Caption = Translate.GetLocalizedStringByKey("<LS:939#>")
-            Grd.DisplayLayout.Bands(0).Columns("Adresa_Stat").Header.Caption = Translate.GetLocalizedStringByKey("<LS:940#>")
-            Grd.DisplayLayout.Bands(0).Columns("ICO_Text").Header.Caption = Translate.GetLocalizedStringByKey("<LS:941#>")
-            Grd.DisplayLayout.Bands(0).Columns("DIC_Text").Header.Caption = Translate.GetLocalizedStringByKey("<LS:942#>")
-            Grd.DisplayLayout.Bands(0).Columns("Poznamka_1").Header.Caption = Translate.GetLocalizedStringByKey("<LS:943#>")
-            Grd.DisplayLayout.Bands(0).Columns("DatumZavedeni").Header.Caption = Translate.GetLocalizedStringByKey("<LS:944#>")
-            Grd.DisplayLayout.Bands(0).Columns("PlatceDPH").Header.Caption = Translate.GetLocalizedStringByKey("<LS:945#>")
-            Grd.DisplayLayout.Bands(0).Columns("JeOdberatel").Header.Caption = Translate.GetLocalizedStringByKey("<LS:946#>")
-            Grd.DisplayLayout.Bands(0).Columns("JeDodavatel").Header.Caption = Translate.GetLocalizedStringByKey("<LS:947#>")
-            Grd.DisplayLayout.Bands(0).Columns("JeKonkurence").Header.Caption = Translate.GetLocalizedStringByKey("<LS:948#>")
-            Grd.DisplayLayout.Bands(0).Columns("Uzivatel_Zavedl").Header.Caption = Translate.GetLocalizedStringByKey("<LS:949#>")
-            Grd.DisplayLayout.Bands(0).Columns("NazevDopravy").Header.Caption = Translate.GetLocalizedStringByKey("<LS:950#>")
-            Grd.DisplayLayout.Bands(0).Columns("FormaUhrady").Header.Caption = Translate.GetLocalizedStringByKey("<LS:951#>")
-            Grd.DisplayLayout.Bands(0).Columns("Cenova_Hladina").Header.Caption = Translate.GetLocalizedStringByKey("<LS:952#>")
-            Grd.DisplayLayout.Bands(0).Columns("Zkratka_Dodavatele").Header.Caption = Translate.GetLocalizedStringByKey("<LS:953#>")
-            Grd.DisplayLayout.Bands(0).Columns("Ucet").Header.Caption = Translate.GetLocalizedStringByKey("<LS:954#>")
-            Grd.DisplayLayout.Bands(0).Columns("Mena").Header.Caption = Translate.GetLocalizedStringByKey("<LS:955#>")
-            Grd.DisplayLayout.Bands(0).Columns("Stredisko").Header.Caption = Translate.GetLocalizedStringByKey("<LS:956#>")
-            Grd.DisplayLayout.Bands(0).Columns("Folders_Names").Header.Caption = Translate.GetLocalizedStringByKey("<LS:957#>")
-            Grd.DisplayLayout.Bands(0).Columns("Vlastnik").Header.Caption = Translate.GetLocalizedStringByKey("<LS:958#>")
-            Grd.DisplayLayout.Bands(0).Columns("DodatecneSlevy").Header.Caption = Translate.GetLocalizedStringByKey("<LS:959#>")
-            Grd.DisplayLayout.Bands(0).Columns("RegCenik").Header.Caption = Translate.GetLocalizedStringByKey("<LS:960#>")
-            Grd.DisplayLayout.Bands(0).Columns("Objednavky_Skupina").Header.Caption = Translate.GetLocalizedStringByKey("<LS:961#>")
-            Grd.DisplayLayout.Bands(0).Columns("Sklad").Header.Caption = Translate.GetLocalizedStringByKey("<LS:989#>")
-            Grd.DisplayLayout.Bands(0).Columns("EshopEmails").Header.Caption = Translate.GetLocalizedStringByKey("<LS:3092#>")
-            Grd.DisplayLayout.Bands(0).Columns("OtherEmails").Header.Caption = Translate.GetLocalizedStringByKey("<LS:3093#>")
+            Grd.DisplayLayout.Bands(0).Columns("Nazev_Firmy").Header.Caption = Translator.LocalizedStringByKey("<LS:933#>")
+            Grd.DisplayLayout.Bands(0).Columns("Zaradit_Jako").Header.Caption = Translator.LocalizedStringByKey("<LS:934#>")
+            Grd.DisplayLayout.Bands(0).Columns("Adresa_Ulice").Header.Caption = Translator.LocalizedStringByKey("<LS:935#>")
+            Grd.DisplayLayout.Bands(0).Columns("Adresa_PSC").Header.Caption = Translator.LocalizedStringByKey("<LS:936#>")
+            Grd.DisplayLayout.Bands(0).Columns("Adresa_Mesto").Header.Caption = Translator.LocalizedStringByKey("<LS:937#>")
+            Grd.DisplayLayout.Bands(0).Columns("Adresa_Okres").Header.Caption = Translator.LocalizedStringByKey("<LS:938#>")
+            Grd.DisplayLayout.Bands(0).Columns("Adresa_Kraj").Header.Caption = Translator.LocalizedStringByKey("<LS:939#>")
+            Grd.DisplayLayout.Bands(0).Columns("Adresa_Stat").Header.Caption = Translator.LocalizedStringByKey("<LS:940#>")
+            Grd.DisplayLayout.Bands(0).Columns("ICO_Text").Header.Caption = Translator.LocalizedStringByKey("<LS:941#>")
+            Grd.DisplayLayout.Bands(0).Columns("DIC_Text").Header.Caption = Translator.LocalizedStringByKey("<LS:942#>")
+            Grd.DisplayLayout.Bands(0).Columns("Poznamka_1").Header.Caption = Translator.LocalizedStringByKey("<LS:943#>")
+            Grd.DisplayLayout.Bands(0).Columns("DatumZavedeni").Header.Caption = Translator.LocalizedStringByKey("<LS:944#>")
+            Grd.DisplayLayout.Bands(0).Columns("PlatceDPH").Header.Caption = Translator.LocalizedStringByKey("<LS:945#>")
+            Grd.DisplayLayout.Bands(0).Columns("JeOdberatel").Header.Caption = Translator.LocalizedStringByKey("<LS:946#>")
+            Grd.DisplayLayout.Bands(0).Columns("JeDodavatel").Header.Caption = Translator.LocalizedStringByKey("<LS:947#>")
+            Grd.DisplayLayout.Bands(0).Columns("JeKonkurence").Header.Caption = Translator.LocalizedStringByKey("<LS:948#>")
+            Grd.DisplayLayout.Bands(0).Columns("Uzivatel_Zavedl").Header.Caption = Translator.LocalizedStringByKey("<LS:949#>")
+            Grd.DisplayLayout.Bands(0).Columns("NazevDopravy").Header.Caption = Translator.LocalizedStringByKey("<LS:950#>")
+            Grd.DisplayLayout.Bands(0).Columns("FormaUhrady").Header.Caption = Translator.LocalizedStringByKey("<LS:951#>")
+            Grd.DisplayLayout.Bands(0).Columns("Cenova_Hladina").Header.Caption = Translator.LocalizedStringByKey("<LS:952#>")
+            Grd.DisplayLayout.Bands(0).Columns("Zkratka_Dodavatele").Header.Caption = Translator.LocalizedStringByKey("<LS:953#>")
+            Grd.DisplayLayout.Bands(0).Columns("Ucet").Header.Caption = Translator.LocalizedStringByKey("<LS:954#>")
+            Grd.DisplayLayout.Bands(0).Columns("Mena").Header.Caption = Translator.LocalizedStringByKey("<LS:955#>")
+            Grd.DisplayLayout.Bands(0).Columns("Stredisko").Header.Caption = Translator.LocalizedStringByKey("<LS:956#>")
+            Grd.DisplayLayout.Bands(0).Columns("Folders_Names").Header.Caption = Translator.LocalizedStringByKey("<LS:957#>")
+            Grd.DisplayLayout.Bands(0).Columns("Vlastnik").Header.Caption = Translator.LocalizedStringByKey("<LS:958#>")
+            Grd.DisplayLayout.Bands(0).Columns("DodatecneSlevy").Header.Caption = Translator.LocalizedStringByKey("<LS:959#>")
+            Grd.DisplayLayout.Bands(0).Columns("RegCenik").Header.Caption = Translator.LocalizedStringByKey("<LS:960#>")
+            Grd.DisplayLayout.Bands(0).Columns("Objednavky_Skupina").Header.Caption = Translator.LocalizedStringByKey("<LS:961#>")
+            Grd.DisplayLayout.Bands(0).Columns("Sklad").Header.Caption = Translator.LocalizedStringByKey("<LS:989#>")
+            Grd.DisplayLayout.Bands(0).Columns("EshopEmails").Header.Caption = Translator.LocalizedStringByKey("<LS:3092#>")
+            Grd.DisplayLayout.Bands(0).Columns("OtherEmails").Header.Caption = Translator.LocalizedStringByKey("<LS:3093#>")
 
             Grd.DisplayLayout.Bands(0).Columns("Nazev_Firmy").Header.VisiblePosition = 1
             Grd.DisplayLayout.Bands(0).Columns("Zaradit_Jako").Header.VisiblePosition = 2
@@ -379,13 +379,13 @@ Public Class SeznamPartneri
                 .Columns(0).Hidden = True
                 .Columns(1).Hidden = True
 
-                .Columns("NazevFirmy").Header.Caption = Translate.GetLocalizedStringByKey("<LS:933#>")
-                .Columns("Adresa_Ulice").Header.Caption = Translate.GetLocalizedStringByKey("<LS:935#>")
-                .Columns("Adresa_PSC").Header.Caption = Translate.GetLocalizedStringByKey("<LS:936#>")
-                .Columns("Adresa_Mesto").Header.Caption = Translate.GetLocalizedStringByKey("<LS:937#>")
-                .Columns("Adresa_Stat").Header.Caption = Translate.GetLocalizedStringByKey("<LS:940#>")
-                .Columns("Objednavky_Skupina").Header.Caption = Translate.GetLocalizedStringByKey("<LS:961#>")
-                .Columns("Vlastnik").Header.Caption = Translate.GetLocalizedStringByKey("<LS:958#>")
+                .Columns("NazevFirmy").Header.Caption = Translator.LocalizedStringByKey("<LS:933#>")
+                .Columns("Adresa_Ulice").Header.Caption = Translator.LocalizedStringByKey("<LS:935#>")
+                .Columns("Adresa_PSC").Header.Caption = Translator.LocalizedStringByKey("<LS:936#>")
+                .Columns("Adresa_Mesto").Header.Caption = Translator.LocalizedStringByKey("<LS:937#>")
+                .Columns("Adresa_Stat").Header.Caption = Translator.LocalizedStringByKey("<LS:940#>")
+                .Columns("Objednavky_Skupina").Header.Caption = Translator.LocalizedStringByKey("<LS:961#>")
+                .Columns("Vlastnik").Header.Caption = Translator.LocalizedStringByKey("<LS:958#>")
 
                 .Columns("NazevFirmy").CellAppearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
                 .Columns("NazevFirmy").CellAppearance.FontData.Name = "Arial"
@@ -470,12 +470,12 @@ Public Class SeznamPartneri
         Try
             ' Confirmation comes first, then the deletability check, then the delete. Declining
             ' exits before any database call.
-            If MsgBox(Translate.GetLocalizedString(524), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
+            If MsgBox(Translator.LocalizedString(524), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
                 Exit Sub
             End If
 
             If Not Partner.IsDeletable(CInt(Val(Grd.Selected.Rows(0).Cells("ID").Value))) Then
-                MsgBox(Translate.GetLocalizedStringByKey("<LS:962#>"), MsgBoxStyle.Information)
+                MsgBox(Translator.LocalizedStringByKey("<LS:962#>"), MsgBoxStyle.Information)
                 Exit Sub
             End If
 
@@ -485,13 +485,13 @@ Public Class SeznamPartneri
                 Grd.Selected.Rows(0).Delete(False)
             End If
         Catch
-            UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
     Public Sub info()
         Try
             ' Counts are read for the first selected row only.
-            MsgBox(Translate.GetLocalizedStringByKey("<LS:963#>") & vbNewLine & MdCore.df.KONTAKTY_GetPocetDokladu(Grd.Selected.Rows(0).Cells("ID").Value) & Translate.GetLocalizedStringByKey("<LS:964#>") & vbNewLine & MdCore.df.KONTAKTY_GetPocetProduktu(Grd.Selected.Rows(0).Cells("ID").Value) & Translate.GetLocalizedStringByKey("<LS:965#>") & vbNewLine & Translate.GetLocalizedStringByKey("<LS:966#>"), MsgBoxStyle.Information)
+            MsgBox(Translator.LocalizedStringByKey("<LS:963#>") & vbNewLine & MdCore.df.KONTAKTY_GetPocetDokladu(Grd.Selected.Rows(0).Cells("ID").Value) & Translator.LocalizedStringByKey("<LS:964#>") & vbNewLine & MdCore.df.KONTAKTY_GetPocetProduktu(Grd.Selected.Rows(0).Cells("ID").Value) & Translator.LocalizedStringByKey("<LS:965#>") & vbNewLine & Translator.LocalizedStringByKey("<LS:966#>"), MsgBoxStyle.Information)
 
         Catch ex As Exception
             If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PrivateSpolecnik) Then
