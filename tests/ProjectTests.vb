@@ -257,6 +257,11 @@ Namespace Tests
             Try
                 Using f As New addFreeItem(ID, -1, True)
                     f.Show()
+                    ' Its file and comment lists load in the background: let them finish while the window lives.
+                    Dim Settled As Date = Now.AddSeconds(3)
+                    While Now < Settled
+                        System.Windows.Forms.Application.DoEvents()
+                    End While
                     f.txtNazev.Text = "Oprava tiskárny"
                     f.chkPlaceno.Checked = True
                     f.nmPlanedHours.Value = 8

@@ -1,7 +1,8 @@
 ' Tests of 003 Core's settings and users area: a global setting written and read back through its
 ' SettingFor* property, the right check Opravneni.OveritOpravneni for an account with and without the
 ' right, and the blocked-module list written for an account and read back into 002's
-' UserSetting.GetUserBlockedModules. Against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB;
+' UserSetting.GetUserBlockedModules, the user list from the view v_UZIVATELE_Seznam, and a right given in the
+' permission tree (sctlEditorOpravneni) stored and shown again. Against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB;
 ' login from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa) with db/parts/c13.sql applied.
 Imports Xunit
 Imports Core
@@ -121,6 +122,41 @@ Namespace Tests
             ' a hidden system account is never listed
             Execute("UPDATE UZIVATELE SET SystemHidden=1 WHERE ID=@p0", IDUzivatel)
             Assert.False(ListObsahuje(Uzivatele.UI.GetList(Uzivatele.Enums.Typ.Uzivatel, True, False), IDUzivatel))
+        End Sub
+
+        ''' <summary>The node of a right in the permission tree of sctlEditorOpravneni (its Tree is Friend).</summary>
+        Private Shared Function UzelPrava(ByVal Editor As Uzivatele.Setting.ActiveXControls.sctlEditorOpravneni, ByVal IDPrava As Integer) As Infragistics.Win.UltraWinTree.UltraTreeNode
+            Dim Strom As Infragistics.Win.UltraWinTree.UltraTree = CType(Editor.GetType().GetProperty("Tree", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Editor, Nothing), Infragistics.Win.UltraWinTree.UltraTree)
+            Return Strom.GetNodeByKey(CStr(IDPrava))
+        End Function
+
+        <Fact>
+        Public Sub RightCheckedInThePermissionTreeIsStoredAndShownAgainAfterReopening()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
+            ' the supervisor (seeded admin) gives the right; the tree reports its loading to the host's main window
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
+                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
+                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+            NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            Dim Editor As New Uzivatele.Setting.ActiveXControls.sctlEditorOpravneni
+            Editor.Nacist(IDUcet, IDSkupina)
+            Dim Uzel = UzelPrava(Editor, 258)
+            Assert.Equal(System.Windows.Forms.CheckState.Unchecked, Uzel.CheckedState)
+            Uzel.CheckedState = System.Windows.Forms.CheckState.Checked
+            Editor.Ulozit_Opravneni()
+            Assert.Equal("1", CStr(Scalar("SELECT ID_Pridelil FROM UZIVATELE_Opravneni WHERE ID_Uzivatel=" & IDUcet & " AND ID_Opravneni=258")))
+            Dim Znovu As New Uzivatele.Setting.ActiveXControls.sctlEditorOpravneni
+            Znovu.Nacist(IDUcet, IDSkupina)
+            Assert.Equal(System.Windows.Forms.CheckState.Checked, UzelPrava(Znovu, 258).CheckedState)
+            Assert.Equal(System.Windows.Forms.CheckState.Unchecked, UzelPrava(Znovu, 259).CheckedState)
+            ' taken away again: the row goes
+            UzelPrava(Znovu, 258).CheckedState = System.Windows.Forms.CheckState.Unchecked
+            Znovu.Ulozit_Opravneni()
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM UZIVATELE_Opravneni WHERE ID_Uzivatel=" & IDUcet & " AND ID_Opravneni=258")))
+            Editor.Dispose()
+            Znovu.Dispose()
         End Sub
 
         Private Shared Function ListObsahuje(ByVal Kolekce As Collection, ByVal ID As Integer) As Boolean

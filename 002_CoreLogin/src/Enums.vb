@@ -77,7 +77,7 @@ Namespace Enums
         ndev = 3
         Net = 3
         NETCOM = 3
-        Neviditeln = 3
+        Neviditelné = 3
         Newcode = 3
         NewInterface = 3
         Nextensio = 3

@@ -535,6 +535,7 @@ CREATE TABLE NABIDKY_Polozky (
 
 CREATE TABLE OBJEDNAVKY (
     ID int NOT NULL PRIMARY KEY,
+    Odeslani int NULL DEFAULT 0,
     Adresa_DOD_DIC nvarchar(255) NULL,
     Adresa_DOD_ICDPH nvarchar(255) NULL,
     Adresa_DOD_ICO nvarchar(255) NULL,
@@ -754,4 +755,12 @@ CREATE TABLE a_Ciselnik_Staty_Meny (
     ID_Stat int NULL,
     ID_Mena int NULL
 );
+GO
+-- The document list (Seznam_Doklady) asks whether the user sees the documents of every cost centre.
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIVATELE' AND COLUMN_NAME = 'ZobrazitVsechnaStrediska')
+    ALTER TABLE UZIVATELE ADD ZobrazitVsechnaStrediska int NULL DEFAULT (1);
+GO
+-- The document list (Seznam_Doklady) joins the partner of each document through this view.
+CREATE VIEW std_Kontakty AS
+SELECT ID, isnull(NazevFirmy, Nazev) AS Nazev_Firmy, Stat AS ID_Stat FROM SYSTEM_Kontakty;
 GO

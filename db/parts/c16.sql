@@ -9,7 +9,8 @@ CREATE TABLE a_Ciselnik (
     Val_1 nvarchar(255) NULL,
     Val_2 nvarchar(255) NULL,
     Val_3 nvarchar(255) NULL,
-    Val_4 nvarchar(255) NULL
+    Val_4 nvarchar(255) NULL,
+    SortIndex int NULL DEFAULT (0)
 );
 GO
 CREATE TABLE CROSS_Connection (
@@ -131,6 +132,7 @@ CREATE TABLE DOPRAVA_NakladoveListy (
 GO
 CREATE TABLE DOPRAVA_Prevodnik (
     ID int NOT NULL PRIMARY KEY,
+    ID_ZpusobUhrady int NULL,
     ID_Doprava int NULL,
     ID_DopravniSluzba int NULL,
     ID_FormaUhrady int NULL
@@ -491,6 +493,8 @@ CREATE TABLE SKLAD_Produkty_VazaneProdukty (
 GO
 CREATE TABLE SYSTEM_Kontakty (
     ID int NOT NULL PRIMARY KEY,
+    Splatnost_Typ int NULL DEFAULT (0),
+    Splatnost int NULL DEFAULT (14),
     Archivace int NULL,
     BarCode_NZ_Konec nvarchar(255) NULL,
     BarCode_NZ_Pocatek nvarchar(255) NULL,
@@ -805,4 +809,17 @@ CREATE VIEW v_KONTAKTY_Hlavnibankucet AS
 SELECT KontaktID AS ID_Kontakt, CisloUctu_Text AS Ucet, Mena
 FROM SYSTEM_Kontakty_CislaUctu
 WHERE isnull(Hlavni, 0) = 1
+GO
+-- user names the partner list joins (SeznamPartneri: std_Uzivatele.ID/Uzivatel, v_UZIVATELE_Jmeno Vlastnici);
+-- the UZIVATELE columns used here come from schema.sql and c13.sql
+CREATE VIEW std_Uzivatele AS
+SELECT UZIVATELE.ID, isnull(UZIVATELE.Prijmeni, '') + ' ' + isnull(UZIVATELE.Jmeno, '') AS Uzivatel
+FROM UZIVATELE
+GO
+CREATE VIEW v_UZIVATELE_Jmeno AS
+SELECT UZIVATELE.ID,
+       isnull(UZIVATELE.Prijmeni, '') + ' ' + isnull(UZIVATELE.Jmeno, '') AS Uzivatel,
+       isnull(UZIVATELE.Je_Uzivatel, 1) AS Je_Uzivatel,
+       CASE WHEN isnull(UZIVATELE.Je_Uzivatel_Aktivni, 1) = 1 THEN 0 ELSE 1 END AS Je_Archivovan
+FROM UZIVATELE
 GO

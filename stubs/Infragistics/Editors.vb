@@ -403,6 +403,18 @@ Namespace Infragistics.Win.UltraWinEditors
             mItems = mValueList.ValueListItems
         End Sub
 
+        ''' <summary>Right buttons sit left of the drop-down arrow, which stays clickable.</summary>
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim x As Integer = ClientSize.Width - SystemInformation.VerticalScrollBarWidth
+            For Each b As EditorButton In mButtonsRight
+                If b.Control.Dock <> DockStyle.None Then b.Control.Dock = DockStyle.None
+                If Not b.Visible Then Continue For
+                x -= b.Control.Width
+                b.Control.SetBounds(x, 0, b.Control.Width, ClientSize.Height)
+            Next
+        End Sub
+
         Public Property Appearance As Appearance
             Get
                 Return mAppearance.Value

@@ -156,7 +156,7 @@ Public Class Session
         If mt.Success Then Return New SqlError(207, "Invalid column name '" & mt.Groups(1).Value.Split("."c).Last() & "'.")
         mt = Regex.Match(m, "^near ""(.+)"": syntax error$")
         If mt.Success Then Return New SqlError(102, "Incorrect syntax near '" & mt.Groups(1).Value & "'.")
-        mt = Regex.Match(m, "^table ""?(.+?)""? already exists$")
+        mt = Regex.Match(m, "^(?:table|view|index|trigger) ""?(.+?)""? already exists$")
         If mt.Success Then Return New SqlError(2714, "There is already an object named '" & mt.Groups(1).Value & "' in the database.")
         mt = Regex.Match(m, "^UNIQUE constraint failed: (.+)$")
         If mt.Success Then Return New SqlError(2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key (" & mt.Groups(1).Value & ").", 14)

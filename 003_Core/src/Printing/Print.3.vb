@@ -57,7 +57,7 @@ Namespace Printing
                 strukDPH = CoreOld.NUMERIC_DPH_Vypocet(PC, CInt(Sazba), CoreOld.enums_MetodaVypoctuDPH.df_DPH_StandartniMetoda)
                 PC = strukDPH.Celkem
 
-                With NETCore.WorldRegions.Currency.ActiveCurrency.danouMenou
+                With NETCore.WorldRegions.Currency.MainCurrency
                     Mena = .Symbol
                 End With
 

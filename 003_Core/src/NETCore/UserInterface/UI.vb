@@ -158,7 +158,7 @@ Namespace NETCore.UserInterface
 
         End Sub
         Public Shared Sub TaskChange(ByVal Caption As String, ByVal Desc As String, _
-                        ByVal Text As String, ByRef Cancel As Boolean)
+                        ByVal Text As String, Optional ByRef Cancel As Boolean = False)
 
             ' Two DoEvents passes give the dialog time to repaint and to handle a pending Cancel
             ' click before the caller continues.
