@@ -40,6 +40,8 @@ Public Class AddTaskComment
             If rd.Read Then
                 ' Appending "" turns a DBNull comment into an empty string.
                 txtPoznamky.Text = rd.Item("Comment") & ""
+                ' Editing from the project's list (no task given) keeps the comment on its own task.
+                If Not AddNewMode AndAlso iIDTaskItem <= 0 AndAlso Not IsDBNull(rd.Item("IDTaskItem")) Then iIDTaskItem = rd.Item("IDTaskItem")
             End If
 
 

@@ -263,8 +263,13 @@ Public Class ctlFilesView
         FL = FileTreansferController.DownloadFile(Val(e.Item.Key))
 
         If FL.Valid Then
-            Dim fr As New FileRun(FL.LocalTemFileFullPath, FL.FileInfo)
-            AddHandler fr.OnFileClosed, AddressOf OnFileClosed
+            Try
+                Dim fr As New FileRun(FL.LocalTemFileFullPath, FL.FileInfo)
+                AddHandler fr.OnFileClosed, AddressOf OnFileClosed
+            Catch ex As Exception
+                ' No program is associated with the file type (e.g. no xdg-open under Mono).
+                MsgBox("Soubor nelze otevřít: " & FL.LocalTemFileFullPath & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
+            End Try
         Else
             MsgBox("Chyba při stahování souboru")
         End If

@@ -82,6 +82,8 @@ Public Class frmSettingGlobal
     Sub New()
         ' Toto volání je vyžadováno návrhářem.
         InitializeComponent()
+        ' Under Mono the designer's Cancel on btnOK closes the modal form before btnOK_Click sets OK.
+        btnOK.DialogResult = Windows.Forms.DialogResult.None
         Nacist()
 
     End Sub
@@ -102,11 +104,16 @@ Public Class frmSettingGlobal
         Email = InputBox("Příjemce emailu", , "")
         ' InputBox returns an empty string on Cancel, so cancelling sends nothing.
         If Email.Length > 0 Then
+            Try
             If ProjectWS.SendMail(Email, "Testmail from Ixleza global account", "Test email send from Ixleza application (global account)", False) = True Then
                 MsgBox("Email byl odeslán.", MsgBoxStyle.Information)
             Else
                 MsgBox("Email se nepodařilo odeslat.", MsgBoxStyle.Exclamation)
             End If
+            Catch ex As Exception
+                ' The web service can't be reached (e.g. a closed port): report it instead of ending the program.
+                MsgBox("Email se nepodařilo odeslat." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
+            End Try
         End If
 
     End Sub

@@ -1289,6 +1289,23 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Function
     End Class
 
+    ''' <summary>
+    ''' Hosts a form control on a strip. With AutoSize off its set size is its preferred size, as the tool's Width
+    ''' gives it (Mono's host asks the control, which for a user control can be far wider than the strip).
+    ''' </summary>
+    Friend Class ToolControlHost
+        Inherits ToolStripControlHost
+
+        Public Sub New(ByVal c As Control)
+            MyBase.New(c)
+        End Sub
+
+        Public Overrides Function GetPreferredSize(ByVal constrainingSize As Size) As Size
+            If Not AutoSize Then Return Size
+            Return MyBase.GetPreferredSize(constrainingSize)
+        End Function
+    End Class
+
     ''' <summary>A drop-down button whose drop-down shows a control of the form.</summary>
     Public Class PopupControlContainerTool
         Inherits ToolBase
@@ -1947,7 +1964,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Friend Function GetHost(ByVal c As Control) As ToolStripControlHost
             Dim h As ToolStripControlHost = Nothing
             If Not mHosts.TryGetValue(c, h) OrElse h.IsDisposed Then
-                h = New ToolStripControlHost(c)
+                h = New ToolControlHost(c)
                 mHosts(c) = h
             End If
             Return h

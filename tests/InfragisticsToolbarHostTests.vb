@@ -1,0 +1,61 @@
+' Tests of the Infragistics stand-in (stubs/Infragistics): a control container tool on a toolbar strip.
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinToolbars
+Imports Xunit
+
+Namespace Tests
+
+    Public Class InfragisticsToolbarHostTests
+
+        <Fact>
+        Public Sub HostedControlTakesToolWidthAndLeavesToolsOnTheStrip()
+            Dim host As New UserControl() With {.Size = New Size(600, 300)}
+            ' A user control whose own preferred size is far wider than the strip (a child placed far out).
+            Dim wide As New UserControl() With {.Name = "wide", .Size = New Size(75, 22)}
+            wide.Controls.Add(New Button() With {.Location = New Point(1400, 400)})
+            host.Controls.Add(wide)
+            Dim mgr As New UltraToolbarsManager()
+            CType(mgr, System.ComponentModel.ISupportInitialize).BeginInit()
+            mgr.DockWithinContainer = host
+            Dim bar As New UltraToolbar("main")
+            Dim inBar As New ControlContainerTool("Vzhled")
+            inBar.InstanceProps.Width = 75
+            bar.NonInheritedTools.AddRange(New ToolBase() {inBar, New ButtonTool("Save")})
+            mgr.Toolbars.AddRange(New UltraToolbar() {bar})
+            Dim root As New ControlContainerTool("Vzhled")
+            root.ControlName = "wide"
+            Dim saveRoot As New ButtonTool("Save")
+            saveRoot.SharedPropsInternal.Caption = "Uložit"
+            mgr.Tools.AddRange(New ToolBase() {root, saveRoot})
+            CType(mgr, System.ComponentModel.ISupportInitialize).EndInit()
+            Dim f As New Form() With {.ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .ClientSize = New Size(600, 300)}
+            f.Controls.Add(host)
+            f.Show()
+            Application.DoEvents()
+            Try
+                Dim strip As ToolStrip = FindStrip(host)
+                Assert.NotNull(strip)
+                strip.PerformLayout()
+                Dim hostItem As ToolStripControlHost = strip.Items.OfType(Of ToolStripControlHost)().Single()
+                Dim saveItem As ToolStripItem = strip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Uložit")
+                Assert.Equal(75, hostItem.GetPreferredSize(Size.Empty).Width)
+                Assert.Equal(ToolStripItemPlacement.Main, hostItem.Placement)
+                Assert.Equal(ToolStripItemPlacement.Main, saveItem.Placement)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        Private Shared Function FindStrip(ByVal c As Control) As ToolStrip
+            For Each child As Control In c.Controls
+                If TypeOf child Is ToolStrip Then Return DirectCast(child, ToolStrip)
+                Dim inner As ToolStrip = FindStrip(child)
+                If inner IsNot Nothing Then Return inner
+            Next
+            Return Nothing
+        End Function
+
+    End Class
+
+End Namespace
