@@ -206,21 +206,21 @@ Public Class AddAkce
         ' The counter-action label alternates by type, using Prichod for the starting kinds and
         ' Odchod for the ending kinds. A value matching no case leaves the label text unchanged.
         Select Case CInt(UltraOptionSet1.Value)
-            Case Core.Dochazka.Enums.AkceTypes.Zac_prac_doby ' "Začátek pracovní doby"
+            Case Core.Dochazka.Enums.DochazkaTypAkce.PocatekPracovniDoby ' "Začátek pracovní doby"
                 lblProtiAkceText.Text = Prichod
-            Case Core.Dochazka.Enums.AkceTypes.Kon_prac_doby 'Konec pracovní doby"
+            Case Core.Dochazka.Enums.DochazkaTypAkce.KonecPracovniDoby 'Konec pracovní doby"
                 lblProtiAkceText.Text = Odchod
-            Case Core.Dochazka.Enums.AkceTypes.Start_Pauzy '"Začátek přestávky"
+            Case Core.Dochazka.Enums.DochazkaTypAkce.ZacatekPrestavky '"Začátek přestávky"
                 lblProtiAkceText.Text = Prichod
-            Case Core.Dochazka.Enums.AkceTypes.Konec_pauzy '"Konec přestávky"
+            Case Core.Dochazka.Enums.DochazkaTypAkce.KonecPrestavky '"Konec přestávky"
                 lblProtiAkceText.Text = Odchod
-            Case Core.Dochazka.Enums.AkceTypes.Opusteni_pracoviste 'Opuštění pracoviště v pracovní době"
+            Case Core.Dochazka.Enums.DochazkaTypAkce.OpusteniPracovisteVPracovniDobe 'Opuštění pracoviště v pracovní době"
                 lblProtiAkceText.Text = Prichod
-            Case Core.Dochazka.Enums.AkceTypes.Navrat_na_pracoviste 'Návrat na pracoviště v pracovní době "
+            Case Core.Dochazka.Enums.DochazkaTypAkce.NavratNaPracovisteVPracovniDobe 'Návrat na pracoviště v pracovní době "
                 lblProtiAkceText.Text = Odchod
-            Case Core.Dochazka.Enums.AkceTypes.Prichod_na_pracoviste_mimo_dobu '"Příchod na pracoviště mimo pracovní dobu"
+            Case Core.Dochazka.Enums.DochazkaTypAkce.PrichodNaPracovisteMimoPracovniDobu '"Příchod na pracoviště mimo pracovní dobu"
                 lblProtiAkceText.Text = Prichod
-            Case Core.Dochazka.Enums.AkceTypes.Odchod_z_pracoviste_mimo_dobu ' "Odchod z pracoviště mimo pracovní dobu "
+            Case Core.Dochazka.Enums.DochazkaTypAkce.OdchodzPracovisteMimoPracovniDobu ' "Odchod z pracoviště mimo pracovní dobu "
                 lblProtiAkceText.Text = Odchod
         End Select
     End Sub

@@ -40,9 +40,9 @@ Public Class Add_Doprava_Polozka
         chkAdresniStitek.Checked = Doprava.Setting.DefaultInstance.TisknoutStitek(iID)
         chkPostovniPoukazka.Checked = Doprava.Setting.DefaultInstance.TisknoutSlozenku(iID)
 
-        Printing.UI.GetList_AvailableDocs(Printing.IDTypTiskopisu.DL, cboNakladovyList, Doprava.Setting.DefaultInstance.IDTiskopisDL(iID), True)
-        Printing.UI.GetList_AvailableDocs(Printing.IDTypTiskopisu.Slozenka, cboPostovniPoukazka, Doprava.Setting.DefaultInstance.IDTiskopisSlozenka(iID), True)
-        Printing.UI.GetList_AvailableDocs(Printing.IDTypTiskopisu.Stitek, cboAdresniStitek, Doprava.Setting.DefaultInstance.IDTiskopisStitek(iID), True)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.DL, cboNakladovyList, Doprava.Setting.DefaultInstance.IDTiskopis(iID), True)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Slozenka, cboPostovniPoukazka, Doprava.Setting.DefaultInstance.IDTiskopisSlozenka(iID), True)
+        Printing.UI.GetList_AvailableDocs(Printing.TypTiskopisu.Stitek, cboAdresniStitek, Doprava.Setting.DefaultInstance.IDTiskopisStitek(iID), True)
     End Sub
     ''' <summary>
     ''' Loads the row into the controls. If no row matches iID, the controls keep their designer
@@ -291,7 +291,7 @@ Public Class Add_Doprava_Polozka
 
 
         ' Each combo needs a selected item, even when its print checkbox is off.
-        Doprava.Setting.DefaultInstance.IDTiskopisDL(iID) = CInt(cboNakladovyList.SelectedItem.DataValue)
+        Doprava.Setting.DefaultInstance.IDTiskopis(iID) = CInt(cboNakladovyList.SelectedItem.DataValue)
         Doprava.Setting.DefaultInstance.IDTiskopisSlozenka(iID) = CInt(cboPostovniPoukazka.SelectedItem.DataValue)
         Doprava.Setting.DefaultInstance.IDTiskopisStitek(iID) = CInt(cboAdresniStitek.SelectedItem.DataValue)
 
@@ -302,7 +302,7 @@ Public Class Add_Doprava_Polozka
     ''' </summary>
     Private Function ValidateForm() As Boolean
         If Trim(Me.TxtNazev.Text & "") = "" Then
-            MsgBox(Translator.GetLanguageString("<LS:1386#>"), , Me.TxtNazev.Focus())
+            MsgBox(Translator.LocalizedStringByKey("<LS:1386#>"), , Me.TxtNazev.Focus())
             Return False
         End If
 
@@ -319,21 +319,21 @@ Public Class Add_Doprava_Polozka
             iKonec = CInt(txtKonec.Text)
             iPocetKonec = CInt(txtPocetKonec.Text)
             If iZacatek >= iKonec Then
-                MsgBox(Translator.GetLanguageString("<LS:1387#>"), MsgBoxStyle.Information)
+                MsgBox(Translator.LocalizedStringByKey("<LS:1387#>"), MsgBoxStyle.Information)
                 Return False
             End If
             ' nmPocet_ValueChanged already keeps the digit count at or above the end value's
             ' length. So this check rejects only a larger count, for example end "99999" with 6
             ' digits.
             If Len(txtKonec.Text) < nmPocet.Value Then
-                MsgBox(Translator.GetLanguageString("<LS:1388#>"))
+                MsgBox(Translator.LocalizedStringByKey("<LS:1388#>"))
                 Return False
             End If
 
 
             Return True
         Catch
-            If MsgBox(Translator.GetLanguageString("<LS:1389#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox(Translator.LocalizedStringByKey("<LS:1389#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Return True
             Else
                 Return False

@@ -12,7 +12,7 @@ Public Class GetSerialNumsOut
     Public Sub New(ByVal IDPolozkaOut As Integer, ByVal IDSkladKarta As Integer, ByVal Mnozstvi As Double, ByVal IDFilterByOutItem As Integer)
         InitializeComponent()
         iIDPolozkaOut = IDPolozkaOut
-        iIDProdukt = Sklad.UI.IDPodproduktuKeSkladoveKarte(IDSkladKarta)
+        iIDProdukt = Sklad.UI.DefaultInstance.IDPodproduktuKeSkladoveKarte(IDSkladKarta)
         iIDSkladKarta = IDSkladKarta
         iIDFilterByOutItem = IDFilterByOutItem
         iMnozstvi = Mnozstvi
@@ -27,12 +27,12 @@ Public Class GetSerialNumsOut
             LblInfo.Text = Translator.LocalizedStringByKey("<LS:1745#>")
         End If
 
-        Dim IDVydejky As Integer = Sklad.Vydej.IDVydejkykPolozce(IDPolozkaOut)
+        Dim IDVydejky As Integer = Sklad.Vydej.DefaultInstance.IDVydejkykPolozce(IDPolozkaOut)
         Dim IDOs As Integer
-        IDOs = Sklad.Vydej.IDOdberatelekVydejce(IDVydejky)
+        IDOs = Sklad.Vydej.DefaultInstance.IDOdberatelekVydejce(IDVydejky)
 
         LblPolozka.Text = NETCore.Produkty.Produkt.KodSkupiny_ZkratkaDodavatele(iIDProdukt) & " - " & NETCore.Produkty.Skupina.Nazev(iIDProdukt)
-        LblSklad.Text = Sklad.UI.NazevSkladu(Sklad.UI.IDSkladuKeSkladoveKarte(iIDSkladKarta))
+        LblSklad.Text = Sklad.UI.NazevSkladu(Sklad.UI.DefaultInstance.IDSkladuKeSkladoveKarte(iIDSkladKarta))
         LblMnozstvi.Text = CStr(Mnozstvi)
 
         Nacist()

@@ -25,13 +25,13 @@ Public Class Predkontace_PolozkaPrijemky
                 ' 1 means pre-posted by a user, shown with date and user name; 2 means automatic;
                 ' any other value, including null, which Val turns into 0, means not pre-posted.
                 If Val("" & rsDoklady.Fields("UCT_Predkontovano_Sklad").Value) = 1 Then
-                    Me.LblPredkontovano.Text = Translator.GetString("Predkontovano") & rsDoklady.Fields("UCT_Predkontovano_Sklad_Datum").Value & " - " & Uzivatele.Uzivatel.JmenoUzivatele(CInt(Val("" & rsDoklady.Fields("UCT_Predkontovano_Sklad_IDUzivatel").Value)), "")
+                    Me.LblPredkontovano.Text = Translator.Translate("Predkontovano") & rsDoklady.Fields("UCT_Predkontovano_Sklad_Datum").Value & " - " & Uzivatele.Uzivatel.JmenoUzivatele(CInt(Val("" & rsDoklady.Fields("UCT_Predkontovano_Sklad_IDUzivatel").Value)), "")
                     Me.LblPredkontovano.ForeColor = Color.Crimson
                 ElseIf Val("" & rsDoklady.Fields("UCT_Predkontovano_Sklad").Value) = 2 Then
-                    Me.LblPredkontovano.Text = Translator.GetString("Predkontovano") & Translator.GetString("Automaticky")
+                    Me.LblPredkontovano.Text = Translator.Translate("Predkontovano") & Translator.Translate("Automaticky")
                     Me.LblPredkontovano.ForeColor = Color.Crimson
                 Else
-                    Me.LblPredkontovano.Text = Translator.GetString("NEPREDKONTOVANO")
+                    Me.LblPredkontovano.Text = Translator.Translate("NEPREDKONTOVANO")
                     Me.LblPredkontovano.ForeColor = Color.DarkGray
                 End If
             End If
@@ -111,7 +111,7 @@ Public Class Predkontace_PolozkaPrijemky
     End Sub
 
     Private Sub BtnPredkontovat_Click(sender As Object, e As EventArgs) Handles BtnPredkontovat.Click
-        If MsgBox(Translator.GetString("P_CHCETE_TYTO_DOKLADY_PREKONTOVAT"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox(Translator.Translate("P_CHCETE_TYTO_DOKLADY_PREKONTOVAT"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
 
         ' The flag is cleared before PreuctovatPolozku runs, so the line counts as not pre-posted
         ' while its accounts are proposed again; Nacist then shows the result.

@@ -23,15 +23,15 @@ Public Class ctlLocalProcess
 
         ' Levels not listed here keep the designer's default colour.
         Select Case p.ExpensiveLevel
-            Case Enums.ProcessExpensiveLevels.low
+            Case NETCore.ThreadProcessing.Enums.ProcessExpensiveLevels.low
                 lblLevel.Appearance.ForeColor = Color.DarkSeaGreen
-            Case Enums.ProcessExpensiveLevels.mid
+            Case NETCore.ThreadProcessing.Enums.ProcessExpensiveLevels.mid
                 lblLevel.Appearance.ForeColor = Color.SteelBlue
-            Case Enums.ProcessExpensiveLevels.high
+            Case NETCore.ThreadProcessing.Enums.ProcessExpensiveLevels.high
                 lblLevel.Appearance.ForeColor = Color.Orange
-            Case Enums.ProcessExpensiveLevels.veryhigh
+            Case NETCore.ThreadProcessing.Enums.ProcessExpensiveLevels.veryhigh
                 lblLevel.Appearance.ForeColor = Color.DarkOrange
-            Case Enums.ProcessExpensiveLevels.critical
+            Case NETCore.ThreadProcessing.Enums.ProcessExpensiveLevels.critical
                 lblLevel.Appearance.ForeColor = Color.Crimson
         End Select
 

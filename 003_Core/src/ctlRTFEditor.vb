@@ -203,7 +203,7 @@ Public Class ctlRTFEditor
                     ' Val reads leading digits only: "12pt" gives 12, "abc" gives 0. A size of 0
                     ' makes the Font constructor throw, and the empty Catch leaves the selection
                     ' unchanged.
-                    RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.Name, Val(fsTool.Text), RichTextBox1.SelectionFont.Style)
+                    RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.Name, CSng(Val(fsTool.Text)), RichTextBox1.SelectionFont.Style)
                 Catch
                 End Try
         End Select

@@ -559,6 +559,12 @@ GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 706)
     INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (706, 9003, 2, 0, N'Protizápis položky skladového dokladu')
 GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 707)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (707, 9003, 2, 0, N'Odstranění skladové karty')
+GO
+IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 708)
+    INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (708, 9003, 2, 0, N'Odstranění úhrady')
+GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 283)
     INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (283, 9002, 2, 0, N'Číselné řady')
 GO

@@ -589,7 +589,8 @@ CREATE TABLE SYSTEM_Kontakty (
     ZaraditJako nvarchar(255) NULL,
     CenovyRezim int NULL DEFAULT (0),
     Refakturace int NULL,
-    Refakturace_Procenta float NULL
+    Refakturace_Procenta float NULL,
+    Tiskopis_Vydejka int NULL
 );
 GO
 CREATE TABLE SYSTEM_Kontakty_Emailing (

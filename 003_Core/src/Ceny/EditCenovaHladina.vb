@@ -29,7 +29,7 @@ Public Class EditCenovaHladina
                 ' The row with ID 0 gets a read-only discount and an explanatory info bar.
                 If iID = 0 Then
                     nm_Rabat.Enabled = False
-                    InfoLabel1.SetInfoText(Translation.Translator.LocalizedStringByKey("<LS:14#>"), Me.Height)
+                    InfoLabel1.SetInfoText(Translator.LocalizedStringByKey("<LS:14#>"), Me.Height)
                 Else
                     nm_Rabat.Enabled = True
                 End If
@@ -85,7 +85,7 @@ Public Class EditCenovaHladina
 
     Private Function ValidateForm() As Boolean
         If Trim(TxtHladina.Text) = "" Then
-            MsgBox(Translation.Translator.LocalizedStringByKey("<LS:15#>"), MsgBoxStyle.Information)
+            MsgBox(Translator.LocalizedStringByKey("<LS:15#>"), MsgBoxStyle.Information)
             TxtHladina.Focus()
             Return False
         Else

@@ -45,7 +45,7 @@ Namespace Printing
                 Poznamka = NETCore.Produkty.Produkt.PoznamkaProTiskCenovky(ID_Produkt)
                 ' The counter price is rounded to two decimals before the VAT step. The later
                 ' split still cuts any longer decimals the VAT step may produce.
-                PC = Math.Round(NETCore.Ceny.Prodejni.Produktove.PultovaCena(ID_Produkt), 2)
+                PC = Math.Round(NETCore.Ceny.Prodejni.Produktove.PultovaCena(ID_Produkt, -1), 2)
 
                 Dim DPHSazba As Core.Ucto.DPH.SazbaDPH = NETCore.Produkty.Skupina.DPHSazba(ID_Skupina)
                 Dim Sazba As Double = DPHSazba.Sazba

@@ -14,5 +14,19 @@ Namespace Uzivatele
             op_SkladoveDoklady_Polozka_Clear = 705
             op_SkladoveDoklady_Polozka_ContraEntry_UI = 706
         End Enum
+        ' Written from its caller (NETCore.Sklad.SkladoveKarty.Karta.Delete): the right to delete a stock card.
+        Public Enum OpravneniSklad As Integer
+            SkladKartaStornovat = 707
+        End Enum
     End Class
+End Namespace
+Namespace Enums
+    ' Written from its callers (AX_DF_Nazvy: product names new/edit/delete, the numbers ctlNazvy checks;
+    ' NETCore.Uhrady.Uhrada.Delete: deleting a payment).
+    Public Enum Opravneni As Integer
+        SKLAD_ProduktoveNazvy_Novy = 207
+        SKLAD_ProduktoveNazvy_Uprava = 208
+        SKLAD_ProduktoveNazvy_Smazani = 209
+        PodoklPoAd = 708
+    End Enum
 End Namespace

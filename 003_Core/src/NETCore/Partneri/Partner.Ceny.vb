@@ -15,6 +15,21 @@ Namespace NETCore.Partneri
             Marze_k_NC = 1
         End Enum
 
+        ''' <summary>
+        ''' Document groups a customer may have a default print report for (FrmTisk preselects it).
+        ''' </summary>
+        Public Enum DefaultReportGroup
+            Vydejka = 1
+        End Enum
+
+        ''' <summary>
+        ''' The customer's default report for a document group (SYSTEM_Kontakty.Tiskopis_&lt;group&gt;);
+        ''' -1 when none is set.
+        ''' </summary>
+        Public Shared Function DefaultPrintReportForGroup(ByVal IDKontakt As Integer, ByVal Skupina As DefaultReportGroup) As Integer
+            Return KontaktInt("Tiskopis_" & Skupina.ToString, IDKontakt, -1)
+        End Function
+
         Private Shared Function KontaktInt(ByVal Sloupec As String, ByVal IDKontakt As Integer, ByVal Vychozi As Integer) As Integer
             Dim cmd As New SqlCommand("SELECT " & Sloupec & " FROM SYSTEM_Kontakty with (nolock) WHERE ID=@ID", Global.Core.NETCore.Database.Connection)
             cmd.Parameters.AddWithValue("@ID", IDKontakt)

@@ -101,11 +101,11 @@ Public Class Prijemka
                             "                       ID_Doklad=" & CStr(IDDoklad) & ", " & _
                             "                       ID_DruhPrijmu=" & CStr(IDDruhPrijmu) & ", " & _
                             "                       ID_DruhVydeje=" & CStr(-1) & ", " & _
-                            "                       ID_Sklad=" & CStr(mdCurrent.IDSklad) & ", " & _
-                            "                       ID_Stredisko=" & CStr(mdCurrent.IDStredisko) & ", " & _
+                            "                       ID_Sklad=" & CStr(CurrentConnection.mdCurrent.IDSklad) & ", " & _
+                            "                       ID_Stredisko=" & CStr(CurrentConnection.mdCurrent.IDStredisko) & ", " & _
                             "                       ID_Dodavatel=" & CStr(IDDodavatel) & ", " & _
                             "                      Datum=" & cSQLDat(Datum) & " , " & _
-                            "                       ID_Uzivatel=" & mdCurrent.User.ID & " " & _
+                            "                       ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & " " & _
                             "WHERE          ID=" & CStr(IDPrijemky)
             SQL.Connection = Database.Connection
             SQL.ExecuteNonQuery()
@@ -114,7 +114,7 @@ Public Class Prijemka
         Catch ex As Exception
             ' Without a user interface the error is logged through AddEvent, otherwise it is shown
             ' in a message box. Either way -1 is returned.
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.NoInterface Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.NoInterface Then
                 AddEvent(_textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -133,7 +133,7 @@ Public Class Prijemka
     Public Function FastInventaryAdd(ByVal IDProdukt As Integer) As Boolean Implements IxlezaInterface_Prijemky.FastInventaryAdd
         ' Permission 242 is required. Without it the function returns False and the implementation
         ' is not called.
-        If Not Uzivatele.Opravneni.OveritOpravneni(242) Then Exit Function
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(242) Then Exit Function
         Return IxlezaInterfaceClass_Prijemky.iInterfaceClass.FastInventaryAdd(IDProdukt)
     End Function
     ''' <summary>
@@ -145,7 +145,7 @@ Public Class Prijemka
     ''' <remarks></remarks>
     Public Function FastInventaryAdd(ByVal IDSkupina As Integer, ByVal IDDodavatel As Integer) As Boolean Implements IxlezaInterface_Prijemky.FastInventaryAdd
         ' Requires the same permission 242 as the single-product overload.
-        If Not Uzivatele.Opravneni.OveritOpravneni(242) Then Exit Function
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(242) Then Exit Function
         Return IxlezaInterfaceClass_Prijemky.iInterfaceClass.FastInventaryAdd(IDSkupina, IDDodavatel)
     End Function
     ''' <summary>

@@ -68,7 +68,7 @@ Namespace NETCore.Sklad.SkladoveKarty
         ''' refused with a message. Database errors are reported and return False.
         ''' </summary>
         Public Shared Function Delete(ByVal ID As Integer) As Boolean
-            If OveritOpravneni(OpravneniSklad.SkladKartaStornovat) = False Then Return False
+            If Core.Uzivatele.Opravneni.OveritOpravneni(Core.Uzivatele.Opravneni.OpravneniSklad.SkladKartaStornovat) = False Then Return False
             If IsDeletable(ID) = False Then
                 MsgBox(Translator.LocalizedStringByKey("<LS:2935#>"), MsgBoxStyle.Exclamation)
                 Return False

@@ -93,7 +93,7 @@ Public Class Skupina
                 ' In a web-service session, the error goes out as a UI event instead of a modal
                 ' MsgBox. All handlers in this class follow the same split.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -124,7 +124,7 @@ Public Class Skupina
                 Database.Close(cmd)
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -145,7 +145,7 @@ Public Class Skupina
                     Return Database.cSysnum(command.ExecuteScalar & "")
                 Catch ex As Exception
                     If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                        UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                        Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                     End If
@@ -177,7 +177,7 @@ Public Class Skupina
                 command.ExecuteNonQuery()
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -198,7 +198,7 @@ Public Class Skupina
                     Return Database.cSysnum(command.ExecuteScalar & "")
                 Catch ex As Exception
                     If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                        UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                        Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                     End If
@@ -224,7 +224,7 @@ Public Class Skupina
                 command.ExecuteNonQuery()
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -254,7 +254,7 @@ Public Class Skupina
                 command.ExecuteNonQuery()
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -283,7 +283,7 @@ Public Class Skupina
                 command.ExecuteNonQuery()
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -312,7 +312,7 @@ Public Class Skupina
                 Return Database.cSysnum(command.ExecuteScalar & "")
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -344,7 +344,7 @@ Public Class Skupina
 
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -406,7 +406,7 @@ Public Class Skupina
                 Return MJ
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -435,7 +435,7 @@ Public Class Skupina
                 Database.Close(cmd)
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
@@ -478,7 +478,7 @@ Public Class Skupina
                 Database.Close(cmd)
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.WebService Then
-                    UI.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
+                    Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
