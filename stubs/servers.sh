@@ -1,7 +1,8 @@
 # Starts and stops the stand-in servers on loopback (sourced by tests/run.sh and start.sh).
 #   start_servers <work folder> <sql port> <projectws port>   (the solution must be built)
 #   stop_servers
-# Sets IXLEZA_SQL, IXLEZA_SQL_DB, IXLEZA_PWS, IXLEZA_PWS_OUTBOX, IXLEZA_CNB (ČNB rates stand-in on TEST_CNB_PORT, default 14480).
+# Sets IXLEZA_SQL, IXLEZA_SQL_DB, IXLEZA_PWS, IXLEZA_PWS_OUTBOX, IXLEZA_CNB (ČNB rates stand-in on TEST_CNB_PORT, default 14480),
+# IXLEZA_TECDOC (TecDoc catalogue stand-in on TEST_TECDOC_PORT, default 14490).
 SERVER_PIDS=()
 
 target_path() { dotnet msbuild "$1" -getProperty:TargetPath; }
@@ -33,6 +34,12 @@ start_servers() {
   SERVER_PIDS+=($!)
   wait_for_line "$dir/cnb.log" "CnbRates ready" $! || return 1
   export IXLEZA_CNB="http://127.0.0.1:$cnbport"
+  # TecDoc catalogue stand-in; port from TEST_TECDOC_PORT (the seeded TecDoc URL setting 60000108 names 14490).
+  local tecdocport=${TEST_TECDOC_PORT:-14490}
+  dotnet "$(target_path stubs/TecDoc/TecDoc.vbproj)" --port "$tecdocport" >"$dir/tecdoc.log" 2>&1 &
+  SERVER_PIDS+=($!)
+  wait_for_line "$dir/tecdoc.log" "TecDoc ready" $! || return 1
+  export IXLEZA_TECDOC="http://127.0.0.1:$tecdocport/"
   export IXLEZA_SQL="127.0.0.1,$sqlport" IXLEZA_SQL_DB=IXLEZA
   export IXLEZA_PWS="http://127.0.0.1:$pwsport" IXLEZA_PWS_OUTBOX="$dir/pws/outbox"
 }

@@ -16,7 +16,7 @@ Namespace Tests
         ''' Hands Core its connection the way the program does: mdCurrent.SetConnection with an ADO
         ''' connection and the connect file.
         ''' </summary>
-        Private Shared Sub Connect()
+        Friend Shared Sub Connect()
             SyncLock Lock
                 If Connected Then Return
                 Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
@@ -35,7 +35,7 @@ Namespace Tests
             End SyncLock
         End Sub
 
-        Private Shared Function Scalar(ByVal Sql As String) As Object
+        Friend Shared Function Scalar(ByVal Sql As String) As Object
             Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
             Try
                 Return cmd.ExecuteScalar()
@@ -44,7 +44,7 @@ Namespace Tests
             End Try
         End Function
 
-        Private Shared Sub Execute(ByVal Sql As String)
+        Friend Shared Sub Execute(ByVal Sql As String)
             Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
             Try
                 cmd.ExecuteNonQuery()

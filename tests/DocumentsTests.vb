@@ -1,8 +1,10 @@
-' Tests of 003 Core's documents and orders (helper c15): issued documents with their totals and
-' rounding line, copying chosen items, the storno state, finishing a supplier order, and the stock
-' effect of a received document, through Core's own classes against the SQL Server stand-in
-' (env IXLEZA_SQL, IXLEZA_SQL_DB; login IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa).
-' The partner, product group and product rows they need are written with plain SQL first.
+' Tests of 003 Core's documents and orders (helper c15), one a job, through Core's own entry points
+' against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB): an issued invoice's totals and
+' rounding line, copying it with a chosen set of items, its storno, a received document put into
+' stock, a customer and a supplier order finished, and signing a document level. The windows that
+' Core opens on the way (copy options, receipt check, receipt kind, password, message boxes) are
+' answered by a Robot as a user would answer them. Partner and product rows are plain SQL.
+Imports System.Windows.Forms
 Imports Xunit
 Imports Core
 Imports Core.NETCore
@@ -11,167 +13,320 @@ Namespace Tests
 
     Public Class DocumentsTests
 
-        Private Shared ReadOnly Lock As New Object
-        Private Shared Connected As Boolean = False
-
         Private Shared Sub Connect()
-            SyncLock Lock
-                If Connected Then Return
-                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                ' A supervisor passes every right check, as the seeded admin does at login.
-                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Console, New Collection)
-                Connected = True
-            End SyncLock
+            CoreTests.Connect()
+            If CurrentConnection.mdCurrent.User Is Nothing Then
+                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
+            End If
+            ' The host hands Core its main window for cursors and progress.
+            NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            If CurrentConnection.mdCurrent.IDSklad < 1 Then CurrentConnection.mdCurrent.IDSklad(False) = 1
         End Sub
 
         Private Shared Function Scalar(ByVal Sql As String) As Object
-            Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
-            Try
-                Return cmd.ExecuteScalar()
-            Finally
-                Database.Close(cmd)
-            End Try
+            Return CoreTests.Scalar(Sql)
         End Function
 
         Private Shared Sub Execute(ByVal Sql As String)
-            Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
-            Try
-                cmd.ExecuteNonQuery()
-            Finally
-                Database.Close(cmd)
-            End Try
+            CoreTests.Execute(Sql)
         End Sub
 
-        ''' <summary>A domestic partner (VAT payer) of its own.</summary>
+        ''' <summary>A domestic partner (VAT payer) of its own, paying by transfer.</summary>
         Private Shared Function NewPartner() As Integer
             Dim ID As Integer = Database.NewID("SYSTEM_Kontakty")
             Execute("UPDATE SYSTEM_Kontakty SET NazevFirmy='Test " & ID & "', Ulice='Dlouhá 1', Mesto='Praha', PSC='11000', ICO='" & (10000000 + ID) & "', PlatceDPH=1, VychoziFormaUhrady=2 WHERE ID=" & ID)
             Return ID
         End Function
 
-        ''' <summary>An issued invoice with two goods lines: 2 x 100.00 and 1 x 50.40, 21 % VAT.</summary>
+        ''' <summary>A product group at the standard VAT rate (GLOBAL_DPH_Sazby 3, 21 %).</summary>
+        Private Shared Function NewGroup(ByVal Kod As String) As Integer
+            Dim ID As Integer = Database.NewID("SKLAD_Produkty")
+            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, Kod_Zbozi='" & Kod & ID & "', Nazev='Zboží " & Kod & ID & "', ID_MJ_Zakladni=1, ID_SazbaDPH=3, ID_Typ=1 WHERE ID=" & ID)
+            Return ID
+        End Function
+
+        ''' <summary>An issued invoice with two goods lines, 2 x 100.00 and 1 x 50.40 at 21 %.</summary>
         Private Shared Function InvoiceWithTwoItems(ByVal IDPartner As Integer, ByRef Item1 As Integer, ByRef Item2 As Integer) As Integer
-            Dim Doc As Integer = Doklady.Vydane.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDPartner, IDPartner, False, "T-" & IDPartner)
-            Item1 = Doklady.Vydane.Polozka.CreateItem(Doc, -1, -1, -1, 2, "", 0, 100.0, 100.0, 0, Zpracovat:=False)
-            Item2 = Doklady.Vydane.Polozka.CreateItem(Doc, -1, -1, -1, 1, "", 0, 50.4, 50.4, 0, Zpracovat:=False)
+            Dim Doc As Integer = Doklady.Vydane.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDPartner, IDPartner, False, "")
+            Dim IDProdukt As Integer = Produkty.Produkt.GetID(NewGroup("F"), -1, True)
+            Item1 = Doklady.Vydane.Polozka.CreateItem(Doc, IDProdukt, -1, 1, 2, "", 0, 100.0, 100.0, 0, Zpracovat:=False)
+            Item2 = Doklady.Vydane.Polozka.CreateItem(Doc, IDProdukt, -1, 1, 1, "", 0, 50.4, 50.4, 0, Zpracovat:=False)
             Core.Doklady.Doklad.PrepocetDokladu(Doc)
             Return Doc
         End Function
 
+        Private Shared Function Lines(ByVal Doc As Integer) As Integer
+            Return CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND isnull(Je_Zaokrouhleni,0)=0"))
+        End Function
+
         <Fact>
-        Public Sub IssuedInvoiceHasTheTotalsOfItsTwoItems()
+        Public Sub IssuedInvoiceTotalsTakeTheRoundingLine()
             Connect()
-            Dim i1, i2 As Integer
-            Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
-            Assert.True(Doc > 0)
-            Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND isnull(Je_Zaokrouhleni,0)=0")))
-            Dim Lines As Double = CDbl(Scalar("SELECT sum(Cena_Celkem_PoSleve) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND isnull(Je_Zaokrouhleni,0)=0"))
-            Assert.Equal(250.4, Lines, 2)
-            ' The rounding line (if any) makes up the difference to the rounded document total.
-            Dim Rounding As Double = CDbl(Scalar("SELECT isnull(sum(Cena_Celkem_PoSleve),0) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND Je_Zaokrouhleni=1"))
-            Dim Total As Double = CDbl(Scalar("SELECT isnull(Castka_Celkem,0) FROM DOKLADY WHERE ID=" & Doc))
-            Dim Vat As Double = CDbl(Scalar("SELECT isnull(sum(Cena_Celkem_DPH),0) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc))
-            Assert.Equal(Lines + Rounding + Vat, Total, 2)
+            ' Totals rounded to whole crowns (RoundStyle.Na_1), as set in the invoicing settings.
+            Dim Styl = Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1)
+            Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1) = Core.NumericFunctions.Enums.RoundStyle.Na_1
+            Try
+                Dim i1, i2 As Integer
+                Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+                Assert.True(Doc > 0 AndAlso i1 > 0 AndAlso i2 > 0)
+                Assert.NotEqual("", CStr(Scalar("SELECT Cislo_Dokladu FROM DOKLADY WHERE ID=" & Doc)))
+                Assert.Equal(2, Lines(Doc))
+                Dim Zaklad As Double = CDbl(Scalar("SELECT Castka_Zaklad FROM DOKLADY WHERE ID=" & Doc))
+                Dim Dan As Double = CDbl(Scalar("SELECT Castka_DPH FROM DOKLADY WHERE ID=" & Doc))
+                Assert.Equal(250.4, Zaklad, 2)
+                Assert.Equal(0.21 * 250.4, Dan, 1)
+                ' One rounding line makes the payable amount whole.
+                Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND Je_Zaokrouhleni=1")))
+                Dim Zaokrouhleni As Double = CDbl(Scalar("SELECT Cena_Celkem_PoSleve FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND Je_Zaokrouhleni=1"))
+                Dim Castka As Double = CDbl(Scalar("SELECT Castka FROM DOKLADY WHERE ID=" & Doc))
+                Assert.Equal(Math.Round(Zaklad + Dan), Castka, 2)
+                Assert.Equal(Castka - (Zaklad + Dan), Zaokrouhleni, 2)
+                Assert.Equal(Zaklad + Dan, CDbl(Scalar("SELECT Castka_Celkem FROM DOKLADY WHERE ID=" & Doc)), 2)
+                ' A second recalculation keeps the one rounding line.
+                Core.Doklady.Doklad.PrepocetDokladu(Doc)
+                Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND Je_Zaokrouhleni=1")))
+            Finally
+                Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1) = Styl
+            End Try
         End Sub
 
         <Fact>
-        Public Sub CopyTakesOnlyTheChosenItems()
+        Public Sub CopyTakesOnlyTheItemsTickedInTheDialog()
             Connect()
-            Dim IDPartner As Integer = NewPartner()
             Dim i1, i2 As Integer
-            Dim Source As Integer = InvoiceWithTwoItems(IDPartner, i1, i2)
-            Dim Target As Integer = Doklady.Vydane.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDPartner, IDPartner, False, "T-C" & IDPartner)
-            Assert.True(Doklady.Vydane.Polozka.CopyItemOut(i2, Target, False, 0) > 0)
-            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Target & " AND isnull(Je_Zaokrouhleni,0)=0")))
-            Assert.Equal(50.4, CDbl(Scalar("SELECT Cena_MJ FROM DOKLADY_Polozky WHERE ID_Doklad=" & Target & " AND isnull(Je_Zaokrouhleni,0)=0")), 2)
+            Dim Source As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+            ' The user unticks the first line in the copy options and confirms.
+            Dim Shown As Integer = 0
+            Using r As New Robot(Function(f As Form)
+                                     Dim o = TryCast(f, frmCopyDokladOptions)
+                                     If o Is Nothing Then Return False
+                                     Shown = o.lstItems.Items.Count
+                                     For Each it As Infragistics.Win.UltraWinListView.UltraListViewItem In o.lstItems.Items
+                                         If CInt(it.SubItems("ID").Value) = i1 Then it.CheckState = CheckState.Unchecked
+                                     Next
+                                     o.btnOK.PerformClick()
+                                     Return True
+                                 End Function)
+                Dim Copy As Integer = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, False, False, True, False, False)
+                r.AssertDone()
+                Assert.Equal(2, Shown)
+                Assert.True(Copy > 0 AndAlso Copy <> Source)
+                Assert.Equal(1, Lines(Copy))
+                Assert.Equal(i2, CInt(Scalar("SELECT ID_OriginItem FROM DOKLADY_Polozky WHERE ID_Doklad=" & Copy & " AND isnull(Je_Zaokrouhleni,0)=0")))
+                Assert.Equal(50.4, CDbl(Scalar("SELECT Castka_Zaklad FROM DOKLADY WHERE ID=" & Copy)), 2)
+                Assert.Equal(2, Lines(Source))
+                ' The copy is deleted again with its lines.
+                Assert.True(Doklady.Vydane.Doklad.Delete(Copy))
+                Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM DOKLADY WHERE ID=" & Copy)))
+                Assert.Equal(0, Lines(Copy))
+            End Using
         End Sub
 
         <Fact>
-        Public Sub StornoMarksTheCancellingDocument()
+        Public Sub StornoNegatesTheInvoiceAndIsRefusedASecondTime()
             Connect()
-            Dim IDPartner As Integer = NewPartner()
             Dim i1, i2 As Integer
-            Dim Source As Integer = InvoiceWithTwoItems(IDPartner, i1, i2)
-            Dim Storno As Integer = Doklady.Vydane.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDPartner, IDPartner, True, "T-" & IDPartner & "-S")
-            Doklady.Vydane.Polozka.CopyItemOut(i1, Storno, True, 0)
-            Doklady.Vydane.Doklad.StornoDocument_IDOrigin(Storno) = Source
+            Dim Source As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+            Dim Storno As Integer
+            Using r As New Robot(Function(f As Form)
+                                     Dim o = TryCast(f, frmCopyDokladOptions)
+                                     If o Is Nothing Then Return False
+                                     o.btnOK.PerformClick()
+                                     Return True
+                                 End Function)
+                Storno = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False)
+                r.AssertDone()
+            End Using
+            Assert.True(Storno > 0)
             Assert.True(Doklady.Vydane.Doklad.StornoDocument(Storno))
+            Assert.Equal(Source, Doklady.Vydane.Doklad.StornoDocument_IDOrigin(Storno))
             Assert.False(Doklady.Vydane.Doklad.StornoDocument(Source))
-            ' A negated copy turns the quantity and price negative.
-            Assert.True(CDbl(Scalar("SELECT Cena_Celkem_PoSleve FROM DOKLADY_Polozky WHERE ID_Doklad=" & Storno & " AND isnull(Je_Zaokrouhleni,0)=0")) < 0)
+            Assert.True(Doklady.Vydane.Doklad.HasStorno(Source))
+            Assert.Equal(Doklady.Vydane.Doklad.CisloDokladu(Source) & "-S", Doklady.Vydane.Doklad.CisloDokladu(Storno))
+            Assert.Equal(2, Lines(Storno))
+            Assert.Equal(-250.4, CDbl(Scalar("SELECT Castka_Zaklad FROM DOKLADY WHERE ID=" & Storno)), 2)
+            ' The mistake the code checks for: a second storno of the same invoice is refused with a message.
+            Using r As New Robot()
+                Assert.Equal(-1, Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False))
+                Assert.False(New Doklady.Vydane.Doklad().Storno(Source))
+                Assert.Equal(2, r.Messages.Count)
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY WHERE StornoDoklad_IDOrigin=" & Source)))
         End Sub
 
         <Fact>
-        Public Sub FinishedSupplierOrderGetsItsNumberAndAnEmptyOneIsDropped()
+        Public Sub ReceivedDocumentPutIntoStockLinksItsLinesToOneReceipt()
             Connect()
             Dim IDDodavatel As Integer = NewPartner()
-            Dim Order As Integer = Objednavky.Dodavatele.Objednavka.Create(IDDodavatel, 1, 1, 1, 1.0, "TEST")
-            Dim IDSkupina As Integer = Database.NewID("SKLAD_Produkty")
-            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, Kod_Zbozi='G" & IDSkupina & "', Nazev_2='Skupina " & IDSkupina & "', ID_MJ_Zakladni=1 WHERE ID=" & IDSkupina)
-            Assert.True(Objednavky.Dodavatele.Objednavka.CreateItem(IDDodavatel, Order, IDSkupina, -1, 3) > 0)
-            Assert.True(Objednavky.Dodavatele.Objednavka.FinishOrder(Order, False))
-            Assert.NotEqual("", CStr(Scalar("SELECT isnull(Cislo_Objednavky,'') FROM OBJEDNAVKY WHERE ID=" & Order)).Trim)
-            ' The mistake the code checks for: finishing an order without lines deletes it.
-            Dim Empty As Integer = Objednavky.Dodavatele.Objednavka.Create(IDDodavatel, 1, 1, 1, 1.0, "TEST")
-            Assert.False(Objednavky.Dodavatele.Objednavka.FinishOrder(Empty, False))
-            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM OBJEDNAVKY WHERE ID=" & Empty)))
+            Dim IDSkupina As Integer = NewGroup("R")
+            Dim Mena As Integer = Setting.SettingForMenaKurz.HlavniObchodniMena
+            Dim Doc As Integer = Doklady.Prijate.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDDodavatel, CurrentConnection.mdCurrent.IDStredisko, "DF-" & IDDodavatel, Today, Today.AddDays(14), Today, Today, False, False, False, Today.Year, Today.Month, Mena, 1, 1)
+            Assert.True(Doc > 0)
+            Dim Polozky = Doklady.Prijate.Enums.TypZobrazeniPolozek.PolozkyDokladu
+            For Each Mnozstvi As Double In {4, 6}
+                Assert.True(Doklady.Prijate.Doklad.CreateItem(Doc, Polozky, False, 1, Mnozstvi, CStr(IDSkupina), "K" & Mnozstvi, "Dodávka", "", 10, 10 * Mnozstvi, 0, 0, 0) > 0)
+            Next
+            Assert.True(Doklady.Prijate.Doklad.MaPolozkykNaskladneni(Doc, Polozky))
+            ' The user confirms the receipt check and takes the first receipt kind.
+            Using r As New Robot(Function(f As Form)
+                                     Dim v = TryCast(f, ValidacePrijmu)
+                                     If v Is Nothing Then Return False
+                                     v.chkUpdateNC.Checked = False
+                                     v.BtnOK.PerformClick()
+                                     Return True
+                                 End Function,
+                                 Function(f As Form)
+                                     Dim d = TryCast(f, frmDruhPrijmu)
+                                     If d Is Nothing Then Return False
+                                     d.CboDruhPrijmu.SelectedIndex = 0
+                                     d.BtnOK.PerformClick()
+                                     Return True
+                                 End Function)
+                Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky))
+                r.AssertDone()
+            End Using
+            Dim IDPrijemka As Integer = CInt(Scalar("SELECT ID FROM DOKLADY_Prijemky WHERE ID_Doklad=" & Doc))
+            Assert.Equal(IDDodavatel, CInt(Scalar("SELECT ID_Dodavatel FROM DOKLADY_Prijemky WHERE ID=" & IDPrijemka)))
+            Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND PrijmutoNaSklad=1 AND ID_Prijemka=" & IDPrijemka)))
+            ' Both lines land on the one stock card of the supplier's product: 10 pieces received.
+            Dim IDKarta As Integer = CInt(Scalar("SELECT max(ID_SkladKarta) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc))
+            Assert.True(IDKarta > 0)
+            Assert.Equal(Produkty.Produkt.GetID(IDSkupina, IDDodavatel, False), CInt(Scalar("SELECT ID_Produkt FROM SKLAD_Karty WHERE ID=" & IDKarta)))
+            Assert.Equal(10.0, CDbl(Scalar("SELECT sum(Mnozstvi_Prijem) FROM DOKLADY_Polozky WHERE ID_SkladKarta=" & IDKarta & " AND PrijmutoNaSklad=1")), 2)
+            Assert.False(Doklady.Prijate.Doklad.MaPolozkykNaskladneni(Doc, Polozky))
+            ' Taking it into stock again finds nothing to take and makes no second receipt.
+            Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky))
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY_Prijemky WHERE ID_Doklad=" & Doc)))
         End Sub
 
         <Fact>
-        Public Sub LockingALevelSignsItAndTheLevelsBelow()
+        Public Sub CustomerAndSupplierOrdersAreFinishedWithTheirLines()
+            Connect()
+            Dim IDPartner As Integer = NewPartner()
+            Dim IDSkupina1 As Integer = NewGroup("O")
+            Dim IDSkupina2 As Integer = NewGroup("O")
+            ' A customer order with two lines.
+            Dim Zakaznicka As Integer = NETCore.Objednavky.Odberatele.Objednavka.Create(IDPartner)
+            Assert.True(Zakaznicka > 0)
+            Assert.True(NETCore.Objednavky.Odberatele.Objednavka.CreateItem(Zakaznicka, Produkty.Produkt.GetID(IDSkupina1, -1, True), 3, 3, 100, 90, 10) > 0)
+            Assert.True(NETCore.Objednavky.Odberatele.Objednavka.CreateItem(Zakaznicka, Produkty.Produkt.GetID(IDSkupina2, -1, True), 1, 1, 40, 40, 0) > 0)
+            Assert.Equal(310.0, CDbl(Scalar("SELECT sum(Cena_Celkem_PoSleve) FROM OBJEDNAVKY_Polozky WHERE ID_Objednavka=" & Zakaznicka)), 2)
+            Assert.Equal(1, CInt(Scalar("SELECT ID_Typ FROM OBJEDNAVKY WHERE ID=" & Zakaznicka)))
+            ' A supplier order for the same goods, finished: it keeps its lines and gets its number.
+            Dim Dodavatelska As Integer = NETCore.Objednavky.Dodavatele.Objednavka.Create(IDPartner, 1, 1, 1, 1.0, "TEST")
+            Assert.True(NETCore.Objednavky.Dodavatele.Objednavka.CreateItem(IDPartner, Dodavatelska, IDSkupina1, -1, 3) > 0)
+            Assert.True(NETCore.Objednavky.Dodavatele.Objednavka.CreateItem(IDPartner, Dodavatelska, IDSkupina2, -1, 1) > 0)
+            Assert.True(NETCore.Objednavky.Dodavatele.Objednavka.FinishOrder(Dodavatelska, False))
+            Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM OBJEDNAVKY_Polozky WHERE ID_Objednavka=" & Dodavatelska)))
+            Assert.Equal(2, CInt(Scalar("SELECT ID_Typ FROM OBJEDNAVKY WHERE ID=" & Dodavatelska)))
+            Assert.NotEqual("", CStr(Scalar("SELECT isnull(Cislo_Objednavky,'') FROM OBJEDNAVKY WHERE ID=" & Dodavatelska)).Trim)
+            ' The mistake the code checks for: finishing an order without lines drops it.
+            Dim Prazdna As Integer = NETCore.Objednavky.Dodavatele.Objednavka.Create(IDPartner, 1, 1, 1, 1.0, "TEST")
+            Assert.False(NETCore.Objednavky.Dodavatele.Objednavka.FinishOrder(Prazdna, False))
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM OBJEDNAVKY WHERE ID=" & Prazdna)))
+        End Sub
+
+        <Fact>
+        Public Sub LockingALevelAsksThePasswordAndUnlockClearsIt()
             Connect()
             Dim i1, i2 As Integer
             Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+            Execute("UPDATE UZIVATELE_Ucty SET Heslo_2='podpis' WHERE ID=" & CurrentConnection.mdCurrent.User.IDAccount)
             Dim ctl As New Core.ctlLevelLock
             ctl.Init(Doc)
-            ' Lock is what the level's "Lock" editor button runs.
-            Dim LockLevel = GetType(Core.ctlLevelLock).GetMethod("Lock", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            Assert.True(CBool(LockLevel.Invoke(ctl, New Object() {Doklady.LevelLock.LevelLockLevels.LEVEL2})))
+            ' A wrong password is refused with a message; the right one then signs level 2 and the level below.
+            Dim Heslo = Function(Text As String) Function(f As Form)
+                                                     Dim p = TryCast(f, FrmHesloPotvrzeni)
+                                                     If p Is Nothing Then Return False
+                                                     p.TxtHeslo.Text = Text
+                                                     p.BtnOK.PerformClick()
+                                                     Return True
+                                                 End Function
+            Using r As New Robot(Heslo("spatne"), Heslo("podpis"))
+                ctl.Podpis2.ButtonsRight("Lock").PerformClick()
+                r.AssertDone()
+                Assert.Equal(1, r.Messages.Count)
+            End Using
             Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL1))
             Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL2))
             Assert.False(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL3))
-            Assert.Equal(1, CInt(Scalar("SELECT Podpis_LEVEL2_IDUzivatel FROM DOKLADY WHERE ID=" & Doc)))
-            ' A handler that cancels OnLock leaves the level unsigned.
-            AddHandler ctl.OnLock, Sub(Level As Doklady.LevelLock.LevelLockLevels, ByRef Cancel As Boolean) Cancel = True
-            LockLevel.Invoke(ctl, New Object() {Doklady.LevelLock.LevelLockLevels.LEVEL3})
-            Assert.False(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL3))
+            Assert.Equal(CurrentConnection.mdCurrent.User.ID, CInt(Scalar("SELECT Podpis_LEVEL2_IDUzivatel FROM DOKLADY WHERE ID=" & Doc)))
+            ' Unlocking level 2 asks again and leaves level 1 signed.
+            Using r As New Robot(Heslo("podpis"))
+                ctl.Podpis2.ButtonsRight("Unlock").PerformClick()
+                r.AssertDone()
+            End Using
+            Assert.False(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL2))
+            Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL1))
+            ctl.Dispose()
         End Sub
 
-        <Fact>
-        Public Sub ReceivedDocumentLinesWaitForStockUntilTaken()
-            Connect()
-            Dim IDDodavatel As Integer = NewPartner()
-            Dim IDSkupina As Integer = Database.NewID("SKLAD_Produkty")
-            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, Kod_Zbozi='R" & IDSkupina & "', Nazev_2='Skupina " & IDSkupina & "', ID_MJ_Zakladni=1 WHERE ID=" & IDSkupina)
-            ' The supplier's product is made under the group on first use and found again after.
-            Dim IDProdukt As Integer = Produkty.Produkt.GetID(IDSkupina, IDDodavatel, True)
-            Assert.True(IDProdukt > 0)
-            Assert.Equal(IDProdukt, Produkty.Produkt.GetID(IDSkupina, IDDodavatel, False))
-            Assert.Equal(IDSkupina, Produkty.Produkt.IDSkupina(IDProdukt))
-            ' A received invoice with two goods lines to take into stock.
-            Dim Doc As Integer = Database.NewID("DOKLADY")
-            Execute("UPDATE DOKLADY SET ID_TypDokladu=1, ID_DruhDokladu=1, ID_Kontakt=" & IDDodavatel & ", Cislo_Dokladu='P-" & Doc & "' WHERE ID=" & Doc)
-            For Each Mnozstvi As Integer In {4, 6}
-                Dim IDPolozka As Integer = Database.NewID("DOKLADY_Polozky")
-                Execute("UPDATE DOKLADY_Polozky SET ID_Doklad=" & Doc & ", ID_Produkt=" & IDProdukt & ", ID_Typ=1, Mnozstvi_Prijem=" & Mnozstvi & ", Cena_MJ=10, PrijmoutNaSklad=1, PrijmutoNaSklad=0 WHERE ID=" & IDPolozka)
+    End Class
+
+    ''' <summary>
+    ''' Answers the modal windows Core opens while the test's thread waits in ShowDialog or MsgBox:
+    ''' each step is tried on the visible modal window until one takes it; a message box no step takes
+    ''' is read (Messages) and confirmed. A window left unanswered for 20 s is cancelled.
+    ''' </summary>
+    Public Class Robot
+        Implements IDisposable
+
+        Private ReadOnly Steps As New Queue(Of Func(Of Form, Boolean))
+        Private WithEvents Timer As New System.Windows.Forms.Timer With {.Interval = 150}
+        Private Waited As Integer = 0
+        Public ReadOnly Messages As New List(Of String)
+
+        Public Sub New(ParamArray Steps() As Func(Of Form, Boolean))
+            For Each s In Steps
+                Me.Steps.Enqueue(s)
             Next
-            Dim Polozky = Doklady.Prijate.Enums.TypZobrazeniPolozek.PolozkyDokladu
-            Assert.True(Doklady.Prijate.Doklad.MaPolozky(Doc, Polozky))
-            Assert.True(Doklady.Prijate.Doklad.MaPolozkykNaskladneni(Doc, Polozky))
-            ' Once every line is marked as taken into stock, nothing is left to take.
-            Execute("UPDATE DOKLADY_Polozky SET PrijmutoNaSklad=1 WHERE ID_Doklad=" & Doc)
-            Assert.False(Doklady.Prijate.Doklad.MaPolozkykNaskladneni(Doc, Polozky))
+            Timer.Start()
+        End Sub
+
+        Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If Not f.Visible OrElse Not f.Modal Then Continue For
+                If Steps.Count > 0 AndAlso Steps.Peek()(f) Then
+                    Steps.Dequeue()
+                    Waited = 0
+                    Return
+                End If
+                If f.GetType.Name.Contains("MessageBox") Then
+                    Messages.Add(Text(f))
+                    Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
+                    If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                    Waited = 0
+                    Return
+                End If
+                Waited += 1
+                If Waited > 130 Then
+                    Messages.Add("unanswered: " & f.GetType.Name)
+                    f.DialogResult = DialogResult.Cancel
+                    Waited = 0
+                End If
+                Return
+            Next
+        End Sub
+
+        ''' <summary>The text of a message box: Mono keeps it in a private field.</summary>
+        Private Shared Function Text(ByVal f As Form) As String
+            For Each fi In f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                If fi.FieldType Is GetType(String) AndAlso fi.Name.ToLower().Contains("text") Then
+                    Dim v = CStr(fi.GetValue(f))
+                    If Not String.IsNullOrEmpty(v) AndAlso v <> f.Text Then Return v
+                End If
+            Next
+            Return f.Text
+        End Function
+
+        ''' <summary>Every step was taken and no message box came up unasked.</summary>
+        Public Sub AssertDone()
+            Assert.True(Steps.Count = 0, "window not shown; messages: " & String.Join(" | ", Messages))
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Timer.Stop()
+            Timer.Dispose()
         End Sub
 
     End Class

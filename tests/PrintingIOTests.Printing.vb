@@ -68,6 +68,7 @@ Namespace Tests
             Execute("INSERT INTO NETCOM_PhoneLines_Log (ID_Line, ID_Vyhodnoceni, CallerID, RingStart, RingTimeSeconds) VALUES (@p0, 2, '601123456', GETDATE(), 12)", IDLine)
             Dim IDLog As Integer = CInt(Scalar("SELECT MAX(ID) FROM NETCOM_PhoneLines_Log WHERE ID_Line=@p0", IDLine))
             Using f As New frmAddMissedCallRemark(IDLog)
+                f.Show()
                 f.txtPoznamka.Text = "Zavolat zpět po 14:00"
                 f.BtnOK.PerformClick()
             End Using

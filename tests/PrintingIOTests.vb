@@ -40,6 +40,8 @@ Namespace Tests
                 Directory.CreateDirectory(Work)
                 Environment.SetEnvironmentVariable("CRYSTAL_PRINT_FOLDER", Path.Combine(Work, "printed"))
                 Environment.SetEnvironmentVariable("CHILKAT_MAIL_OUTBOX", Path.Combine(Work, "outbox"))
+                ' The host's main window gets the progress of report loading (ProgressHost, AccountingTests.vb).
+                NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
                 Connected = True
             End SyncLock
         End Sub

@@ -205,6 +205,152 @@ Namespace Tests
             Assert.Null(Scalar("SELECT ID FROM PROJECT_Events WHERE ID=@ID", "@ID", ID2))
         End Sub
 
+        <Fact>
+        Public Sub AnEventEditedInItsDialogIsSaved()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Events")
+            Scalar("UPDATE PROJECT_Events SET EventName='Schůzka', DateStart=@D, DateFinish=@F, IDUserAssigned=@U WHERE ID=@ID",
+                   "@D", New Date(2026, 6, 1, 9, 0, 0), "@F", New Date(2026, 6, 1, 10, 0, 0), "@U", ProjectUsers.IDUser, "@ID", ID)
+            Try
+                Using f As New frmAddEvent(ID, -1, False)
+                    Assert.Equal("Schůzka", f.txtNazev.Text)
+                    f.Show()
+                    f.txtNazev.Text = "Schůzka u zákazníka"
+                    f.txtPartner.Text = "ACME"
+                    f.DialogResult = System.Windows.Forms.DialogResult.OK
+                    f.Close()
+                End Using
+                Assert.Equal("Schůzka u zákazníka", CStr(Scalar("SELECT EventName FROM PROJECT_Events WHERE ID=@ID", "@ID", ID)))
+                Assert.Equal("ACME", CStr(Scalar("SELECT PartnerName FROM PROJECT_Events WHERE ID=@ID", "@ID", ID)))
+            Finally
+                ProjectCore.ProjectEvents.Delete(ID)
+            End Try
+            Assert.Null(Scalar("SELECT ID FROM PROJECT_Events WHERE ID=@ID", "@ID", ID))
+        End Sub
+
+        ''' <summary>
+        ''' Runs Act while a timer answers the windows it opens: Answer gets each new window once (one
+        ''' still open on the next tick is closed, e.g. a message box), and after about 10 s every window
+        ''' but Keep is closed, so a dialog that does not close makes the test fail instead of hang.
+        ''' </summary>
+        Private Shared Sub WithDialogsAnswered(ByVal Keep As System.Windows.Forms.Form, ByVal Answer As Action(Of System.Windows.Forms.Form), ByVal Act As Action)
+            Dim Ticks As Integer = 0
+            Dim Answered As New List(Of System.Windows.Forms.Form)
+            Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Ticks += 1
+                                   For Each o As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+                                       If o Is Keep OrElse Not o.Visible Then Continue For
+                                       If Ticks > 50 OrElse Answered.Contains(o) Then
+                                           o.Close()
+                                       Else
+                                           Answered.Add(o)
+                                           Dim w As System.Windows.Forms.Form = o
+                                           w.BeginInvoke(New System.Windows.Forms.MethodInvoker(Sub() Answer(w)))
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            Try
+                Act()
+            Finally
+                t.Stop()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub PersonalSettingsAreSavedByTheSaveButtonAndNotByClose()
+            SignIn()
+            Dim Mail As New ProjectSetting.User.Email
+            Dim Old As Boolean = Mail.SendInfoEmail(ProjectUsers.IDUser)
+            Try
+                ' The modal dialog as the menu opens it: "Uložit" carries the designer's Cancel and its
+                ' handler sets OK, which must win.
+                For Each Save As Boolean In New Boolean() {False, True}
+                    Using f As New frmPersonalSetting
+                        Dim Result As System.Windows.Forms.DialogResult
+                        WithDialogsAnswered(Nothing, Sub(o)
+                                                         If o IsNot f Then Return
+                                                         f.chkSendInfoEmail.Checked = Not Old
+                                                         If Save Then f.btnOK.PerformClick() Else f.btnClose.PerformClick()
+                                                     End Sub,
+                                            Sub() Result = f.ShowDialog())
+                        Assert.Equal(If(Save, System.Windows.Forms.DialogResult.OK, System.Windows.Forms.DialogResult.Cancel), Result)
+                    End Using
+                    Assert.Equal(If(Save, Not Old, Old), Mail.SendInfoEmail(ProjectUsers.IDUser))
+                Next
+            Finally
+                Mail.SendInfoEmail(ProjectUsers.IDUser) = Old
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ATaskGroupOpenedByEditAndCancelledStays()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_ItemsGroups")
+            Scalar("UPDATE PROJECT_ItemsGroups SET GroupName=@N WHERE ID=@ID", "@N", "Skupina " & ID, "@ID", ID)
+            Try
+                Using f As New frmProjectItemGroups
+                    f.Show()
+                    f.LoadForm()
+                    For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In f.UltraGrid1.Rows
+                        If CInt(r.Cells("ID").Value) = ID Then r.Selected = True
+                    Next
+                    Dim Opened As Boolean = False
+                    WithDialogsAnswered(f, Sub(o)
+                                               Dim g = TryCast(o, addProjectItemGroup)
+                                               If g Is Nothing Then Return
+                                               Opened = True
+                                               g.txtNazev.Text = "Přejmenováno"
+                                               g.btnCancel.PerformClick()
+                                           End Sub,
+                                        Sub() f.UltraToolbarsManager1.Tools("Edit").PerformClick())
+                    Assert.True(Opened)
+                End Using
+                Assert.Equal("Skupina " & ID, CStr(Scalar("SELECT GroupName FROM PROJECT_ItemsGroups WHERE ID=@ID", "@ID", ID)))
+            Finally
+                Scalar("DELETE PROJECT_ItemsGroups WHERE ID=@ID", "@ID", ID)
+            End Try
+        End Sub
+
+        ''' <summary>Pumps the window messages for the given time, or until Done answers True.</summary>
+        Private Shared Sub PumpUntil(ByVal Seconds As Double, Optional ByVal Done As Func(Of Boolean) = Nothing)
+            Dim Deadline As Date = Now.AddSeconds(Seconds)
+            While Now < Deadline AndAlso (Done Is Nothing OrElse Not Done())
+                System.Windows.Forms.Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+        End Sub
+
+        <Fact>
+        Public Sub TheCurrentTasksListFoundEmptyShowsATaskAddedLater()
+            SignIn()
+            Dim Token As String = "Hledany" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Dim ID As Integer = -1
+            Try
+                Using f As New System.Windows.Forms.Form
+                    Dim c As New ctlAllTasks
+                    f.Controls.Add(c)
+                    f.Show()
+                    ' A search that finds nothing: the list's first load has no rows.
+                    c.txtHledani.Text = Token
+                    c.LoadForm()
+                    PumpUntil(3)
+                    Assert.Equal(0, c.IxleZaGrid1.Rows.Count)
+                    ID = Core.NETCore.Database.NewID("PROJECT_Items")
+                    Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U, IDUserCreated=@U WHERE ID=@ID",
+                           "@N", "Úkol " & Token, "@U", ProjectUsers.IDUser, "@ID", ID)
+                    c.UltraToolbarsManager1.Tools("Refresh").PerformClick()
+                    PumpUntil(10, Function() c.IxleZaGrid1.Rows.Count > 0)
+                    Assert.Equal(1, c.IxleZaGrid1.Rows.Count)
+                    Assert.Equal(ID & "_-1", CStr(c.IxleZaGrid1.Rows(0).Cells("ID").Value))
+                    Assert.Equal("Úkol " & Token, CStr(c.IxleZaGrid1.Rows(0).Cells("TaskName").Value))
+                End Using
+            Finally
+                Scalar("DELETE PROJECT_Items WHERE ID=@ID", "@ID", ID)
+            End Try
+        End Sub
+
         ''' <summary>The web service client at the stand-in's address (IXLEZA_PWS) as InitProjectWS makes it.</summary>
         Private Shared Function PointWSAtStandIn() As String
             Dim Old As String = ProjectSetting.System.WebService.WebServiceURL

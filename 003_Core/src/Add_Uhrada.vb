@@ -334,6 +334,9 @@ Public Class Add_Uhrada
                 If Me.ValidateForm = True Then
                     Me.Ulozit()
                 Else
+                    ' Back to None as in FrmUcet, so the dialog stays open for the correction (Mono's modal loop
+                    ' closes again while DialogResult stays OK).
+                    Me.DialogResult = System.Windows.Forms.DialogResult.None
                     e.Cancel = True
                 End If
             Case Else

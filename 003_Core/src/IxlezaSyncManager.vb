@@ -465,7 +465,7 @@ Public Class IxlezaSyncManager
                     ' Selling prices are recalculated only when the MOC step also runs.
                     If Configuration.chkSkupiny_PrepocetPC Then
                         RaiseEvent OnProgress(10, 4, "Aktualizace maloobchodních cen (MOC)", 2, 2, "Přepočet prodejních cen")
-                        Ceny.Prodejni.Produktove.NavrhnoutProdejniCenikSkupin(-1, IDImport, Configuration.chkSkupiny_PrepsatZamcene)
+                        NETCore.Ceny.Prodejni.Produktove.NavrhnoutProdejniCenikSkupin(-1, IDImport, Configuration.chkSkupiny_PrepsatZamcene)
                         RaiseEvent OnProtocolAdd(Format(Now, "dd.MM.yyyy HH:mm:ss") & " : Přepočet prodejních cen: " & IIf(res.OK, "...OK ", "Chyba: " & res.ErrText) & vbNewLine)
                     End If
 

@@ -82,8 +82,6 @@ Public Class frmSettingGlobal
     Sub New()
         ' Toto volání je vyžadováno návrhářem.
         InitializeComponent()
-        ' Under Mono the designer's Cancel on btnOK closes the modal form before btnOK_Click sets OK.
-        btnOK.DialogResult = Windows.Forms.DialogResult.None
         Nacist()
 
     End Sub

@@ -187,6 +187,7 @@ CREATE TABLE PROVOZOVNY (
     Nazev nvarchar(150) NULL,
     Popis nvarchar(255) NULL,
     Number nvarchar(20) NULL,
+    Cislo nvarchar(20) NULL,
     ID_Vedouci int NULL,
     ADR_JakoSidlo int NULL DEFAULT (1),
     ADR_JinaFirma int NULL DEFAULT (0),
@@ -448,10 +449,10 @@ GO
 -- ---- Seed rows -----------------------------------------------------------------------------------------
 IF NOT EXISTS (SELECT * FROM GLOBAL_SidloFirmy WHERE ID = 1)
     INSERT INTO GLOBAL_SidloFirmy (ID, Nazev, ADR_Nazev, ADR_Ulice, ADR_Mesto, ADR_PSC, ADR_Stat, ADR_IDStat, ICO, DIC, PlatceDPH)
-    VALUES (1, N'IxleZa s.r.o.', N'IxleZa s.r.o.', N'Hlavní 1', N'Praha', '11000', N'Česká republika', 1, '12345678', 'CZ12345678', 1)
+    VALUES (1, N'IxleZa s.r.o.', N'IxleZa s.r.o.', N'Hlavní 1', N'Praha', '11000', N'Česká republika', 501, '12345678', 'CZ12345678', 1)
 GO
 IF NOT EXISTS (SELECT * FROM PROVOZOVNY WHERE ID = 1)
-    INSERT INTO PROVOZOVNY (ID, Nazev, Number, ADR_JakoSidlo) VALUES (1, N'Hlavní provozovna', '01', 1)
+    INSERT INTO PROVOZOVNY (ID, Nazev, Number, Cislo, ADR_JakoSidlo) VALUES (1, N'Hlavní provozovna', '01', '01', 1)
 GO
 IF NOT EXISTS (SELECT * FROM PROVOZOVNY_CIS_Strediska WHERE ID = 1)
     INSERT INTO PROVOZOVNY_CIS_Strediska (ID, ID_Provozovna, Number, Nazev, Archivace) VALUES (1, 1, '001', N'Hlavní středisko', 0)
@@ -588,4 +589,30 @@ IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 323)
 GO
 IF NOT EXISTS (SELECT * FROM UZIVATELE_Opravneni_Seznam WHERE ID = 324)
     INSERT INTO UZIVATELE_Opravneni_Seznam (ID, ID_Parent, ID_Level, Is_Label, Nazev) VALUES (324, 9002, 2, 0, N'Uživatelské předvolby')
+GO
+
+-- ---- Automatic items of a partner (Setting/ActiveXControls/sctlAutomatickePolozky, Add_AutomatickaPolozka) ----
+-- One rule: for partner ID_Kontakt, product ID_Produkt is added when the delivery / country / amount conditions
+-- (Pod_*) hold; ID_Akce 1 = card price, 2 = fixed price RS_PevnaCena, 3 = extra discount RS_Sleva, 9 = not posted.
+CREATE TABLE AUTOMAT (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Kontakt int NULL,
+    ID_Produkt int NULL,
+    Pod_ID_Doprava int NULL DEFAULT (-1),
+    Pod_ID_Stat int NULL DEFAULT (-1),
+    Pod_CastkaOd float NULL DEFAULT (0),
+    Pod_CastkaDo float NULL DEFAULT (0),
+    ID_Akce int NULL DEFAULT (1),
+    RS_PevnaCena float NULL DEFAULT (0),
+    RS_Sleva float NULL DEFAULT (0)
+)
+GO
+-- ---- Report libraries a report belongs to (sctlTiskopisy, Add_Report: PRINT_Report.ID_Knihovna) -------------
+CREATE TABLE PRINT_Report_Knihovny (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(150) NULL
+)
+GO
+IF NOT EXISTS (SELECT * FROM PRINT_Report_Knihovny WHERE ID = 1)
+    INSERT INTO PRINT_Report_Knihovny (ID, Nazev) VALUES (1, N'Standardní')
 GO

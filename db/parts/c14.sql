@@ -407,10 +407,14 @@ IF NOT EXISTS (SELECT ID FROM GLOBAL_DPH_Sazby WHERE ID=1) INSERT INTO GLOBAL_DP
 IF NOT EXISTS (SELECT ID FROM GLOBAL_DPH_Sazby WHERE ID=2) INSERT INTO GLOBAL_DPH_Sazby (ID, Nazev, Hodnota) VALUES (2, 'Snížená', 12);
 IF NOT EXISTS (SELECT ID FROM GLOBAL_DPH_Sazby WHERE ID=3) INSERT INTO GLOBAL_DPH_Sazby (ID, Nazev, Hodnota) VALUES (3, 'Základní', 21);
 
-IF NOT EXISTS (SELECT ID FROM UCTO_SET_Predkontace WHERE ID=1) INSERT INTO UCTO_SET_Predkontace (ID, ID_Stredisko, Active, UCT_PrijateFaktury, UCT_PrijateFaktury_DPH, UCT_PrijateFaktury_Strana, UCT_VydaneFaktury, UCT_VydaneFaktury_DPH, UCT_VydaneFaktury_Strana, UCT_Pokladna, UCT_Banka) VALUES (1, -1, 1, '321000', '343000', 2, '311000', '343000', 1, '211000', '221000');
+IF NOT EXISTS (SELECT ID FROM UCTO_SET_Predkontace WHERE ID=1) INSERT INTO UCTO_SET_Predkontace (ID, ID_Stredisko, Active, UCT_PrijateFaktury, UCT_PrijateFaktury_DPH, UCT_PrijateFaktury_Strana, UCT_VydaneFaktury, UCT_VydaneFaktury_DPH, UCT_VydaneFaktury_Strana, UCT_Pokladna, UCT_Banka) VALUES (1, -1, 1, '000-000-321000-000', '000-000-343000-000', 2, '000-000-311000-000', '000-000-343000-000', 1, '000-000-211000-000', '000-000-221000-000');
 
 IF NOT EXISTS (SELECT ID FROM MZDY_CIS_Skupiny WHERE ID=1) INSERT INTO MZDY_CIS_Skupiny (ID, Nazev, Popis, Hodnoceni_Castka) VALUES (1, 'Prodejci', 'Mzdová skupina prodejců', 0);
 IF NOT EXISTS (SELECT ID FROM MZDY_CIS_Skupiny_Polozky WHERE ID=1) INSERT INTO MZDY_CIS_Skupiny_Polozky (ID, ID_Skupina, Nazev, Popis, ID_Typ, ID_Typ_1_Operator, ID_Typ_1_Castka, Pomerovat) VALUES (1, 1, 'Příplatek', 'Pevný měsíční příplatek', 1, 1, 2000, 1);
 IF NOT EXISTS (SELECT ID FROM MZDY_CIS_Skupiny_Polozky WHERE ID=2) INSERT INTO MZDY_CIS_Skupiny_Polozky (ID, ID_Skupina, Nazev, Popis, ID_Typ, ID_Typ_2_Operator, ID_Typ_2_Koeficient, ID_Typ_2_ZdrojovaCastka, Pomerovat) VALUES (2, 1, 'Prémie', '10 % základního platu', 2, 1, 0.1, 1, 0);
 IF NOT EXISTS (SELECT ID FROM PERSONALISTIKA_PracovniPomer WHERE ID=1) INSERT INTO PERSONALISTIKA_PracovniPomer (ID, ID_Zamestnanec, ID_MzdovaSkupina, Vznik, Aktivni, ZakladniPlat) VALUES (1, 1, 1, '01.01.2020 00:00:00', 1, 30000);
+
+-- the counter account of a statement line, read by the Gemini statement import (Banky.Importer)
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'BANKA_Vypisy_Polozky' AND COLUMN_NAME = 'CisloUctu_Protistrany')
+    ALTER TABLE BANKA_Vypisy_Polozky ADD CisloUctu_Protistrany nvarchar(50) NULL;
 

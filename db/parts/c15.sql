@@ -762,5 +762,42 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIV
 GO
 -- The document list (Seznam_Doklady) joins the partner of each document through this view.
 CREATE VIEW std_Kontakty AS
-SELECT ID, isnull(NazevFirmy, Nazev) AS Nazev_Firmy, Stat AS ID_Stat FROM SYSTEM_Kontakty;
+SELECT ID, isnull(NazevFirmy, Nazev) AS Nazev_Firmy, Stat AS ID_Stat, JeDodavatel_Zkratka FROM SYSTEM_Kontakty;
+GO
+-- Columns of document lines that copying (Vydane.Polozka.CopyItemOut), stock closing (FIFO) and
+-- pre-accounting write.
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'RokUzaverky')
+    ALTER TABLE DOKLADY_Polozky ADD RokUzaverky int NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'Sklad_Uzavreno')
+    ALTER TABLE DOKLADY_Polozky ADD Sklad_Uzavreno int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'Sklad_Mnozstvi_Volne')
+    ALTER TABLE DOKLADY_Polozky ADD Sklad_Mnozstvi_Volne float NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'UCT_Predkontovano_Doklad')
+    ALTER TABLE DOKLADY_Polozky ADD UCT_Predkontovano_Doklad int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'UCT_Predkontovano_Sklad')
+    ALTER TABLE DOKLADY_Polozky ADD UCT_Predkontovano_Sklad int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'DPH_Nastaveno')
+    ALTER TABLE DOKLADY_Polozky ADD DPH_Nastaveno int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Prijemky' AND COLUMN_NAME = 'ID_KontaktPlatce')
+    ALTER TABLE DOKLADY_Prijemky ADD ID_KontaktPlatce int NULL;
+GO
+-- The product of a line with the name from its name list, as the document lists and the copy
+-- dialog join it (std_Produkty.Kod_Zbozi / Nazev_Polozky / Nazev2).
+CREATE VIEW std_Produkty AS
+SELECT P.ID, P.Kod_Zbozi, isnull(N.nazev, P.Nazev) AS Nazev_Polozky, P.Nazev_2 AS Nazev2, P.ID_Parent, P.ID_Level
+FROM SKLAD_Produkty P LEFT JOIN SKLAD_CIS_Nazvy N ON N.ID = P.ID_Nazev;
+GO
+-- Kinds of receipt offered when a received document is put into stock (frmDruhPrijmu).
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (1, N'Nákup od dodavatele', N'1');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=2) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (2, N'Vrácení od zákazníka', N'0');
+GO
+-- The VAT rows seeded with their rate in Hodnota (db/parts/c14.sql) carry it in Sazba too, the
+-- column the document lines read.
+UPDATE GLOBAL_DPH_Sazby SET Sazba = Hodnota WHERE isnull(Sazba, 0) = 0 AND isnull(Hodnota, 0) <> 0;
 GO

@@ -824,3 +824,79 @@ SELECT UZIVATELE.ID,
        CASE WHEN isnull(UZIVATELE.Je_Uzivatel_Aktivni, 1) = 1 THEN 0 ELSE 1 END AS Je_Archivovan
 FROM UZIVATELE
 GO
+-- TecDoc (tecdoc): the vehicle manufacturers downloaded from the catalogue (NETCore/TecDoc/VehicleManufacturers.vb:
+-- Update fills it per vehicle type Typ 1/2, LoadVehicleManufacturers lists it).
+CREATE TABLE TecDoc_VehicleManufacturers (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ManuID int NULL,
+    ManuName nvarchar(255) NULL,
+    Typ int NULL
+);
+GO
+-- the central catalogue sync (IxlezaSyncManager, DifferencialDatabase.InsertBatch.AddRow_ImportGroups) writes
+-- the group's three identifiers and its reference price into the differential database
+-- (Import.Skupiny.UpdateIndetifikator/UpdateReferencePriceByImportDifferentialDatabase read them)
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'IMPORT_KartySkupin' AND COLUMN_NAME = 'Ident1')
+    ALTER TABLE IMPORT_KartySkupin ADD Ident1 nvarchar(255) NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'IMPORT_KartySkupin' AND COLUMN_NAME = 'Ident2')
+    ALTER TABLE IMPORT_KartySkupin ADD Ident2 nvarchar(255) NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'IMPORT_KartySkupin' AND COLUMN_NAME = 'Ident3')
+    ALTER TABLE IMPORT_KartySkupin ADD Ident3 nvarchar(255) NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'IMPORT_KartySkupin' AND COLUMN_NAME = 'Cena1')
+    ALTER TABLE IMPORT_KartySkupin ADD Cena1 float NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'IMPORT_KartySkupin' AND COLUMN_NAME = 'Cena2')
+    ALTER TABLE IMPORT_KartySkupin ADD Cena2 float NULL;
+GO
+-- c16 (phase 3): Add_Podsklad reads and writes the sub-warehouse's transfer lock
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'Locked_Transfer')
+    ALTER TABLE PROVOZOVNY_CIS_Sklady ADD Locked_Transfer int NULL;
+GO
+-- c16 (phase 3): the cross control Polozka_Cross (a product card's OEM number) writes these
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'CROSS_Oem' AND COLUMN_NAME = 'OEM_Cislo_EX2')
+    ALTER TABLE CROSS_Oem ADD OEM_Cislo_EX2 nvarchar(255) NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'CROSS_Oem' AND COLUMN_NAME = 'ID_Nazev')
+    ALTER TABLE CROSS_Oem ADD ID_Nazev int NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'CROSS_Oem' AND COLUMN_NAME = 'Poznamka')
+    ALTER TABLE CROSS_Oem ADD Poznamka nvarchar(500) NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'CROSS_Connection' AND COLUMN_NAME = 'ID_Level')
+    ALTER TABLE CROSS_Connection ADD ID_Level int NULL;
+GO
+-- the basic price level (ID 0): list prices are SKLAD_Produkty_Ceny rows with ID_Hladina=0; the level editor
+-- keeps its discount fixed and the level list refuses to delete it
+IF NOT EXISTS (SELECT * FROM GLOBAL_CenoveHladiny WHERE ID = 0)
+    INSERT INTO GLOBAL_CenoveHladiny (ID, Nazev, Rabat_Procenta, Referencni) VALUES (0, N'Základní', 0, 0);
+GO
+-- c16 (phase 3): seasons (frmListSezony, addSezona, NETCore.Sezony.UI.List); rows are made by Database.NewID and
+-- filled by an UPDATE, so every column but ID is nullable
+CREATE TABLE GLOBAL_CIS_Seasons (
+    ID int NOT NULL PRIMARY KEY,
+    Name nvarchar(100) NULL,
+    Popis nvarchar(500) NULL,
+    FromMonth int NULL,
+    FromDay int NULL,
+    ToMonth int NULL,
+    ToDay int NULL
+);
+GO
+-- c16 (phase 3): a partner's display name with its address, as the delivery exceptions list, the supplier
+-- list, the call log and the printouts join it
+CREATE VIEW v_KONTAKTY_Nazev AS
+SELECT ID, isnull(NazevFirmy, Nazev) AS Nazev, JeDodavatel_Zkratka AS Dodavatel_Zkratka, Ulice AS ADR_Ulice, Mesto AS ADR_Mesto, PSC AS ADR_PSC FROM SYSTEM_Kontakty;
+GO
+-- the delivery method's partner exceptions (sctlSetDopravyVyjimky): a company, or one of its branches
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOPRAVA_CIS_SkupinyDoprav_Vyjimky' AND COLUMN_NAME = 'IDSkupinaDoprav')
+    ALTER TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky ADD IDSkupinaDoprav int NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOPRAVA_CIS_SkupinyDoprav_Vyjimky' AND COLUMN_NAME = 'IDCentrala')
+    ALTER TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky ADD IDCentrala int NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOPRAVA_CIS_SkupinyDoprav_Vyjimky' AND COLUMN_NAME = 'IDProvozovna')
+    ALTER TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky ADD IDProvozovna int NULL;
+GO

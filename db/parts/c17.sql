@@ -331,3 +331,30 @@ CREATE TABLE HELP_Info (
     Text nvarchar(max) NULL
 )
 GO
+-- Process manager (NETCore/ThreadProcessing): every registered running process of every station, kept alive
+-- by a heartbeat in DateValid; the manager window lists the other stations' rows.
+CREATE TABLE _Sysevents_Processes (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    GUID nvarchar(50) NULL,
+    ExpensiveLevel int NULL DEFAULT (0),
+    Date datetime NULL,
+    DateValid datetime NULL,
+    ProcessName nvarchar(255) NULL,
+    ProcessDescription nvarchar(500) NULL,
+    UserID int NULL,
+    StationName nvarchar(100) NULL,
+    CancelPending int NULL DEFAULT (0),
+    CancelPendingByUserID int NULL DEFAULT (-1)
+)
+GO
+-- Archiving a user (Frm_Archivace): who archived, when and for which reason (an item of the code list
+-- a_Ciselnik, CiselnikID 40, whose text is in Val_1).
+IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'UZIVATELE') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIVATELE' AND COLUMN_NAME = 'Archivace_IDUzivatel')
+    ALTER TABLE UZIVATELE ADD Archivace_IDUzivatel int NULL DEFAULT (-1)
+GO
+IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'UZIVATELE') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIVATELE' AND COLUMN_NAME = 'Archivace_Datum')
+    ALTER TABLE UZIVATELE ADD Archivace_Datum datetime NULL
+GO
+IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'UZIVATELE') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIVATELE' AND COLUMN_NAME = 'Archivace_IDDuvod')
+    ALTER TABLE UZIVATELE ADD Archivace_IDDuvod int NULL DEFAULT (-1)
+GO

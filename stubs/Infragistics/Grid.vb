@@ -465,7 +465,7 @@ Namespace Infragistics.Win.UltraWinGrid
             mOldBands = Nothing
         End Sub
 
-        Private Sub FillBand(ByVal band As UltraGridBand, ByVal props As PropertyDescriptorCollection, ByVal hideNewColumns As Boolean, ByVal depth As Integer)
+        Private Sub FillBand(ByVal band As UltraGridBand, ByVal props As PropertyDescriptorCollection, ByVal hideNewColumns As Boolean, ByVal depth As Integer, Optional ByVal accessors As List(Of PropertyDescriptor) = Nothing)
             Dim keep As New List(Of UltraGridColumn)
             Dim pos As Integer = 0
             If props IsNot Nothing Then
@@ -478,12 +478,16 @@ Namespace Infragistics.Win.UltraWinGrid
                             child.ParentBandIndex = band.Index
                             mLayout.Bands.Append(child)
                             Dim childProps As PropertyDescriptorCollection = Nothing
+                            Dim chain As New List(Of PropertyDescriptor)(If(accessors, New List(Of PropertyDescriptor)()))
+                            chain.Add(pd)
                             Try
                                 childProps = ListBindingHelper.GetListItemProperties(mDataSource, mDataMember & If(mDataMember = "", "", ".") & pd.Name, Nothing)
                             Catch ex As Exception
-                                childProps = Nothing
+                                ' Mono does not follow a member path here: the list gives the child's properties through the relations.
+                                Dim typed As ITypedList = TryCast(mList, ITypedList)
+                                childProps = If(typed Is Nothing, Nothing, typed.GetItemProperties(chain.ToArray()))
                             End Try
-                            FillBand(child, childProps, hideNewColumns, depth + 1)
+                            FillBand(child, childProps, hideNewColumns, depth + 1, chain)
                         End If
                         Continue For
                     End If

@@ -1594,7 +1594,25 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim dc As DataGridViewColumn = GridColumn()
             If g Is Nothing OrElse dc Is Nothing Then Return
             Try
-                dc.Width = dc.GetPreferredWidth(If(autoSizeType = PerformAutoSizeType.AllRowsInBand, DataGridViewAutoSizeColumnMode.AllCells, DataGridViewAutoSizeColumnMode.DisplayedCells), True)
+                Dim w As Integer = dc.GetPreferredWidth(If(autoSizeType = PerformAutoSizeType.AllRowsInBand, DataGridViewAutoSizeColumnMode.AllCells, DataGridViewAutoSizeColumnMode.DisplayedCells), True)
+                ' Mono's DataGridView answers its minimum width here: the header's and the cells' texts are measured instead.
+                If w <= dc.MinimumWidth Then
+                    Dim f As Font = If(dc.InheritedStyle.Font, g.Font)
+                    Dim v As DataGridView = g
+                    w = TextRenderer.MeasureText(If(dc.HeaderText, ""), If(g.ColumnHeadersDefaultCellStyle.Font, f)).Width + 12
+                    Dim all As Boolean = autoSizeType = PerformAutoSizeType.AllRowsInBand
+                    Dim first As Integer = If(all, 0, Math.Max(0, v.FirstDisplayedScrollingRowIndex))
+                    Dim last As Integer = If(all, v.Rows.Count, Math.Min(v.Rows.Count, first + v.ClientSize.Height \ Math.Max(1, v.RowTemplate.Height) + 1))
+                    For i As Integer = first To last - 1
+                        w = Math.Max(w, TextRenderer.MeasureText(CStr(If(v.Rows(i).Cells(dc.Index).FormattedValue, "")), f).Width + 8)
+                    Next
+                End If
+                If dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill Then
+                    ' ResizeAllColumns: the columns still fill the grid, each in proportion to its content.
+                    dc.FillWeight = w
+                Else
+                    dc.Width = w
+                End If
                 mWidth = dc.Width
             Catch ex As InvalidOperationException
             End Try

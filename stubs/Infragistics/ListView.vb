@@ -1206,6 +1206,17 @@ Namespace Infragistics.Win.UltraWinListView
                 Case AutoFitColumns.ResizeAllColumns, AutoFitColumns.ContentAndHeaderWidth, AutoFitColumns.HeaderAndItems
                     If MyBase.View = System.Windows.Forms.View.Details AndAlso Columns.Count > 0 AndAlso MyBase.Items.Count > 0 Then
                         AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+                        ' No column narrower than its header; ResizeAllColumns shares the visible width out in proportion.
+                        Dim total As Integer = 0
+                        For Each ch As ColumnHeader In Columns
+                            ch.Width = Math.Max(ch.Width, TextRenderer.MeasureText(ch.Text, Font).Width + 12)
+                            total += ch.Width
+                        Next
+                        If mDetails.AutoFitColumns = AutoFitColumns.ResizeAllColumns AndAlso ClientSize.Width > total Then
+                            For Each ch As ColumnHeader In Columns
+                                ch.Width = ch.Width * (ClientSize.Width - 4) \ total
+                            Next
+                        End If
                     End If
             End Select
         End Sub

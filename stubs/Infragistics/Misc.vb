@@ -219,6 +219,31 @@ Namespace Infragistics.Win.Misc
                 If Not String.IsNullOrEmpty(Text) Then TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
             End If
         End Sub
+
+        ''' <summary>
+        ''' A button with a DialogResult gives it to its form before the Click handlers, and the modal form
+        ''' closes after them, so a handler that sets the form's DialogResult itself has the last word. Mono
+        ''' closes a modal form (FormClosing) the moment its DialogResult is set, i.e. before the handlers:
+        ''' here the result is stored without closing, the handlers run, and the form's result then closes it.
+        ''' </summary>
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
+            Dim frm As Form = FindForm()
+            Dim field = GetType(Form).GetField("dialog_result", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim result As DialogResult = DialogResult
+            If result = System.Windows.Forms.DialogResult.None OrElse frm Is Nothing OrElse field Is Nothing Then
+                MyBase.OnClick(e)
+                Return
+            End If
+            field.SetValue(frm, result)
+            MyBase.DialogResult = System.Windows.Forms.DialogResult.None
+            Try
+                MyBase.OnClick(e)
+            Finally
+                MyBase.DialogResult = result
+            End Try
+            If frm.DialogResult <> System.Windows.Forms.DialogResult.None Then frm.DialogResult = frm.DialogResult
+        End Sub
+
         Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
             SuspendLayout()
         End Sub

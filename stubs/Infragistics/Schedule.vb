@@ -1008,9 +1008,14 @@ Namespace Infragistics.Win.UltraWinSchedule
                 If d <> Date.MinValue AndAlso d <> mDragging.StartDateTime.Date AndAlso Not mDragging.Locked Then
                     Dim moved As New AppointmentsSubsetCollection(New Appointment() {mDragging})
                     Dim de As New AppointmentsDraggingEventArgs(moved, d)
+                    ' As at the end of a drag: the appointments already stand at their new time when
+                    ' the event fires, and a cancel puts them back.
+                    Dim oldStart As DateTime = mDragging.StartDateTime
+                    mDragging.MoveTo(d + oldStart.TimeOfDay)
                     OnAppointmentsDragging(de)
-                    If Not de.Cancel Then
-                        mDragging.MoveTo(d + mDragging.StartDateTime.TimeOfDay)
+                    If de.Cancel Then
+                        mDragging.MoveTo(oldStart)
+                    Else
                         OnAppointmentsMoved(moved)
                     End If
                 End If

@@ -393,7 +393,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public ReadOnly Property CaptionResolved As String
             Get
                 If Not String.IsNullOrEmpty(mInstance.Caption) Then Return mInstance.Caption
-                Return If(SharedProps.Caption, mKey)
+                ' A label without a caption (e.g. a spring that only pushes the next tools aside) shows nothing.
+                Return If(SharedProps.Caption, If(TypeOf Me Is LabelTool, "", mKey))
             End Get
         End Property
 

@@ -450,7 +450,7 @@ Public Class Session
             Return
         End If
         Dim sql = Render(rw)
-        Dim rs = RunQuery(sql, TypeMap.GuessSelectList(t))
+        Dim rs = RunQuery(sql, TypeMap.GuessSelectList(t, Db))
         If FmtOnly Then rs.Rows.Clear()
         LastRowCount = rs.Rows.Count
         Emit(rs)
@@ -561,6 +561,19 @@ Public Class Session
     Private Sub FixUpdateFrom(rw As List(Of Tok))
         ' UPDATE x SET … FROM T x [JOIN …] WHERE …  →  UPDATE T AS x SET … FROM (joins without T) …
         If rw.Count < 4 OrElse Not rw(2).IsWord("SET") Then Return
+        ' SET T.col = …: SQLite takes only bare column names on the left of an assignment
+        Dim sd = 0
+        Dim atStart = True
+        Dim si = 3
+        While si < rw.Count
+            If sd = 0 AndAlso (rw(si).IsWord("FROM") OrElse rw(si).IsWord("WHERE")) Then Exit While
+            If atStart AndAlso si + 3 < rw.Count AndAlso rw(si).IsName() AndAlso rw(si + 1).IsOp(".") AndAlso rw(si + 2).IsName() AndAlso rw(si + 3).IsOp("=") Then rw.RemoveRange(si, 2)
+            atStart = False
+            If rw(si).IsOp("(") Then sd += 1
+            If rw(si).IsOp(")") Then sd -= 1
+            If sd = 0 AndAlso rw(si).IsOp(",") Then atStart = True
+            si += 1
+        End While
         Dim alias1 = rw(1).Text
         Dim d = 0
         Dim fromAt = -1
@@ -772,7 +785,7 @@ Public Module TypeMap
     ''' Static type guesses for the items of the outermost select list (used when the values give
     ''' no answer, e.g. no rows): '' as X is text, DATEADD is a date, CASE … THEN 'a' is text.
     ''' </summary>
-    Public Function GuessSelectList(t As List(Of Tok)) As List(Of String)
+    Public Function GuessSelectList(t As List(Of Tok), Optional db As Database = Nothing) As List(Of String)
         If t.Count < 2 OrElse Not t(0).IsWord("SELECT") Then Return Nothing
         Dim i = 1
         If t(i).IsWord("DISTINCT") OrElse t(i).IsWord("ALL") Then i += 1
@@ -797,17 +810,27 @@ Public Module TypeMap
         Next
         Dim r As New List(Of String)
         For Each item In Session.SplitTop(t, i, e)
-            If item.Count <= 3 AndAlso item.Any(Function(x) x.IsOp("*")) Then Return Nothing
+            If item.Count <= 3 AndAlso item.Any(Function(x) x.IsOp("*")) Then
+                ' SELECT * FROM (SELECT …) alias: the guesses of the inner select list.
+                If e + 1 < t.Count AndAlso t(e).IsWord("FROM") AndAlso t(e + 1).IsOp("(") Then Return GuessSelectList(t.GetRange(e + 2, MatchParen(t, e + 1) - e - 2), db)
+                Return Nothing
+            End If
             Dim k = item.FindLastIndex(Function(x) x.IsWord("AS"))
             If k > 0 Then item = item.Take(k).ToList()
-            r.Add(GuessExpr(item))
+            r.Add(GuessExpr(item, db))
         Next
         Return r
     End Function
 
-    Private Function GuessExpr(x As List(Of Tok)) As String
+    Private Function GuessExpr(x As List(Of Tok), Optional db As Database = Nothing) As String
         If x.Count = 0 Then Return Nothing
         Dim f = x(0)
+        ' table.column of a table in the catalogue: its declared type
+        If db IsNot Nothing AndAlso x.Count = 3 AndAlso f.IsName() AndAlso x(1).IsOp(".") AndAlso x(2).IsName() Then
+            Dim tc = db.FindTable(f.Text)
+            Dim cc = If(tc Is Nothing, Nothing, tc.Columns.Find(Function(c) String.Equals(c.Name, x(2).Text, StringComparison.OrdinalIgnoreCase)))
+            If cc IsNot Nothing Then Return Database.DeclForSqlite(cc)
+        End If
         If f.Kind = TokKind.Str Then Return "nvarchar_max"
         If f.Kind = TokKind.Num Then Return If(f.Text.Contains("."), "decimal_38_4", "int")
         ' a + between texts

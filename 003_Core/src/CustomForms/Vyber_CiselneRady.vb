@@ -76,9 +76,9 @@ Public Class Vyber_CiselneRady
         e.Layout.Bands(0).Columns(0).Hidden = True
         e.Layout.Bands(0).Columns(1).Hidden = True
         e.Layout.Bands(0).Columns(2).Hidden = True
-        e.Layout.Bands(0).Columns("DruhRady").Header.Caption = LocalizedString("<LS:1018#>") 'Typ řady
-        e.Layout.Bands(0).Columns("Platna_Od").Header.Caption = LocalizedString("<LS:1019#>") 'Platná od
-        e.Layout.Bands(0).Columns("Platna_Do").Header.Caption = LocalizedString("<LS:1020#>") 'Platná do
+        e.Layout.Bands(0).Columns("DruhRady").Header.Caption = LocalizedStringByKey("<LS:1018#>") 'Typ řady
+        e.Layout.Bands(0).Columns("Platna_Od").Header.Caption = LocalizedStringByKey("<LS:1019#>") 'Platná od
+        e.Layout.Bands(0).Columns("Platna_Do").Header.Caption = LocalizedStringByKey("<LS:1020#>") 'Platná do
         e.Layout.Bands(0).Columns("DruhRady").Header.VisiblePosition = 2
         e.Layout.Bands(0).Columns("Platna_Od").Header.VisiblePosition = 5
         e.Layout.Bands(0).Columns("Platna_Do").Header.VisiblePosition = 6

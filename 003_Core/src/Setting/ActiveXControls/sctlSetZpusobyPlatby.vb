@@ -112,9 +112,9 @@ Public Class sctlSetZpusobyPlatby
       ' key.
       e.Layout.Bands(0).Columns(0).Hidden = True
       ' These keys must match the aliases in the SELECT.
-      e.Layout.Bands(0).Columns("FormaUhrady").Header.Caption = LocalizedString("<LS:1298#>") 'Forma úhrady
-      e.Layout.Bands(0).Columns("Prevodem").Header.Caption = LocalizedString("<LS:1299#>") 'Podporuje převodem
-      e.Layout.Bands(0).Columns("Hotove").Header.Caption = LocalizedString("<LS:1300#>") 'Podporuje hotově
+      e.Layout.Bands(0).Columns("FormaUhrady").Header.Caption = LocalizedStringByKey("<LS:1298#>") 'Forma úhrady
+      e.Layout.Bands(0).Columns("Prevodem").Header.Caption = LocalizedStringByKey("<LS:1299#>") 'Podporuje převodem
+      e.Layout.Bands(0).Columns("Hotove").Header.Caption = LocalizedStringByKey("<LS:1300#>") 'Podporuje hotově
 
 
     Catch
@@ -166,7 +166,7 @@ Public Class sctlSetZpusobyPlatby
   End Sub
 
   Private Sub Delete()
-    If MsgBox(LocalizedString("<LS:1301#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+    If MsgBox(LocalizedStringByKey("<LS:1301#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
       Dim rs As New ADODB.Recordset, i As Integer
       ' Each row gets its own statement. If one fails, the earlier rows stay deleted and Nacist is

@@ -1,0 +1,1101 @@
+' Request, response and record types of the TecDoc catalogue web service (TecdocToCatService), in the shape
+' wsdl.exe gives them: public fields behind properties, serialized by XmlSerializer in the service's namespace
+' http://server.cat.tecdoc.net. Only the types and members 003 uses are here; the answers named only by the
+' *CompletedEventArgs (TecDocServiceProxy.vb, TecDoc_References.vb) are empty classes at the end.
+Option Strict Off
+Option Explicit On
+
+Namespace TecDocProxy
+
+    ''' <summary>
+    ''' Request of getVehicleManufacturers3: the vehicle manufacturers of one vehicle type (carType 1 passenger cars,
+    ''' 2 commercial vehicles) sold in the selected country or country group; favouredList 1 asks for the favoured ones only.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleManufacturers3Request
+
+        Private providerField As Integer
+        Private langField As String
+        Private carTypeField As Integer
+        Private countryGroupFlagField As Boolean
+        Private countriesCarSelectionField As String
+        Private evalFavorField As Boolean
+        Private favouredListField As Integer
+
+        Public Property provider() As Integer
+            Get
+                Return Me.providerField
+            End Get
+            Set(ByVal value As Integer)
+                Me.providerField = value
+            End Set
+        End Property
+
+        Public Property lang() As String
+            Get
+                Return Me.langField
+            End Get
+            Set(ByVal value As String)
+                Me.langField = value
+            End Set
+        End Property
+
+        Public Property carType() As Integer
+            Get
+                Return Me.carTypeField
+            End Get
+            Set(ByVal value As Integer)
+                Me.carTypeField = value
+            End Set
+        End Property
+
+        Public Property countryGroupFlag() As Boolean
+            Get
+                Return Me.countryGroupFlagField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.countryGroupFlagField = value
+            End Set
+        End Property
+
+        Public Property countriesCarSelection() As String
+            Get
+                Return Me.countriesCarSelectionField
+            End Get
+            Set(ByVal value As String)
+                Me.countriesCarSelectionField = value
+            End Set
+        End Property
+
+        Public Property evalFavor() As Boolean
+            Get
+                Return Me.evalFavorField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.evalFavorField = value
+            End Set
+        End Property
+
+        Public Property favouredList() As Integer
+            Get
+                Return Me.favouredListField
+            End Get
+            Set(ByVal value As Integer)
+                Me.favouredListField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Answer of getVehicleManufacturers3.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleManufacturers3Response
+
+        Private dataField As ArrayOfVehicleManufacturers3Record
+
+        Public Property data() As ArrayOfVehicleManufacturers3Record
+            Get
+                Return Me.dataField
+            End Get
+            Set(ByVal value As ArrayOfVehicleManufacturers3Record)
+                Me.dataField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' The records of a VehicleManufacturers3Response, one array element each.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ArrayOfVehicleManufacturers3Record
+
+        Private arrayField() As VehicleManufacturers3Record = New VehicleManufacturers3Record() {}
+
+        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
+        <System.Xml.Serialization.XmlElementAttribute("array")> _
+        Public Property array() As VehicleManufacturers3Record()
+            Get
+                If Me.arrayField Is Nothing Then Me.arrayField = New VehicleManufacturers3Record() {}
+                Return Me.arrayField
+            End Get
+            Set(ByVal value As VehicleManufacturers3Record())
+                Me.arrayField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' One vehicle manufacturer.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleManufacturers3Record
+
+        Private manuIdField As Integer
+        Private manuNameField As String
+        Private favorFlagField As Integer
+
+        Public Property manuId() As Integer
+            Get
+                Return Me.manuIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.manuIdField = value
+            End Set
+        End Property
+
+        Public Property manuName() As String
+            Get
+                Return Me.manuNameField
+            End Get
+            Set(ByVal value As String)
+                Me.manuNameField = value
+            End Set
+        End Property
+
+        Public Property favorFlag() As Integer
+            Get
+                Return Me.favorFlagField
+            End Get
+            Set(ByVal value As Integer)
+                Me.favorFlagField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Request of getVehicleModels2: the models of one manufacturer and vehicle type.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleModels2Request
+
+        Private providerField As Integer
+        Private langField As String
+        Private manuIdField As Integer
+        Private carTypeField As Integer
+        Private countryGroupFlagField As Boolean
+        Private countriesCarSelectionField As String
+        Private evalFavorField As Boolean
+
+        Public Property provider() As Integer
+            Get
+                Return Me.providerField
+            End Get
+            Set(ByVal value As Integer)
+                Me.providerField = value
+            End Set
+        End Property
+
+        Public Property lang() As String
+            Get
+                Return Me.langField
+            End Get
+            Set(ByVal value As String)
+                Me.langField = value
+            End Set
+        End Property
+
+        Public Property manuId() As Integer
+            Get
+                Return Me.manuIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.manuIdField = value
+            End Set
+        End Property
+
+        Public Property carType() As Integer
+            Get
+                Return Me.carTypeField
+            End Get
+            Set(ByVal value As Integer)
+                Me.carTypeField = value
+            End Set
+        End Property
+
+        Public Property countryGroupFlag() As Boolean
+            Get
+                Return Me.countryGroupFlagField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.countryGroupFlagField = value
+            End Set
+        End Property
+
+        Public Property countriesCarSelection() As String
+            Get
+                Return Me.countriesCarSelectionField
+            End Get
+            Set(ByVal value As String)
+                Me.countriesCarSelectionField = value
+            End Set
+        End Property
+
+        Public Property evalFavor() As Boolean
+            Get
+                Return Me.evalFavorField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.evalFavorField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Answer of getVehicleModels2.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleModels2Response
+
+        Private dataField As ArrayOfVehicleModels2Record
+
+        Public Property data() As ArrayOfVehicleModels2Record
+            Get
+                Return Me.dataField
+            End Get
+            Set(ByVal value As ArrayOfVehicleModels2Record)
+                Me.dataField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' The records of a VehicleModels2Response.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ArrayOfVehicleModels2Record
+
+        Private arrayField() As VehicleModels2Record = New VehicleModels2Record() {}
+
+        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
+        <System.Xml.Serialization.XmlElementAttribute("array")> _
+        Public Property array() As VehicleModels2Record()
+            Get
+                If Me.arrayField Is Nothing Then Me.arrayField = New VehicleModels2Record() {}
+                Return Me.arrayField
+            End Get
+            Set(ByVal value As VehicleModels2Record())
+                Me.arrayField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' One vehicle model; the years are yyyymm, yearOfConstrTo 0 while it is still built.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleModels2Record
+
+        Private modelIdField As Integer
+        Private modelnameField As String
+        Private yearOfConstrFromField As Integer
+        Private yearOfConstrToField As Integer
+        Private favorFlagField As Integer
+
+        Public Property modelId() As Integer
+            Get
+                Return Me.modelIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.modelIdField = value
+            End Set
+        End Property
+
+        Public Property modelname() As String
+            Get
+                Return Me.modelnameField
+            End Get
+            Set(ByVal value As String)
+                Me.modelnameField = value
+            End Set
+        End Property
+
+        Public Property yearOfConstrFrom() As Integer
+            Get
+                Return Me.yearOfConstrFromField
+            End Get
+            Set(ByVal value As Integer)
+                Me.yearOfConstrFromField = value
+            End Set
+        End Property
+
+        Public Property yearOfConstrTo() As Integer
+            Get
+                Return Me.yearOfConstrToField
+            End Get
+            Set(ByVal value As Integer)
+                Me.yearOfConstrToField = value
+            End Set
+        End Property
+
+        Public Property favorFlag() As Integer
+            Get
+                Return Me.favorFlagField
+            End Get
+            Set(ByVal value As Integer)
+                Me.favorFlagField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Request of getVehicleSimplifiedSelection4: the vehicles (motorisations) of one model.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleSimplifiedSelectionRequest
+
+        Private providerField As Integer
+        Private langField As String
+        Private countryGroupFlagField As Boolean
+        Private countriesCarSelectionField As String
+        Private carTypeField As Integer
+        Private manuIdField As Integer
+        Private modIdField As Integer
+        Private linkedField As Boolean
+        Private favouredListField As Integer
+
+        Public Property provider() As Integer
+            Get
+                Return Me.providerField
+            End Get
+            Set(ByVal value As Integer)
+                Me.providerField = value
+            End Set
+        End Property
+
+        Public Property lang() As String
+            Get
+                Return Me.langField
+            End Get
+            Set(ByVal value As String)
+                Me.langField = value
+            End Set
+        End Property
+
+        Public Property countryGroupFlag() As Boolean
+            Get
+                Return Me.countryGroupFlagField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.countryGroupFlagField = value
+            End Set
+        End Property
+
+        Public Property countriesCarSelection() As String
+            Get
+                Return Me.countriesCarSelectionField
+            End Get
+            Set(ByVal value As String)
+                Me.countriesCarSelectionField = value
+            End Set
+        End Property
+
+        Public Property carType() As Integer
+            Get
+                Return Me.carTypeField
+            End Get
+            Set(ByVal value As Integer)
+                Me.carTypeField = value
+            End Set
+        End Property
+
+        Public Property manuId() As Integer
+            Get
+                Return Me.manuIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.manuIdField = value
+            End Set
+        End Property
+
+        Public Property modId() As Integer
+            Get
+                Return Me.modIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.modIdField = value
+            End Set
+        End Property
+
+        Public Property linked() As Boolean
+            Get
+                Return Me.linkedField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.linkedField = value
+            End Set
+        End Property
+
+        Public Property favouredList() As Integer
+            Get
+                Return Me.favouredListField
+            End Get
+            Set(ByVal value As Integer)
+                Me.favouredListField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Answer of getVehicleSimplifiedSelection4.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleSimplifiedSelection4Response
+
+        Private dataField As ArrayOfVehicleSimplifiedSelection4Record
+
+        Public Property data() As ArrayOfVehicleSimplifiedSelection4Record
+            Get
+                Return Me.dataField
+            End Get
+            Set(ByVal value As ArrayOfVehicleSimplifiedSelection4Record)
+                Me.dataField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' The records of a VehicleSimplifiedSelection4Response.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ArrayOfVehicleSimplifiedSelection4Record
+
+        Private arrayField() As VehicleSimplifiedSelection4Record = New VehicleSimplifiedSelection4Record() {}
+
+        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
+        <System.Xml.Serialization.XmlElementAttribute("array")> _
+        Public Property array() As VehicleSimplifiedSelection4Record()
+            Get
+                If Me.arrayField Is Nothing Then Me.arrayField = New VehicleSimplifiedSelection4Record() {}
+                Return Me.arrayField
+            End Get
+            Set(ByVal value As VehicleSimplifiedSelection4Record())
+                Me.arrayField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' One vehicle (the linking target of the article searches).
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class VehicleSimplifiedSelection4Record
+
+        Private carIdField As Integer
+        Private carNameField As String
+        Private yearOfConstrFromField As Integer
+        Private yearOfConstrToField As Integer
+        Private powerKwField As Integer
+        Private powerHpField As Integer
+
+        Public Property carId() As Integer
+            Get
+                Return Me.carIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.carIdField = value
+            End Set
+        End Property
+
+        Public Property carName() As String
+            Get
+                Return Me.carNameField
+            End Get
+            Set(ByVal value As String)
+                Me.carNameField = value
+            End Set
+        End Property
+
+        Public Property yearOfConstrFrom() As Integer
+            Get
+                Return Me.yearOfConstrFromField
+            End Get
+            Set(ByVal value As Integer)
+                Me.yearOfConstrFromField = value
+            End Set
+        End Property
+
+        Public Property yearOfConstrTo() As Integer
+            Get
+                Return Me.yearOfConstrToField
+            End Get
+            Set(ByVal value As Integer)
+                Me.yearOfConstrToField = value
+            End Set
+        End Property
+
+        Public Property powerKw() As Integer
+            Get
+                Return Me.powerKwField
+            End Get
+            Set(ByVal value As Integer)
+                Me.powerKwField = value
+            End Set
+        End Property
+
+        Public Property powerHp() As Integer
+            Get
+                Return Me.powerHpField
+            End Get
+            Set(ByVal value As Integer)
+                Me.powerHpField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Request of getLinkedChildNodesAllLinkingTarget: the assembly groups that hold articles for one linking target
+    ''' (vehicle); without parentNodeId the top level, with it the children of that node; childNodes asks for the whole subtree.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class LinkedChildNodesAllLinkingTargetRequest
+
+        Private providerField As Integer
+        Private langField As String
+        Private countryField As String
+        Private linkingTargetTypeField As String
+        Private linkingTargetIdField As Integer
+        Private parentNodeIdField As Integer
+        Private parentNodeIdFieldSpecified As Boolean
+        Private childNodesField As Boolean
+
+        Public Property provider() As Integer
+            Get
+                Return Me.providerField
+            End Get
+            Set(ByVal value As Integer)
+                Me.providerField = value
+            End Set
+        End Property
+
+        Public Property lang() As String
+            Get
+                Return Me.langField
+            End Get
+            Set(ByVal value As String)
+                Me.langField = value
+            End Set
+        End Property
+
+        Public Property country() As String
+            Get
+                Return Me.countryField
+            End Get
+            Set(ByVal value As String)
+                Me.countryField = value
+            End Set
+        End Property
+
+        Public Property linkingTargetType() As String
+            Get
+                Return Me.linkingTargetTypeField
+            End Get
+            Set(ByVal value As String)
+                Me.linkingTargetTypeField = value
+            End Set
+        End Property
+
+        Public Property linkingTargetId() As Integer
+            Get
+                Return Me.linkingTargetIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.linkingTargetIdField = value
+            End Set
+        End Property
+
+        ''' <summary>Sent only once it has been set (parentNodeIdSpecified).</summary>
+        Public Property parentNodeId() As Integer
+            Get
+                Return Me.parentNodeIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.parentNodeIdField = value
+                Me.parentNodeIdFieldSpecified = True
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property parentNodeIdSpecified() As Boolean
+            Get
+                Return Me.parentNodeIdFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.parentNodeIdFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property childNodes() As Boolean
+            Get
+                Return Me.childNodesField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.childNodesField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Answer of getLinkedChildNodesAllLinkingTarget (and of getChildNodesAllLinkingTarget2).
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ChildNodesAllLinkingTarget2Response
+
+        Private dataField As ArrayOfChildNodesAllLinkingTarget2Record
+
+        Public Property data() As ArrayOfChildNodesAllLinkingTarget2Record
+            Get
+                Return Me.dataField
+            End Get
+            Set(ByVal value As ArrayOfChildNodesAllLinkingTarget2Record)
+                Me.dataField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' The records of a ChildNodesAllLinkingTarget2Response.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ArrayOfChildNodesAllLinkingTarget2Record
+
+        Private arrayField() As ChildNodesAllLinkingTarget2Record = New ChildNodesAllLinkingTarget2Record() {}
+
+        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
+        <System.Xml.Serialization.XmlElementAttribute("array")> _
+        Public Property array() As ChildNodesAllLinkingTarget2Record()
+            Get
+                If Me.arrayField Is Nothing Then Me.arrayField = New ChildNodesAllLinkingTarget2Record() {}
+                Return Me.arrayField
+            End Get
+            Set(ByVal value As ChildNodesAllLinkingTarget2Record())
+                Me.arrayField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' One assembly group node; parentNodeId 0 on the top level.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ChildNodesAllLinkingTarget2Record
+
+        Private assemblyGroupNodeIdField As Integer
+        Private assemblyGroupNameField As String
+        Private hasChildsField As Boolean
+        Private parentNodeIdField As Integer
+
+        Public Property assemblyGroupNodeId() As Integer
+            Get
+                Return Me.assemblyGroupNodeIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.assemblyGroupNodeIdField = value
+            End Set
+        End Property
+
+        Public Property assemblyGroupName() As String
+            Get
+                Return Me.assemblyGroupNameField
+            End Get
+            Set(ByVal value As String)
+                Me.assemblyGroupNameField = value
+            End Set
+        End Property
+
+        Public Property hasChilds() As Boolean
+            Get
+                Return Me.hasChildsField
+            End Get
+            Set(ByVal value As Boolean)
+                Me.hasChildsField = value
+            End Set
+        End Property
+
+        Public Property parentNodeId() As Integer
+            Get
+                Return Me.parentNodeIdField
+            End Get
+            Set(ByVal value As Integer)
+                Me.parentNodeIdField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Request of getBrandsForAssortment: the article brands (data suppliers) of the provider's assortment.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class BrandsForAssortmentRequest
+
+        Private providerField As Integer
+
+        Public Property provider() As Integer
+            Get
+                Return Me.providerField
+            End Get
+            Set(ByVal value As Integer)
+                Me.providerField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' Answer of getBrandsForAssortment.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class BrandsForAssortmentResponse
+
+        Private dataField As ArrayOfBrandsForAssortmentRecord
+
+        Public Property data() As ArrayOfBrandsForAssortmentRecord
+            Get
+                Return Me.dataField
+            End Get
+            Set(ByVal value As ArrayOfBrandsForAssortmentRecord)
+                Me.dataField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' The records of a BrandsForAssortmentResponse.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ArrayOfBrandsForAssortmentRecord
+
+        Private arrayField() As BrandsForAssortmentRecord = New BrandsForAssortmentRecord() {}
+
+        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
+        <System.Xml.Serialization.XmlElementAttribute("array")> _
+        Public Property array() As BrandsForAssortmentRecord()
+            Get
+                If Me.arrayField Is Nothing Then Me.arrayField = New BrandsForAssortmentRecord() {}
+                Return Me.arrayField
+            End Get
+            Set(ByVal value As BrandsForAssortmentRecord())
+                Me.arrayField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
+    ''' One brand: its TecDoc number and name.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class BrandsForAssortmentRecord
+
+        Private brandNoField As Integer
+        Private brandNameField As String
+
+        Public Property brandNo() As Integer
+            Get
+                Return Me.brandNoField
+            End Get
+            Set(ByVal value As Integer)
+                Me.brandNoField = value
+            End Set
+        End Property
+
+        Public Property brandName() As String
+            Get
+                Return Me.brandNameField
+            End Get
+            Set(ByVal value As String)
+                Me.brandNameField = value
+            End Set
+        End Property
+
+    End Class
+
+#Region "Answers named only by the completion arguments"
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticleIds2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticleIds3Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticleLinkedAllLinkingTargetManufacturerResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticleLinkedAllLinkingTargetResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticleLinkedAllLinkingTargetsByIds2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticlePartList2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ArticlesByIds2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxisConfigurationsResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleBrakeSizesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleByIds2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleByIdsResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleIdByKeyNumberResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleIdByTypeManCriteria2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleIdByTypeManCriteria3Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleKeyNumbersResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleModelsResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleStylesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxleTypesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class AxlesManufacturers2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ChildNodesAllLinkingTargetShortCut2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ChildNodesPatternResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ConstructionTypesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CoordinatesByArticleDocumentResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CountriesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CountryGroupsResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class Criteria2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CriteriaAttributesByCriteriaArticlesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CriteriaFilterArticlesByValuesIntervalResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CriteriaFilterArticlesByValuesNumericResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CriteriaFilterArticlesByValuesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CsgDocumentDataByArticleId2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class CsgDocumentsByArticleIdResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class EngineIdsByTecDocEngineNoResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class FuelTypesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class GenericArticlesByManufacturer4Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class GenericArticlesByManufacturer5Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class GenericArticlesByManufacturer6Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class KeyValuesForTraderModeResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class LanguagesResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ManufacturerInfosById2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ManufacturerInfosByIdResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class MarkByIdResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class MotorByIds2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class MotorByIdsResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class MotorIdsByManuIdCriteria2Response
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class MotorIdsByManuIdCriteriaResponse
+    End Class
+
+    ''' <summary>Answer of an operation 003 does not call; only its completion arguments name it.</summary>
+    Partial Public Class ShortCuts2Response
+    End Class
+#End Region
+
+End Namespace
