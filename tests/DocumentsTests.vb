@@ -65,6 +65,7 @@ Namespace Tests
             ' Totals rounded to whole crowns (RoundStyle.Na_1), as set in the invoicing settings.
             Dim Styl = Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1)
             Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1) = Core.NumericFunctions.Enums.RoundStyle.Na_1
+            Dim r As New Robot()
             Try
                 Dim i1, i2 As Integer
                 Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
@@ -85,7 +86,9 @@ Namespace Tests
                 ' A second recalculation keeps the one rounding line.
                 Core.Doklady.Doklad.PrepocetDokladu(Doc)
                 Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND Je_Zaokrouhleni=1")))
+                Assert.Empty(r.Messages)
             Finally
+                r.Dispose()
                 Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1) = Styl
             End Try
         End Sub
@@ -93,11 +96,12 @@ Namespace Tests
         <Fact>
         Public Sub CopyTakesOnlyTheItemsTickedInTheDialog()
             Connect()
-            Dim i1, i2 As Integer
-            Dim Source As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
-            ' The user unticks the first line in the copy options and confirms.
-            Dim Shown As Integer = 0
-            Using r As New Robot(Function(f As Form)
+            Using r As New Robot()
+                Dim i1, i2 As Integer
+                Dim Source As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+                ' The user unticks the first line in the copy options and confirms.
+                Dim Shown As Integer = 0
+                r.Expect(Function(f As Form)
                                      Dim o = TryCast(f, frmCopyDokladOptions)
                                      If o Is Nothing Then Return False
                                      Shown = o.lstItems.Items.Count
@@ -119,24 +123,25 @@ Namespace Tests
                 Assert.True(Doklady.Vydane.Doklad.Delete(Copy))
                 Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM DOKLADY WHERE ID=" & Copy)))
                 Assert.Equal(0, Lines(Copy))
+                Assert.Empty(r.Messages)
             End Using
         End Sub
 
         <Fact>
         Public Sub StornoNegatesTheInvoiceAndIsRefusedASecondTime()
             Connect()
+            Dim r As New Robot()
             Dim i1, i2 As Integer
             Dim Source As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
-            Dim Storno As Integer
-            Using r As New Robot(Function(f As Form)
-                                     Dim o = TryCast(f, frmCopyDokladOptions)
-                                     If o Is Nothing Then Return False
-                                     o.btnOK.PerformClick()
-                                     Return True
-                                 End Function)
-                Storno = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False)
-                r.AssertDone()
-            End Using
+            r.Expect(Function(f As Form)
+                         Dim o = TryCast(f, frmCopyDokladOptions)
+                         If o Is Nothing Then Return False
+                         o.btnOK.PerformClick()
+                         Return True
+                     End Function)
+            Dim Storno As Integer = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False)
+            r.AssertDone()
+            Assert.Empty(r.Messages)
             Assert.True(Storno > 0)
             Assert.True(Doklady.Vydane.Doklad.StornoDocument(Storno))
             Assert.Equal(Source, Doklady.Vydane.Doklad.StornoDocument_IDOrigin(Storno))
@@ -146,17 +151,17 @@ Namespace Tests
             Assert.Equal(2, Lines(Storno))
             Assert.Equal(-250.4, CDbl(Scalar("SELECT Castka_Zaklad FROM DOKLADY WHERE ID=" & Storno)), 2)
             ' The mistake the code checks for: a second storno of the same invoice is refused with a message.
-            Using r As New Robot()
-                Assert.Equal(-1, Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False))
-                Assert.False(New Doklady.Vydane.Doklad().Storno(Source))
-                Assert.Equal(2, r.Messages.Count)
-            End Using
+            Assert.Equal(-1, Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False))
+            Assert.False(New Doklady.Vydane.Doklad().Storno(Source))
+            r.Dispose()
+            Assert.Equal(2, r.Messages.Count)
             Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY WHERE StornoDoklad_IDOrigin=" & Source)))
         End Sub
 
         <Fact>
         Public Sub ReceivedDocumentPutIntoStockLinksItsLinesToOneReceipt()
             Connect()
+            Dim r As New Robot()
             Dim IDDodavatel As Integer = NewPartner()
             Dim IDSkupina As Integer = NewGroup("R")
             Dim Mena As Integer = Setting.SettingForMenaKurz.HlavniObchodniMena
@@ -168,7 +173,7 @@ Namespace Tests
             Next
             Assert.True(Doklady.Prijate.Doklad.MaPolozkykNaskladneni(Doc, Polozky))
             ' The user confirms the receipt check and takes the first receipt kind.
-            Using r As New Robot(Function(f As Form)
+            r.Expect(Function(f As Form)
                                      Dim v = TryCast(f, ValidacePrijmu)
                                      If v Is Nothing Then Return False
                                      v.chkUpdateNC.Checked = False
@@ -182,9 +187,8 @@ Namespace Tests
                                      d.BtnOK.PerformClick()
                                      Return True
                                  End Function)
-                Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky))
-                r.AssertDone()
-            End Using
+            Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky))
+            r.AssertDone()
             Dim IDPrijemka As Integer = CInt(Scalar("SELECT ID FROM DOKLADY_Prijemky WHERE ID_Doklad=" & Doc))
             Assert.Equal(IDDodavatel, CInt(Scalar("SELECT ID_Dodavatel FROM DOKLADY_Prijemky WHERE ID=" & IDPrijemka)))
             Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND PrijmutoNaSklad=1 AND ID_Prijemka=" & IDPrijemka)))
@@ -197,11 +201,14 @@ Namespace Tests
             ' Taking it into stock again finds nothing to take and makes no second receipt.
             Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky))
             Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY_Prijemky WHERE ID_Doklad=" & Doc)))
+            r.Dispose()
+            Assert.Empty(r.Messages)
         End Sub
 
         <Fact>
         Public Sub CustomerAndSupplierOrdersAreFinishedWithTheirLines()
             Connect()
+            Dim r As New Robot()
             Dim IDPartner As Integer = NewPartner()
             Dim IDSkupina1 As Integer = NewGroup("O")
             Dim IDSkupina2 As Integer = NewGroup("O")
@@ -224,11 +231,14 @@ Namespace Tests
             Dim Prazdna As Integer = NETCore.Objednavky.Dodavatele.Objednavka.Create(IDPartner, 1, 1, 1, 1.0, "TEST")
             Assert.False(NETCore.Objednavky.Dodavatele.Objednavka.FinishOrder(Prazdna, False))
             Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM OBJEDNAVKY WHERE ID=" & Prazdna)))
+            r.Dispose()
+            Assert.Empty(r.Messages)
         End Sub
 
         <Fact>
         Public Sub LockingALevelAsksThePasswordAndUnlockClearsIt()
             Connect()
+            Dim r As New Robot()
             Dim i1, i2 As Integer
             Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
             Execute("UPDATE UZIVATELE_Ucty SET Heslo_2='podpis' WHERE ID=" & CurrentConnection.mdCurrent.User.IDAccount)
@@ -242,20 +252,20 @@ Namespace Tests
                                                      p.BtnOK.PerformClick()
                                                      Return True
                                                  End Function
-            Using r As New Robot(Heslo("spatne"), Heslo("podpis"))
-                ctl.Podpis2.ButtonsRight("Lock").PerformClick()
-                r.AssertDone()
-                Assert.Equal(1, r.Messages.Count)
-            End Using
+            r.Expect(Heslo("spatne"), Heslo("podpis"))
+            ctl.Podpis2.ButtonsRight("Lock").PerformClick()
+            r.AssertDone()
+            Assert.Equal(1, r.Messages.Count)
             Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL1))
             Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL2))
             Assert.False(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL3))
             Assert.Equal(CurrentConnection.mdCurrent.User.ID, CInt(Scalar("SELECT Podpis_LEVEL2_IDUzivatel FROM DOKLADY WHERE ID=" & Doc)))
             ' Unlocking level 2 asks again and leaves level 1 signed.
-            Using r As New Robot(Heslo("podpis"))
-                ctl.Podpis2.ButtonsRight("Unlock").PerformClick()
-                r.AssertDone()
-            End Using
+            r.Expect(Heslo("podpis"))
+            ctl.Podpis2.ButtonsRight("Unlock").PerformClick()
+            r.AssertDone()
+            r.Dispose()
+            Assert.Equal(1, r.Messages.Count)
             Assert.False(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL2))
             Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL1))
             ctl.Dispose()
@@ -277,10 +287,15 @@ Namespace Tests
         Public ReadOnly Messages As New List(Of String)
 
         Public Sub New(ParamArray Steps() As Func(Of Form, Boolean))
+            Expect(Steps)
+            Timer.Start()
+        End Sub
+
+        ''' <summary>The windows to answer next, in the order they come up.</summary>
+        Public Sub Expect(ParamArray Steps() As Func(Of Form, Boolean))
             For Each s In Steps
                 Me.Steps.Enqueue(s)
             Next
-            Timer.Start()
         End Sub
 
         Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
@@ -292,7 +307,9 @@ Namespace Tests
                     Return
                 End If
                 If f.GetType.Name.Contains("MessageBox") Then
-                    Messages.Add(Text(f))
+                    ' The code that asked is on this thread's stack, below the message box's loop.
+                    Dim Caller = Environment.StackTrace.Split(CChar(vbLf)).Select(Function(l) l.Trim).FirstOrDefault(Function(l) l.Contains(" Core.") AndAlso Not l.Contains("Interaction.MsgBox"))
+                    Messages.Add(Text(f) & " (" & Caller & ")")
                     Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
                     If b IsNot Nothing Then b.PerformClick() Else f.Close()
                     Waited = 0

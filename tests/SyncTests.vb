@@ -202,6 +202,13 @@ Namespace Tests
 
                 ' a file that is not there is reported to the caller
                 Assert.Throws(Of FileNotFoundException)(Function() New Banky.Importer().Import_Gemini(Path.Combine(Dir, "neni.txt"), False))
+
+                ' the next day's statement through the scheduled task (IMPBANKVPGEM, Params = the folder)
+                File.WriteAllLines(Path.Combine(Dir, "vypis_" & t & "_2.txt"), New String() {
+                    "13;" & Ucet & ";01.02.2026;01.02.2026;500;2026002;REF2" & t & ";;Záloha"}, New Text.UTF8Encoding(False))
+                Core.df.TASK_Run("IMPBANKVPGEM", Dir)
+                Assert.Equal(3, CInt(Scalar("SELECT count(*) FROM BANKA_Vypisy_Polozky WHERE CisloUctu='" & Ucet & "'")))
+                Assert.Equal("13", Scalar("SELECT Cislo FROM BANKA_Vypisy_Polozky WHERE RefCisloiBanky='REF2" & t & "'") & "")
             Finally
                 Directory.Delete(Dir, True)
             End Try

@@ -266,7 +266,8 @@ Public Class Add_Uhrada
 #Region "Buttony"
     Private Sub BtnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
+        ' A modal dialog closes on its DialogResult; a second Close would run Closing again with None (Mono).
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnStorno_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnStorno.Click
@@ -334,9 +335,6 @@ Public Class Add_Uhrada
                 If Me.ValidateForm = True Then
                     Me.Ulozit()
                 Else
-                    ' Back to None as in FrmUcet, so the dialog stays open for the correction (Mono's modal loop
-                    ' closes again while DialogResult stays OK).
-                    Me.DialogResult = System.Windows.Forms.DialogResult.None
                     e.Cancel = True
                 End If
             Case Else

@@ -300,7 +300,7 @@ CREATE TABLE SKLAD_Karty_Pozice (
     ID int NOT NULL PRIMARY KEY,
     Created_Date datetime NULL,
     Created_IDUser nvarchar(255) NULL,
-    Deleted nvarchar(255) NULL,
+    Deleted int NULL DEFAULT (0),
     Deleted_Date datetime NULL,
     Deleted_IDUser nvarchar(255) NULL,
     ID_Pozice int NULL,
@@ -899,4 +899,8 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOPR
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOPRAVA_CIS_SkupinyDoprav_Vyjimky' AND COLUMN_NAME = 'IDProvozovna')
     ALTER TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky ADD IDProvozovna int NULL;
+GO
+-- c16 (phase 3): a product's surcharges (Produkt.Priplatky, read when an issue line adds the chained items) have a name
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'SKLAD_Produkty_VazaneProdukty' AND COLUMN_NAME = 'Nazev')
+    ALTER TABLE SKLAD_Produkty_VazaneProdukty ADD Nazev nvarchar(255) NULL;
 GO

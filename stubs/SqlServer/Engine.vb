@@ -68,6 +68,8 @@ Public Class Session
     Public TranDescriptor As Long
     Public NoCount As Boolean
     Public FmtOnly As Boolean
+    ''' <summary>GETDATE() of the running statement: one value for all its rows, as in T-SQL.</summary>
+    Public StatementTime As Date?
     Public LastRowCount As Long
     Public UserName As String = "sa"
     Public Spid As Integer
@@ -127,6 +129,7 @@ Public Class Session
         Try
             Dim stmts = BatchParser.Parse(sql)
             For Each s In stmts
+                StatementTime = DateTime.Now
                 Run(s)
             Next
         Catch ex As ReturnSignal
@@ -138,6 +141,8 @@ Public Class Session
             Throw New BatchError(TranslateError(ex), events)
         Catch ex As Exception
             Throw New BatchError(New SqlError(50000, ex.Message), events)
+        Finally
+            StatementTime = Nothing
         End Try
         Return events
     End Function
@@ -230,6 +235,10 @@ Public Class Session
             Case "CREATE", "ALTER", "DROP", "TRUNCATE"
                 Ddl.Run(Me, t)
             Case "PRINT", "GO"
+            Case "DBCC"
+                ' DBREINDEX rebuilds the indexes (SQLite's REINDEX); CHECKIDENT needs nothing, as a new row
+                ' takes the next ID after the highest one anyway.
+                If t.Count > 1 AndAlso t(1).Up = "DBREINDEX" Then RunRaw("REINDEX")
             Case "RETURN"
                 Throw New ReturnSignal()
             Case "USE"

@@ -220,7 +220,7 @@ Public Module SqlFunctions
     Public Sub Register(cn As SqliteConnection, ses As Session)
         Fn(cn, "tsql_add", Function(a) AddValues(a(0), a(1), False))
         Fn(cn, "tsql_sub", Function(a) AddValues(a(0), a(1), True))
-        Fn(cn, "getdate", Function(a) TSqlRewriter.FormatDate(DateTime.Now))
+        Fn(cn, "getdate", Function(a) TSqlRewriter.FormatDate(If(ses.StatementTime, DateTime.Now)))
         Fn(cn, "getutcdate", Function(a) TSqlRewriter.FormatDate(DateTime.UtcNow))
         Fn(cn, "newid", Function(a) Guid.NewGuid().ToString("D").ToUpperInvariant())
         Fn(cn, "year", Function(a) If(IsNull(a(0)), CObj(DBNull.Value), CLng(AsDate(a(0)).Value.Year)))
