@@ -34,7 +34,7 @@ Namespace Tests
         ''' <summary>A domestic partner (VAT payer) of its own, paying by transfer.</summary>
         Private Shared Function NewPartner() As Integer
             Dim ID As Integer = Database.NewID("SYSTEM_Kontakty")
-            Execute("UPDATE SYSTEM_Kontakty SET NazevFirmy='Test " & ID & "', Ulice='Dlouhá 1', Mesto='Praha', PSC='11000', ICO='" & (10000000 + ID) & "', PlatceDPH=1, VychoziFormaUhrady=2 WHERE ID=" & ID)
+            Execute("UPDATE SYSTEM_Kontakty SET NazevFirmy='Test " & ID & "', Ulice='Dlouhá 1', Mesto='Praha', PSC='11000', ICO='" & (10000000 + ID) & "', PlatceDPH=1, Stat=501, VychoziFormaUhrady=2 WHERE ID=" & ID)
             Return ID
         End Function
 
@@ -114,7 +114,7 @@ Namespace Tests
                 Dim Copy As Integer = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, False, False, True, False, False)
                 r.AssertDone()
                 Assert.Equal(2, Shown)
-                Assert.True(Copy > 0 AndAlso Copy <> Source)
+                Assert.True(Copy > 0 AndAlso Copy <> Source, String.Join(" | ", r.Messages))
                 Assert.Equal(1, Lines(Copy))
                 Assert.Equal(i2, CInt(Scalar("SELECT ID_OriginItem FROM DOKLADY_Polozky WHERE ID_Doklad=" & Copy & " AND isnull(Je_Zaokrouhleni,0)=0")))
                 Assert.Equal(50.4, CDbl(Scalar("SELECT Castka_Zaklad FROM DOKLADY WHERE ID=" & Copy)), 2)
@@ -177,6 +177,11 @@ Namespace Tests
                                      Dim v = TryCast(f, ValidacePrijmu)
                                      If v Is Nothing Then Return False
                                      v.chkUpdateNC.Checked = False
+                                     If Not v.BtnOK.Enabled Then
+                                         ' the check found a problem: it is listed in the window
+                                         r.Messages.AddRange(v.LstInfo.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                                         v.BtnCancel.PerformClick()
+                                     End If
                                      v.BtnOK.PerformClick()
                                      Return True
                                  End Function,
@@ -187,7 +192,7 @@ Namespace Tests
                                      d.BtnOK.PerformClick()
                                      Return True
                                  End Function)
-            Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky))
+            Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky), String.Join(" | ", r.Messages))
             r.AssertDone()
             Dim IDPrijemka As Integer = CInt(Scalar("SELECT ID FROM DOKLADY_Prijemky WHERE ID_Doklad=" & Doc))
             Assert.Equal(IDDodavatel, CInt(Scalar("SELECT ID_Dodavatel FROM DOKLADY_Prijemky WHERE ID=" & IDPrijemka)))
@@ -299,7 +304,8 @@ Namespace Tests
         End Sub
 
         Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            ' Only the window on top (the last one opened) takes input.
+            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                 If Not f.Visible OrElse Not f.Modal Then Continue For
                 If Steps.Count > 0 AndAlso Steps.Peek()(f) Then
                     Steps.Dequeue()

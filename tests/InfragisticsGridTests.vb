@@ -106,6 +106,72 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ChildBandRowsShowUnderTheirExpandedParentAndActAsTheGridsRows()
+            Using f As New Form()
+                Dim g As UltraGrid = MakeGrid(f)
+                ' As the project matrix: templates, one child table and relation per template.
+                Dim ds As New DataSet()
+                Dim t As DataTable = ds.Tables.Add("Groups")
+                t.Columns.Add("IDGroup", GetType(Integer))
+                t.Columns.Add("Name", GetType(String))
+                t.Rows.Add(1, "Šablona A")
+                t.Rows.Add(2, "Šablona B")
+                For Each id As Integer In New Integer() {1, 2}
+                    Dim c As DataTable = ds.Tables.Add("Items_" & id)
+                    c.Columns.Add("IDGroup", GetType(Integer))
+                    c.Columns.Add("IDProject", GetType(Integer))
+                    c.Columns.Add("ProjectName", GetType(String))
+                    c.Rows.Add(id, id * 10 + 1, "P" & id & "a")
+                    c.Rows.Add(id, id * 10 + 2, "P" & id & "b")
+                    ds.Relations.Add("List_" & id, t.Columns("IDGroup"), c.Columns("IDGroup"))
+                Next
+                Dim inits As New List(Of String)
+                AddHandler g.InitializeRow, Sub(s, e) If e.Row.Band.Index > 0 Then inits.Add(CStr(e.Row.Cells("ProjectName").Value))
+                AddHandler g.InitializeLayout, Sub(s, e) e.Layout.Bands("List_1").Columns("IDGroup").Hidden = True
+                g.DataSource = ds
+                Assert.Equal(3, g.DisplayLayout.Bands.Count)
+                For Each r As UltraGridRow In g.DisplayLayout.Rows
+                    r.ExpandAll()
+                Next
+                f.Show()
+                Application.DoEvents()
+
+                ' Each template row holds one view with its own projects, under the template's cells.
+                Dim views = DirectCast(g, DataGridView).Controls.OfType(Of DataGridView)().Where(Function(v) v.Visible).OrderBy(Function(v) v.Top).ToList()
+                Assert.Equal(2, views.Count)
+                Assert.Equal(New String() {"P1a", "P1b", "P2a", "P2b"}, inits.ToArray())
+                Assert.Equal(2, views(0).Rows.Count)
+                Assert.False(views(0).Columns.Contains("IDGroup"))
+                Assert.Equal("P1b", views(0).Rows(1).Cells("ProjectName").Value)
+                Assert.Equal("P2a", views(1).Rows(0).Cells("ProjectName").Value)
+                Dim rect As System.Drawing.Rectangle = DirectCast(g, DataGridView).GetRowDisplayRectangle(0, False)
+                Assert.True(views(0).Top >= rect.Top + 10 AndAlso views(0).Bottom <= rect.Bottom + 1)
+
+                ' A child row activated: ActiveRow, Selected.Rows, Band.Index and ParentRow give it.
+                Dim child As UltraGridRow = g.Rows(1).ChildBands("List_2").Rows(1)
+                child.Activate()
+                Assert.Same(child, g.ActiveRow)
+                Assert.Equal(22, CInt(g.ActiveRow.Cells("IDProject").Value))
+                Assert.Equal(1, g.Selected.Rows.Count)
+                Assert.Equal(2, g.Selected.Rows(0).Band.Index)
+                Assert.Equal("Šablona B", g.Selected.Rows(0).ParentRow.Cells("Name").Value)
+                Assert.True(views(1).Rows(1).Selected)
+
+                ' A double click on the child's view is the grid's DoubleClickRow with the child row.
+                Dim clicked As UltraGridRow = Nothing
+                AddHandler g.DoubleClickRow, Sub(s, e) clicked = e.Row
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(views(0), New Object() {New DataGridViewCellEventArgs(0, 0)})
+                Assert.Equal("P1a", clicked.Cells("ProjectName").Value)
+
+                ' Collapsing the row takes its view away.
+                g.Rows(0).Expanded = False
+                Dim left = DirectCast(g, DataGridView).Controls.OfType(Of DataGridView)().ToList()
+                Assert.Equal(1, left.Count)
+                Assert.Equal("P2a", left(0).Rows(0).Cells("ProjectName").Value)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub ExcelExportWritesTheVisibleColumnsAndRows()
             Dim file As String = Path.Combine(Path.GetTempPath(), "igb_export_" & Guid.NewGuid().ToString("N") & ".xlsx")
             Try

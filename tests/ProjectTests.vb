@@ -233,7 +233,7 @@ Namespace Tests
         ''' still open on the next tick is closed, e.g. a message box), and after about 10 s every window
         ''' but Keep is closed, so a dialog that does not close makes the test fail instead of hang.
         ''' </summary>
-        Private Shared Sub WithDialogsAnswered(ByVal Keep As System.Windows.Forms.Form, ByVal Answer As Action(Of System.Windows.Forms.Form), ByVal Act As Action)
+        Friend Shared Sub WithDialogsAnswered(ByVal Keep As System.Windows.Forms.Form, ByVal Answer As Action(Of System.Windows.Forms.Form), ByVal Act As Action)
             Dim Ticks As Integer = 0
             Dim Answered As New List(Of System.Windows.Forms.Form)
             Dim t As New System.Windows.Forms.Timer With {.Interval = 200}

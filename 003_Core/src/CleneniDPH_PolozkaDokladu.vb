@@ -68,7 +68,7 @@ Public Class CleneniDPH_PolozkaDokladu
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnRetry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -8,6 +8,8 @@ Public Class Download_KurzyCNB
         ' The default range covers the last seven days.
         DT_DatumOd.Value = Now.AddDays(-7)
         DT_DatumDO.Value = Now
+        ' IXLEZA_CNB names a local stand-in of the rate service (stubs/CnbRates) for runs without the outside network.
+        If Environment.GetEnvironmentVariable("IXLEZA_CNB") <> "" Then TxtURL.Text = Environment.GetEnvironmentVariable("IXLEZA_CNB").TrimEnd("/"c) & "/cs/financni_trhy/devizovy_trh/kurzy_devizoveho_trhu/denni_kurz.txt?date="
     End Sub
 
     Private Sub SaveKurz(ByVal IDMena As Integer, ByVal Kurz As Double, ByVal Mnozstvi As Integer, ByVal Datum As Date)

@@ -100,13 +100,13 @@ Public Class FrmPeriodLocking
             End If
 
             ' Appending "" turns a NULL date or user name into an empty string.
-            lstObdobi.Items(PPLREad("Rok") & "_" & PPLREad("Mesic")).SubItems("Datum").Value = PPLREad("Datum_Uzamknul") & ""
-            lstObdobi.Items(PPLREad("Rok") & "_" & PPLREad("Mesic")).SubItems("Uzivatel").Value = PPLREad("Uzivatel") & ""
+            lstObdobi.Items(CStr(PPLREad("Rok") & "_" & PPLREad("Mesic"))).SubItems("Datum").Value = PPLREad("Datum_Uzamknul") & ""
+            lstObdobi.Items(CStr(PPLREad("Rok") & "_" & PPLREad("Mesic"))).SubItems("Uzivatel").Value = PPLREad("Uzivatel") & ""
             ' Any row for a period means its documents are locked. The accounting lock depends on
             ' Zamek_Ucto, and NULL counts as unlocked because Val("") is 0.
-            lstObdobi.Items(PPLREad("Rok") & "_" & PPLREad("Mesic")).SubItems("Lock1").Value = Translator.LocalizedStringByKey("<LS:2546#>")
-            lstObdobi.Items(PPLREad("Rok") & "_" & PPLREad("Mesic")).SubItems("Lock2").Value = IIf(Val(PPLREad("Zamek_Ucto") & "") = 1, Translator.LocalizedStringByKey("<LS:2546#>"), Translator.LocalizedStringByKey("<LS:2547#>"))
-            lstObdobi.Items(PPLREad("Rok") & "_" & PPLREad("Mesic")).Appearance.Image = My.Resources.Secure
+            lstObdobi.Items(CStr(PPLREad("Rok") & "_" & PPLREad("Mesic"))).SubItems("Lock1").Value = Translator.LocalizedStringByKey("<LS:2546#>")
+            lstObdobi.Items(CStr(PPLREad("Rok") & "_" & PPLREad("Mesic"))).SubItems("Lock2").Value = IIf(Val(PPLREad("Zamek_Ucto") & "") = 1, Translator.LocalizedStringByKey("<LS:2546#>"), Translator.LocalizedStringByKey("<LS:2547#>"))
+            lstObdobi.Items(CStr(PPLREad("Rok") & "_" & PPLREad("Mesic"))).Appearance.Image = My.Resources.Secure
 
         End While
 

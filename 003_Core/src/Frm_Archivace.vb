@@ -100,7 +100,7 @@ Public Class Frm_Archivace
         Dim f As New FrmArchivaceDuvod()
         f.Nacist("")
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Me.iIDDuvod = f.Tag
+            Me.iIDDuvod = Archivace.DuvodArchivace.IDDuvodu(f.Tag)
             Me.LblDuvodArchivace.Text = Core.NETCore.Ciselniky.Ciselnik.GetItem(Me.iIDDuvod, NETCore.Ciselniky.Table.UZIVATELE_ARCH_DUVODY)
         Else
             Return False

@@ -96,7 +96,7 @@ Public Class Predkontace_Doklad
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnRetry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -73,7 +73,7 @@ Public Class Predkontace_PolozkaPrijemky
     ' The OK button terminates the form and returns DialogResult.OK.
     Private Sub BtnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
     Private Sub BtnRetry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.DialogResult = Windows.Forms.DialogResult.Retry

@@ -91,7 +91,7 @@ Public Class Predkontace_Uhrada
     'OK
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnRetry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

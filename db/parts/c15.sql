@@ -801,3 +801,110 @@ GO
 -- column the document lines read.
 UPDATE GLOBAL_DPH_Sazby SET Sazba = Hodnota WHERE isnull(Sazba, 0) = 0 AND isnull(Hodnota, 0) <> 0;
 GO
+-- Number series (GLOBAL_CiselneRady, every centre, 2000-2099) of the documents, receipts, orders and offers
+-- that Create takes its number from (CoreOld.CislenaRada_Konecna by enums_DokladyDruhy).
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3002 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15001, 3002, -1, N'Faktury vydané', 'FV', '', 6, 1, '2000-01-01', '2099-12-31', 'FV000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=30021 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15002, 30021, -1, N'Faktury vydané do zahraničí', 'FVZ', '', 6, 1, '2000-01-01', '2099-12-31', 'FVZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3003 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15003, 3003, -1, N'Zálohové faktury vydané', 'ZF', '', 6, 1, '2000-01-01', '2099-12-31', 'ZF000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=30031 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15004, 30031, -1, N'Zálohové faktury do zahraničí', 'ZFZ', '', 6, 1, '2000-01-01', '2099-12-31', 'ZFZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3004 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15005, 3004, -1, N'Paragony vydané', 'PG', '', 6, 1, '2000-01-01', '2099-12-31', 'PG000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=30041 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15006, 30041, -1, N'Paragony do zahraničí', 'PGZ', '', 6, 1, '2000-01-01', '2099-12-31', 'PGZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3005 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15007, 3005, -1, N'Dobropisy vydané', 'DV', '', 6, 1, '2000-01-01', '2099-12-31', 'DV000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=30051 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15008, 30051, -1, N'Dobropisy do zahraničí', 'DVZ', '', 6, 1, '2000-01-01', '2099-12-31', 'DVZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=700071 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15009, 700071, -1, N'Faktury přijaté', 'FP', '', 6, 1, '2000-01-01', '2099-12-31', 'FP000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=700072 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15010, 700072, -1, N'Paragony přijaté', 'PP', '', 6, 1, '2000-01-01', '2099-12-31', 'PP000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=700073 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15011, 700073, -1, N'Dobropisy přijaté', 'DP', '', 6, 1, '2000-01-01', '2099-12-31', 'DP000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=700081 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15012, 700081, -1, N'Faktury přijaté ze zahraničí', 'FPZ', '', 6, 1, '2000-01-01', '2099-12-31', 'FPZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=700082 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15013, 700082, -1, N'Paragony přijaté ze zahraničí', 'PPZ', '', 6, 1, '2000-01-01', '2099-12-31', 'PPZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=700083 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15014, 700083, -1, N'Dobropisy přijaté ze zahraničí', 'DPZ', '', 6, 1, '2000-01-01', '2099-12-31', 'DPZ000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=1 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15015, 1, -1, N'Příjemky', 'PR', '', 6, 1, '2000-01-01', '2099-12-31', 'PR000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3000 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15016, 3000, -1, N'Výdejky', 'VY', '', 6, 1, '2000-01-01', '2099-12-31', 'VY000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=6 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15017, 6, -1, N'Objednávky odběratelů', 'OO', '', 6, 1, '2000-01-01', '2099-12-31', 'OO000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3007 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15018, 3007, -1, N'Objednávky u dodavatelů', 'OD', '', 6, 1, '2000-01-01', '2099-12-31', 'OD000001');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=110003 AND ID_Stredisko=-1)
+    INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do, Nahled) VALUES (15019, 110003, -1, N'Nabídky odběratelům', 'NA', '', 6, 1, '2000-01-01', '2099-12-31', 'NA000001');
+GO
+
+-- Header columns a received document's Create writes (NETCore/Doklady/Prijate/Doklad.vb).
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'Je_Uhrazeno')
+    ALTER TABLE DOKLADY ADD Je_Uhrazeno int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'Je_Zahranicni_BezDPH')
+    ALTER TABLE DOKLADY ADD Je_Zahranicni_BezDPH int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'ID_TypDanovy')
+    ALTER TABLE DOKLADY ADD ID_TypDanovy int NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'Kurz_DPH')
+    ALTER TABLE DOKLADY ADD Kurz_DPH float NULL DEFAULT (1);
+GO
+-- Regions of countries (WorldRegions.Region): a domestic partner (Czech Republic, a_Ciselnik 501, the
+-- company's ADR_IDStat) takes the domestic number series and prices with VAT.
+CREATE TABLE a_Ciselnik_CIS_SkupinyStatu (
+    ID int NOT NULL PRIMARY KEY,
+    Nazev nvarchar(255) NULL
+);
+GO
+CREATE TABLE a_Ciselnik_Staty_Skupiny (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Skupina int NULL,
+    ID_Stat int NULL
+);
+GO
+IF NOT EXISTS (SELECT 1 FROM a_Ciselnik_CIS_SkupinyStatu WHERE ID=1) INSERT INTO a_Ciselnik_CIS_SkupinyStatu (ID, Nazev) VALUES (1, N'Tuzemsko');
+IF NOT EXISTS (SELECT 1 FROM a_Ciselnik_CIS_SkupinyStatu WHERE ID=2) INSERT INTO a_Ciselnik_CIS_SkupinyStatu (ID, Nazev) VALUES (2, N'EU');
+IF NOT EXISTS (SELECT 1 FROM a_Ciselnik_CIS_SkupinyStatu WHERE ID=3) INSERT INTO a_Ciselnik_CIS_SkupinyStatu (ID, Nazev) VALUES (3, N'Ostatní');
+IF NOT EXISTS (SELECT 1 FROM a_Ciselnik_Staty_Skupiny WHERE ID_Stat=501) INSERT INTO a_Ciselnik_Staty_Skupiny (ID, ID_Skupina, ID_Stat) VALUES (1, 1, 501);
+GO
+-- Advance invoices settled on a document (Vydane/Prijate Doklad: Delete, Zalohy; Predkontace_Zaloha).
+CREATE TABLE DOKLADY_VAZBY_Zalohy (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Doklad int NULL,
+    ID_Zaloha int NULL,
+    Castka float NULL DEFAULT 0,
+    Castka_Cizi float NULL DEFAULT 0,
+    UCT_Predkontovano int NULL DEFAULT 0,
+    UCT_Predkontovano_Datum datetime NULL,
+    UCT_Predkontovano_IDUzivatel int NULL,
+    UCT_Ucet_MD nvarchar(50) NULL,
+    UCT_Ucet_DL nvarchar(50) NULL
+);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Polozky' AND COLUMN_NAME = 'ID_Zaloha')
+    ALTER TABLE DOKLADY_Polozky ADD ID_Zaloha int NULL;
+GO
+-- Warehouses (Sklad.Sklady: JeHlavni, IDStredisko, Name, Number...). A received document goes into the
+-- main warehouse (ID_Level 1) of the main centre unless receiving into side warehouses is allowed.
+CREATE TABLE PROVOZOVNY_CIS_Sklady (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Provozovna int NULL,
+    ID_Stredisko int NULL,
+    ID_Level int NULL DEFAULT 2,
+    Name nvarchar(100) NULL,
+    Number nvarchar(20) NULL,
+    Popis nvarchar(255) NULL,
+    Archivace int NULL DEFAULT 0,
+    Locked int NULL DEFAULT 0
+);
+GO
+IF NOT EXISTS (SELECT 1 FROM PROVOZOVNY_CIS_Sklady WHERE ID=1)
+    INSERT INTO PROVOZOVNY_CIS_Sklady (ID, ID_Provozovna, ID_Stredisko, ID_Level, Name, Number, Popis, Archivace, Locked) VALUES (1, 1, 1, 1, N'Hlavní sklad', '01', N'', 0, 0);
+GO

@@ -904,3 +904,25 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'SKLAD_Produkty_VazaneProdukty' AND COLUMN_NAME = 'Nazev')
     ALTER TABLE SKLAD_Produkty_VazaneProdukty ADD Nazev nvarchar(255) NULL;
 GO
+-- c16 (phase 3): a number series can put the year into its numbers (CoreOld.CislenaRada_Konecna reads Add_Year
+-- when a receipt or an issue slip takes its number)
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'GLOBAL_CiselneRady' AND COLUMN_NAME = 'Add_Year')
+    ALTER TABLE GLOBAL_CiselneRady ADD Add_Year int NULL DEFAULT (0);
+GO
+-- c16 (phase 3): PROVOZOVNY_CIS_Sklady may come from an earlier part without the warehouse editor's columns:
+-- sub-warehouses hang under their warehouse (ID_Parent), and Add_Sklad / Add_Podsklad keep the e-shop settings
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'ID_Parent')
+    ALTER TABLE PROVOZOVNY_CIS_Sklady ADD ID_Parent int NULL DEFAULT (-1);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'NameEshop')
+    ALTER TABLE PROVOZOVNY_CIS_Sklady ADD NameEshop nvarchar(30) NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'EshopView')
+    ALTER TABLE PROVOZOVNY_CIS_Sklady ADD EshopView int NULL DEFAULT (0);
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'EshopFictiveState')
+    ALTER TABLE PROVOZOVNY_CIS_Sklady ADD EshopFictiveState float NULL;
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'EshopFictiveStateShow')
+    ALTER TABLE PROVOZOVNY_CIS_Sklady ADD EshopFictiveStateShow int NULL DEFAULT (0);
+GO

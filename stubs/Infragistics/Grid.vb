@@ -2,6 +2,8 @@
 ' DataGridView that binds to DataSource/DataMember (DataTable, DataSet + member, DataView, lists),
 ' shows band 0's rows with the layout's column settings, and raises the Infragistics events
 ' (InitializeLayout, InitializeRow, AfterSelectChange, DoubleClickRow, ClickCellButton, ...).
+' Child bands: the rows of an expanded row are shown beneath it (indented, with the child band's
+' columns) by a nested read-only DataGridView per child band (ChildBandView, ChildBandHost).
 Imports System.Drawing
 
 Namespace Infragistics.Win.UltraWinGrid
@@ -171,6 +173,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mOldBands As Dictionary(Of String, UltraGridBand)
         Private mInitializing As Boolean
         Private mBindAtEndInit As Boolean
+        Private ReadOnly mChildHost As ChildBandHost
+        Private mActiveChildRow As UltraGridRow
+        Private mActiveChildCell As UltraGridCell
+        Private mChildSelecting As Boolean
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             mInitializing = True
@@ -210,6 +216,7 @@ Namespace Infragistics.Win.UltraWinGrid
             mSelected = New Selected(Me)
             mScrollRegion = New RowScrollRegion(Me)
             mMainElement = New UltraGridUIElement(Me)
+            mChildHost = New ChildBandHost(Me, Me, Function() If(IsBound, Rows, Nothing))
             AutoGenerateColumns = True
             AllowUserToAddRows = False
             AllowUserToDeleteRows = False
@@ -283,12 +290,22 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>The row holding the current cell (Nothing when there is none).</summary>
         Public Property ActiveRow As UltraGridRow
             Get
+                If mActiveChildRow IsNot Nothing Then Return mActiveChildRow
                 Dim cc As DataGridViewCell = CurrentCell
                 If cc Is Nothing OrElse cc.RowIndex < 0 OrElse Not IsBound Then Return Nothing
                 If cc.RowIndex >= Rows.Count Then Return Nothing
                 Return Rows(cc.RowIndex)
             End Get
             Set(ByVal value As UltraGridRow)
+                If value IsNot Nothing AndAlso value.ParentRow IsNot Nothing Then
+                    ' A child band's row: its parent rows open and the row's own view takes it.
+                    value.ExpandAncestors()
+                    mChildHost.Layout()
+                    mChildHost.ActivateRow(value)
+                    Return
+                End If
+                mActiveChildRow = Nothing
+                mActiveChildCell = Nothing
                 If value Is Nothing Then
                     Try
                         CurrentCell = Nothing
@@ -307,6 +324,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Property ActiveCell As UltraGridCell
             Get
+                If mActiveChildRow IsNot Nothing Then Return mActiveChildCell
                 Dim cc As DataGridViewCell = CurrentCell
                 If cc Is Nothing Then Return Nothing
                 Return CellFromGrid(cc.RowIndex, cc.ColumnIndex)
@@ -349,6 +367,71 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Sub FireRowExpansion(ByVal row As UltraGridRow, ByVal expanded As Boolean)
             If expanded Then RaiseEvent AfterRowExpanded(Me, New RowEventArgs(row)) Else RaiseEvent AfterRowCollapsed(Me, New RowEventArgs(row))
+            mChildHost.Layout()
+        End Sub
+
+        ''' <summary>A row of a child band was clicked in its view: it becomes the active and the
+        ''' only selected row (cell = the clicked cell, the active cell).</summary>
+        Friend Sub ActivateChildRow(ByVal row As UltraGridRow, ByVal cell As UltraGridCell)
+            mChildSelecting = True
+            Try
+                mActiveChildRow = row
+                mActiveChildCell = cell
+                ClearSelection()
+                mSelected.Rows.ClearLoose()
+                mSelected.Rows.Add(row)
+            Finally
+                mChildSelecting = False
+            End Try
+        End Sub
+
+        ''' <summary>A click or a key on the top rows takes the activation back from the child rows.</summary>
+        Private Sub LeaveChildRows()
+            If mChildSelecting OrElse mActiveChildRow Is Nothing Then Return
+            mActiveChildRow = Nothing
+            mActiveChildCell = Nothing
+            mSelected.Rows.ClearLoose()
+            mChildHost.SyncSelection()
+        End Sub
+
+        Friend Sub FireDoubleClickRow(ByVal row As UltraGridRow)
+            RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(row, Nothing))
+        End Sub
+
+        ''' <summary>A double click in a child band's view is a double click on the grid.</summary>
+        Friend Sub FireDoubleClick(ByVal e As EventArgs)
+            OnDoubleClick(e)
+        End Sub
+
+        Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
+            LeaveChildRows()
+            If e.Button = MouseButtons.Left AndAlso mChildHost.ToggleAt(e.RowIndex, e.ColumnIndex, e.Location) Then Return
+            MyBase.OnCellMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
+            If Not mBinding Then LeaveChildRows()
+            MyBase.OnCurrentCellChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnCellPainting(ByVal e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If Not e.Handled AndAlso IsBound Then mChildHost.PaintCell(e)
+        End Sub
+
+        Protected Overrides Sub OnScroll(ByVal e As ScrollEventArgs)
+            MyBase.OnScroll(e)
+            mChildHost.Position()
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(ByVal e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            mChildHost.Position()
+        End Sub
+
+        Protected Overrides Sub OnColumnWidthChanged(ByVal e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnWidthChanged(e)
+            mChildHost.Position()
         End Sub
 
         ''' <summary>The control the grid draws into (the grid itself).</summary>
@@ -405,6 +488,9 @@ Namespace Infragistics.Win.UltraWinGrid
             mBindingList = Nothing
             mRows = Nothing
             mSelected.Rows.ClearLoose()
+            mActiveChildRow = Nothing
+            mActiveChildCell = Nothing
+            mChildHost.Clear()
             mBinding = True
             Try
                 MyBase.DataSource = Nothing
@@ -597,6 +683,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 mFiltersDirty = False
                 ApplyFilters()
             End If
+            mChildHost.Layout()
         End Sub
 
         ''' <summary>True while the row objects lag behind the list (synced on next use).</summary>
@@ -743,7 +830,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
         End Sub
 
-        Private Shared Function ToCellAlignment(ByVal h As HAlign, ByVal v As VAlign) As DataGridViewContentAlignment
+        Friend Shared Function ToCellAlignment(ByVal h As HAlign, ByVal v As VAlign) As DataGridViewContentAlignment
             If h = HAlign.Default AndAlso v = VAlign.Default Then Return DataGridViewContentAlignment.NotSet
             Return CType(CInt(AppearanceApplier.ToContentAlignment(h, v, ContentAlignment.MiddleLeft)), DataGridViewContentAlignment)
         End Function
@@ -856,7 +943,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 ColumnHeadersDefaultCellStyle.BackColor = ha.BackColor
             End If
             If ha IsNot Nothing AndAlso Not ha.ForeColor.IsEmpty Then ColumnHeadersDefaultCellStyle.ForeColor = ha.ForeColor
-            If o.DefaultRowHeight > 0 Then RowTemplate.Height = o.DefaultRowHeight
+            ' the height is a floor: a row stays at least as high as its text
+            If o.DefaultRowHeight > 0 Then RowTemplate.Height = Math.Max(o.DefaultRowHeight, Font.Height + 4)
             Dim la As Appearance = mLayout.Appearance
             If la IsNot Nothing AndAlso Not la.BackColor.IsEmpty Then BackgroundColor = la.BackColor
             If la IsNot Nothing AndAlso la.FontData.ShouldSerialize Then
@@ -1048,6 +1136,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Events of the DataGridView"
         Friend Sub FireAfterSelectChange()
+            mChildHost.SyncSelection()
             RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs(GetType(UltraGridRow)))
         End Sub
 
@@ -1072,7 +1161,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
             MyBase.OnSelectionChanged(e)
-            If Not mBinding Then FireAfterSelectChange()
+            If Not mBinding AndAlso Not mChildSelecting Then FireAfterSelectChange()
         End Sub
 
         Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
@@ -1188,7 +1277,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If r.FilteredOut AndAlso mLayout.Override.RowFilterAction = RowFilterAction.AppearancesOnly Then e.CellStyle.ForeColor = SystemColors.GrayText
         End Sub
 
-        Private Shared Sub ApplyAppearance(ByVal style As DataGridViewCellStyle, ByVal a As Appearance)
+        Friend Shared Sub ApplyAppearance(ByVal style As DataGridViewCellStyle, ByVal a As Appearance)
             If a Is Nothing Then Return
             If Not a.BackColor.IsEmpty Then style.BackColor = a.BackColor
             If Not a.ForeColor.IsEmpty Then style.ForeColor = a.ForeColor
@@ -1320,6 +1409,418 @@ Namespace Infragistics.Win.UltraWinGrid
             Return mMainElement
         End Function
 #End Region
+    End Class
+
+    ''' <summary>
+    ''' Shows the child band rows of a DataGridView's rows (the grid's top rows, or the rows of a
+    ''' ChildBandView): an expanded row with child rows grows by the height of one ChildBandView per
+    ''' child band, placed beneath its own cells and indented. A box at the left of the first cell
+    ''' opens and closes a row that has child rows.
+    ''' </summary>
+    Friend Class ChildBandHost
+        Private Const Indent As Integer = 16
+        Private Const BoxSize As Integer = 9
+        Private ReadOnly mGrid As UltraGrid
+        Private ReadOnly mHost As DataGridView
+        Private ReadOnly mRowsOf As Func(Of RowsCollection)
+        Private ReadOnly mViews As New Dictionary(Of UltraGridRow, List(Of ChildBandView))
+        Private mLayingOut As Boolean
+
+        Friend Sub New(ByVal grid As UltraGrid, ByVal host As DataGridView, ByVal rowsOf As Func(Of RowsCollection))
+            mGrid = grid
+            mHost = host
+            mRowsOf = rowsOf
+        End Sub
+
+        ''' <summary>True when the grid's layout has a band under the rows' band.</summary>
+        Private Function HasChildBands(ByVal rows As RowsCollection) As Boolean
+            If rows Is Nothing OrElse rows.Band Is Nothing Then Return False
+            For Each b As UltraGridBand In mGrid.DisplayLayout.Bands
+                If b.ParentBandIndex = rows.Band.Index AndAlso b.Index <> rows.Band.Index Then Return True
+            Next
+            Return False
+        End Function
+
+        Private ReadOnly Property BaseHeight As Integer
+            Get
+                Return mHost.RowTemplate.Height
+            End Get
+        End Property
+
+        ''' <summary>Removes all child views (before a new binding).</summary>
+        Friend Sub Clear()
+            For Each l As List(Of ChildBandView) In mViews.Values
+                For Each v As ChildBandView In l
+                    mHost.Controls.Remove(v)
+                    v.Dispose()
+                Next
+            Next
+            mViews.Clear()
+        End Sub
+
+        ''' <summary>Makes the child views of the expanded rows (and drops those of the others),
+        ''' sizes the rows to hold them and places them.</summary>
+        Friend Sub Layout()
+            If mLayingOut Then Return
+            Dim rows As RowsCollection = mRowsOf()
+            If rows Is Nothing OrElse Not HasChildBands(rows) Then
+                If mViews.Count > 0 Then Clear()
+                Return
+            End If
+            mLayingOut = True
+            Try
+                Dim keep As New Dictionary(Of UltraGridRow, List(Of ChildBandView))
+                For i As Integer = 0 To Math.Min(rows.Count, mHost.Rows.Count) - 1
+                    Dim r As UltraGridRow = rows(i)
+                    Dim gr As DataGridViewRow = mHost.Rows(i)
+                    Dim extra As Integer = 0
+                    If r.Expanded AndAlso gr.Visible Then
+                        Dim old As List(Of ChildBandView) = Nothing
+                        mViews.TryGetValue(r, old)
+                        Dim l As New List(Of ChildBandView)
+                        For Each cb As UltraGridChildBand In r.ChildBands
+                            If cb.Band.Hidden OrElse cb.Rows.Count = 0 Then Continue For
+                            Dim v As ChildBandView = If(old Is Nothing, Nothing, old.Find(Function(x) x.ChildBand Is cb))
+                            If v Is Nothing Then
+                                v = New ChildBandView(mGrid, cb)
+                                mHost.Controls.Add(v)
+                            End If
+                            v.Reload()
+                            l.Add(v)
+                            extra += v.Height
+                        Next
+                        If l.Count > 0 Then keep(r) = l
+                    End If
+                    Dim wanted As Integer = BaseHeight + extra
+                    If gr.Height <> wanted Then gr.Height = wanted
+                Next
+                For Each kv As KeyValuePair(Of UltraGridRow, List(Of ChildBandView)) In mViews
+                    For Each v As ChildBandView In kv.Value
+                        Dim kept As List(Of ChildBandView) = Nothing
+                        If Not keep.TryGetValue(kv.Key, kept) OrElse Not kept.Contains(v) Then
+                            mHost.Controls.Remove(v)
+                            v.Dispose()
+                        End If
+                    Next
+                Next
+                mViews.Clear()
+                For Each kv As KeyValuePair(Of UltraGridRow, List(Of ChildBandView)) In keep
+                    mViews(kv.Key) = kv.Value
+                Next
+            Finally
+                mLayingOut = False
+            End Try
+            Position()
+            SyncSelection()
+        End Sub
+
+        ''' <summary>The height the host's rows take (child views included).</summary>
+        Friend Function RowsHeight() As Integer
+            Dim h As Integer = 0
+            For Each gr As DataGridViewRow In mHost.Rows
+                If gr.Visible Then h += gr.Height
+            Next
+            Return h
+        End Function
+
+        ''' <summary>Places each child view beneath its row's own cells (hidden while its row is
+        ''' scrolled out of sight).</summary>
+        Friend Sub Position()
+            For Each kv As KeyValuePair(Of UltraGridRow, List(Of ChildBandView)) In mViews
+                Dim idx As Integer = kv.Key.Index
+                Dim rect As Rectangle = Rectangle.Empty
+                If idx >= 0 AndAlso idx < mHost.Rows.Count Then rect = mHost.GetRowDisplayRectangle(idx, False)
+                Dim y As Integer = rect.Top + BaseHeight
+                Dim x As Integer = Indent + kv.Key.Band.Indentation - mHost.HorizontalScrollingOffset + If(mHost.RowHeadersVisible, mHost.RowHeadersWidth, 0)
+                For Each v As ChildBandView In kv.Value
+                    If rect.Height <= BaseHeight Then
+                        v.Visible = False
+                    Else
+                        v.SetBounds(x, y, v.PreferredWidth, v.Height)
+                        v.Visible = True
+                    End If
+                    y += v.Height
+                Next
+            Next
+        End Sub
+
+        ''' <summary>The child views show the grid's selected child rows.</summary>
+        Friend Sub SyncSelection()
+            For Each l As List(Of ChildBandView) In mViews.Values
+                For Each v As ChildBandView In l
+                    v.SyncSelection()
+                Next
+            Next
+        End Sub
+
+        ''' <summary>Makes a child row (at any depth under the host's rows) the active row of its view.</summary>
+        Friend Function ActivateRow(ByVal row As UltraGridRow) As Boolean
+            For Each l As List(Of ChildBandView) In mViews.Values
+                For Each v As ChildBandView In l
+                    If v.ActivateRow(row) Then Return True
+                Next
+            Next
+            Return False
+        End Function
+
+        Private Function ToggleBox(ByVal cellBounds As Rectangle) As Rectangle
+            Return New Rectangle(cellBounds.Left + 3, cellBounds.Top + (BaseHeight - BoxSize) \ 2, BoxSize, BoxSize)
+        End Function
+
+        Private Function IsFirstColumn(ByVal columnIndex As Integer) As Boolean
+            Dim first As DataGridViewColumn = mHost.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            Return first IsNot Nothing AndAlso first.Index = columnIndex
+        End Function
+
+        Private Function RowWithChildren(ByVal rowIndex As Integer) As UltraGridRow
+            Dim rows As RowsCollection = mRowsOf()
+            If rowIndex < 0 OrElse rows Is Nothing OrElse rowIndex >= rows.Count OrElse Not HasChildBands(rows) Then Return Nothing
+            Dim r As UltraGridRow = rows(rowIndex)
+            If Not r.HasChild() Then Return Nothing
+            Return r
+        End Function
+
+        ''' <summary>Draws a row's cell text at the top of its own height (the child views take
+        ''' the rest) and the open/close box of a row with child rows.</summary>
+        Friend Sub PaintCell(ByVal e As DataGridViewCellPaintingEventArgs)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If mViews.Count = 0 AndAlso Not HasChildBands(mRowsOf()) Then Return
+            Dim r As UltraGridRow = If(IsFirstColumn(e.ColumnIndex), RowWithChildren(e.RowIndex), Nothing)
+            Dim tall As Boolean = e.CellBounds.Height > BaseHeight
+            If r Is Nothing AndAlso Not tall Then Return
+            Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
+            e.PaintBackground(e.ClipBounds, selected)
+            Dim top As New Rectangle(e.CellBounds.Left, e.CellBounds.Top, e.CellBounds.Width, BaseHeight)
+            If r IsNot Nothing Then top = New Rectangle(top.Left + BoxSize + 6, top.Top, Math.Max(top.Width - BoxSize - 6, 0), top.Height)
+            Dim align As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix
+            Select Case e.CellStyle.Alignment
+                Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                    align = align Or TextFormatFlags.Right
+                Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
+                    align = align Or TextFormatFlags.HorizontalCenter
+            End Select
+            If TypeOf e.FormattedValue Is String Then
+                TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), If(e.CellStyle.Font, mHost.Font), top, If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), align)
+            End If
+            If r IsNot Nothing Then
+                Dim box As Rectangle = ToggleBox(e.CellBounds)
+                e.Graphics.FillRectangle(Brushes.White, box)
+                e.Graphics.DrawRectangle(Pens.Gray, box)
+                Dim mid As Integer = box.Top + BoxSize \ 2
+                e.Graphics.DrawLine(Pens.Black, box.Left + 2, mid, box.Right - 2, mid)
+                If Not r.Expanded Then e.Graphics.DrawLine(Pens.Black, box.Left + BoxSize \ 2, box.Top + 2, box.Left + BoxSize \ 2, box.Bottom - 2)
+            End If
+            e.Handled = True
+        End Sub
+
+        ''' <summary>A click on the open/close box of a row turns its Expanded (true when it did).</summary>
+        Friend Function ToggleAt(ByVal rowIndex As Integer, ByVal columnIndex As Integer, ByVal location As Point) As Boolean
+            If columnIndex < 0 OrElse Not IsFirstColumn(columnIndex) Then Return False
+            Dim r As UltraGridRow = RowWithChildren(rowIndex)
+            If r Is Nothing Then Return False
+            Dim box As Rectangle = ToggleBox(New Rectangle(0, 0, 100, BaseHeight))
+            box.Inflate(3, 3)
+            If Not box.Contains(location) Then Return False
+            r.Expanded = Not r.Expanded
+            Return True
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' The rows of one child band under one parent row: a read-only DataGridView with the band's
+    ''' visible columns (caption, width, format, appearances), placed by the parent's ChildBandHost.
+    ''' Clicks make the row the grid's active and selected row; double clicks reach the grid's
+    ''' DoubleClickRow and DoubleClick.
+    ''' </summary>
+    Friend Class ChildBandView
+        Inherits DataGridView
+        Private ReadOnly mGrid As UltraGrid
+        Private ReadOnly mChild As UltraGridChildBand
+        Private ReadOnly mHost As ChildBandHost
+        Private mRows As New List(Of UltraGridRow)
+        Private mColumns As New List(Of UltraGridColumn)
+        Private mSyncing As Boolean
+
+        Friend Sub New(ByVal grid As UltraGrid, ByVal child As UltraGridChildBand)
+            mGrid = grid
+            mChild = child
+            mHost = New ChildBandHost(grid, Me, Function() mChild.Rows)
+            Me.ReadOnly = True
+            AllowUserToAddRows = False
+            AllowUserToDeleteRows = False
+            AllowUserToResizeRows = False
+            RowHeadersVisible = False
+            ScrollBars = ScrollBars.None
+            MultiSelect = False
+            BorderStyle = BorderStyle.FixedSingle
+            Font = grid.Font
+            BackgroundColor = grid.BackgroundColor
+            RowTemplate.Height = grid.RowTemplate.Height
+            Dim cca As CellClickAction = child.Band.Override.CellClickAction
+            If cca = CellClickAction.Default Then cca = grid.DisplayLayout.Override.CellClickAction
+            SelectionMode = If(cca = CellClickAction.CellSelect, DataGridViewSelectionMode.CellSelect, DataGridViewSelectionMode.FullRowSelect)
+        End Sub
+
+        Friend ReadOnly Property ChildBand As UltraGridChildBand
+            Get
+                Return mChild
+            End Get
+        End Property
+
+        Friend ReadOnly Property PreferredWidth As Integer
+            Get
+                Dim w As Integer = 2
+                For Each dc As DataGridViewColumn In Columns
+                    If dc.Visible Then w += dc.Width
+                Next
+                Return Math.Max(w, 40)
+            End Get
+        End Property
+
+        ''' <summary>Builds the columns and rows again from the band and the child rows.</summary>
+        Friend Sub Reload()
+            Dim band As UltraGridBand = mChild.Band
+            Dim cols As List(Of UltraGridColumn) = band.Columns.List.Where(Function(c) Not c.Hidden).
+                Select(Function(c, i) New With {.Col = c, .Pos = If(c.Header.VisiblePosition < 0, 10000 + i, c.Header.VisiblePosition), .I = i}).
+                OrderBy(Function(x) x.Pos).ThenBy(Function(x) x.I).Select(Function(x) x.Col).ToList()
+            mRows = mChild.Rows.GetAllNonGroupByRows().ToList()
+            mSyncing = True
+            Try
+                If Not cols.SequenceEqual(mColumns) Then
+                    Rows.Clear()
+                    Columns.Clear()
+                    For Each c As UltraGridColumn In cols
+                        Dim dc As DataGridViewColumn
+                        If c.DataType Is GetType(Boolean) Then
+                            dc = New DataGridViewCheckBoxColumn()
+                        Else
+                            dc = New DataGridViewTextBoxColumn()
+                        End If
+                        dc.Name = c.Key
+                        dc.HeaderText = c.Header.Caption
+                        dc.ToolTipText = c.Header.ToolTipText
+                        dc.SortMode = DataGridViewColumnSortMode.NotSortable
+                        dc.Width = If(c.StoredWidth > 0, Math.Max(c.StoredWidth, dc.MinimumWidth), 100)
+                        Dim a As Appearance = c.CellAppearance
+                        If a IsNot Nothing Then dc.DefaultCellStyle.Alignment = UltraGrid.ToCellAlignment(a.TextHAlign, a.TextVAlign)
+                        Columns.Add(dc)
+                    Next
+                    mColumns = cols
+                End If
+                Rows.Clear()
+                For Each r As UltraGridRow In mRows
+                    Dim values(mColumns.Count - 1) As Object
+                    For i As Integer = 0 To mColumns.Count - 1
+                        If TypeOf Columns(i) Is DataGridViewCheckBoxColumn Then
+                            Dim v As Object = r.Cells(mColumns(i)).Value
+                            values(i) = If(TypeOf v Is Boolean, v, False)
+                        Else
+                            values(i) = r.Cells(mColumns(i)).Text
+                        End If
+                    Next
+                    Rows.Add(values)
+                Next
+                ColumnHeadersVisible = band.ColHeadersVisible
+            Finally
+                mSyncing = False
+            End Try
+            ClearSelection()
+            mHost.Layout()
+            Height = If(ColumnHeadersVisible, ColumnHeadersHeight, 0) + mHost.RowsHeight() + 2
+        End Sub
+
+        Private Function RowAt(ByVal index As Integer) As UltraGridRow
+            If index < 0 OrElse index >= mRows.Count Then Return Nothing
+            Return mRows(index)
+        End Function
+
+        Private Function CellAt(ByVal rowIndex As Integer, ByVal columnIndex As Integer) As UltraGridCell
+            Dim r As UltraGridRow = RowAt(rowIndex)
+            If r Is Nothing OrElse columnIndex < 0 OrElse columnIndex >= mColumns.Count Then Return Nothing
+            Return r.Cells(mColumns(columnIndex))
+        End Function
+
+        ''' <summary>Selects the rows the grid holds as selected (and leaves the others).</summary>
+        Friend Sub SyncSelection()
+            If mSyncing Then Return
+            mSyncing = True
+            Try
+                For i As Integer = 0 To Math.Min(mRows.Count, Rows.Count) - 1
+                    Dim sel As Boolean = mGrid.Selected.Rows.Contains(mRows(i))
+                    If SelectionMode = DataGridViewSelectionMode.FullRowSelect Then
+                        If Rows(i).Selected <> sel Then Rows(i).Selected = sel
+                    ElseIf Not sel Then
+                        For Each c As DataGridViewCell In Rows(i).Cells
+                            If c.Selected Then c.Selected = False
+                        Next
+                    End If
+                Next
+            Finally
+                mSyncing = False
+            End Try
+            mHost.SyncSelection()
+        End Sub
+
+        ''' <summary>Makes a row of this view (or of a view under it) the grid's active row.</summary>
+        Friend Function ActivateRow(ByVal row As UltraGridRow) As Boolean
+            Dim i As Integer = mRows.IndexOf(row)
+            If i < 0 Then Return mHost.ActivateRow(row)
+            Dim col As DataGridViewColumn = Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            mGrid.ActivateChildRow(row, If(col Is Nothing, Nothing, row.Cells(mColumns(col.Index))))
+            Return True
+        End Function
+
+        Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
+            If e.Button = MouseButtons.Left AndAlso mHost.ToggleAt(e.RowIndex, e.ColumnIndex, e.Location) Then Return
+            MyBase.OnCellMouseDown(e)
+            Dim r As UltraGridRow = RowAt(e.RowIndex)
+            If r IsNot Nothing Then mGrid.ActivateChildRow(r, CellAt(e.RowIndex, e.ColumnIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellDoubleClick(e)
+            Dim r As UltraGridRow = RowAt(e.RowIndex)
+            If r IsNot Nothing Then mGrid.FireDoubleClickRow(r)
+        End Sub
+
+        Protected Overrides Sub OnDoubleClick(ByVal e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            mGrid.FireDoubleClick(e)
+        End Sub
+
+        ''' <summary>The appearances of the column, row and cell (as on the grid's own rows).</summary>
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
+            If cell Is Nothing Then Return
+            UltraGrid.ApplyAppearance(e.CellStyle, mGrid.DisplayLayout.Override.RowAppearance)
+            UltraGrid.ApplyAppearance(e.CellStyle, mChild.Band.Override.RowAppearance)
+            UltraGrid.ApplyAppearance(e.CellStyle, cell.Column.CellAppearance)
+            UltraGrid.ApplyAppearance(e.CellStyle, cell.Row.AppearanceIfSet)
+            UltraGrid.ApplyAppearance(e.CellStyle, cell.Row.CellAppearanceIfSet)
+            UltraGrid.ApplyAppearance(e.CellStyle, cell.AppearanceIfSet)
+            If cell.Hidden Then
+                e.Value = ""
+                e.FormattingApplied = True
+            End If
+        End Sub
+
+        ''' <summary>A cell's appearance image (as the task icons) is drawn in the cell.</summary>
+        Protected Overrides Sub OnCellPainting(ByVal e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If e.Handled Then Return
+            mHost.PaintCell(e)
+            If e.Handled Then Return
+            Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
+            Dim img As Image = Nothing
+            If cell IsNot Nothing AndAlso cell.AppearanceIfSet IsNot Nothing Then img = TryCast(cell.AppearanceIfSet.Image, Image)
+            If img Is Nothing Then Return
+            e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
+            Dim b As Rectangle = e.CellBounds
+            Dim h As Integer = Math.Min(RowTemplate.Height, b.Height)
+            e.Graphics.DrawImage(img, New Rectangle(b.Left + Math.Max((b.Width - img.Width) \ 2, 0), b.Top + Math.Max((h - img.Height) \ 2, 0), Math.Min(img.Width, b.Width), Math.Min(img.Height, h)))
+            e.Handled = True
+        End Sub
     End Class
 
 End Namespace

@@ -433,7 +433,7 @@ Namespace Infragistics.Win.UltraWinListView
             End Set
         End Property
 
-        Public Property SubItemAppearance As Appearance
+        Public Property SubItemAppearance As New Appearance()
         Public Property VisibleInTilesView As DefaultableBoolean
         Public Property VisibleInToolTip As DefaultableBoolean
         Public Property EditorComponent As Object
@@ -579,11 +579,10 @@ Namespace Infragistics.Win.UltraWinListView
         ''' <summary>Orders the groups by their text.</summary>
         Public Sub Sort()
             Dim sorted As List(Of UltraListViewGroup) = Me.OrderBy(Function(g) g.Text, StringComparer.CurrentCulture).ToList()
+            ' Only the collection's order changes: the view keeps its groups, with their items in them.
             MyBase.ClearItems()
-            mOwner.Groups_Cleared()
             For Each g As UltraListViewGroup In sorted
                 MyBase.InsertItem(Count, g)
-                mOwner.Groups_Added(g)
             Next
         End Sub
 

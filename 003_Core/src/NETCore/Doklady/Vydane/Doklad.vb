@@ -1786,7 +1786,7 @@ Namespace NETCore.Doklady.Vydane
                                         " DELETE DOKLADY_VAZBY_DodaciListy Where ID_Doklad=" & CStr(ID) & _
                                         " DELETE SYSTEM_Kontakty_BonusPoints WHERE ID_Document=" & CStr(ID) & _
                                         " DELETE SYSTEM_Kontakty_BonusPointsUsing WHERE ID_Document=" & CStr(ID) & _
-                                        " DELETE DOKLADY WHERE ID=" & CStr(ID) & " ", Database.Connection)
+                                        " DELETE DOKLADY WHERE ID=" & CStr(ID) & " ", cn, tran)
 
                 cmd.ExecuteNonQuery()
 

@@ -1,0 +1,110 @@
+' Tests of 003 Core's accounting jobs (helper c14), one a job, through Core's own screens and classes against the SQL
+' Server stand-in (connection as in AccountingTests.vb): the chart of accounts edited in FrmUcet, default postings kept
+' per cost centre (Ucto.Nastaveni.Predkontace), the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika) and a
+' daily rate edited in Add_Kurz.
+Imports Xunit
+Imports Core
+Imports Core.NETCore
+
+Namespace Tests
+
+    Partial Public Class AccountingTests
+
+        ''' <summary>Presses the dialog's button as a click would (the handler is private to the form).</summary>
+        Private Shared Sub Press(ByVal Frm As System.Windows.Forms.Form, ByVal Handler As String, ByVal Button As Object)
+            Frm.GetType().GetMethod(Handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, New Object() {Button, EventArgs.Empty})
+        End Sub
+
+        <Fact>
+        Public Sub ChartOfAccountsTakesANewAccountAndACancelledOneLeavesNoRow()
+            Connect()
+            Dim ID As Integer = Core.NETCore.Database.NewID("UCTO_Predkontace")
+            Dim frm As New FrmUcet(ID, True)
+            frm.Show()
+            frm.TxtUcet.Text = "518"
+            frm.TxtUcet2.Text = "10"
+            frm.TxtNazev.Text = "Ostatní služby"
+            frm.OptVysledovkovy.Checked = True
+            frm.OptTypNakladovy.Checked = True
+            Press(frm, "BtnOK_Click", frm.BtnOK)
+            ' The two halves are padded to three digits each: 518 and 10 give 518010.
+            Assert.Equal("Ostatní služby", CStr(Scalar("SELECT Nazev FROM UCTO_Predkontace WHERE ID=@p0", ID)))
+            Assert.Equal(518010, CInt(Scalar("SELECT Cislo FROM UCTO_Predkontace WHERE ID=@p0", ID)))
+            Assert.Equal(2, CInt(Scalar("SELECT ID_TypUctu FROM UCTO_Predkontace WHERE ID=@p0", ID)))
+            Assert.Equal(3, CInt(Scalar("SELECT ID_DruhUctu FROM UCTO_Predkontace WHERE ID=@p0", ID)))
+
+            ' A new account closed with Storno takes back the row made for it.
+            Dim ID2 As Integer = Core.NETCore.Database.NewID("UCTO_Predkontace")
+            Dim frm2 As New FrmUcet(ID2, True)
+            frm2.Show()
+            frm2.TxtUcet.Text = "999"
+            Press(frm2, "BtnStorno_Click", frm2.BtnStorno)
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM UCTO_Predkontace WHERE ID=@p0", ID2)))
+        End Sub
+
+        <Fact>
+        Public Sub DefaultPostingsAreKeptPerCostCentre()
+            Connect()
+            Dim P = Ucto.Nastaveni.Predkontace.DefaultInstance
+            Dim Centre As Integer = 4700 + CInt(Scalar("SELECT count(*) FROM UCTO_SET_Predkontace"))
+            Dim Before As String = P.FakturyVydane(-1)
+            ' A centre without settings gets its own row on first use, so writing it leaves the others alone.
+            P.FakturyVydane(Centre) = "000-000-604000-000"
+            P.FakturyVydaneStrana(Centre) = Ucto.Enums.StranaUctu.DL
+            Assert.Equal("000-000-604000-000", P.FakturyVydane(Centre))
+            Assert.Equal(Ucto.Enums.StranaUctu.DL, P.FakturyVydaneStrana(Centre))
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM UCTO_SET_Predkontace WHERE ID_Stredisko=@p0 AND Active=1", Centre)))
+            Assert.Equal(Before, P.FakturyVydane(-1))
+            ' A side stored as something other than 1 (MD) or 2 (DL) reads as "none".
+            Execute("UPDATE UCTO_SET_Predkontace SET UCT_VydaneFaktury_Strana=7 WHERE ID_Stredisko=@p0", Centre)
+            Assert.Equal(Ucto.Enums.StranaUctu.neni_, P.FakturyVydaneStrana(Centre))
+        End Sub
+
+        <Fact>
+        Public Sub ReceivablesOverviewCountsSettledAndOpenPackages()
+            Connect()
+            Dim Kontakt As Integer = 880000 + Core.NETCore.Database.NewID("DOKLADY")
+            For Each Uhrazeno As Object In New Object() {0, DBNull.Value, 1}
+                Dim ID As Integer = Core.NETCore.Database.NewID("DOKLADY")
+                Execute("UPDATE DOKLADY SET ID_TypDokladu=6, ID_Kontakt=@p0, Je_Uhrazeno=@p1 WHERE ID=@p2", Kontakt, Uhrazeno, ID)
+            Next
+            ' An invoice (type 2) of the same customer is no receivable package.
+            Dim Faktura As Integer = Core.NETCore.Database.NewID("DOKLADY")
+            Execute("UPDATE DOKLADY SET ID_TypDokladu=2, ID_Kontakt=@p0, Je_Uhrazeno=0 WHERE ID=@p1", Kontakt, Faktura)
+            Dim Info = MdCore.df.POHLEDAVKY_InfoZakaznika(Kontakt)
+            ' A package without the flag (NULL) counts as open.
+            Assert.Equal(2, Info.PocetBalikuNeVyresenych)
+            Assert.Equal(1, Info.PocetBalikuVyresenych)
+            Assert.Equal(3, Info.PocetBaliku)
+            Dim Nobody = MdCore.df.POHLEDAVKY_InfoZakaznika(-Kontakt)
+            Assert.Equal(0, Nobody.PocetBaliku)
+        End Sub
+
+        <Fact>
+        Public Sub AnEditedDailyRateIsStoredAndStornoKeepsTheOldOne()
+            Connect()
+            EnsureCurrency(1902, "EUR")
+            Dim Day As New Date(2026, 2, 18)
+            Execute("DELETE FROM GLOBAL_KurzyMen WHERE ID_Mena=1902 AND Datum=@p0", Day)
+            Dim ID As Integer = Core.NETCore.Database.NewID("GLOBAL_KurzyMen")
+            Execute("UPDATE GLOBAL_KurzyMen SET ID_Mena=1902, Kurz=24.5, Kurz_Mnozstvi=1, Datum=@p0 WHERE ID=@p1", Day, ID)
+
+            Dim frm As New Add_Kurz(ID, False)
+            frm.Show()
+            Assert.Equal(24.5, CDbl(frm.nm_Kurz_CNB.Value), 3)
+            frm.nm_Kurz_CNB.Value = 25.125
+            Press(frm, "BtnOK_Click", frm.BtnOK)
+            Assert.Equal(25.125, CDbl(Scalar("SELECT Kurz FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)), 3)
+            Assert.Equal(Day, CDate(Scalar("SELECT Datum FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)).Date)
+
+            Dim frm2 As New Add_Kurz(ID, False)
+            frm2.Show()
+            frm2.nm_Kurz_CNB.Value = 99
+            Press(frm2, "BtnStorno_Click", frm2.BtnStorno)
+            Assert.Equal(25.125, CDbl(Scalar("SELECT Kurz FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)), 3)
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)))
+        End Sub
+
+    End Class
+
+End Namespace
