@@ -10,6 +10,8 @@ export LANG=cs_CZ.UTF-8 MONO_IOMAP=all DOTNET_CLI_UI_LANGUAGE=en DOTNET_NOLOGO=1
 dotnet build examples/SettingsExample.vbproj
 dotnet build stubs/SqlServer/SqlServer.vbproj
 dotnet build stubs/ProjectWS/ProjectWS.vbproj
+dotnet build stubs/CnbRates/CnbRates.vbproj
+dotnet build stubs/TecDoc/TecDoc.vbproj
 source stubs/servers.sh
 work=$(mktemp -d)
 trap 'stop_servers; rm -rf "$work"' EXIT

@@ -193,6 +193,25 @@ Namespace Tests
             End Try
         End Sub
 
+        ' 003's rights editor leaves an unset date as Nothing (Date.MinValue); COM hands it to ADO as its zero date.
+        <Fact>
+        Public Sub EmptyDateField_IsWrittenAsComZeroDate()
+            Dim cn = OpenConnection()
+            Dim t = NewTable(cn)
+            Try
+                cn.Execute("ALTER TABLE " & t & " ADD Datum datetime NULL")
+                Dim rs As New ADODB.Recordset
+                rs.Open("SELECT * FROM " & t & " WHERE Nazev='b'", cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                rs.Fields("Datum").Value = Date.MinValue
+                rs.Update()
+                rs.Close()
+                Dim chk = cn.Execute("SELECT Datum FROM " & t & " WHERE Nazev='b'")
+                Assert.Equal(New Date(1899, 12, 30), CDate(chk.Fields("Datum").Value))
+            Finally
+                DropTable(cn, t)
+            End Try
+        End Sub
+
         ' 001's frmConnect.TestScript: a test open with a 3 s timeout that is closed again, then the kept
         ' connection with ConnectionTimeout 5000000, which must open and run statements.
         <Fact>

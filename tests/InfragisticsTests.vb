@@ -59,6 +59,45 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ComboIndexZeroOnEmptyListSelectsNothing()
+            ' 003's Struktura.GetList_Podskupiny sets index 0 also when a group has no subgroups.
+            Dim cbo As New UltraComboEditor()
+            cbo.DropDownStyle = DropDownStyle.DropDownList
+            cbo.SelectedIndex = 0
+            Assert.Equal(-1, cbo.SelectedIndex)
+            Assert.Null(cbo.SelectedItem)
+        End Sub
+
+        <Fact>
+        Public Sub DateEditorTextFollowsTheDateMaskAndRoundTrips()
+            ' PS_Sidlo: FormatString "dd.mm.yyyy" (mm is the month in a mask), Text saved and set back.
+            Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("cs-CZ")
+            Try
+                Dim dte As New UltraDateTimeEditor()
+                dte.FormatString = "dd.mm.yyyy"
+                dte.Value = New Date(2026, 5, 15, 14, 51, 0)
+                Assert.Equal("15.05.2026", dte.Text)
+                dte.Text = "01.02.2026"
+                Assert.Equal(New Date(2026, 2, 1), dte.Value)
+                dte.Text = ""
+                Assert.Null(dte.Value)
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub CalendarComboClearsToDBNullByDefault()
+            Dim cal As New Infragistics.Win.UltraWinSchedule.UltraCalendarCombo()
+            Assert.True(cal.AllowNull)
+            cal.Value = Nothing
+            Assert.Same(DBNull.Value, cal.Value)
+            cal.Value = New Date(2026, 3, 1)
+            Assert.Equal(New Date(2026, 3, 1), cal.Value)
+        End Sub
+
+        <Fact>
         Public Sub EditorButtonClickReachesHandlerWithItsKey()
             Dim txt As New UltraTextEditor()
             Dim btn As New EditorButton("Find")

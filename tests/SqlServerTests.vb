@@ -204,6 +204,37 @@ Public Class SqlServerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DeleteWithFromJoinRemovesOnlyTheJoinedRows()
+        ' the form of 003's Uzivatele.Uzivatel.Delete, both with and without the first FROM
+        Dim t = ScratchName("SQLT_DelO")
+        Dim u = ScratchName("SQLT_DelU")
+        Try
+            Using cn = Open()
+                Exec(cn, "CREATE TABLE [" & t & "] (ID int NOT NULL PRIMARY KEY, ID_Uzivatel int NULL)")
+                Exec(cn, "CREATE TABLE [" & u & "] (ID int NOT NULL PRIMARY KEY, ID_Uzivatel int NULL)")
+                Exec(cn, "INSERT INTO [" & u & "] (ID, ID_Uzivatel) VALUES (10, 1)")
+                Exec(cn, "INSERT INTO [" & u & "] (ID, ID_Uzivatel) VALUES (20, 2)")
+                Exec(cn, "INSERT INTO [" & t & "] (ID, ID_Uzivatel) VALUES (1, 10)")
+                Exec(cn, "INSERT INTO [" & t & "] (ID, ID_Uzivatel) VALUES (2, 20)")
+                Exec(cn, "INSERT INTO [" & t & "] (ID, ID_Uzivatel) VALUES (3, 10)")
+                Using cm As New SqlCommand("DELETE [" & t & "] FROM [" & t & "] JOIN [" & u & "] ON [" & t & "].ID_Uzivatel=[" & u & "].ID WHERE [" & u & "].ID_Uzivatel=1", cn)
+                    Assert.Equal(2, cm.ExecuteNonQuery())
+                End Using
+                Exec(cn, "DELETE FROM o FROM [" & t & "] AS o INNER JOIN [" & u & "] x ON o.ID_Uzivatel=x.ID WHERE x.ID_Uzivatel=3")
+                Using cm As New SqlCommand("SELECT count(*) FROM [" & t & "] WHERE ID=2", cn)
+                    Assert.Equal(1, Convert.ToInt32(cm.ExecuteScalar()))
+                End Using
+                Using cm As New SqlCommand("SELECT count(*) FROM [" & t & "]", cn)
+                    Assert.Equal(1, Convert.ToInt32(cm.ExecuteScalar()))
+                End Using
+            End Using
+        Finally
+            DropQuietly(t)
+            DropQuietly(u)
+        End Try
+    End Sub
+
     Private Shared Function NewID(cn As SqlConnection, Table As String) As Integer
         Dim trn = cn.BeginTransaction(IsolationLevel.ReadCommitted)
         Dim sTable As String = Replace(Table, "]", "]]")

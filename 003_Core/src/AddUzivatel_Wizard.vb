@@ -17,7 +17,7 @@ Public Class AddUzivatel_Wizard
 
     Private Sub BtnOK_Click(sender As System.Object, e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnStorno_Click(sender As System.Object, e As System.EventArgs) Handles BtnStorno.Click

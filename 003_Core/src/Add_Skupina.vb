@@ -93,7 +93,7 @@ Public Class Add_Skupina
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         ' Saving happens in FormClosing, not here.
         DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     ''' <summary>

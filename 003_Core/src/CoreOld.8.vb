@@ -370,6 +370,8 @@ Partial Public Class CoreOld
    Public Function STRING_IsNumeric(ByVal Retezec As String) As Boolean
       Try
          Dim cRC As Double = CDbl(Retezec)
+         ' Mono gives NaN for a blank text where .NET throws
+         If Double.IsNaN(cRC) Then Return False
          Return True
       Catch
          Return False

@@ -562,6 +562,8 @@ Namespace ADODB
             If Value Is Nothing OrElse TypeOf Value Is DBNull Then Return DBNull.Value
             ' an enum reached ADO as its number
             If TypeOf Value Is [Enum] Then Value = Convert.ChangeType(Value, [Enum].GetUnderlyingType(Value.GetType()), CultureInfo.InvariantCulture)
+            ' an empty .NET Date (Date.MinValue) reached ADO as COM's zero date, 30.12.1899
+            If TypeOf Value Is Date AndAlso DirectCast(Value, Date) = Date.MinValue Then Value = Date.FromOADate(0)
             Dim t As System.Type = c.DataType
             If t Is Nothing OrElse t Is GetType(Object) OrElse t.IsInstanceOfType(Value) Then Return Value
             Try

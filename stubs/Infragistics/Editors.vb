@@ -481,6 +481,8 @@ Namespace Infragistics.Win.UltraWinEditors
                 Return MyBase.SelectedIndex
             End Get
             Set(ByVal value As Integer)
+                ' On an empty list any index leaves nothing selected (Struktura.GetList_* set 0 on an empty list).
+                If MyBase.Items.Count = 0 Then value = -1
                 If value >= MyBase.Items.Count Then
                     Throw New ArgumentOutOfRangeException(NameOf(value))
                 End If
@@ -1198,7 +1200,6 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Property ButtonAppearance As Appearance
         Public Property DisplayStyle As EmbeddableElementDisplayStyle
         Public Property AlphaBlendMode As AlphaBlendMode
-        Public Property AlwaysInEditMode As Boolean
         Public Property DropDownCalendarAlignment As DropDownListAlignment
         Public Property MaskClipMode As MaskMode
         Public Property MaskDisplayMode As MaskMode
@@ -1207,10 +1208,67 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Property UseOsThemes As DefaultableBoolean
         Public Property UseAppStyling As Boolean = True
 
+        ''' <summary>Always in edit mode the editor shows its value through the edit mask, not FormatString.</summary>
+        Public Property AlwaysInEditMode As Boolean
+            Get
+                Return mAlwaysInEditMode
+            End Get
+            Set(ByVal value As Boolean)
+                mAlwaysInEditMode = value
+                ShowFormat()
+            End Set
+        End Property
+        Private mAlwaysInEditMode As Boolean
+
+        ''' <summary>The text is the value through the edit mask (MaskInput, {date} when unset), as typed by the user;
+        ''' an empty text (or only the mask's literals and prompts) clears the value.</summary>
+        Public Overrides Property Text As String
+            Get
+                If mIsNull Then Return String.Empty
+                Return MyBase.Value.ToString(MaskFormat(), Globalization.CultureInfo.CurrentCulture)
+            End Get
+            Set(ByVal value As String)
+                If value Is Nothing OrElse value.Trim(" _./:-".ToCharArray()) = "" Then
+                    Me.Value = Nothing
+                    Return
+                End If
+                Dim d As Date
+                If Date.TryParseExact(value.Trim(), MaskFormat(), Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d) Then
+                    Me.Value = d
+                Else
+                    Me.Value = Convert.ToDateTime(value, Globalization.CultureInfo.CurrentCulture)
+                End If
+            End Set
+        End Property
+
+        ''' <summary>The .NET format of the edit mask: Infragistics' mm is the month, nn the minutes, hh the hour,
+        ''' {date}/{time}/{longtime} the culture's short date and times with two-digit parts.</summary>
+        Private Function MaskFormat() As String
+            Dim mask As String = If(String.IsNullOrEmpty(MaskInput), "{date}", MaskInput)
+            Dim sd As String = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+            sd = System.Text.RegularExpressions.Regex.Replace(sd, "d+", "dd")
+            sd = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(sd, "M+", "mm"), "y+", "yyyy")
+            mask = mask.Replace("{date}", sd).Replace("{longtime}", "hh:nn:ss").Replace("{time}", "hh:nn")
+            Dim sb As New System.Text.StringBuilder()
+            For Each ch As Char In mask
+                Select Case ch
+                    Case "m"c : sb.Append("M"c)
+                    Case "n"c : sb.Append("m"c)
+                    Case "h"c : sb.Append(If(mask.Contains("tt"), "h"c, "H"c))
+                    Case "d"c, "y"c, "s"c, "t"c, "/"c, ":"c : sb.Append(ch)
+                    Case Else : sb.Append("\"c).Append(ch)
+                End Select
+            Next
+            Return sb.ToString()
+        End Function
+
         Private Sub ShowFormat()
             If mIsNull Then
                 Format = DateTimePickerFormat.Custom
                 CustomFormat = " "
+            ElseIf mAlwaysInEditMode Then
+                Format = DateTimePickerFormat.Custom
+                CustomFormat = MaskFormat()
             ElseIf Not String.IsNullOrEmpty(mFormatString) Then
                 Format = DateTimePickerFormat.Custom
                 CustomFormat = mFormatString.Replace("tt", "tt")

@@ -177,6 +177,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mActiveChildRow As UltraGridRow
         Private mActiveChildCell As UltraGridCell
         Private mChildSelecting As Boolean
+        Private mChildLayoutPosted As Boolean
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             mInitializing = True
@@ -392,6 +393,17 @@ Namespace Infragistics.Win.UltraWinGrid
             mActiveChildCell = Nothing
             mSelected.Rows.ClearLoose()
             mChildHost.SyncSelection()
+        End Sub
+
+        ''' <summary>A child band's column changed: the child views are made again once, after
+        ''' the current message (the code sets many columns in a row).</summary>
+        Friend Sub ChildBandsChanged()
+            If mChildLayoutPosted OrElse Not IsHandleCreated OrElse InvokeRequired Then Return
+            mChildLayoutPosted = True
+            BeginInvoke(New MethodInvoker(Sub()
+                                              mChildLayoutPosted = False
+                                              mChildHost.Layout()
+                                          End Sub))
         End Sub
 
         Friend Sub FireDoubleClickRow(ByVal row As UltraGridRow)
@@ -1512,6 +1524,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
             Position()
             SyncSelection()
+            mHost.Invalidate()
         End Sub
 
         ''' <summary>The height the host's rows take (child views included).</summary>
@@ -1568,7 +1581,11 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
 
         Private Function IsFirstColumn(ByVal columnIndex As Integer) As Boolean
-            Dim first As DataGridViewColumn = mHost.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            ' The visible column shown leftmost (Mono's GetFirstColumn does not skip hidden ones).
+            Dim first As DataGridViewColumn = Nothing
+            For Each dc As DataGridViewColumn In mHost.Columns
+                If dc.Visible AndAlso (first Is Nothing OrElse dc.DisplayIndex < first.DisplayIndex) Then first = dc
+            Next
             Return first IsNot Nothing AndAlso first.Index = columnIndex
         End Function
 
@@ -1697,16 +1714,21 @@ Namespace Infragistics.Win.UltraWinGrid
                             dc = New DataGridViewTextBoxColumn()
                         End If
                         dc.Name = c.Key
-                        dc.HeaderText = c.Header.Caption
-                        dc.ToolTipText = c.Header.ToolTipText
                         dc.SortMode = DataGridViewColumnSortMode.NotSortable
-                        dc.Width = If(c.StoredWidth > 0, Math.Max(c.StoredWidth, dc.MinimumWidth), 100)
-                        Dim a As Appearance = c.CellAppearance
-                        If a IsNot Nothing Then dc.DefaultCellStyle.Alignment = UltraGrid.ToCellAlignment(a.TextHAlign, a.TextVAlign)
                         Columns.Add(dc)
                     Next
                     mColumns = cols
                 End If
+                ' Captions, widths and alignment as the band's columns say now.
+                For i As Integer = 0 To mColumns.Count - 1
+                    Dim c As UltraGridColumn = mColumns(i)
+                    Dim dc As DataGridViewColumn = Columns(i)
+                    dc.HeaderText = c.Header.Caption
+                    dc.ToolTipText = c.Header.ToolTipText
+                    dc.Width = If(c.StoredWidth > 0, Math.Max(c.StoredWidth, dc.MinimumWidth), 100)
+                    Dim a As Appearance = c.CellAppearance
+                    If a IsNot Nothing Then dc.DefaultCellStyle.Alignment = UltraGrid.ToCellAlignment(a.TextHAlign, a.TextVAlign)
+                Next
                 Rows.Clear()
                 For Each r As UltraGridRow In mRows
                     Dim values(mColumns.Count - 1) As Object

@@ -1631,6 +1631,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub Apply()
             Dim g As UltraGrid = Grid
             If g IsNot Nothing AndAlso Band.Index = 0 Then g.ApplyColumn(Me)
+            If g IsNot Nothing AndAlso Band.Index > 0 Then g.ChildBandsChanged()
         End Sub
 
         Friend Sub ApplyOrder()

@@ -1283,7 +1283,7 @@ Namespace Infragistics.Win.UltraWinSchedule.CalendarCombo
 End Namespace
 
 Namespace Infragistics.Win.UltraWinSchedule
-    ''' <summary>A date picker: Value (a date, or Nothing when AllowNull) and the date buttons.</summary>
+    ''' <summary>A date picker: Value (a date, or DBNull.Value when cleared with AllowNull) and the date buttons.</summary>
     Public Class UltraCalendarCombo
         Inherits DateTimePicker
         Implements ISupportInitialize
@@ -1303,6 +1303,7 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Public Sub New()
             Format = DateTimePickerFormat.Short
+            ShowCheckBox = mAllowNull
         End Sub
 
         Public ReadOnly Property DateButtons As Infragistics.Win.UltraWinSchedule.CalendarCombo.DateButtonsCollection
@@ -1311,10 +1312,10 @@ Namespace Infragistics.Win.UltraWinSchedule
             End Get
         End Property
 
-        ''' <summary>The chosen date (Date), or Nothing when empty and AllowNull is set.</summary>
+        ''' <summary>The chosen date (Date), or DBNull.Value when cleared (AllowNull, the default).</summary>
         Public Shadows Property Value As Object
             Get
-                If mIsNull Then Return Nothing
+                If mIsNull Then Return DBNull.Value
                 Return MyBase.Value
             End Get
             Set(ByVal value As Object)
@@ -1332,6 +1333,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                 If d < MinDate Then d = MinDate
                 If d > MaxDate Then d = MaxDate
                 mKeptValue = d
+                If AllowNull AndAlso Not Checked Then Checked = True
                 MyBase.Value = d
             End Set
         End Property
@@ -1343,7 +1345,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             End Get
         End Property
 
-        Private mAllowNull As Boolean
+        Private mAllowNull As Boolean = True
         Public Property AllowNull As Boolean
             Get
                 Return mAllowNull

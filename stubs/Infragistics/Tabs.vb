@@ -500,7 +500,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             End Sub
 
             Public Overrides Sub Add(ByVal value As Control)
-                If TypeOf value Is UltraTabSharedControlsPage Then
+                If TypeOf value Is UltraTabSharedControlsPage AndAlso Not mOwner.mSyncing Then
                     If mOwner.mSharedPage Is Nothing Then mOwner.mSharedPage = DirectCast(value, UltraTabSharedControlsPage)
                     mOwner.MoveSharedControls()
                     Return

@@ -553,6 +553,8 @@ Public Class Session
             If Not rw(1).IsWord("INTO") Then rw.Insert(1, New Tok(TokKind.Ident, "INTO"))
         ElseIf rw(0).IsWord("DELETE") Then
             cmd = &HC4
+            ' DELETE x FROM T x JOIN … / DELETE FROM x FROM …: SQLite deletes from one table by rowid
+            FixDeleteFrom(rw)
             If Not rw(1).IsWord("FROM") Then rw.Insert(1, New Tok(TokKind.Ident, "FROM"))
         Else
             cmd = &HC5
@@ -565,6 +567,26 @@ Public Class Session
             LastRowCount = cm.ExecuteNonQuery()
         End Using
         Emit(New DoneEvent With {.Count = LastRowCount, .HasCount = Not NoCount, .Cmd = cmd})
+    End Sub
+
+    Private Sub FixDeleteFrom(rw As List(Of Tok))
+        ' DELETE [FROM] x FROM T [AS] x JOIN … WHERE …  →  DELETE FROM T WHERE rowid IN (SELECT x.rowid FROM T x JOIN … WHERE …)
+        Dim ti = If(rw.Count > 1 AndAlso rw(1).IsWord("FROM"), 2, 1)
+        If ti + 2 >= rw.Count OrElse Not rw(ti).IsName() OrElse Not rw(ti + 1).IsWord("FROM") Then Return
+        Dim target = rw(ti)
+        Dim source = rw.GetRange(ti + 2, rw.Count - ti - 2)
+        ' the real table: the source's table named x or aliased x
+        Dim tbl As Tok = target
+        For i = 0 To source.Count - 2
+            Dim k = If(source(i + 1).IsWord("AS") AndAlso i + 2 < source.Count, i + 2, i + 1)
+            If (i = 0 OrElse source(i - 1).IsOp(",") OrElse source(i - 1).IsWord("JOIN")) AndAlso source(i).IsName() AndAlso source(k).IsName() AndAlso String.Equals(source(k).Text, target.Text, StringComparison.OrdinalIgnoreCase) Then tbl = source(i) : Exit For
+        Next
+        Dim nw As New List(Of Tok) From {rw(0), New Tok(TokKind.Ident, "FROM"), tbl, New Tok(TokKind.Ident, "WHERE"), New Tok(TokKind.Ident, "rowid"), New Tok(TokKind.Ident, "IN"),
+            New Tok(TokKind.Op, "("), New Tok(TokKind.Ident, "SELECT"), target, New Tok(TokKind.Op, "."), New Tok(TokKind.Ident, "rowid"), New Tok(TokKind.Ident, "FROM")}
+        nw.AddRange(source)
+        nw.Add(New Tok(TokKind.Op, ")"))
+        rw.Clear()
+        rw.AddRange(nw)
     End Sub
 
     Private Sub FixUpdateFrom(rw As List(Of Tok))

@@ -116,14 +116,14 @@ Public Class Vyber_CiselneRady
             If rowUIElement Is Nothing Then Exit Sub
         End If
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub Vyber_CiselneRady_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview lets the form see Enter whichever control has focus.
         If Asc(e.KeyChar) = 13 Then 'Enter
             Me.DialogResult = Windows.Forms.DialogResult.OK
-            Me.Close()
+            If Not Me.Modal Then Me.Close()
         ElseIf Asc(e.KeyChar) = 27 Then 'esc
 
         End If

@@ -79,7 +79,7 @@ Public Class Add_FormaUhrady
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
 
     End Sub
 

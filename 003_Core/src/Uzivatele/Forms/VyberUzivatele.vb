@@ -125,7 +125,7 @@ Public Class VyberUzivatele
         ' The designer gives BtnOK a DialogResult of Cancel, so setting OK here is what sends
         ' Closing into its OK branch.
         DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
@@ -200,7 +200,7 @@ Public Class VyberUzivatele
             End If
         End If
         DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
 End Class

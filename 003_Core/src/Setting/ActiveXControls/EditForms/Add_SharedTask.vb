@@ -278,7 +278,7 @@ Public Class Add_SharedTask
         ' Close, because the Closing handler decides between saving and deleting from
         ' DialogResult.
         DialogResult = System.Windows.Forms.DialogResult.OK
-        Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     Private Sub BtnStorno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStorno.Click

@@ -144,7 +144,7 @@ Partial Public Class addMzdaPolozka
     ''' </summary>
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
+        If Not Me.Modal Then Me.Close()
     End Sub
 
     ''' <summary>
