@@ -108,7 +108,7 @@ Namespace Tests
                                      For Each it As Infragistics.Win.UltraWinListView.UltraListViewItem In o.lstItems.Items
                                          If CInt(it.SubItems("ID").Value) = i1 Then it.CheckState = CheckState.Unchecked
                                      Next
-                                     o.btnOK.PerformClick()
+                                     Robot.Later(o, AddressOf o.btnOK.PerformClick)
                                      Return True
                                  End Function)
                 Dim Copy As Integer = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, False, False, True, False, False)
@@ -136,7 +136,7 @@ Namespace Tests
             r.Expect(Function(f As Form)
                          Dim o = TryCast(f, frmCopyDokladOptions)
                          If o Is Nothing Then Return False
-                         o.btnOK.PerformClick()
+                         Robot.Later(o, AddressOf o.btnOK.PerformClick)
                          Return True
                      End Function)
             Dim Storno As Integer = Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False)
@@ -154,7 +154,7 @@ Namespace Tests
             Assert.Equal(-1, Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False))
             Assert.False(New Doklady.Vydane.Doklad().Storno(Source))
             r.Dispose()
-            Assert.Equal(2, r.Messages.Count)
+            Assert.True(r.Messages.Count = 2, String.Join(" | ", r.Messages))
             Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY WHERE StornoDoklad_IDOrigin=" & Source)))
         End Sub
 
@@ -180,16 +180,17 @@ Namespace Tests
                                      If Not v.BtnOK.Enabled Then
                                          ' the check found a problem: it is listed in the window
                                          r.Messages.AddRange(v.LstInfo.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-                                         v.BtnCancel.PerformClick()
+                                         Robot.Later(v, AddressOf v.BtnCancel.PerformClick)
+                                     Else
+                                         Robot.Later(v, AddressOf v.BtnOK.PerformClick)
                                      End If
-                                     v.BtnOK.PerformClick()
                                      Return True
                                  End Function,
                                  Function(f As Form)
                                      Dim d = TryCast(f, frmDruhPrijmu)
                                      If d Is Nothing Then Return False
                                      d.CboDruhPrijmu.SelectedIndex = 0
-                                     d.BtnOK.PerformClick()
+                                     Robot.Later(d, AddressOf d.BtnOK.PerformClick)
                                      Return True
                                  End Function)
             Assert.True(Doklady.Prijate.Doklad.NaskladnitDoklad(Doc, Polozky), String.Join(" | ", r.Messages))
@@ -254,7 +255,7 @@ Namespace Tests
                                                      Dim p = TryCast(f, FrmHesloPotvrzeni)
                                                      If p Is Nothing Then Return False
                                                      p.TxtHeslo.Text = Text
-                                                     p.BtnOK.PerformClick()
+                                                     Robot.Later(p, AddressOf p.BtnOK.PerformClick)
                                                      Return True
                                                  End Function
             r.Expect(Heslo("spatne"), Heslo("podpis"))
@@ -317,7 +318,7 @@ Namespace Tests
                     Dim Caller = Environment.StackTrace.Split(CChar(vbLf)).Select(Function(l) l.Trim).FirstOrDefault(Function(l) l.Contains(" Core.") AndAlso Not l.Contains("Interaction.MsgBox"))
                     Messages.Add(Text(f) & " (" & Caller & ")")
                     Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
-                    If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                    If b IsNot Nothing Then Later(f, AddressOf b.PerformClick) Else Later(f, AddressOf f.Close)
                     Waited = 0
                     Return
                 End If
@@ -329,6 +330,14 @@ Namespace Tests
                 End If
                 Return
             Next
+        End Sub
+
+        ''' <summary>
+        ''' Runs a click after the timer's tick has returned: a window the click opens (a message box
+        ''' from the closing check) gets its own ticks.
+        ''' </summary>
+        Public Shared Sub Later(ByVal f As Form, ByVal Action As MethodInvoker)
+            f.BeginInvoke(Action)
         End Sub
 
         ''' <summary>The text of a message box: Mono keeps it in a private field.</summary>

@@ -16,7 +16,7 @@ Namespace Tests
         Private Shared ReadOnly Lock As New Object
         Private Shared Connected As Boolean = False
 
-        Private Shared Sub Connect()
+        Friend Shared Sub Connect()
             SyncLock Lock
                 If Connected Then Return
                 Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
@@ -38,7 +38,7 @@ Namespace Tests
             End SyncLock
         End Sub
 
-        Private Shared Function Scalar(ByVal Sql As String) As Object
+        Friend Shared Function Scalar(ByVal Sql As String) As Object
             Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
             Try
                 Return cmd.ExecuteScalar()
@@ -47,7 +47,7 @@ Namespace Tests
             End Try
         End Function
 
-        Private Shared Sub Execute(ByVal Sql As String)
+        Friend Shared Sub Execute(ByVal Sql As String)
             Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
             Try
                 cmd.ExecuteNonQuery()
@@ -56,12 +56,12 @@ Namespace Tests
             End Try
         End Sub
 
-        Private Shared Function NextID(ByVal Table As String) As Integer
+        Friend Shared Function NextID(ByVal Table As String) As Integer
             Return CInt(Scalar("SELECT isnull(Max(ID),0)+1 FROM " & Table))
         End Function
 
         ''' <summary>A unique suffix, so names and codes of one run do not meet those of another.</summary>
-        Private Shared Function Tag() As String
+        Friend Shared Function Tag() As String
             Return Guid.NewGuid.ToString("N").Substring(0, 8)
         End Function
 

@@ -12,55 +12,25 @@ Namespace Tests
 
     Public Class SyncTests
 
-        Private Shared ReadOnly Lock As New Object
-        Private Shared Connected As Boolean = False
-
+        ' the connection and SQL helpers of StockTests
         Private Shared Sub Connect()
-            SyncLock Lock
-                If Connected Then Return
-                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                If CurrentConnection.mdCurrent.User Is Nothing Then
-                    CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
-                End If
-                Connected = True
-            End SyncLock
+            StockTests.Connect()
         End Sub
 
         Private Shared Function Scalar(ByVal Sql As String) As Object
-            Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
-            Try
-                Return cmd.ExecuteScalar()
-            Finally
-                Database.Close(cmd)
-            End Try
+            Return StockTests.Scalar(Sql)
         End Function
 
         Private Shared Sub Execute(ByVal Sql As String)
-            Dim cmd As New SqlClient.SqlCommand(Sql, Database.Connection)
-            Try
-                cmd.ExecuteNonQuery()
-            Finally
-                Database.Close(cmd)
-            End Try
+            StockTests.Execute(Sql)
         End Sub
 
         Private Shared Function NextID(ByVal Table As String) As Integer
-            Return CInt(Scalar("SELECT isnull(Max(ID),0)+1 FROM " & Table))
+            Return StockTests.NextID(Table)
         End Function
 
         Private Shared Function Tag() As String
-            Return Guid.NewGuid.ToString("N").Substring(0, 8)
+            Return StockTests.Tag()
         End Function
 
         ''' <summary>A product group card (SKLAD_Produkty, ID_Level 1) as the group editor leaves it.</summary>

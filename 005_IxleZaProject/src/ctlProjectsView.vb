@@ -131,12 +131,12 @@ Public Class ctlProjectsView
 #Region "Grid events"
 
     Private Sub UltraGrid1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid1.DoubleClick
-        If UltraGrid1.Selected.Cells.Count = 1 Then
-            If UltraGrid1.Selected.Cells(0).Column.Key.Contains("TaskItem_") Then
+        If UltraGrid1.ActiveCell IsNot Nothing Then
+            If UltraGrid1.ActiveCell.Column.Key.Contains("TaskItem_") Then
                 ' IDProject is read from the hidden column of the same row. IDItem is the template
                 ' item id taken from the column key.
-                Dim IDProject As Integer = UltraGrid1.Selected.Cells(0).Row.Cells("IDProject").Value
-                Dim IDItem As Integer = Val(Split(UltraGrid1.Selected.Cells(0).Column.Key, "_")(1))
+                Dim IDProject As Integer = UltraGrid1.ActiveCell.Row.Cells("IDProject").Value
+                Dim IDItem As Integer = Val(Split(UltraGrid1.ActiveCell.Column.Key, "_")(1))
                 Dim IDProjectItem = GetIDProjectItem(IDProject, IDItem)
 
                 Dim win As New AddProjectItem(IDProjectItem, IDProject, False)

@@ -417,8 +417,13 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
             LeaveChildRows()
-            If e.Button = MouseButtons.Left AndAlso mChildHost.ToggleAt(e.RowIndex, e.ColumnIndex, e.Location) Then Return
             MyBase.OnCellMouseDown(e)
+        End Sub
+
+        ''' <summary>A click on a row's open/close box opens or closes its child rows.</summary>
+        Protected Overrides Sub OnCellMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseClick(e)
+            If e.Button = MouseButtons.Left Then mChildHost.ToggleAt(e.RowIndex, e.ColumnIndex, e.Location)
         End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
@@ -1606,7 +1611,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim tall As Boolean = e.CellBounds.Height > BaseHeight
             If r Is Nothing AndAlso Not tall Then Return
             Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
-            e.PaintBackground(e.ClipBounds, selected)
+            Using b As New SolidBrush(If(selected, e.CellStyle.SelectionBackColor, e.CellStyle.BackColor))
+                e.Graphics.FillRectangle(b, e.CellBounds)
+            End Using
+            e.Paint(e.CellBounds, DataGridViewPaintParts.Border)
             Dim top As New Rectangle(e.CellBounds.Left, e.CellBounds.Top, e.CellBounds.Width, BaseHeight)
             If r IsNot Nothing Then top = New Rectangle(top.Left + BoxSize + 6, top.Top, Math.Max(top.Width - BoxSize - 6, 0), top.Height)
             Dim align As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix
@@ -1616,8 +1624,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
                     align = align Or TextFormatFlags.HorizontalCenter
             End Select
-            If TypeOf e.FormattedValue Is String Then
-                TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), If(e.CellStyle.Font, mHost.Font), top, If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), align)
+            If Not TypeOf e.Value Is Boolean AndAlso Not TypeOf e.Value Is Image Then
+                Dim text As String = If(TypeOf e.FormattedValue Is String, CStr(e.FormattedValue), Convert.ToString(e.Value))
+                Dim fore As Color = If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
+                If fore.IsEmpty OrElse fore.A = 0 Then fore = SystemColors.ControlText
+                TextRenderer.DrawText(e.Graphics, text, If(e.CellStyle.Font, mHost.Font), top, fore, align)
             End If
             If r IsNot Nothing Then
                 Dim box As Rectangle = ToggleBox(e.CellBounds)
@@ -1792,8 +1803,12 @@ Namespace Infragistics.Win.UltraWinGrid
             Return True
         End Function
 
+        Protected Overrides Sub OnCellMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseClick(e)
+            If e.Button = MouseButtons.Left Then mHost.ToggleAt(e.RowIndex, e.ColumnIndex, e.Location)
+        End Sub
+
         Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
-            If e.Button = MouseButtons.Left AndAlso mHost.ToggleAt(e.RowIndex, e.ColumnIndex, e.Location) Then Return
             MyBase.OnCellMouseDown(e)
             Dim r As UltraGridRow = RowAt(e.RowIndex)
             If r IsNot Nothing Then mGrid.ActivateChildRow(r, CellAt(e.RowIndex, e.ColumnIndex))
