@@ -150,11 +150,22 @@ Namespace Tests
             Assert.Equal(Doklady.Vydane.Doklad.CisloDokladu(Source) & "-S", Doklady.Vydane.Doklad.CisloDokladu(Storno))
             Assert.Equal(2, Lines(Storno))
             Assert.Equal(-250.4, CDbl(Scalar("SELECT Castka_Zaklad FROM DOKLADY WHERE ID=" & Storno)), 2)
-            ' The mistake the code checks for: a second storno of the same invoice is refused with a message.
+            ' The mistake the code checks for: a second storno of the same invoice. The copy options
+            ' offer no line (each is cancelled already), so the user closes them; Storno refuses with a message.
+            Dim Nabidnuto As Integer = -1
+            r.Expect(Function(f As Form)
+                         Dim o = TryCast(f, frmCopyDokladOptions)
+                         If o Is Nothing Then Return False
+                         Nabidnuto = o.lstItems.Items.Cast(Of Infragistics.Win.UltraWinListView.UltraListViewItem).Count(Function(i) i.Enabled OrElse i.CheckState = CheckState.Checked)
+                         Robot.Later(o, AddressOf o.BtnStorno.PerformClick)
+                         Return True
+                     End Function)
             Assert.Equal(-1, Doklady.Vydane.Doklad.Copy(Source, Core.Doklady.Enums.Druhy.Faktura, True, True, True, False, False))
+            r.AssertDone()
+            Assert.Equal(0, Nabidnuto)
             Assert.False(New Doklady.Vydane.Doklad().Storno(Source))
             r.Dispose()
-            Assert.True(r.Messages.Count = 2, String.Join(" | ", r.Messages))
+            Assert.True(r.Messages.Count = 1 AndAlso r.Messages(0).Contains("Storno"), String.Join(" | ", r.Messages))
             Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOKLADY WHERE StornoDoklad_IDOrigin=" & Source)))
         End Sub
 
@@ -328,7 +339,7 @@ Namespace Tests
                     f.DialogResult = DialogResult.Cancel
                     Waited = 0
                 End If
-                Return
+                ' a window left open by an earlier test may stand above: look at the others too
             Next
         End Sub
 

@@ -324,6 +324,53 @@ Namespace Tests
             End Using
         End Sub
 
+        <Fact>
+        Public Sub DesignerColumnsFollowTheDataOrderAndTheFirstColumnStaysInView()
+            ' As 005's project list: designer band over an UltraDataSource, then (in the constructor,
+            ' before the grid is made) a query with another column order; InitializeLayout hides
+            ' Columns(0) and Columns(1), meant as ID and Dokonceno. The project name stays in view.
+            Dim uds As New Infragistics.Win.UltraWinDataSource.UltraDataSource()
+            Dim g As New UltraGrid()
+            g.BeginInit()
+            Dim band As New UltraGridBand("Band 0", -1)
+            Dim keys() As String = {"ID", "Project", "Popis", "Start", "Konec", "Trvani", "Hotovo", "Stav", "Partner"}
+            For i As Integer = 0 To keys.Length - 1
+                uds.Band.Columns.Add(keys(i), GetType(String))
+                Dim c As New UltraGridColumn(keys(i))
+                c.Header.VisiblePosition = i
+                band.Columns.Add(c)
+            Next
+            band.Columns("ID").Hidden = True
+            g.DisplayLayout.BandsSerializer.Add(band)
+            g.DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
+            AddHandler g.InitializeLayout, Sub(s, e)
+                                               e.Layout.Bands(0).Columns(0).Hidden = True
+                                               e.Layout.Bands(0).Columns(1).Hidden = True
+                                           End Sub
+            g.DataSource = uds
+            g.Dock = DockStyle.Fill
+            Using f As New Form() With {.Width = 400}
+                f.Controls.Add(g)
+                g.EndInit()
+                Dim t As New DataTable("Table")
+                For Each k As String In {"ID", "Dokonceno", "Stav", "Project", "Popis", "Start", "Konec", "Trvani", "Partner", "Hotovo"}
+                    t.Columns.Add(k, GetType(String))
+                Next
+                t.Rows.Add("1", "0", "", "Alfa", "", "", "", "0", "", "0")
+                Dim ds As New DataSet()
+                ds.Tables.Add(t)
+                g.DataSource = ds
+                f.CreateControl()
+                Dim h As IntPtr = g.Handle
+
+                Assert.Equal("Dokonceno", g.DisplayLayout.Bands(0).Columns(1).Key)
+                Dim shown = DirectCast(g, DataGridView).Columns.Cast(Of DataGridViewColumn)().Where(Function(dc) dc.Visible).OrderBy(Function(dc) dc.DisplayIndex).Select(Function(dc) dc.Name)
+                Assert.Equal("Project", shown.First())
+                ' Mono scrolled the grid sideways when it bound again on making the handle.
+                Assert.Equal(0, DirectCast(g, DataGridView).HorizontalScrollingOffset)
+            End Using
+        End Sub
+
     End Class
 
 End Namespace

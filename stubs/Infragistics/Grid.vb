@@ -183,9 +183,26 @@ Namespace Infragistics.Win.UltraWinGrid
             mInitializing = True
         End Sub
 
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            ResetHorizontalScroll()
+            If mBindAtEndInit AndAlso Not mInitializing Then EndInit()
+        End Sub
+
+        ''' <summary>Mono's DataGridView, binding (again when its handle is made), scrolls to the current
+        ''' cell by the cell's column index, which leaves the grid scrolled sideways past its first
+        ''' columns; a fresh binding starts at the left.</summary>
+        Private Sub ResetHorizontalScroll()
+            If HorizontalScrollBar.Value = 0 Then Return
+            HorizontalScrollBar.Value = 0
+            OnResize(EventArgs.Empty) ' the DataGridView takes the scroll bar's value here
+        End Sub
+
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             mInitializing = False
-            If mBindAtEndInit Then
+            ' The designer's data source is bound once the grid is made (UltraGrid binds lazily), so a
+            ' source the code sets before then (in the form's constructor) is the first one bound.
+            If mBindAtEndInit AndAlso IsHandleCreated Then
                 mBindAtEndInit = False
                 SetDataBinding(mDataSource, mDataMember)
             End If
@@ -485,6 +502,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 mBindAtEndInit = True
                 Return
             End If
+            mBindAtEndInit = False
             If mBindingList IsNot Nothing Then RemoveHandler mBindingList.ListChanged, AddressOf List_ListChanged
             If mSource IsNot Nothing Then
                 mBinding = True
@@ -536,6 +554,7 @@ Namespace Infragistics.Win.UltraWinGrid
             ApplyFilters()
             ApplyAutoFit()
             ClearSelection()
+            ResetHorizontalScroll()
         End Sub
 
         Private Sub BuildBands(ByVal hideNewColumns As Boolean)
@@ -604,6 +623,10 @@ Namespace Infragistics.Win.UltraWinGrid
                     c.Descriptor = pd
                     c.IsUnbound = False
                     c.Band = band
+                    ' Bound columns stand in the data's order (Columns(n) is the n-th field, as in
+                    ' UltraGrid); designer columns without data and unbound ones follow them.
+                    band.Columns.List.Remove(c)
+                    band.Columns.List.Insert(pos, c)
                     keep.Add(c)
                     pos += 1
                 Next

@@ -356,6 +356,8 @@ Public Module Ddl
             Exec(s, "ALTER TABLE " & tbl.Render() & " DROP COLUMN " & t(5).Render())
         ElseIf t.Count > 3 AndAlso (t(3).IsWord("DROP") OrElse t(3).IsWord("NOCHECK") OrElse t(3).IsWord("CHECK") OrElse t(3).IsWord("WITH")) Then
             ' constraints: not enforced
+        ElseIf t.Count > 4 AndAlso (t(3).IsWord("DISABLE") OrElse t(3).IsWord("ENABLE")) AndAlso t(4).IsWord("TRIGGER") Then
+            ' the stand-in keeps no triggers, so there is nothing to switch
         Else
             Throw New SqlError(50000, "This ALTER TABLE form is not supported by the stand-in.")
         End If
