@@ -37,7 +37,7 @@ Namespace Tests
             End SyncLock
         End Sub
 
-        Private Shared Function Scalar(ByVal Sql As String, ParamArray Values() As Object) As Object
+        Friend Shared Function Scalar(ByVal Sql As String, ParamArray Values() As Object) As Object
             Dim cmd As New SqlClient.SqlCommand(Sql, Core.NETCore.Database.Connection)
             For i As Integer = 0 To Values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, Values(i))
@@ -49,7 +49,7 @@ Namespace Tests
             End Try
         End Function
 
-        Private Shared Sub Execute(ByVal Sql As String, ParamArray Values() As Object)
+        Friend Shared Sub Execute(ByVal Sql As String, ParamArray Values() As Object)
             Dim cmd As New SqlClient.SqlCommand(Sql, Core.NETCore.Database.Connection)
             For i As Integer = 0 To Values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, Values(i))

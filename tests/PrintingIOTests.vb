@@ -46,28 +46,13 @@ Namespace Tests
             End SyncLock
         End Sub
 
+        ' the SQL helpers of AccountingTests
         Private Shared Function Scalar(ByVal Sql As String, ParamArray Values() As Object) As Object
-            Dim cmd As New SqlClient.SqlCommand(Sql, Core.NETCore.Database.Connection)
-            For i As Integer = 0 To Values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
-            Try
-                Return cmd.ExecuteScalar()
-            Finally
-                Core.NETCore.Database.Close(cmd)
-            End Try
+            Return AccountingTests.Scalar(Sql, Values)
         End Function
 
         Private Shared Sub Execute(ByVal Sql As String, ParamArray Values() As Object)
-            Dim cmd As New SqlClient.SqlCommand(Sql, Core.NETCore.Database.Connection)
-            For i As Integer = 0 To Values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
-            Try
-                cmd.ExecuteNonQuery()
-            Finally
-                Core.NETCore.Database.Close(cmd)
-            End Try
+            AccountingTests.Execute(Sql, Values)
         End Sub
 
         <Fact>

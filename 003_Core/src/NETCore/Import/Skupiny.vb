@@ -164,20 +164,7 @@ Namespace NETCore.Import
                                       "FROM IMPORT_KartySkupin WHERE ID_Import=@IDImport AND isnull(ID_Skupina,-1)>0 GROUP BY ID_Skupina) I " &
                                       "ON I.ID_Skupina=SKLAD_Produkty.ID " &
                                       "WHERE SKLAD_Produkty.ID_Level=1 AND (" & String.Join(" OR ", Rozdily.ToArray) & ")", Global.Core.NETCore.Database.Connection)
-            cmd.Parameters.AddWithValue("@IDImport", IDImport)
-            cmd.CommandTimeout = 600000
-            Try
-                oResult.RowsAffected = cmd.ExecuteNonQuery
-                oResult.OK = True
-                oResult.ErrText = ""
-            Catch ex As Exception
-                oResult.RowsAffected = 0
-                oResult.OK = False
-                oResult.ErrText = Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.Message
-            Finally
-                Global.Core.NETCore.Database.Close(cmd)
-            End Try
-            Return oResult
+            Return Spustit(cmd, IDImport, Reflection.MethodBase.GetCurrentMethod)
         End Function
 
         ''' <summary>
@@ -189,7 +176,6 @@ Namespace NETCore.Import
         ''' whose identifiers differ are written; RowsAffected is their number.
         ''' </summary>
         Public Shared Function UpdateIndetifikatorByImportDifferentialDatabase(ByVal IDImport As Integer, ByVal SloucitDo As Integer) As ImportResult
-            Dim oResult As New ImportResult
             Dim Sloupce As String()() = New String()() {New String() {"IdentifA", "Ident1"}, New String() {"IdentifB", "Ident2"}, New String() {"IdentifC", "Ident3"}}
             Dim Sety As New List(Of String)
             Dim Rozdily As New List(Of String)
@@ -207,20 +193,7 @@ Namespace NETCore.Import
                                       "FROM IMPORT_KartySkupin WHERE ID_Import=@IDImport AND isnull(ID_Skupina,-1)>0 GROUP BY ID_Skupina) I " &
                                       "ON I.ID_Skupina=SKLAD_Produkty.ID " &
                                       "WHERE SKLAD_Produkty.ID_Level=1 AND (" & String.Join(" OR ", Rozdily.ToArray) & ")", Global.Core.NETCore.Database.Connection)
-            cmd.Parameters.AddWithValue("@IDImport", IDImport)
-            cmd.CommandTimeout = 600000
-            Try
-                oResult.RowsAffected = cmd.ExecuteNonQuery
-                oResult.OK = True
-                oResult.ErrText = ""
-            Catch ex As Exception
-                oResult.RowsAffected = 0
-                oResult.OK = False
-                oResult.ErrText = Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.Message
-            Finally
-                Global.Core.NETCore.Database.Close(cmd)
-            End Try
-            Return oResult
+            Return Spustit(cmd, IDImport, Reflection.MethodBase.GetCurrentMethod)
         End Function
 
         ''' <summary>
@@ -230,13 +203,20 @@ Namespace NETCore.Import
         ''' as in Import.NCSkupiny. RowsAffected is the number of groups whose price changed.
         ''' </summary>
         Public Shared Function UpdateReferencePriceByImportDifferentialDatabase(ByVal IDImport As Integer) As ImportResult
-            Dim oResult As New ImportResult
             Dim cmd As New SqlCommand("UPDATE SKLAD_Produkty SET Cena_Nakupni=I.Cena1, Datum_Aktualizace=GetDate() " &
                                       "FROM SKLAD_Produkty JOIN " &
                                       "(SELECT ID_Skupina, Max(isnull(Cena1,0)) as Cena1 FROM IMPORT_KartySkupin " &
                                       "WHERE ID_Import=@IDImport AND isnull(ID_Skupina,-1)>0 GROUP BY ID_Skupina) I " &
                                       "ON I.ID_Skupina=SKLAD_Produkty.ID " &
                                       "WHERE SKLAD_Produkty.ID_Level=1 AND I.Cena1>0 AND isnull(SKLAD_Produkty.Price_Locked,0)=0 AND isnull(SKLAD_Produkty.Cena_Nakupni,0)<>I.Cena1", Global.Core.NETCore.Database.Connection)
+            Return Spustit(cmd, IDImport, Reflection.MethodBase.GetCurrentMethod)
+        End Function
+        ''' <summary>
+        ''' Runs one update of the import (IDImport) and gives its result; RowsAffected is the number of
+        ''' rows it changed, and an error is reported under the calling step's name.
+        ''' </summary>
+        Private Shared Function Spustit(ByVal cmd As SqlCommand, ByVal IDImport As Integer, ByVal Krok As Reflection.MethodBase) As ImportResult
+            Dim oResult As New ImportResult
             cmd.Parameters.AddWithValue("@IDImport", IDImport)
             cmd.CommandTimeout = 600000
             Try
@@ -246,7 +226,7 @@ Namespace NETCore.Import
             Catch ex As Exception
                 oResult.RowsAffected = 0
                 oResult.OK = False
-                oResult.ErrText = Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.Message
+                oResult.ErrText = Krok.ToString & " " & ex.Message
             Finally
                 Global.Core.NETCore.Database.Close(cmd)
             End Try
