@@ -37,23 +37,34 @@ Namespace Tests
             Dim Karta As Integer = NETCore.Sklad.SkladoveKarty.Karta.GetID(p, IDSklad, True)
             Assert.Equal(Karta, NETCore.Sklad.SkladoveKarty.Karta.GetID(p, IDSklad))
 
-            ' two receipt lines (10 + 5) and an issue of 3
+            ' two receipt lines (10 + 5) and an issue of 12, which takes the older receipt first
             Dim IDPrijemka As Integer = Core.Sklad.Prijem.Create(IDDod, Core.Sklad.Enums.DruhPrijmu.BeznyPrijem, IDSklad, False)
             Assert.True(Core.Sklad.Prijem.CreateItem(IDPrijemka, p, Karta, -1, 10, "", 600, 600, 0) > 0)
             Assert.True(Core.Sklad.Prijem.CreateItem(IDPrijemka, p, Karta, -1, 5, "", 620, 620, 0) > 0)
-            Dim IDVydejka As Integer
+            Dim IDVydejka, IDPolozka As Integer
             ProjectTests.WithDialogsAnswered(Nothing, Sub(f) f.Close(), Sub()
                                                                            IDVydejka = NETCore.Sklad.Vydejka.Create(IDOdb, -1, Core.Sklad.Enums.DruhVydeje.BeznyVydej, IDSklad, False, -1)
-                                                                           Assert.True(NETCore.Sklad.Vydejka.CreateItem(IDVydejka, p, Karta, -1, 3, "", 850, 850, 1000, 15) > 0)
+                                                                           IDPolozka = NETCore.Sklad.Vydejka.CreateItem(IDVydejka, p, Karta, -1, 12, "", 850, 850, 1000, 15)
                                                                            ' a line of no pieces is refused
                                                                            Assert.Equal(-1, NETCore.Sklad.Vydejka.CreateItem(IDVydejka, p, Karta, -1, 0, "", 850, 850, 1000, 0))
                                                                        End Sub)
             Assert.StartsWith("VY", NETCore.Sklad.Vydejka.Cislo(IDVydejka))
 
+            ' the stock trigger: 10 at 600 and 2 at 620 went out, 3 at 620 are left
+            Assert.Equal(3, NETCore.Sklad.SkladoveKarty.Karta.MJSkladem(Karta), 3)
+            Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM SKLAD_Karty_FIFO WHERE ItemIDOut=" & IDPolozka)))
+            Assert.Equal(10, CDbl(Scalar("SELECT Items FROM SKLAD_Karty_FIFO WHERE ItemIDOut=" & IDPolozka & " AND ItemVal=600")), 3)
+            Assert.Equal(7240 / 12, CDbl(Scalar("SELECT Cena_MJ_Nakupni FROM DOKLADY_Polozky WHERE ID=" & IDPolozka)), 3)
+            Assert.Equal(1860, CDbl(Scalar("SELECT FIFO_Hodnota FROM SKLAD_Karty WHERE ID=" & Karta)), 3)
+
             ' the card's totals, as Core recounts them from the lines
             MdCore.df.ForDelete_SKLAD_PrepocetKarty(Karta, True)
             Assert.Equal(15, CDbl(Scalar("SELECT MJ_Prijem FROM SKLAD_Karty WHERE ID=" & Karta)), 3)
-            Assert.Equal(3, CDbl(Scalar("SELECT MJ_Vydej FROM SKLAD_Karty WHERE ID=" & Karta)), 3)
+            Assert.Equal(12, CDbl(Scalar("SELECT MJ_Vydej FROM SKLAD_Karty WHERE ID=" & Karta)), 3)
+
+            ' the issue line deleted: all 15 are back
+            NETCore.Sklad.Vydejka.DeleteItem(IDPolozka)
+            Assert.Equal(15, NETCore.Sklad.SkladoveKarty.Karta.MJSkladem(Karta), 3)
         End Sub
 
         <Fact>

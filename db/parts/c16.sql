@@ -269,10 +269,10 @@ CREATE TABLE SKLAD_Karty (
     Is_Deleted int NULL,
     Maximum_MJ nvarchar(255) NULL,
     Minimum_MJ nvarchar(255) NULL,
-    MJ_FIFO nvarchar(255) NULL,
-    MJ_Prijem nvarchar(255) NULL,
-    MJ_Rezervace nvarchar(255) NULL,
-    MJ_Vydej nvarchar(255) NULL,
+    MJ_FIFO float NULL,
+    MJ_Prijem float NULL,
+    MJ_Rezervace float NULL,
+    MJ_Vydej float NULL,
     Pozice_Zjednodusena nvarchar(255) NULL
 );
 GO
@@ -290,10 +290,10 @@ CREATE TABLE SKLAD_Karty_FIFO (
     DateOut datetime NULL,
     ID_SkladKArta int NULL,
     ItemID int NULL,
-    ItemIDIn nvarchar(255) NULL,
-    ItemIDOut nvarchar(255) NULL,
-    Items nvarchar(255) NULL,
-    ItemVal nvarchar(255) NULL
+    ItemIDIn int NULL,
+    ItemIDOut int NULL,
+    Items float NULL,
+    ItemVal float NULL
 );
 GO
 CREATE TABLE SKLAD_Karty_Pozice (
@@ -925,4 +925,53 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROV
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'EshopFictiveStateShow')
     ALTER TABLE PROVOZOVNY_CIS_Sklady ADD EshopFictiveStateShow int NULL DEFAULT (0);
+GO
+-- c16: lines the stock trigger leaves to the code while it recounts them itself (Slucovani.AddTriggerException,
+-- Type 1 = DOKLADY_Polozky)
+CREATE TABLE GLOBAL_TriggerException (
+    Type int NOT NULL,
+    ID int NOT NULL
+);
+GO
+-- c16: lines of stock documents not cancelled, in the order Slucovani.PrepocetFIFOPohybu replays them. Prijem is
+-- what a line adds to its card (a receipt or a negative issue), Vydej what it takes. PrijemDo / VydejDo add up the
+-- card's receipts / issues by document date up to the line, VydejCelkem all its issues.
+CREATE VIEW SKLAD_Karty_Pohyby AS
+SELECT P.ID, P.ID_SkladKarta, P.Cena_MJ_Nakupni, D.Datum,
+       CASE WHEN isnull(P.Mnozstvi_Prijem, 0.0) > 0.0 THEN P.Mnozstvi_Prijem WHEN isnull(P.Mnozstvi_Vydej, 0.0) < 0.0 THEN -P.Mnozstvi_Vydej ELSE 0.0 END AS Prijem,
+       CASE WHEN isnull(P.Mnozstvi_Prijem, 0.0) < 0.0 THEN -P.Mnozstvi_Prijem WHEN isnull(P.Mnozstvi_Vydej, 0.0) > 0.0 THEN P.Mnozstvi_Vydej ELSE 0.0 END AS Vydej
+FROM DOKLADY_Polozky P JOIN DOKLADY_Prijemky D ON D.ID = P.ID_Prijemka
+WHERE P.ID_SkladKarta > 0 AND isnull(D.Je_Storno, 0) = 0
+GO
+CREATE VIEW SKLAD_Karty_PohybyFIFO AS
+SELECT P.*,
+       (SELECT sum(X.Prijem) FROM SKLAD_Karty_Pohyby X WHERE X.ID_SkladKarta = P.ID_SkladKarta AND (X.Datum < P.Datum OR (X.Datum = P.Datum AND X.ID <= P.ID))) AS PrijemDo,
+       (SELECT sum(X.Vydej) FROM SKLAD_Karty_Pohyby X WHERE X.ID_SkladKarta = P.ID_SkladKarta AND (X.Datum < P.Datum OR (X.Datum = P.Datum AND X.ID <= P.ID))) AS VydejDo,
+       (SELECT isnull(sum(X.Vydej), 0.0) FROM SKLAD_Karty_Pohyby X WHERE X.ID_SkladKarta = P.ID_SkladKarta) AS VydejCelkem
+FROM SKLAD_Karty_Pohyby P
+GO
+-- c16: the stock trigger. After lines change, their cards are recounted from their stock documents' lines as
+-- Slucovani.PrepocetFIFOPohybu replays them: the issues take the oldest receipts first (free quantity and state of each line, the FIFO rows of
+-- each issue and its purchase price), then the card's stock, average price and value. Lines in
+-- GLOBAL_TriggerException are left to the code.
+CREATE TRIGGER DOKLADY_Polozky_SkladFIFO ON DOKLADY_Polozky AFTER INSERT, UPDATE, DELETE AS
+UPDATE DOKLADY_Polozky SET Sklad_Mnozstvi_Volne = isnull((SELECT CASE WHEN F.PrijemDo - F.VydejCelkem >= F.Prijem THEN F.Prijem WHEN F.PrijemDo - F.VydejCelkem > 0.0 THEN F.PrijemDo - F.VydejCelkem ELSE 0.0 END FROM SKLAD_Karty_PohybyFIFO F WHERE F.ID = DOKLADY_Polozky.ID), 0.0)
+WHERE ID_SkladKarta IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
+UPDATE DOKLADY_Polozky SET Sklad_Uzavreno = CASE WHEN Sklad_Mnozstvi_Volne > 0.0 THEN 1 WHEN ID IN (SELECT ID FROM SKLAD_Karty_Pohyby WHERE Prijem > 0.0) THEN 2 ELSE -1 END
+WHERE ID_SkladKarta IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
+DELETE SKLAD_Karty_FIFO WHERE ID_SkladKArta IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
+INSERT INTO SKLAD_Karty_FIFO (ID_SkladKArta, ItemIDIn, ItemIDOut, ItemVal, Items, DateOut)
+SELECT ID_SkladKarta, ItemIDIn, ItemIDOut, ItemVal, Items, DateOut
+FROM (SELECT O.ID_SkladKarta, I.ID AS ItemIDIn, O.ID AS ItemIDOut, I.Cena_MJ_Nakupni AS ItemVal, O.Datum AS DateOut,
+             CASE WHEN O.VydejDo < I.PrijemDo THEN O.VydejDo ELSE I.PrijemDo END
+             - CASE WHEN O.VydejDo - O.Vydej > I.PrijemDo - I.Prijem THEN O.VydejDo - O.Vydej ELSE I.PrijemDo - I.Prijem END AS Items
+      FROM SKLAD_Karty_PohybyFIFO O JOIN SKLAD_Karty_PohybyFIFO I ON I.ID_SkladKarta = O.ID_SkladKarta AND I.Prijem > 0.0
+      WHERE O.Vydej > 0.0 AND O.ID_SkladKarta IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))) FIFO
+WHERE Items > 0.0
+UPDATE DOKLADY_Polozky SET Cena_MJ_Nakupni = isnull((SELECT sum(ItemVal * Items) / sum(Items) FROM SKLAD_Karty_FIFO WHERE ItemIDOut = DOKLADY_Polozky.ID), 0.00)
+WHERE ID IN (SELECT ID FROM SKLAD_Karty_Pohyby WHERE Vydej > 0.0) AND ID_SkladKarta IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
+UPDATE SKLAD_Karty SET MJ_FIFO = isnull((SELECT sum(Sklad_Mnozstvi_Volne) FROM DOKLADY_Polozky WHERE ID_SkladKarta = SKLAD_Karty.ID), 0.0),
+       FIFO_Cena = isnull((SELECT CASE WHEN sum(Sklad_Mnozstvi_Volne) > 0 THEN sum(Sklad_Mnozstvi_Volne * Cena_MJ_Nakupni) / sum(Sklad_Mnozstvi_Volne) ELSE 0.0 END FROM DOKLADY_Polozky WHERE ID_SkladKarta = SKLAD_Karty.ID AND Sklad_Uzavreno = 1), 0.0)
+WHERE ID IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
+UPDATE SKLAD_Karty SET FIFO_Hodnota = MJ_FIFO * FIFO_Cena WHERE ID IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
 GO

@@ -33,11 +33,53 @@ Public Module Ddl
             Exec(s, "DROP " & kind & " IF EXISTS " & nm.Render())
         ElseIf u = "ALTER" AndAlso kind = "TABLE" Then
             AlterTable(s, t)
+        ElseIf u = "CREATE" AndAlso kind = "TRIGGER" Then
+            CreateTrigger(s, t)
         ElseIf (u = "CREATE" OrElse u = "ALTER") AndAlso (kind = "PROCEDURE" OrElse kind = "PROC" OrElse kind = "TRIGGER" OrElse kind = "FUNCTION") Then
             Throw New SqlError(50000, "CREATE " & kind & " is not supported by the SQL Server stand-in.")
         Else
             Throw New SqlError(102, "Incorrect syntax near '" & If(t.Count > 1, t(1).Text, t(0).Text) & "'.")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' CREATE TRIGGER x ON T {FOR | AFTER} INSERT, UPDATE, DELETE AS INSERT/UPDATE/DELETE statements:
+    ''' one SQLite row trigger per event, where inserted and deleted are the row's NEW and OLD values
+    ''' (no rows on the side the event lacks). Statements that recount from those rows leave what
+    ''' SQL Server leaves once per statement.
+    ''' </summary>
+    Private Sub CreateTrigger(s As Session, t As List(Of Tok))
+        Dim asAt = t.FindIndex(Function(x) x.IsWord("AS"))
+        If t.Count < 8 OrElse Not t(3).IsWord("ON") OrElse Not (t(5).IsWord("FOR") OrElse t(5).IsWord("AFTER")) OrElse asAt < 7 Then
+            Throw New SqlError(50000, "Only AFTER triggers of a table are supported by the stand-in.")
+        End If
+        Dim tbl = t(4)
+        Dim cols As New List(Of String)
+        Using cm = s.MakeCommand("PRAGMA table_info(" & tbl.Render() & ")"), rd = cm.ExecuteReader()
+            While rd.Read()
+                cols.Add(New Tok(TokKind.QIdent, rd.GetString(1)).Render())
+            End While
+        End Using
+        Dim body As New List(Of List(Of Tok))
+        For Each st In BatchParser.Parse(t.Skip(asAt + 1).ToList())
+            Dim x = TryCast(st, SimpleStmt)
+            If x Is Nothing OrElse Not {"INSERT", "UPDATE", "DELETE"}.Contains(x.Tokens(0).Up) Then Throw New SqlError(50000, "A trigger of the stand-in runs INSERT, UPDATE and DELETE statements only.")
+            body.Add(Session.RewriteDml(x.Tokens))
+        Next
+        For Each ev In t.GetRange(6, asAt - 6).Where(Function(x) x.Kind = TokKind.Ident).Select(Function(x) x.Up)
+            Dim sql As New Text.StringBuilder
+            For Each rw In body
+                Dim r As New List(Of Tok)(rw)
+                For i = 0 To r.Count - 1
+                    If (r(i).IsWord("inserted") OrElse r(i).IsWord("deleted")) AndAlso Not (i > 0 AndAlso r(i - 1).IsOp(".")) AndAlso Not (i + 1 < r.Count AndAlso r(i + 1).IsOp(".")) Then
+                        Dim side = If(r(i).IsWord("inserted"), If(ev = "DELETE", Nothing, "NEW."), If(ev = "INSERT", Nothing, "OLD."))
+                        r(i) = New Tok(TokKind.Op, "(SELECT " & String.Join(", ", cols.Select(Function(c) If(side Is Nothing, "NULL", side & c) & " AS " & c)) & If(side Is Nothing, " WHERE 0)", ")"))
+                    End If
+                Next
+                sql.Append(Render(r)).Append("; ")
+            Next
+            Exec(s, "CREATE TRIGGER " & New Tok(TokKind.QIdent, t(2).Text & "_" & ev).Render() & " AFTER " & ev & " ON " & tbl.Render() & " FOR EACH ROW BEGIN " & sql.ToString() & "END")
+        Next
     End Sub
 
     Private Sub Exec(s As Session, sql As String)
@@ -357,7 +399,7 @@ Public Module Ddl
         ElseIf t.Count > 3 AndAlso (t(3).IsWord("DROP") OrElse t(3).IsWord("NOCHECK") OrElse t(3).IsWord("CHECK") OrElse t(3).IsWord("WITH")) Then
             ' constraints: not enforced
         ElseIf t.Count > 4 AndAlso (t(3).IsWord("DISABLE") OrElse t(3).IsWord("ENABLE")) AndAlso t(4).IsWord("TRIGGER") Then
-            ' the stand-in keeps no triggers, so there is nothing to switch
+            ' SQLite can't switch a trigger off; the code switches only OBJEDNAVKY_Polozky's, which has none here
         Else
             Throw New SqlError(50000, "This ALTER TABLE form is not supported by the stand-in.")
         End If

@@ -93,10 +93,11 @@ Public Class Session
 
     Public Sub Close()
         Try
-            If TranCount > 0 Then RunRaw("ROLLBACK")
+            If TranCount > 0 AndAlso Not beginPending Then RunRaw("ROLLBACK")
         Catch
         End Try
         TranCount = 0
+        beginPending = False
         If Cn IsNot Nothing Then Cn.Dispose()
         Cn = Nothing
     End Sub
@@ -105,10 +106,11 @@ Public Class Session
     Public Sub Reset()
         If TranCount > 0 Then
             Try
-                RunRaw("ROLLBACK")
+                If Not beginPending Then RunRaw("ROLLBACK")
             Catch
             End Try
             TranCount = 0
+            beginPending = False
         End If
         Vars.Clear()
         NoCount = False
@@ -264,6 +266,7 @@ Public Class Session
 
     Public Function MakeCommand(sql As String) As SqliteCommand
         LastSql = sql
+        EnsureBegun()
         Dim cm = New SqliteCommand(sql, Cn)
         For Each m As Match In Regex.Matches(sql, "@[A-Za-z_][A-Za-z0-9_@#$]*")
             If Not cm.Parameters.Contains(m.Value) Then
@@ -547,20 +550,8 @@ Public Class Session
     End Function
 
     Private Sub Dml(t As List(Of Tok))
-        Dim rw = TSqlRewriter.Rewrite(t)
-        Dim cmd = &HC3
-        If rw(0).IsWord("INSERT") Then
-            If Not rw(1).IsWord("INTO") Then rw.Insert(1, New Tok(TokKind.Ident, "INTO"))
-        ElseIf rw(0).IsWord("DELETE") Then
-            cmd = &HC4
-            ' DELETE x FROM T x JOIN … / DELETE FROM x FROM …: SQLite deletes from one table by rowid
-            FixDeleteFrom(rw)
-            If Not rw(1).IsWord("FROM") Then rw.Insert(1, New Tok(TokKind.Ident, "FROM"))
-        Else
-            cmd = &HC5
-            ' UPDATE alias SET … FROM table alias …: SQLite wants the real table after UPDATE
-            FixUpdateFrom(rw)
-        End If
+        Dim rw = RewriteDml(t)
+        Dim cmd = If(rw(0).IsWord("INSERT"), &HC3, If(rw(0).IsWord("DELETE"), &HC4, &HC5))
         If FmtOnly Then Return
         Dim sql = Render(rw)
         Using cm = MakeCommand(sql)
@@ -569,7 +560,23 @@ Public Class Session
         Emit(New DoneEvent With {.Count = LastRowCount, .HasCount = Not NoCount, .Cmd = cmd})
     End Sub
 
-    Private Sub FixDeleteFrom(rw As List(Of Tok))
+    ''' <summary>An INSERT, UPDATE or DELETE in SQLite's form.</summary>
+    Public Shared Function RewriteDml(t As List(Of Tok)) As List(Of Tok)
+        Dim rw = TSqlRewriter.Rewrite(t)
+        If rw(0).IsWord("INSERT") Then
+            If Not rw(1).IsWord("INTO") Then rw.Insert(1, New Tok(TokKind.Ident, "INTO"))
+        ElseIf rw(0).IsWord("DELETE") Then
+            ' DELETE x FROM T x JOIN … / DELETE FROM x FROM …: SQLite deletes from one table by rowid
+            FixDeleteFrom(rw)
+            If Not rw(1).IsWord("FROM") Then rw.Insert(1, New Tok(TokKind.Ident, "FROM"))
+        Else
+            ' UPDATE alias SET … FROM table alias …: SQLite wants the real table after UPDATE
+            FixUpdateFrom(rw)
+        End If
+        Return rw
+    End Function
+
+    Private Shared Sub FixDeleteFrom(rw As List(Of Tok))
         ' DELETE [FROM] x FROM T [AS] x JOIN … WHERE …  →  DELETE FROM T WHERE rowid IN (SELECT x.rowid FROM T x JOIN … WHERE …)
         Dim ti = If(rw.Count > 1 AndAlso rw(1).IsWord("FROM"), 2, 1)
         If ti + 2 >= rw.Count OrElse Not rw(ti).IsName() OrElse Not rw(ti + 1).IsWord("FROM") Then Return
@@ -589,7 +596,7 @@ Public Class Session
         rw.AddRange(nw)
     End Sub
 
-    Private Sub FixUpdateFrom(rw As List(Of Tok))
+    Private Shared Sub FixUpdateFrom(rw As List(Of Tok))
         ' UPDATE x SET … FROM T x [JOIN …] WHERE …  →  UPDATE T AS x SET … FROM (joins without T) …
         If rw.Count < 4 OrElse Not rw(2).IsWord("SET") Then Return
         ' SET T.col = …: SQLite takes only bare column names on the left of an assignment
@@ -703,15 +710,25 @@ Public Class Session
             If TranCount = 0 Then Throw New SqlError(628, "Cannot issue SAVE TRANSACTION when there is no active transaction.")
             Dim nm = If(t.Count >= 3, t(2).Text, "sp")
             savepoints.Add(nm)
+            EnsureBegun()
             RunRaw("SAVEPOINT """ & nm & """")
         End If
     End Sub
 
     Private ReadOnly savepoints As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 
+    ''' <summary>SQL Server locks at a transaction's first statement, not at BEGIN TRAN; SQLite's write lock is taken then too.</summary>
+    Private beginPending As Boolean
+
+    Private Sub EnsureBegun()
+        If Not beginPending Then Return
+        beginPending = False
+        RunRaw("BEGIN IMMEDIATE")
+    End Sub
+
     Public Sub BeginTran()
         If TranCount = 0 Then
-            RunRaw("BEGIN IMMEDIATE")
+            beginPending = True
             TranDescriptor = Threading.Interlocked.Increment(nextDescriptor)
             If events IsNot Nothing Then Emit(New TranEvent With {.Kind = 8, .Descriptor = TranDescriptor})
         End If
@@ -722,7 +739,8 @@ Public Class Session
         If TranCount = 0 Then Throw New SqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
         TranCount -= 1
         If TranCount = 0 Then
-            RunRaw("COMMIT")
+            If Not beginPending Then RunRaw("COMMIT")
+            beginPending = False
             savepoints.Clear()
             If events IsNot Nothing Then Emit(New TranEvent With {.Kind = 9, .Descriptor = TranDescriptor})
             TranDescriptor = 0
@@ -732,7 +750,8 @@ Public Class Session
     Public Sub RollbackTran()
         If TranCount = 0 Then Throw New SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")
         TranCount = 0
-        RunRaw("ROLLBACK")
+        If Not beginPending Then RunRaw("ROLLBACK")
+        beginPending = False
         savepoints.Clear()
         If events IsNot Nothing Then Emit(New TranEvent With {.Kind = 10, .Descriptor = TranDescriptor})
         TranDescriptor = 0

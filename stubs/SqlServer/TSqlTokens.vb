@@ -325,7 +325,13 @@ Public Class BatchParser
     End Sub
 
     Public Shared Function Parse(sql As String) As List(Of Stmt)
-        Dim bp As New BatchParser(Tokenize(sql))
+        Return Parse(Tokenize(sql))
+    End Function
+
+    ''' <summary>CREATE TRIGGER takes the whole batch, its body included, as one statement.</summary>
+    Public Shared Function Parse(tokens As List(Of Tok)) As List(Of Stmt)
+        If tokens.Count > 1 AndAlso (tokens(0).IsWord("CREATE") OrElse tokens(0).IsWord("ALTER")) AndAlso tokens(1).IsWord("TRIGGER") Then Return New List(Of Stmt) From {New SimpleStmt(tokens)}
+        Dim bp As New BatchParser(tokens)
         Dim r As New List(Of Stmt)
         While bp.p < bp.t.Count
             Dim s = bp.ParseStatement()
