@@ -288,6 +288,83 @@ Namespace Tests
             ctl.Dispose()
         End Sub
 
+        <Fact>
+        Public Sub AutomaticInvoicingShowsItsSettingsAndHandsThemBack()
+            Connect()
+            Dim r As New Robot()
+            ' Its settings panel opens (right 300) in a window without saving buttons: the panel has no fields.
+            Dim Panel As Control = Nothing
+            r.Expect(Function(f As Form)
+                         Dim p = TryCast(f, Setting.UIEditor.frmNastaveniPanel)
+                         If p Is Nothing Then Return False
+                         Panel = p.pnCurrentSetting.Controls(0)
+                         If p.gbSaving.Visible Then Panel = Nothing
+                         Robot.Later(p, AddressOf p.Close)
+                         Return True
+                     End Function)
+            Setting.UI.ShowSetting(Setting.Enums.SectionList.DF_AutomatickaFakturace, True)
+            r.AssertDone()
+            Assert.IsType(Of Setting.ActiveXControls.sctlSetAutoFakturace)(Panel)
+            ' The options window shows the settings handed in; closed, it hands them back unchanged.
+            Dim s As New NETCore.Doklady.Vydane.Fakturace.AFSetting With {.DruhDokladu = Core.Doklady.Enums.Druhy.Paragon, .ZpusobVystaveniDokladu = NETCore.Doklady.Vydane.Fakturace.TypAutomatickeFakturace.JednotlivyDoklad, .PouzitVlastniTiskarnu = True, .TisknoutAlonze = False}
+            Dim Shown As String = ""
+            r.Expect(Function(f As Form)
+                         Dim v = TryCast(f, frmFakturace_Automaticka_Volby)
+                         If v Is Nothing Then Return False
+                         Shown = v.CboDruhDokladu.SelectedIndex & "," & v.optSamostatneDoklady.Checked & "," & v.optHromadnyDoklad.Checked & "," & v.chkZvolitTiskarnu.Checked & "," & v.ChkAlonze.Checked
+                         Robot.Later(v, AddressOf v.Close)
+                         Return True
+                     End Function)
+            Dim Vysledek = NETCore.Doklady.Vydane.Fakturace.AutomatickaFakturace.ShowAFDialog(s)
+            r.AssertDone()
+            r.Dispose()
+            Assert.Equal("1,True,False,True,False", Shown)
+            Assert.Equal(s, Vysledek)
+            Assert.Empty(r.Messages)
+        End Sub
+
+        <Fact>
+        Public Sub CustomerOfferKeepsItsTwoLinesAndAddresses()
+            Connect()
+            Dim r As New Robot()
+            Dim IDOdberatel As Integer = NewPartner()
+            Dim IDPrijemce As Integer = NewPartner()
+            Dim IDProdukt As Integer = Produkty.Produkt.GetID(NewGroup("N"), -1, True)
+            Dim U As Integer = CurrentConnection.mdCurrent.User.ID
+            Dim Mena As Integer = Setting.SettingForMenaKurz.HlavniObchodniMena
+            ' The own company's account in the main currency, printed as its number.
+            Dim IDUcet As Integer = Database.NewID("GLOBAL_BankovniUcty")
+            Execute("UPDATE GLOBAL_BankovniUcty SET ID_Provozovna=" & CurrentConnection.mdCurrent.IDProvozovna & ", ID_Stredisko=" & CurrentConnection.mdCurrent.IDStredisko & ", ID_Mena=" & Mena & ", Banka_Text='Banka', CisloUctu_Predcisli='19', CisloUctu_Text='123456', CisloUctu_KodBanky='0100', VolbaTisku=1, Je_Hlavni=1, Je_Platny=1 WHERE ID=" & IDUcet)
+            Dim Nabidka As Integer = NETCore.Nabidky.Odberatele.Nabidka.Create(IDOdberatel, IDPrijemce, U, U, CurrentConnection.mdCurrent.IDStredisko, Today)
+            Execute("DELETE FROM GLOBAL_BankovniUcty WHERE ID=" & IDUcet)
+            Assert.True(Nabidka > 0)
+            Dim i1 = NETCore.Nabidky.Odberatele.Nabidka.CreateItem(Core.Doklady.Enums.TypPolozky.Zbozi, Nabidka, IDProdukt, "Zboží", 100, 300, 10, 30, 90, 270, 3, Mena, 1, "")
+            Dim i2 = NETCore.Nabidky.Odberatele.Nabidka.CreateItem(Core.Doklady.Enums.TypPolozky.Sluzba, Nabidka, -1, "Doprava O'Brien", 50, 50, 0, 0, 50, 50, 1, Mena, 1, "")
+            Assert.True(i1 > 0 AndAlso i2 > 0 AndAlso i1 <> i2)
+            ' The header: its number from the offers' series, the customer, recipient and own company's addresses.
+            Assert.StartsWith("NA", CStr(Scalar("SELECT Cislo FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal(IDOdberatel, CInt(Scalar("SELECT ID_Odberatel FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal("Test " & IDOdberatel, CStr(Scalar("SELECT Adresa_ODB_Nazev FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal(CStr(10000000 + IDPrijemce), CStr(Scalar("SELECT Adresa_PRJ_ICO FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal(Setting.SettingForProvozovnyStrediskaSklady.AdresaSidla.Nazev, CStr(Scalar("SELECT Adresa_DOD_Nazev FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal("19 123456/0100", CStr(Scalar("SELECT DOD_Banka_Ucet FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal(Mena, CInt(Scalar("SELECT ID_Mena FROM NABIDKY WHERE ID=" & Nabidka)))
+            ' The lines read back as written: 3 x 100 less 10 % and 1 x 50.
+            Assert.Equal(320.0, CDbl(Scalar("SELECT sum(Cena_Celkem_PoSleve) FROM NABIDKY_Polozky WHERE ID_Nabidka=" & Nabidka)), 2)
+            Assert.Equal("Doprava O'Brien", CStr(Scalar("SELECT Popis FROM NABIDKY_Polozky WHERE ID=" & i2)))
+            Assert.False(NETCore.Nabidky.Odberatele.Nabidka.Tisknuto(Nabidka))
+            NETCore.Nabidky.Odberatele.Nabidka.Tisknuto(Nabidka) = True
+            Assert.True(NETCore.Nabidky.Odberatele.Nabidka.Tisknuto(Nabidka))
+            ' A line, then the draft offer with its lines, are deleted.
+            Assert.True(NETCore.Nabidky.Odberatele.Nabidka.DeleteItemConcept(i2))
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM NABIDKY_Polozky WHERE ID_Nabidka=" & Nabidka)))
+            Assert.True(NETCore.Nabidky.Odberatele.Nabidka.DeleteConcept(Nabidka))
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM NABIDKY WHERE ID=" & Nabidka)))
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM NABIDKY_Polozky WHERE ID_Nabidka=" & Nabidka)))
+            r.Dispose()
+            Assert.Empty(r.Messages)
+        End Sub
+
     End Class
 
     ''' <summary>

@@ -3,6 +3,7 @@
 ' NETCore/Produkty/Struktura.vb, frmMergeStructureGroup, frmSkladVyberPozice, sctlSetDopravyVyjimky):
 ' a receipt and an issue on a stock card, a structure merge through its dialog, a card's stock
 ' positions, the partner list with branches, and the warehouse checks the delete makes.
+Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 Imports Core
@@ -65,6 +66,169 @@ Namespace Tests
             ' the issue line deleted: all 15 are back
             NETCore.Sklad.Vydejka.DeleteItem(IDPolozka)
             Assert.Equal(15, NETCore.Sklad.SkladoveKarty.Karta.MJSkladem(Karta), 3)
+        End Sub
+
+        ''' <summary>The rows of a receipt of 10 at 600 and 5 at 620 and an issue of 12 on one card, made as StockCardCountsReceiptsAndIssues makes them.</summary>
+        Private Class StockScene
+            Public Sklad, Dodavatel, Odberatel, Skupina, Produkt, Karta, Prijemka, Vydejka, Polozka As Integer
+        End Class
+
+        Private Shared Function ReceiptAndIssue(ByVal t As String) As StockScene
+            Dim s As New StockScene
+            For Each r In {({"1", "PR"}), ({"3000", "VY"})}
+                If CInt(Scalar("SELECT count(*) FROM GLOBAL_CiselneRady WHERE ID_Typ=" & r(0))) = 0 Then
+                    Execute("INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Datum_Od, Datum_Do) VALUES (" &
+                            NextID("GLOBAL_CiselneRady") & ", " & r(0) & ", -1, 'Rada " & r(1) & "', '" & r(1) & "', '', 5, 0, '01.01.2020 00:00:00', '31.12.2035 00:00:00')")
+                End If
+            Next
+            s.Sklad = AddWarehouse("S" & t.Substring(0, 4), "Sklad " & t, -1)
+            s.Dodavatel = AddPartner("Dodavatel " & t, "4" & t.Substring(0, 7), "R" & t.Substring(0, 4), 0)
+            s.Odberatel = AddPartner("Odběratel " & t, "3" & t.Substring(0, 7), "", 0)
+            s.Skupina = AddGroupCard("K" & t, "BOSCH", AddStructureRows("Sklad " & t, "Kotouče " & t, "Přední " & t, "Kotouč " & t))
+            s.Produkt = Produkty.Produkt.GetID(s.Skupina, s.Dodavatel, True)
+            s.Karta = NETCore.Sklad.SkladoveKarty.Karta.GetID(s.Produkt, s.Sklad, True)
+            s.Prijemka = Core.Sklad.Prijem.Create(s.Dodavatel, Core.Sklad.Enums.DruhPrijmu.BeznyPrijem, s.Sklad, False)
+            Core.Sklad.Prijem.CreateItem(s.Prijemka, s.Produkt, s.Karta, -1, 10, "", 600, 600, 0)
+            Core.Sklad.Prijem.CreateItem(s.Prijemka, s.Produkt, s.Karta, -1, 5, "", 620, 620, 0)
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f) f.Close(), Sub()
+                                                                           s.Vydejka = NETCore.Sklad.Vydejka.Create(s.Odberatel, -1, Core.Sklad.Enums.DruhVydeje.BeznyVydej, s.Sklad, False, -1)
+                                                                           s.Polozka = NETCore.Sklad.Vydejka.CreateItem(s.Vydejka, s.Produkt, s.Karta, -1, 12, "", 850, 850, 1000, 15)
+                                                                       End Sub)
+            Return s
+        End Function
+
+        ''' <summary>A second supplier's product of the scene's group with its card in the same warehouse.</summary>
+        Private Shared Function SecondCard(ByVal s As StockScene, ByVal t As String, ByRef IDProdukt As Integer) As Integer
+            Dim IDDod As Integer = AddPartner("Dodavatel 2 " & t, "5" & t.Substring(0, 7), "Z" & t.Substring(0, 4), 0)
+            IDProdukt = Produkty.Produkt.GetID(s.Skupina, IDDod, True)
+            Return NETCore.Sklad.SkladoveKarty.Karta.GetID(IDProdukt, s.Sklad, True)
+        End Function
+
+        <Fact>
+        Public Sub ProductLookupsShowWhatIsOnHand()
+            Connect()
+            Dim t As String = Tag()
+            Dim s As StockScene = ReceiptAndIssue(t)
+            Dim p2 As Integer
+            SecondCard(s, t, p2)
+            Execute("UPDATE SKLAD_Karty SET MJ_Rezervace=1 WHERE ID=" & s.Karta)
+            Core.NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+
+            ' the code lookup lists the group and both products with what is on hand; the user picks the first supplier's product
+            Dim Zustatek As New Dictionary(Of Integer, Double)
+            Dim Picked As Integer
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                          Dim u As Produkty.ActiveXForms.Frm_Upresnit_Produkt = TryCast(f, Produkty.ActiveXForms.Frm_Upresnit_Produkt)
+                                                          If u Is Nothing Then f.Close() : Return
+                                                          For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In u.Grd.Rows
+                                                              Zustatek(CInt(r.Cells("ID").Value)) = CDbl(r.Cells("Zustatek").Value)
+                                                              r.Selected = (CInt(r.Cells("ID").Value) = s.Produkt)
+                                                          Next
+                                                          u.btnOK.PerformClick()
+                                                      End Sub, Sub() Picked = New Produkty.ActiveXForms.Frm_Upresnit_Produkt().GetID("K" & t, Core.Enums.MetodaHledani.ZacatekPole, Produkty.Enums.FindOptions.ProductCode, True, False, s.Sklad))
+            Assert.Equal(s.Produkt, Picked)
+            Assert.Equal(3, Zustatek(s.Skupina), 3)
+            Assert.Equal(3, Zustatek(s.Produkt), 3)
+            Assert.Equal(0, Zustatek(p2), 3)
+
+            ' the group's products "only in stock": the first supplier's, 3 on hand, 1 reserved, 2 free; without the filter both
+            For Each JenSkladem As Boolean In {True, False}
+                Dim Listed As New Dictionary(Of Integer, Double())
+                ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                              Dim u As Produkty.ActiveXForms.Frm_Upresnit_Podprodukt = TryCast(f, Produkty.ActiveXForms.Frm_Upresnit_Podprodukt)
+                                                              If u Is Nothing Then f.Close() : Return
+                                                              For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In u.Grd.Rows
+                                                                  Listed(CInt(r.Cells("ID_Produkt").Value)) = {CDbl(r.Cells("Skladem").Value), CDbl(r.Cells("MJ_Dispozice").Value)}
+                                                              Next
+                                                              u.BtnOK.PerformClick()
+                                                          End Sub, Sub() Picked = Produkty.UI.List_Produkty(s.Skupina, s.Sklad, True, -1, -1, JenSkladem))
+                Assert.Equal(s.Produkt, Picked)
+                Assert.Equal(IIf(JenSkladem, 1, 2), Listed.Count)
+                Assert.Equal(3, Listed(s.Produkt)(0), 3)
+                Assert.Equal(2, Listed(s.Produkt)(1), 3)
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub IssuedLineHistoryShowsTheReceiptsItTook()
+            Connect()
+            Dim s As StockScene = ReceiptAndIssue(Tag())
+            Dim Shown As New List(Of String())
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                          Dim h As frmItemHistoryInfo = TryCast(f, frmItemHistoryInfo)
+                                                          If h Is Nothing Then f.Close() : Return
+                                                          For Each it As Infragistics.Win.UltraWinListView.UltraListViewItem In h.lstItems.Items
+                                                              Shown.Add({it.SubItems("Prijemka").Value & "", it.SubItems("Doklad").Value & "", it.SubItems("Mnozstvi").Value & "", it.SubItems("CenaMJ").Value & ""})
+                                                          Next
+                                                          h.BtnStorno.PerformClick()
+                                                      End Sub, Sub() NETCore.Doklady.UniversalController.ShowItemHistoryInfo(s.Polozka))
+            ' 10 at 600 and 2 at 620, both from the one receipt
+            Assert.Equal(2, Shown.Count)
+            Dim Cislo As String = NETCore.Sklad.Vydejka.Cislo(s.Prijemka)
+            Assert.StartsWith("PR", Cislo)
+            Assert.All(Shown, Sub(r) Assert.Equal(Cislo, r(0)))
+            Dim Taken = Shown.Select(Function(r) Tuple.Create(Double.Parse(r(2)), Double.Parse(r(3).Replace(" ", "")))).OrderBy(Function(x) x.Item2).ToList()
+            Assert.Equal(Tuple.Create(10.0, 600.0), Taken(0))
+            Assert.Equal(Tuple.Create(2.0, 620.0), Taken(1))
+        End Sub
+
+        <Fact>
+        Public Sub MergedCardKeepsBothCardsOnHand()
+            Connect()
+            Dim t As String = Tag()
+            Dim s As StockScene = ReceiptAndIssue(t)
+            Dim p2 As Integer
+            Dim k2 As Integer = SecondCard(s, t, p2)
+            Dim IDPr2 As Integer = Core.Sklad.Prijem.Create(s.Dodavatel, Core.Sklad.Enums.DruhPrijmu.BeznyPrijem, s.Sklad, False)
+            Assert.True(Core.Sklad.Prijem.CreateItem(IDPr2, p2, k2, -1, 4, "", 640, 640, 0) > 0)
+            Assert.Equal(4, NETCore.Sklad.SkladoveKarty.Karta.MJSkladem(k2), 3)
+
+            ' the second supplier's product merged into the first: one card with 3 + 4 on hand
+            Dim Messages As New List(Of String)
+            Dim Merged As Boolean
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                          Messages.Add(f.Text)
+                                                          f.Close()
+                                                      End Sub, Sub() Merged = Produkty.Slucovani.SloucitProdukty(s.Produkt, p2, False, False))
+            Assert.Empty(Messages)
+            Assert.True(Merged)
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM SKLAD_Karty WHERE ID=" & k2)))
+            Assert.Equal(7, NETCore.Sklad.SkladoveKarty.Karta.MJSkladem(s.Karta), 3)
+            Assert.Equal(7, CDbl(Scalar("SELECT sum(Sklad_Mnozstvi_Volne) FROM DOKLADY_Polozky WHERE ID_SkladKarta=" & s.Karta)), 3)
+            Assert.Equal(12, CDbl(Scalar("SELECT sum(Items) FROM SKLAD_Karty_FIFO WHERE ItemIDOut=" & s.Polozka)), 3)
+            ' no line is left out of the stock trigger
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM GLOBAL_TriggerException WHERE ID IN (SELECT ID FROM DOKLADY_Polozky WHERE ID_SkladKarta=" & s.Karta & ")")))
+        End Sub
+
+        <Fact>
+        Public Sub StockExportWritesWhatIsOnHand()
+            Connect()
+            Dim t As String = Tag()
+            Dim s As StockScene = ReceiptAndIssue(t)
+            Dim Folder As String = Path.Combine(Path.GetTempPath(), "stockexport-" & t)
+            Directory.CreateDirectory(Folder)
+            Dim IDExport As Integer = Database.NewID("EXPORTY_StavSkladu_Settings")
+            Execute("UPDATE EXPORTY_StavSkladu_Settings SET IDFormat=1, IDSklad=" & s.Sklad & ", OutputFolder='" & Folder & "', OutputFile='dorvonia.csv', Prirazka=10, ZahrnoutNuloveStavy=0, FTPUpload=0 WHERE ID=" & IDExport)
+            ' run from the settings list of stock exports: the row picked, "run export", the question answered Yes
+            Core.NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            Using Host As New Form, p As New Setting.ActiveXControls.sctlExportyStavuSkladu
+                Host.Controls.Add(p)
+                Host.Show()
+                p.LoadSetting()
+                p.Grd.Selected.Rows.Clear()
+                p.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CInt(r.Cells("ID").Value) = IDExport).Selected = True
+                ProjectTests.WithDialogsAnswered(Host, Sub(f)
+                                                           Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
+                                                           If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
+                                                       End Sub, Sub() p.UltraToolbarsManager1.Tools("RunExport").PerformClick())
+            End Using
+            Assert.Equal({s.Produkt & ";K" & t & ";3"}, File.ReadAllLines(Path.Combine(Folder, "dorvonia.csv")))
+            ' NSG: one line a group, the free pieces' FIFO price (620) plus 10 %
+            Execute("UPDATE EXPORTY_StavSkladu_Settings SET IDFormat=2, OutputFile='nsg.csv' WHERE ID=" & IDExport)
+            NETCore.Sklad.Export.ExportStavySkladu(CStr(IDExport))
+            Dim Lines As String() = File.ReadAllLines(Path.Combine(Folder, "nsg.csv"))
+            Assert.Equal(2, Lines.Length)
+            Assert.Equal("BOSCH;K" & t & ";682;3.00", Lines(1))
         End Sub
 
         <Fact>

@@ -104,6 +104,82 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub WholeSyncRunAsScheduledTask()
+            Connect()
+            Dim t As String = Tag()
+            Dim Znacka As String = "ZN" & t
+            ' the central catalogue (the same stand-in database): two group cards of a brand of this run, a
+            ' supplier's price list with its converter to those cards and its stock
+            Dim g1 As Integer = AddGroup("C1" & t, Znacka, "Kotouč " & t, "A", "", "", 100, False)
+            Dim g2 As Integer = AddGroup("C2" & t, Znacka, "Filtr " & t, "", "", "", 50, False)
+            Dim Centralni As Integer = NextID("SYSTEM_Kontakty")
+            Execute("INSERT INTO SYSTEM_Kontakty (ID, Nazev, JeDodavatel, Je_Provozovna) VALUES (" & Centralni & ", 'Centrální " & t & "', 1, 0)")
+            Dim Mistni As Integer = Centralni + 1
+            Execute("INSERT INTO SYSTEM_Kontakty (ID, Nazev, JeDodavatel, Je_Provozovna) VALUES (" & Mistni & ", 'Místní " & t & "', 1, 0)")
+            Dim c As Integer = NextID("SYSTEM_Kontakty_Cenik")
+            Execute("INSERT INTO SYSTEM_Kontakty_Cenik (ID, ID_Kontakt, Cizi_Kod, Znacka, Cena) VALUES (" & c & ", " & Centralni & ", 'X1" & t & "', 'SUP', 120)")
+            Execute("INSERT INTO SYSTEM_Kontakty_Cenik (ID, ID_Kontakt, Cizi_Kod, Znacka, Cena) VALUES (" & c + 1 & ", " & Centralni & ", 'X2" & t & "', 'SUP', 60)")
+            Dim x As Integer = NextID("SYSTEM_Kontakty_Cross")
+            Execute("INSERT INTO SYSTEM_Kontakty_Cross (ID, ID_Kontakt, Cizi_Kod, Znacka, Cizi_Nazev, ID_Produkt) VALUES (" & x & ", " & Centralni & ", 'X1" & t & "', 'SUP', 'Kotouč', " & g1 & ")")
+            Execute("INSERT INTO SYSTEM_Kontakty_Cross (ID, ID_Kontakt, Cizi_Kod, Znacka, Cizi_Nazev, ID_Produkt) VALUES (" & x + 1 & ", " & Centralni & ", 'X2" & t & "', 'SUP', 'Filtr', " & g2 & ")")
+            Execute("INSERT INTO SYSTEM_Kontakty_Dodavatele_StavSkladu (ID_Partner, ID_Skupina, Kod_Zbozi, Znacka, Pobocka, MJ_Skladem) VALUES (" & Centralni & ", " & g1 & ", 'X1" & t & "', 'SUP', 'Praha', 7)")
+            ' this customer's login on the central server, allowed to see the central supplier's stock; locally
+            ' that stock comes under the primary supplier
+            Dim Zakaznik As Integer = Centralni + 2
+            Execute("INSERT INTO SYSTEM_Kontakty (ID, Nazev, JeOdberatel, Je_Provozovna) VALUES (" & Zakaznik & ", 'Zákazník " & t & "', 1, 0)")
+            Execute("INSERT INTO SYSTEM_Kontakty_Settings (IDPartner, CentralSyncLogin, CentralSyncPwd, CentralSyncEnabled) VALUES (" & Zakaznik & ", 'u" & t & "', 'heslo', 1)")
+            Execute("INSERT INTO SYSTEM_Kontakty_AllowSupplier (ID_Customer, ID_Supplier, ID_Typ) VALUES (" & Zakaznik & ", " & Centralni & ", 1)")
+            Dim Primarni As Integer = Centralni + 3
+            Execute("INSERT INTO SYSTEM_Kontakty (ID, Nazev, JeDodavatel, JeDodavatel_Zkratka, Je_Provozovna) VALUES (" & Primarni & ", 'Centrála " & t & "', 1, 'CE', 0)")
+
+            ' the configuration as the sync settings save it: groups of the brand, the supplier's converter,
+            ' price list and stock
+            Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
+            Dim cfg As New IxlezaSyncManagerConfiguration(-1)
+            cfg.ConnectionSetting = New IxlezaSyncManagerConfiguration.ConnectionConfiguration(Server, If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa"), If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa"), If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA"), "", "")
+            cfg.chkOmezitZnacky = True
+            cfg.Brands.Add(Znacka)
+            cfg.chkSkupiny_Aktualizovat = True
+            cfg.chkSkupiny_Identifikatory = True
+            cfg.chkSkupiny_IdentifikatorySloucit = True
+            cfg.nmSkupiny_IdentifikatorySloucitCislo = 2
+            cfg.SyncRefferencePrice = True
+            cfg.chkDodavatele_Dostupnost = True
+            cfg.ConnectionSetting.SyncServerLogin = "u" & t
+            cfg.ConnectionSetting.SyncServerPwd = "heslo"
+            cfg.PrimarySupplierSync = True
+            cfg.PrimarySupplierID = Primarni
+            cfg.PrimarySupplierPercentAdd = 10
+            cfg.SyncReplacing = True
+            cfg.chkSkupiny_UniDily = True
+            cfg.chkReindex = True
+            cfg.Suppliers.Add(New IxlezaSyncManagerConfiguration.SupplierConfig With {.IDOnCentral = Centralni, .IDOnLocal = Mistni, .Selected = True})
+            Dim ID As Integer = cfg.ConfigurationSaveAs("Sync " & t, "test")
+
+            ' the scheduled task, in a program whose main window takes the progress
+            NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            Core.df.TASK_Run("SYNC", ID)
+
+            Dim IDImport As Integer = CInt(Scalar("SELECT Max(ID) FROM CROSS_Import WHERE Soubor='on-line aktualizace'"))
+            Dim Report As String = Scalar("SELECT Report FROM CROSS_Import WHERE ID=" & IDImport) & ""
+            Assert.DoesNotContain("Chyba", Report, StringComparison.OrdinalIgnoreCase)
+            ' the card's identifiers merged into slot 2
+            Assert.Equal("A", Col("IdentifB", g1))
+            ' the local supplier gets the converter to the central cards, its price list and its stock
+            Assert.Equal(g1, CInt(Scalar("SELECT ID_Produkt FROM SYSTEM_Kontakty_Cross WHERE ID_Kontakt=" & Mistni & " AND Cizi_Kod='X1" & t & "'")))
+            Assert.Equal(g2, CInt(Scalar("SELECT ID_Produkt FROM SYSTEM_Kontakty_Cross WHERE ID_Kontakt=" & Mistni & " AND Cizi_Kod='X2" & t & "'")))
+            Assert.Equal(120.0, CDbl(Scalar("SELECT Cena FROM SYSTEM_Kontakty_Cenik WHERE ID_Kontakt=" & Mistni & " AND Cizi_Kod='X1" & t & "'")), 2)
+            Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM SYSTEM_Kontakty_Cenik WHERE ID_Kontakt=" & Mistni)))
+            Assert.Equal(g1, CInt(Scalar("SELECT ID_Skupina FROM SYSTEM_Kontakty_Dodavatele_StavSkladu WHERE ID_Partner=" & Mistni & " AND Kod_Zbozi='X1" & t & "'")))
+            ' the customer's stock figures: the central supplier's stock of the group card, under the primary
+            ' supplier, priced at the card's price plus 10 %
+            Assert.Equal(g1, CInt(Scalar("SELECT ID_Skupina FROM SYSTEM_Kontakty_Dodavatele_StavSkladu WHERE ID_Partner=" & Primarni & " AND Kod_Zbozi='C1" & t & "'")))
+            Assert.Equal(110.0, CDbl(Scalar("SELECT Cena FROM SYSTEM_Kontakty_Cenik WHERE ID_Kontakt=" & Primarni & " AND Cizi_Kod='C1" & t & "'")), 2)
+            ' nothing of this run is left in the differential database
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM IMPORT_KartySkupin WHERE ID_Import=" & IDImport)))
+        End Sub
+
+        <Fact>
         Public Sub TurnoverIdentifiersOfGroups()
             Connect()
             Dim t As String = Tag()

@@ -43,8 +43,8 @@ Public Class frmItemHistoryInfo
                 lstItems.Items.Add(it)
                 ' Every row is a source receipt, so the label is fixed.
                 it.Value = "Příjem"
-                it.SubItems("Prijemka").Value = sProd
-                it.SubItems("Doklad").Value = sCis
+                it.SubItems("Prijemka").Value = sCis
+                it.SubItems("Doklad").Value = sProd
                 it.SubItems("Datum").Value = Format(dtDat, "dd.MM.yyyy")
                 it.SubItems("Mnozstvi").Value = Format(dMnoz, "#0.00")
                 ' Spaces are literal group separators: 1234567.5 shows as 1 234 567.50, with the

@@ -616,3 +616,42 @@ GO
 IF NOT EXISTS (SELECT * FROM PRINT_Report_Knihovny WHERE ID = 1)
     INSERT INTO PRINT_Report_Knihovny (ID, Nazev) VALUES (1, N'Standardní')
 GO
+
+-- ---- Attendance (NETCore/Dochazka, Setting/Forms/set_Dochazka) -------------------------------------------------
+-- The greeting the attendance terminal shows a user (set_Dochazka saves it).
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIVATELE' AND COLUMN_NAME = 'Dochazka_Osloveni')
+    ALTER TABLE UZIVATELE ADD Dochazka_Osloveni nvarchar(100) NULL;
+GO
+-- A user's recorded actions: one row per action ID_Akce (1 = work time, 3 = break) with its time Datum and the
+-- time of its counter-action DatumProtiAkce (the departure, the end of the break), in shift ID_Smena.
+CREATE TABLE PERSONALISTIKA_VykazPrace_Detaily (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Uzivatel int NULL,
+    ID_Akce int NULL,
+    ID_Smena int NULL DEFAULT (-1),
+    Datum datetime NULL,
+    DatumProtiAkce datetime NULL
+)
+GO
+-- One printed day of a user's monthly attendance (Dochazka.Print.GenerujDenniDataproTisk); the rows of one
+-- printout share Guid.
+CREATE TABLE PERSONALISTIKA_VykazPrace_Detaily_Print (
+    ID int NOT NULL PRIMARY KEY,
+    ID_Uzivatel int NULL,
+    ID_Smena int NULL,
+    Den int NULL,
+    Mesic int NULL,
+    Rok int NULL,
+    PracovniDobaZacatek datetime NULL,
+    PracovniDobaKonec datetime NULL,
+    ObedniPauzaZacatek datetime NULL,
+    ObedniPauzaKonec datetime NULL,
+    Denvtydnu nvarchar(50) NULL,
+    JeSvatek int NULL DEFAULT (0),
+    DobaObedovePauzyText nvarchar(20) NULL,
+    DobaPracovniDobyText nvarchar(20) NULL,
+    DobaObedovePauzyMinuty float NULL DEFAULT (0),
+    DobaPracovniDobyMinuty float NULL DEFAULT (0),
+    Guid nvarchar(100) NULL
+)
+GO

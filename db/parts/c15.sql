@@ -908,3 +908,8 @@ GO
 IF NOT EXISTS (SELECT 1 FROM PROVOZOVNY_CIS_Sklady WHERE ID=1)
     INSERT INTO PROVOZOVNY_CIS_Sklady (ID, ID_Provozovna, ID_Stredisko, ID_Level, Name, Number, Popis, Archivace, Locked) VALUES (1, 1, 1, 1, N'Hlavní sklad', '01', N'', 0, 0);
 GO
+-- The company's bank account that an offer or document prints (Setting.SettingForBankaPokladnaUhrady.BankovniUcet)
+-- reads the German bank code too.
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'GLOBAL_BankovniUcty' AND COLUMN_NAME = 'BLZ')
+    ALTER TABLE GLOBAL_BankovniUcty ADD BLZ nvarchar(20) NULL;
+GO

@@ -317,7 +317,7 @@ CREATE TABLE SKLAD_Kosik (
 GO
 CREATE TABLE SKLAD_Produkty (
     ID int NOT NULL PRIMARY KEY,
-    Archivace int NULL,
+    Archivace int NULL DEFAULT (0),
     BonusSystem_HodnotaDobropis float NULL,
     BonusSystem_HodnotaFaktura float NULL,
     BonusSystem_Individual int NULL,
@@ -974,4 +974,41 @@ UPDATE SKLAD_Karty SET MJ_FIFO = isnull((SELECT sum(Sklad_Mnozstvi_Volne) FROM D
        FIFO_Cena = isnull((SELECT CASE WHEN sum(Sklad_Mnozstvi_Volne) > 0 THEN sum(Sklad_Mnozstvi_Volne * Cena_MJ_Nakupni) / sum(Sklad_Mnozstvi_Volne) ELSE 0.0 END FROM DOKLADY_Polozky WHERE ID_SkladKarta = SKLAD_Karty.ID AND Sklad_Uzavreno = 1), 0.0)
 WHERE ID IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
 UPDATE SKLAD_Karty SET FIFO_Hodnota = MJ_FIFO * FIFO_Cena WHERE ID IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
+GO
+-- c16: e-shop baskets and stock-taking lines that a card merge (Slucovani.SloucitKarty) moves to the kept card;
+-- in the stock-taking tables ID_Produkt is the group and ID_Podprodukt the product (Inventura deletes by ID_Inventura)
+CREATE TABLE SHOP_Basket (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_Skupina int NULL,
+    ID_Produkt int NULL,
+    ID_SkladKarta int NULL
+);
+GO
+CREATE TABLE INVENTURA_Polozky (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_Inventura int NULL,
+    ID_Produkt int NULL,
+    ID_Podprodukt int NULL,
+    ID_SkladKarta int NULL
+);
+GO
+CREATE TABLE INVENTURA_Sklad (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_Inventura int NULL,
+    ID_Produkt int NULL,
+    ID_Podprodukt int NULL,
+    ID_SkladKarta int NULL
+);
+GO
+CREATE TABLE INVENTURA_SkladAC (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_Inventura int NULL,
+    ID_Produkt int NULL,
+    ID_SkladKarta int NULL,
+    ID_Podprodukt int NULL
+);
+GO
+-- c16: a product marked as its group's main one; the list of a group's products (Frm_Upresnit_Podprodukt) reads it
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'SKLAD_Produkty' AND COLUMN_NAME = 'Je_Hlavni')
+    ALTER TABLE SKLAD_Produkty ADD Je_Hlavni int NULL DEFAULT (0);
 GO

@@ -983,8 +983,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 ColumnHeadersDefaultCellStyle.BackColor = ha.BackColor
             End If
             If ha IsNot Nothing AndAlso Not ha.ForeColor.IsEmpty Then ColumnHeadersDefaultCellStyle.ForeColor = ha.ForeColor
-            ' the height is a floor: a row stays at least as high as its text
-            If o.DefaultRowHeight > 0 Then RowTemplate.Height = Math.Max(o.DefaultRowHeight, Font.Height + 4)
+            ' the height is a floor: a row stays at least as high as its text (Mono draws no text in a cell lower than Font.Height + 5)
+            If o.DefaultRowHeight > 0 Then RowTemplate.Height = Math.Max(o.DefaultRowHeight, Font.Height + 5)
             Dim la As Appearance = mLayout.Appearance
             If la IsNot Nothing AndAlso Not la.BackColor.IsEmpty Then BackgroundColor = la.BackColor
             If la IsNot Nothing AndAlso la.FontData.ShouldSerialize Then
@@ -1194,6 +1194,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 MergeGridColumns()
                 ApplyAllColumns()
                 ApplyAutoFit()
+                ' a new list makes its first row active, not selected
+                ClearSelection()
             Finally
                 mMerging = False
             End Try

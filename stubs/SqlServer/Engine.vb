@@ -145,6 +145,10 @@ Public Class Session
             Throw New BatchError(New SqlError(50000, ex.Message), events)
         Finally
             StatementTime = Nothing
+            For Each n In tableVars
+                RunRaw("DROP TABLE IF EXISTS temp.""#tv_" & n.Substring(1) & """")
+            Next
+            tableVars.Clear()
         End Try
         Return events
     End Function
@@ -219,7 +223,11 @@ Public Class Session
     Public Skipped As Integer
 
     ' ---------------------------------------------------------------------------------------------
+    ''' <summary>Table variables (DECLARE @t TABLE) of the running batch, dropped when it ends.</summary>
+    Private ReadOnly tableVars As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+
     Private Sub RunSimple(t As List(Of Tok))
+        If tableVars.Count > 0 Then t = t.Select(Function(x) If(x.Kind = TokKind.Var AndAlso tableVars.Contains(x.Text), New Tok(TokKind.Ident, "#tv_" & x.Text.Substring(1)), x)).ToList()
         Dim first = t(0).Up
         Select Case first
             Case "DECLARE" : RunDeclare(t)
@@ -337,7 +345,13 @@ Public Class Session
             Dim eq = part.FindIndex(Function(x) x.IsOp("="))
             Dim typeToks = If(eq > 0, part.GetRange(1, eq - 1), part.GetRange(1, part.Count - 1))
             If typeToks.Count > 0 AndAlso typeToks(0).IsWord("AS") Then typeToks.RemoveAt(0)
-            If typeToks.Count > 0 AndAlso typeToks(0).IsWord("TABLE") Then Throw New SqlError(50000, "Table variables are not supported by the stand-in.")
+            If typeToks.Count > 0 AndAlso typeToks(0).IsWord("TABLE") Then
+                ' a table variable is a temp table #tv_<name> of this batch
+                RunRaw("DROP TABLE IF EXISTS temp.""#tv_" & name.Substring(1) & """")
+                Ddl.Run(Me, Tokenize("CREATE TABLE #tv_" & name.Substring(1)).Concat(typeToks.Skip(1)).ToList())
+                tableVars.Add(name)
+                Continue For
+            End If
             Vars(name) = DBNull.Value
             If eq > 0 Then Vars(name) = Scalar(part.GetRange(eq + 1, part.Count - eq - 1))
         Next
@@ -632,6 +646,39 @@ Public Class Session
         If Not matches Then Return
         ' remove "T alias" from FROM; what follows is "JOIN x ON …" or "WHERE"
         Dim rest = rw.Skip(k).ToList()
+        If rest.Any(Function(x) x.IsWord("LEFT")) Then
+            ' a LEFT JOIN keeps the rows without a match: UPDATE T AS __upd SET c = (SELECT e FROM … WHERE src.rowid = __upd.rowid …)
+            ' WHERE __upd.rowid IN (SELECT src.rowid FROM … WHERE …)
+            Dim src = If(al, tbl)
+            Dim source = rw.Skip(fromAt + 1).ToList()
+            Dim wAt = source.Count
+            d = 0
+            For i = 0 To source.Count - 1
+                If source(i).IsOp("(") Then d += 1
+                If source(i).IsOp(")") Then d -= 1
+                If d = 0 AndAlso source(i).IsWord("WHERE") Then wAt = i : Exit For
+            Next
+            Dim match = Tokenize("WHERE " & src.Render() & ".rowid = __upd.rowid")
+            If wAt < source.Count Then match.Add(New Tok(TokKind.Ident, "AND")) : match.Add(New Tok(TokKind.Op, "(")) : match.AddRange(source.Skip(wAt + 1)) : match.Add(New Tok(TokKind.Op, ")"))
+            Dim lw As New List(Of Tok) From {rw(0), tbl, New Tok(TokKind.Ident, "AS"), New Tok(TokKind.Ident, "__upd"), rw(2)}
+            For Each item In Session.SplitTop(rw, 3, fromAt)
+                Dim eq = item.FindIndex(Function(x) x.IsOp("="))
+                If lw.Count > 5 Then lw.Add(New Tok(TokKind.Op, ","))
+                lw.AddRange(item.Take(eq + 1))
+                lw.AddRange(Tokenize("(SELECT"))
+                lw.AddRange(item.Skip(eq + 1))
+                lw.Add(New Tok(TokKind.Ident, "FROM"))
+                lw.AddRange(source.Take(wAt))
+                lw.AddRange(match)
+                lw.Add(New Tok(TokKind.Op, ")"))
+            Next
+            lw.AddRange(Tokenize("WHERE __upd.rowid IN (SELECT " & src.Render() & ".rowid FROM"))
+            lw.AddRange(source)
+            lw.Add(New Tok(TokKind.Op, ")"))
+            rw.Clear()
+            rw.AddRange(lw)
+            Return
+        End If
         Dim joinPart As New List(Of Tok)
         Dim wherePart As New List(Of Tok)
         Dim onConds As New List(Of List(Of Tok))

@@ -318,7 +318,7 @@ Public Class BatchParser
     Private Shared ReadOnly StartWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "IF", "ELSE", "BEGIN", "END", "CREATE", "DROP",
         "ALTER", "PRINT", "RETURN", "WHILE", "EXEC", "EXECUTE", "TRUNCATE", "COMMIT", "ROLLBACK", "SAVE", "USE",
-        "RAISERROR", "WITH", "BREAK", "CONTINUE", "GO"}
+        "RAISERROR", "WITH", "BREAK", "CONTINUE", "GO", "DBCC"}
 
     Public Sub New(tokens As List(Of Tok))
         t = tokens
