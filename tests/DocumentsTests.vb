@@ -15,9 +15,8 @@ Namespace Tests
 
         Private Shared Sub Connect()
             CoreTests.Connect()
-            If CurrentConnection.mdCurrent.User Is Nothing Then
-                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
-            End If
+            ' the administrator, whatever user an earlier test left logged in
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
             ' The host hands Core its main window for cursors and progress.
             NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
             If CurrentConnection.mdCurrent.IDSklad < 1 Then CurrentConnection.mdCurrent.IDSklad(False) = 1

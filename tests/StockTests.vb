@@ -18,23 +18,23 @@ Namespace Tests
 
         Friend Shared Sub Connect()
             SyncLock Lock
-                If Connected Then Return
-                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                If CurrentConnection.mdCurrent.User Is Nothing Then
-                    CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
+                If Not Connected Then
+                    Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
+                    Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
+                    Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
+                    Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
+                    Dim cf As New Core.DBConnector.DBConnector.ConnectFile
+                    cf.DBServerName = Server
+                    cf.DBDatabaseName = Db
+                    cf.DBUserName = User
+                    cf.DBUserPwd = Pwd
+                    Dim Ado As New ADODB.Connection
+                    Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
+                    CurrentConnection.mdCurrent.SetConnection(Ado, cf)
+                    Connected = True
                 End If
-                Connected = True
+                ' the administrator, whatever user an earlier test left logged in
+                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
             End SyncLock
         End Sub
 

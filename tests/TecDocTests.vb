@@ -16,24 +16,9 @@ Namespace Tests
 
         ''' <summary>Connects Core to the SQL stand-in and points the TecDoc settings at the catalogue stand-in.</summary>
         Private Shared Sub Connect()
+            StockTests.Connect()
             SyncLock Lock
                 If Connected Then Return
-                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                If CurrentConnection.mdCurrent.User Is Nothing Then
-                    CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
-                End If
-
                 Dim Url As String = If(Environment.GetEnvironmentVariable("IXLEZA_TECDOC"), "http://127.0.0.1:14490/")
                 ' The jobs report a failed call in a message box, so the stand-in is checked here first.
                 Using wc As New System.Net.WebClient
