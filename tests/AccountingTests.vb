@@ -18,20 +18,9 @@ Namespace Tests
         Private Shared Connected As Boolean = False
 
         Private Shared Sub Connect()
+            CoreTests.Connect()
             SyncLock Lock
                 If Connected Then Return
-                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
                 CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Console, New Collection)
                 Connected = True
             End SyncLock

@@ -10,15 +10,15 @@ Namespace Tests
     Public Class CoreTests
 
         Private Shared ReadOnly Lock As New Object
-        Private Shared Connected As Boolean = False
+        Private Shared Ado As ADODB.Connection
 
         ''' <summary>
         ''' Hands Core its connection the way the program does: mdCurrent.SetConnection with an ADO
-        ''' connection and the connect file.
+        ''' connection and the connect file (again when another test set its own).
         ''' </summary>
         Friend Shared Sub Connect()
             SyncLock Lock
-                If Connected Then Return
+                If Ado IsNot Nothing AndAlso CurrentConnection.mdCurrent.ADO Is Ado Then Return
                 Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
                 Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
                 Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
@@ -28,10 +28,9 @@ Namespace Tests
                 cf.DBDatabaseName = Db
                 cf.DBUserName = User
                 cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
+                Ado = New ADODB.Connection
                 Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
                 CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                Connected = True
             End SyncLock
         End Sub
 

@@ -18,20 +18,13 @@ Namespace Tests
         Private Shared ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "ixleza-c17-tests")
 
         Private Shared Sub Connect()
+            CoreTests.Connect()
             SyncLock Lock
                 If Connected Then Return
                 Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
                 Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
                 Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
                 Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
                 ' The attachments' files database is the same database here.
                 Dim AdoFiles As New ADODB.Connection
                 AdoFiles.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)

@@ -11,30 +11,12 @@ Namespace Tests
 
     Partial Public Class SettingsUsersTests
 
-        Private Shared ReadOnly Lock As New Object
-        Private Shared Connected As Boolean = False
-
         ''' <summary>
         ''' Hands Core its connection as the program does (mdCurrent.SetConnection), and logs in a
         ''' plain, non-supervisor user so the right checks really look at the rights tables.
         ''' </summary>
         Private Shared Sub Connect()
-            SyncLock Lock
-                If Connected Then Return
-                Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                cf.DBServerName = Server
-                cf.DBDatabaseName = Db
-                cf.DBUserName = User
-                cf.DBUserPwd = Pwd
-                Dim Ado As New ADODB.Connection
-                Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                Connected = True
-            End SyncLock
+            CoreTests.Connect()
         End Sub
 
         Private Shared Function Scalar(ByVal Sql As String) As Object

@@ -13,29 +13,10 @@ Namespace Tests
 
     Partial Public Class StockTests
 
-        Private Shared ReadOnly Lock As New Object
-        Private Shared Connected As Boolean = False
-
         Friend Shared Sub Connect()
-            SyncLock Lock
-                If Not Connected Then
-                    Dim Server As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL"), "127.0.0.1,14330")
-                    Dim Db As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_DB"), "IXLEZA")
-                    Dim User As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_USER"), "sa")
-                    Dim Pwd As String = If(Environment.GetEnvironmentVariable("IXLEZA_SQL_PWD"), "sa")
-                    Dim cf As New Core.DBConnector.DBConnector.ConnectFile
-                    cf.DBServerName = Server
-                    cf.DBDatabaseName = Db
-                    cf.DBUserName = User
-                    cf.DBUserPwd = Pwd
-                    Dim Ado As New ADODB.Connection
-                    Ado.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
-                    CurrentConnection.mdCurrent.SetConnection(Ado, cf)
-                    Connected = True
-                End If
-                ' the administrator, whatever user an earlier test left logged in
-                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
-            End SyncLock
+            CoreTests.Connect()
+            ' the administrator, whatever user an earlier test left logged in
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
         End Sub
 
         Friend Shared Function Scalar(ByVal Sql As String) As Object
