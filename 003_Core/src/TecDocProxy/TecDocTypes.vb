@@ -1,5 +1,5 @@
 ' Request, response and record types of the TecDoc catalogue web service (TecdocToCatService), in the shape
-' wsdl.exe gives them: public fields behind properties, serialized by XmlSerializer in the service's namespace
+' wsdl.exe gives them (properties, the record lists as arrays), serialized by XmlSerializer in the service's namespace
 ' http://server.cat.tecdoc.net. Only the types and members 003 uses are here; the answers named only by the
 ' *CompletedEventArgs (TecDocServiceProxy.vb, TecDoc_References.vb) are empty classes at the end.
 Option Strict Off
@@ -18,76 +18,13 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleManufacturers3Request
 
-        Private providerField As Integer
-        Private langField As String
-        Private carTypeField As Integer
-        Private countryGroupFlagField As Boolean
-        Private countriesCarSelectionField As String
-        Private evalFavorField As Boolean
-        Private favouredListField As Integer
-
-        Public Property provider() As Integer
-            Get
-                Return Me.providerField
-            End Get
-            Set(ByVal value As Integer)
-                Me.providerField = value
-            End Set
-        End Property
-
-        Public Property lang() As String
-            Get
-                Return Me.langField
-            End Get
-            Set(ByVal value As String)
-                Me.langField = value
-            End Set
-        End Property
-
-        Public Property carType() As Integer
-            Get
-                Return Me.carTypeField
-            End Get
-            Set(ByVal value As Integer)
-                Me.carTypeField = value
-            End Set
-        End Property
-
-        Public Property countryGroupFlag() As Boolean
-            Get
-                Return Me.countryGroupFlagField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.countryGroupFlagField = value
-            End Set
-        End Property
-
-        Public Property countriesCarSelection() As String
-            Get
-                Return Me.countriesCarSelectionField
-            End Get
-            Set(ByVal value As String)
-                Me.countriesCarSelectionField = value
-            End Set
-        End Property
-
-        Public Property evalFavor() As Boolean
-            Get
-                Return Me.evalFavorField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.evalFavorField = value
-            End Set
-        End Property
-
-        Public Property favouredList() As Integer
-            Get
-                Return Me.favouredListField
-            End Get
-            Set(ByVal value As Integer)
-                Me.favouredListField = value
-            End Set
-        End Property
+        Public Property provider As Integer
+        Public Property lang As String
+        Public Property carType As Integer
+        Public Property countryGroupFlag As Boolean
+        Public Property countriesCarSelection As String
+        Public Property evalFavor As Boolean
+        Public Property favouredList As Integer
 
     End Class
 
@@ -101,16 +38,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleManufacturers3Response
 
-        Private dataField As ArrayOfVehicleManufacturers3Record
-
-        Public Property data() As ArrayOfVehicleManufacturers3Record
-            Get
-                Return Me.dataField
-            End Get
-            Set(ByVal value As ArrayOfVehicleManufacturers3Record)
-                Me.dataField = value
-            End Set
-        End Property
+        Public Property data As ArrayOfVehicleManufacturers3Record
 
     End Class
 
@@ -150,36 +78,9 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleManufacturers3Record
 
-        Private manuIdField As Integer
-        Private manuNameField As String
-        Private favorFlagField As Integer
-
-        Public Property manuId() As Integer
-            Get
-                Return Me.manuIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.manuIdField = value
-            End Set
-        End Property
-
-        Public Property manuName() As String
-            Get
-                Return Me.manuNameField
-            End Get
-            Set(ByVal value As String)
-                Me.manuNameField = value
-            End Set
-        End Property
-
-        Public Property favorFlag() As Integer
-            Get
-                Return Me.favorFlagField
-            End Get
-            Set(ByVal value As Integer)
-                Me.favorFlagField = value
-            End Set
-        End Property
+        Public Property manuId As Integer
+        Public Property manuName As String
+        Public Property favorFlag As Integer
 
     End Class
 
@@ -193,76 +94,13 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleModels2Request
 
-        Private providerField As Integer
-        Private langField As String
-        Private manuIdField As Integer
-        Private carTypeField As Integer
-        Private countryGroupFlagField As Boolean
-        Private countriesCarSelectionField As String
-        Private evalFavorField As Boolean
-
-        Public Property provider() As Integer
-            Get
-                Return Me.providerField
-            End Get
-            Set(ByVal value As Integer)
-                Me.providerField = value
-            End Set
-        End Property
-
-        Public Property lang() As String
-            Get
-                Return Me.langField
-            End Get
-            Set(ByVal value As String)
-                Me.langField = value
-            End Set
-        End Property
-
-        Public Property manuId() As Integer
-            Get
-                Return Me.manuIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.manuIdField = value
-            End Set
-        End Property
-
-        Public Property carType() As Integer
-            Get
-                Return Me.carTypeField
-            End Get
-            Set(ByVal value As Integer)
-                Me.carTypeField = value
-            End Set
-        End Property
-
-        Public Property countryGroupFlag() As Boolean
-            Get
-                Return Me.countryGroupFlagField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.countryGroupFlagField = value
-            End Set
-        End Property
-
-        Public Property countriesCarSelection() As String
-            Get
-                Return Me.countriesCarSelectionField
-            End Get
-            Set(ByVal value As String)
-                Me.countriesCarSelectionField = value
-            End Set
-        End Property
-
-        Public Property evalFavor() As Boolean
-            Get
-                Return Me.evalFavorField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.evalFavorField = value
-            End Set
-        End Property
+        Public Property provider As Integer
+        Public Property lang As String
+        Public Property manuId As Integer
+        Public Property carType As Integer
+        Public Property countryGroupFlag As Boolean
+        Public Property countriesCarSelection As String
+        Public Property evalFavor As Boolean
 
     End Class
 
@@ -276,16 +114,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleModels2Response
 
-        Private dataField As ArrayOfVehicleModels2Record
-
-        Public Property data() As ArrayOfVehicleModels2Record
-            Get
-                Return Me.dataField
-            End Get
-            Set(ByVal value As ArrayOfVehicleModels2Record)
-                Me.dataField = value
-            End Set
-        End Property
+        Public Property data As ArrayOfVehicleModels2Record
 
     End Class
 
@@ -325,56 +154,11 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleModels2Record
 
-        Private modelIdField As Integer
-        Private modelnameField As String
-        Private yearOfConstrFromField As Integer
-        Private yearOfConstrToField As Integer
-        Private favorFlagField As Integer
-
-        Public Property modelId() As Integer
-            Get
-                Return Me.modelIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.modelIdField = value
-            End Set
-        End Property
-
-        Public Property modelname() As String
-            Get
-                Return Me.modelnameField
-            End Get
-            Set(ByVal value As String)
-                Me.modelnameField = value
-            End Set
-        End Property
-
-        Public Property yearOfConstrFrom() As Integer
-            Get
-                Return Me.yearOfConstrFromField
-            End Get
-            Set(ByVal value As Integer)
-                Me.yearOfConstrFromField = value
-            End Set
-        End Property
-
-        Public Property yearOfConstrTo() As Integer
-            Get
-                Return Me.yearOfConstrToField
-            End Get
-            Set(ByVal value As Integer)
-                Me.yearOfConstrToField = value
-            End Set
-        End Property
-
-        Public Property favorFlag() As Integer
-            Get
-                Return Me.favorFlagField
-            End Get
-            Set(ByVal value As Integer)
-                Me.favorFlagField = value
-            End Set
-        End Property
+        Public Property modelId As Integer
+        Public Property modelname As String
+        Public Property yearOfConstrFrom As Integer
+        Public Property yearOfConstrTo As Integer
+        Public Property favorFlag As Integer
 
     End Class
 
@@ -388,96 +172,15 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleSimplifiedSelectionRequest
 
-        Private providerField As Integer
-        Private langField As String
-        Private countryGroupFlagField As Boolean
-        Private countriesCarSelectionField As String
-        Private carTypeField As Integer
-        Private manuIdField As Integer
-        Private modIdField As Integer
-        Private linkedField As Boolean
-        Private favouredListField As Integer
-
-        Public Property provider() As Integer
-            Get
-                Return Me.providerField
-            End Get
-            Set(ByVal value As Integer)
-                Me.providerField = value
-            End Set
-        End Property
-
-        Public Property lang() As String
-            Get
-                Return Me.langField
-            End Get
-            Set(ByVal value As String)
-                Me.langField = value
-            End Set
-        End Property
-
-        Public Property countryGroupFlag() As Boolean
-            Get
-                Return Me.countryGroupFlagField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.countryGroupFlagField = value
-            End Set
-        End Property
-
-        Public Property countriesCarSelection() As String
-            Get
-                Return Me.countriesCarSelectionField
-            End Get
-            Set(ByVal value As String)
-                Me.countriesCarSelectionField = value
-            End Set
-        End Property
-
-        Public Property carType() As Integer
-            Get
-                Return Me.carTypeField
-            End Get
-            Set(ByVal value As Integer)
-                Me.carTypeField = value
-            End Set
-        End Property
-
-        Public Property manuId() As Integer
-            Get
-                Return Me.manuIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.manuIdField = value
-            End Set
-        End Property
-
-        Public Property modId() As Integer
-            Get
-                Return Me.modIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.modIdField = value
-            End Set
-        End Property
-
-        Public Property linked() As Boolean
-            Get
-                Return Me.linkedField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.linkedField = value
-            End Set
-        End Property
-
-        Public Property favouredList() As Integer
-            Get
-                Return Me.favouredListField
-            End Get
-            Set(ByVal value As Integer)
-                Me.favouredListField = value
-            End Set
-        End Property
+        Public Property provider As Integer
+        Public Property lang As String
+        Public Property countryGroupFlag As Boolean
+        Public Property countriesCarSelection As String
+        Public Property carType As Integer
+        Public Property manuId As Integer
+        Public Property modId As Integer
+        Public Property linked As Boolean
+        Public Property favouredList As Integer
 
     End Class
 
@@ -491,16 +194,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleSimplifiedSelection4Response
 
-        Private dataField As ArrayOfVehicleSimplifiedSelection4Record
-
-        Public Property data() As ArrayOfVehicleSimplifiedSelection4Record
-            Get
-                Return Me.dataField
-            End Get
-            Set(ByVal value As ArrayOfVehicleSimplifiedSelection4Record)
-                Me.dataField = value
-            End Set
-        End Property
+        Public Property data As ArrayOfVehicleSimplifiedSelection4Record
 
     End Class
 
@@ -540,66 +234,12 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleSimplifiedSelection4Record
 
-        Private carIdField As Integer
-        Private carNameField As String
-        Private yearOfConstrFromField As Integer
-        Private yearOfConstrToField As Integer
-        Private powerKwField As Integer
-        Private powerHpField As Integer
-
-        Public Property carId() As Integer
-            Get
-                Return Me.carIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.carIdField = value
-            End Set
-        End Property
-
-        Public Property carName() As String
-            Get
-                Return Me.carNameField
-            End Get
-            Set(ByVal value As String)
-                Me.carNameField = value
-            End Set
-        End Property
-
-        Public Property yearOfConstrFrom() As Integer
-            Get
-                Return Me.yearOfConstrFromField
-            End Get
-            Set(ByVal value As Integer)
-                Me.yearOfConstrFromField = value
-            End Set
-        End Property
-
-        Public Property yearOfConstrTo() As Integer
-            Get
-                Return Me.yearOfConstrToField
-            End Get
-            Set(ByVal value As Integer)
-                Me.yearOfConstrToField = value
-            End Set
-        End Property
-
-        Public Property powerKw() As Integer
-            Get
-                Return Me.powerKwField
-            End Get
-            Set(ByVal value As Integer)
-                Me.powerKwField = value
-            End Set
-        End Property
-
-        Public Property powerHp() As Integer
-            Get
-                Return Me.powerHpField
-            End Get
-            Set(ByVal value As Integer)
-                Me.powerHpField = value
-            End Set
-        End Property
+        Public Property carId As Integer
+        Public Property carName As String
+        Public Property yearOfConstrFrom As Integer
+        Public Property yearOfConstrTo As Integer
+        Public Property powerKw As Integer
+        Public Property powerHp As Integer
 
     End Class
 
@@ -614,59 +254,14 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class LinkedChildNodesAllLinkingTargetRequest
 
-        Private providerField As Integer
-        Private langField As String
-        Private countryField As String
-        Private linkingTargetTypeField As String
-        Private linkingTargetIdField As Integer
         Private parentNodeIdField As Integer
         Private parentNodeIdFieldSpecified As Boolean
-        Private childNodesField As Boolean
 
-        Public Property provider() As Integer
-            Get
-                Return Me.providerField
-            End Get
-            Set(ByVal value As Integer)
-                Me.providerField = value
-            End Set
-        End Property
-
-        Public Property lang() As String
-            Get
-                Return Me.langField
-            End Get
-            Set(ByVal value As String)
-                Me.langField = value
-            End Set
-        End Property
-
-        Public Property country() As String
-            Get
-                Return Me.countryField
-            End Get
-            Set(ByVal value As String)
-                Me.countryField = value
-            End Set
-        End Property
-
-        Public Property linkingTargetType() As String
-            Get
-                Return Me.linkingTargetTypeField
-            End Get
-            Set(ByVal value As String)
-                Me.linkingTargetTypeField = value
-            End Set
-        End Property
-
-        Public Property linkingTargetId() As Integer
-            Get
-                Return Me.linkingTargetIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.linkingTargetIdField = value
-            End Set
-        End Property
+        Public Property provider As Integer
+        Public Property lang As String
+        Public Property country As String
+        Public Property linkingTargetType As String
+        Public Property linkingTargetId As Integer
 
         ''' <summary>Sent only once it has been set (parentNodeIdSpecified).</summary>
         Public Property parentNodeId() As Integer
@@ -689,14 +284,7 @@ Namespace TecDocProxy
             End Set
         End Property
 
-        Public Property childNodes() As Boolean
-            Get
-                Return Me.childNodesField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.childNodesField = value
-            End Set
-        End Property
+        Public Property childNodes As Boolean
 
     End Class
 
@@ -710,16 +298,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class ChildNodesAllLinkingTarget2Response
 
-        Private dataField As ArrayOfChildNodesAllLinkingTarget2Record
-
-        Public Property data() As ArrayOfChildNodesAllLinkingTarget2Record
-            Get
-                Return Me.dataField
-            End Get
-            Set(ByVal value As ArrayOfChildNodesAllLinkingTarget2Record)
-                Me.dataField = value
-            End Set
-        End Property
+        Public Property data As ArrayOfChildNodesAllLinkingTarget2Record
 
     End Class
 
@@ -759,46 +338,10 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class ChildNodesAllLinkingTarget2Record
 
-        Private assemblyGroupNodeIdField As Integer
-        Private assemblyGroupNameField As String
-        Private hasChildsField As Boolean
-        Private parentNodeIdField As Integer
-
-        Public Property assemblyGroupNodeId() As Integer
-            Get
-                Return Me.assemblyGroupNodeIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.assemblyGroupNodeIdField = value
-            End Set
-        End Property
-
-        Public Property assemblyGroupName() As String
-            Get
-                Return Me.assemblyGroupNameField
-            End Get
-            Set(ByVal value As String)
-                Me.assemblyGroupNameField = value
-            End Set
-        End Property
-
-        Public Property hasChilds() As Boolean
-            Get
-                Return Me.hasChildsField
-            End Get
-            Set(ByVal value As Boolean)
-                Me.hasChildsField = value
-            End Set
-        End Property
-
-        Public Property parentNodeId() As Integer
-            Get
-                Return Me.parentNodeIdField
-            End Get
-            Set(ByVal value As Integer)
-                Me.parentNodeIdField = value
-            End Set
-        End Property
+        Public Property assemblyGroupNodeId As Integer
+        Public Property assemblyGroupName As String
+        Public Property hasChilds As Boolean
+        Public Property parentNodeId As Integer
 
     End Class
 
@@ -812,16 +355,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class BrandsForAssortmentRequest
 
-        Private providerField As Integer
-
-        Public Property provider() As Integer
-            Get
-                Return Me.providerField
-            End Get
-            Set(ByVal value As Integer)
-                Me.providerField = value
-            End Set
-        End Property
+        Public Property provider As Integer
 
     End Class
 
@@ -835,16 +369,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class BrandsForAssortmentResponse
 
-        Private dataField As ArrayOfBrandsForAssortmentRecord
-
-        Public Property data() As ArrayOfBrandsForAssortmentRecord
-            Get
-                Return Me.dataField
-            End Get
-            Set(ByVal value As ArrayOfBrandsForAssortmentRecord)
-                Me.dataField = value
-            End Set
-        End Property
+        Public Property data As ArrayOfBrandsForAssortmentRecord
 
     End Class
 
@@ -884,26 +409,8 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class BrandsForAssortmentRecord
 
-        Private brandNoField As Integer
-        Private brandNameField As String
-
-        Public Property brandNo() As Integer
-            Get
-                Return Me.brandNoField
-            End Get
-            Set(ByVal value As Integer)
-                Me.brandNoField = value
-            End Set
-        End Property
-
-        Public Property brandName() As String
-            Get
-                Return Me.brandNameField
-            End Get
-            Set(ByVal value As String)
-                Me.brandNameField = value
-            End Set
-        End Property
+        Public Property brandNo As Integer
+        Public Property brandName As String
 
     End Class
 
