@@ -8,6 +8,32 @@ Option Explicit On
 Namespace TecDocProxy
 
     ''' <summary>
+    ''' The records of an answer, one array element each.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
+    Partial Public Class ArrayOf(Of T)
+
+        Private arrayField() As T = New T() {}
+
+        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
+        <System.Xml.Serialization.XmlElementAttribute("array")> _
+        Public Property array() As T()
+            Get
+                If Me.arrayField Is Nothing Then Me.arrayField = New T() {}
+                Return Me.arrayField
+            End Get
+            Set(ByVal value As T())
+                Me.arrayField = value
+            End Set
+        End Property
+
+    End Class
+
+    ''' <summary>
     ''' Request of getVehicleManufacturers3: the vehicle manufacturers of one vehicle type (carType 1 passenger cars,
     ''' 2 commercial vehicles) sold in the selected country or country group; favouredList 1 asks for the favoured ones only.
     ''' </summary>
@@ -38,33 +64,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleManufacturers3Response
 
-        Public Property data As ArrayOfVehicleManufacturers3Record
-
-    End Class
-
-    ''' <summary>
-    ''' The records of a VehicleManufacturers3Response, one array element each.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
-     System.SerializableAttribute(), _
-     System.Diagnostics.DebuggerStepThroughAttribute(), _
-     System.ComponentModel.DesignerCategoryAttribute("code"), _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
-    Partial Public Class ArrayOfVehicleManufacturers3Record
-
-        Private arrayField() As VehicleManufacturers3Record = New VehicleManufacturers3Record() {}
-
-        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
-        <System.Xml.Serialization.XmlElementAttribute("array")> _
-        Public Property array() As VehicleManufacturers3Record()
-            Get
-                If Me.arrayField Is Nothing Then Me.arrayField = New VehicleManufacturers3Record() {}
-                Return Me.arrayField
-            End Get
-            Set(ByVal value As VehicleManufacturers3Record())
-                Me.arrayField = value
-            End Set
-        End Property
+        Public Property data As ArrayOf(Of VehicleManufacturers3Record)
 
     End Class
 
@@ -114,33 +114,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleModels2Response
 
-        Public Property data As ArrayOfVehicleModels2Record
-
-    End Class
-
-    ''' <summary>
-    ''' The records of a VehicleModels2Response.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
-     System.SerializableAttribute(), _
-     System.Diagnostics.DebuggerStepThroughAttribute(), _
-     System.ComponentModel.DesignerCategoryAttribute("code"), _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
-    Partial Public Class ArrayOfVehicleModels2Record
-
-        Private arrayField() As VehicleModels2Record = New VehicleModels2Record() {}
-
-        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
-        <System.Xml.Serialization.XmlElementAttribute("array")> _
-        Public Property array() As VehicleModels2Record()
-            Get
-                If Me.arrayField Is Nothing Then Me.arrayField = New VehicleModels2Record() {}
-                Return Me.arrayField
-            End Get
-            Set(ByVal value As VehicleModels2Record())
-                Me.arrayField = value
-            End Set
-        End Property
+        Public Property data As ArrayOf(Of VehicleModels2Record)
 
     End Class
 
@@ -194,33 +168,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class VehicleSimplifiedSelection4Response
 
-        Public Property data As ArrayOfVehicleSimplifiedSelection4Record
-
-    End Class
-
-    ''' <summary>
-    ''' The records of a VehicleSimplifiedSelection4Response.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
-     System.SerializableAttribute(), _
-     System.Diagnostics.DebuggerStepThroughAttribute(), _
-     System.ComponentModel.DesignerCategoryAttribute("code"), _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
-    Partial Public Class ArrayOfVehicleSimplifiedSelection4Record
-
-        Private arrayField() As VehicleSimplifiedSelection4Record = New VehicleSimplifiedSelection4Record() {}
-
-        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
-        <System.Xml.Serialization.XmlElementAttribute("array")> _
-        Public Property array() As VehicleSimplifiedSelection4Record()
-            Get
-                If Me.arrayField Is Nothing Then Me.arrayField = New VehicleSimplifiedSelection4Record() {}
-                Return Me.arrayField
-            End Get
-            Set(ByVal value As VehicleSimplifiedSelection4Record())
-                Me.arrayField = value
-            End Set
-        End Property
+        Public Property data As ArrayOf(Of VehicleSimplifiedSelection4Record)
 
     End Class
 
@@ -298,33 +246,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class ChildNodesAllLinkingTarget2Response
 
-        Public Property data As ArrayOfChildNodesAllLinkingTarget2Record
-
-    End Class
-
-    ''' <summary>
-    ''' The records of a ChildNodesAllLinkingTarget2Response.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
-     System.SerializableAttribute(), _
-     System.Diagnostics.DebuggerStepThroughAttribute(), _
-     System.ComponentModel.DesignerCategoryAttribute("code"), _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
-    Partial Public Class ArrayOfChildNodesAllLinkingTarget2Record
-
-        Private arrayField() As ChildNodesAllLinkingTarget2Record = New ChildNodesAllLinkingTarget2Record() {}
-
-        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
-        <System.Xml.Serialization.XmlElementAttribute("array")> _
-        Public Property array() As ChildNodesAllLinkingTarget2Record()
-            Get
-                If Me.arrayField Is Nothing Then Me.arrayField = New ChildNodesAllLinkingTarget2Record() {}
-                Return Me.arrayField
-            End Get
-            Set(ByVal value As ChildNodesAllLinkingTarget2Record())
-                Me.arrayField = value
-            End Set
-        End Property
+        Public Property data As ArrayOf(Of ChildNodesAllLinkingTarget2Record)
 
     End Class
 
@@ -369,33 +291,7 @@ Namespace TecDocProxy
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
     Partial Public Class BrandsForAssortmentResponse
 
-        Public Property data As ArrayOfBrandsForAssortmentRecord
-
-    End Class
-
-    ''' <summary>
-    ''' The records of a BrandsForAssortmentResponse.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.1"), _
-     System.SerializableAttribute(), _
-     System.Diagnostics.DebuggerStepThroughAttribute(), _
-     System.ComponentModel.DesignerCategoryAttribute("code"), _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server.cat.tecdoc.net")> _
-    Partial Public Class ArrayOfBrandsForAssortmentRecord
-
-        Private arrayField() As BrandsForAssortmentRecord = New BrandsForAssortmentRecord() {}
-
-        ''' <summary>Every record is one array element; no records give an empty array, not Nothing.</summary>
-        <System.Xml.Serialization.XmlElementAttribute("array")> _
-        Public Property array() As BrandsForAssortmentRecord()
-            Get
-                If Me.arrayField Is Nothing Then Me.arrayField = New BrandsForAssortmentRecord() {}
-                Return Me.arrayField
-            End Get
-            Set(ByVal value As BrandsForAssortmentRecord())
-                Me.arrayField = value
-            End Set
-        End Property
+        Public Property data As ArrayOf(Of BrandsForAssortmentRecord)
 
     End Class
 
