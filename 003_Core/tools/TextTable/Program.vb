@@ -2,7 +2,8 @@
 ' an object whose Tag is set to "<LS:n#>" and whose Text (or Caption / DisplayText, for toolbar
 ' tools and list items) is set to a literal gives text n. Where one id has several texts, the
 ' most frequent one wins (the first seen on a tie). Output: "id TAB text", sorted by id, with
-' \n \r \t \\ escaped.
+' \n \r \t \\ escaped. An id that no designer pair gives takes its text from the written texts
+' (003_Core/src/Translator.texts.written.tsv, same format), each written from the place that uses it.
 Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -27,17 +28,29 @@ Module Program
                 ReadFile(f, Found, Order)
             Next
         Next
-        Dim sb As New StringBuilder
-        For Each id In Found.Keys.OrderBy(Function(x) x)
+        Dim Result As New SortedDictionary(Of Integer, String)
+        For Each id In Found.Keys
             Dim Counts = Found(id)
             Dim Best As String = Nothing
             For Each t In Order(id)
                 If Best Is Nothing OrElse Counts(t) > Counts(Best) Then Best = t
             Next
-            sb.Append(id).Append(ControlChars.Tab).Append(Escape(Best)).Append(ControlChars.Lf)
+            Result(id) = Escape(Best)
+        Next
+        Dim Written As String = Path.Combine(Root, "003_Core", "src", "Translator.texts.written.tsv")
+        If File.Exists(Written) Then
+            For Each Line In File.ReadAllLines(Written, Encoding.UTF8)
+                Dim Tab As Integer = Line.IndexOf(ControlChars.Tab)
+                Dim id As Integer
+                If Tab > 0 AndAlso Integer.TryParse(Line.Substring(0, Tab), id) AndAlso Not Result.ContainsKey(id) Then Result(id) = Line.Substring(Tab + 1)
+            Next
+        End If
+        Dim sb As New StringBuilder
+        For Each kv In Result
+            sb.Append(kv.Key).Append(ControlChars.Tab).Append(kv.Value).Append(ControlChars.Lf)
         Next
         File.WriteAllText(args(1), sb.ToString, New UTF8Encoding(False))
-        Console.WriteLine($"{Found.Count} texts written to {args(1)}")
+        Console.WriteLine($"{Result.Count} texts written to {args(1)}")
         Return 0
     End Function
 
