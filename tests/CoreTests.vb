@@ -91,6 +91,24 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub EveryTextTheFivePartsUseHasItsText()
+            Dim Root As String = System.IO.Path.GetDirectoryName(System.IO.Path.GetDirectoryName(ThisFile()))
+            Dim Missing As New SortedSet(Of Integer)
+            For Each Part In {"001_CoreDBConnector", "002_CoreLogin", "003_Core", "004_InterfaceDefinition", "005_IxleZaProject"}
+                For Each f In System.IO.Directory.GetFiles(System.IO.Path.Combine(Root, Part, "src"), "*.vb", System.IO.SearchOption.AllDirectories)
+                    For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(System.IO.File.ReadAllText(f), "<LS:(\d+)")
+                        If Translator.LocalizedString(CInt(m.Groups(1).Value)) = "<nolabel:CZ>" Then Missing.Add(CInt(m.Groups(1).Value))
+                    Next
+                Next
+            Next
+            Assert.Empty(Missing)
+        End Sub
+
+        Private Shared Function ThisFile(<Runtime.CompilerServices.CallerFilePath> Optional Path As String = "") As String
+            Return Path
+        End Function
+
+        <Fact>
         Public Sub IxleZaGridLoadsRowsFromAQuery()
             Connect()
             Dim Base As Integer = 910000 + New Random().Next(1, 9999) * 10
