@@ -43,11 +43,11 @@ Namespace Tests
         <Fact>
         Public Sub VatRatesGiveTheBreakdownValuesAndAnUnknownRateIsRefused()
             Connect()
-            Assert.Equal(21.0, Ucto.DPH.UI.GetDPHValue(3), 2)
-            Assert.Equal(12.0, Ucto.DPH.UI.GetDPHValue(2), 2)
-            Assert.Equal(3, Ucto.DPH.UI.GetDPHIDByValue(21))
+            Assert.Equal(21.0, Ucto.DPH.UI.GetDPHValue(16028), 2)
+            Assert.Equal(12.0, Ucto.DPH.UI.GetDPHValue(162211), 2)
+            Assert.Equal(16028, Ucto.DPH.UI.GetDPHIDByValue(21))
             ' Base 1 000 at 21 % and 500 at 12 % give 210 + 60 of tax.
-            Dim Dan As Double = 1000 * Ucto.DPH.UI.GetDPHValue(3) / 100 + 500 * Ucto.DPH.UI.GetDPHValue(2) / 100
+            Dim Dan As Double = 1000 * Ucto.DPH.UI.GetDPHValue(16028) / 100 + 500 * Ucto.DPH.UI.GetDPHValue(162211) / 100
             Assert.Equal(270.0, Dan, 2)
             Assert.Equal(-1, Ucto.DPH.UI.GetDPHIDByValue(17))
         End Sub

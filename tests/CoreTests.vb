@@ -96,8 +96,9 @@ Namespace Tests
             Dim Missing As New SortedSet(Of Integer)
             For Each Part In {"001_CoreDBConnector", "002_CoreLogin", "003_Core", "004_InterfaceDefinition", "005_IxleZaProject"}
                 For Each f In System.IO.Directory.GetFiles(System.IO.Path.Combine(Root, Part, "src"), "*.vb", System.IO.SearchOption.AllDirectories)
-                    For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(System.IO.File.ReadAllText(f), "<LS:(\d+)")
-                        If Translator.LocalizedString(CInt(m.Groups(1).Value)) = "<nolabel:CZ>" Then Missing.Add(CInt(m.Groups(1).Value))
+                    For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(System.IO.File.ReadAllText(f), "<LS:(\d+)|LocalizedString(?:ByKey|2)?\(\s*(\d+)\s*\)")
+                        Dim ID As Integer = CInt(m.Groups(1).Value & m.Groups(2).Value)
+                        If Translator.LocalizedString(ID) = "<nolabel:CZ>" Then Missing.Add(ID)
                     Next
                 Next
             Next

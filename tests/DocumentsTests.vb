@@ -1,9 +1,10 @@
 ' Tests of 003 Core's documents and orders (helper c15), one a job, through Core's own entry points
 ' against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB): an issued invoice's totals and
-' rounding line, copying it with a chosen set of items, its storno, a received document put into
-' stock, a customer and a supplier order finished, and signing a document level. The windows that
-' Core opens on the way (copy options, receipt check, receipt kind, password, message boxes) are
-' answered by a Robot as a user would answer them. Partner and product rows are plain SQL.
+' rounding line, its VAT line on the fiscal receipt preview, copying it with a chosen set of items,
+' its storno, a received document put into stock, a customer and a supplier order finished, and
+' signing a document level. The windows that Core opens on the way (copy options, receipt check,
+' receipt kind, password, message boxes) are answered by a Robot as a user would answer them.
+' Partner and product rows are plain SQL.
 Imports System.Windows.Forms
 Imports Xunit
 Imports Core
@@ -37,10 +38,10 @@ Namespace Tests
             Return ID
         End Function
 
-        ''' <summary>A product group at the standard VAT rate (GLOBAL_DPH_Sazby 3, 21 %).</summary>
+        ''' <summary>A product group at the standard VAT rate (GLOBAL_DPH_Sazby 16028, 21 %).</summary>
         Private Shared Function NewGroup(ByVal Kod As String) As Integer
             Dim ID As Integer = Database.NewID("SKLAD_Produkty")
-            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, Kod_Zbozi='" & Kod & ID & "', Nazev='Zboží " & Kod & ID & "', ID_MJ_Zakladni=1, ID_SazbaDPH=3, ID_Typ=1 WHERE ID=" & ID)
+            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, Kod_Zbozi='" & Kod & ID & "', Nazev='Zboží " & Kod & ID & "', ID_MJ_Zakladni=1, ID_SazbaDPH=16028, ID_Typ=1 WHERE ID=" & ID)
             Return ID
         End Function
 
@@ -90,6 +91,28 @@ Namespace Tests
                 r.Dispose()
                 Setting.SettingForDokladyFakturace.ZaokrouhleniCelkoveCastky(-1) = Styl
             End Try
+        End Sub
+
+        <Fact>
+        Public Sub ReceiptPreviewFindsTheInvoicesVatRowByItsRate()
+            Connect()
+            Dim Text As String = Nothing
+            Using r As New Robot(Function(f As Form)
+                                     Dim n = TryCast(f, Fiskal_Nahled)
+                                     If n Is Nothing Then Return False
+                                     Text = n.NahledText
+                                     Robot.Later(n, AddressOf n.Close)
+                                     Return True
+                                 End Function)
+                Dim i1, i2 As Integer
+                Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+                ' Printing takes the standard rate from GLOBAL_DPH_Sazby 16028 (Ucto.DPH.UI) and reads the
+                ' 21 % row of DOKLADY_DPH by WHERE Sazba=21 (Print.4.vb).
+                Core.Printing.Print.PreviewParagonOnFiskal_FM520(Doc, False, False)
+                r.AssertDone()
+                ' The receipt's VAT summary line ("Základ <D_Z_Zaklad> DPH <D_Z_Dan>") carries the 21 % row.
+                Assert.Matches("Základ\s*" & (250.4).ToString("0.00") & "\s*DPH\s*" & Math.Round(0.21 * 250.4, 2).ToString("0.00"), Text)
+            End Using
         End Sub
 
         <Fact>

@@ -223,7 +223,7 @@ Namespace Tests
             Dim IDMJ As Integer = Database.NewID("a_Ciselnik")
             Execute("UPDATE a_Ciselnik SET CiselnikID=5, Val_1=N'kus', Val_2=N'ks' WHERE ID=@p0", IDMJ)
             Dim IDSkupina As Integer = Database.NewID("SKLAD_Produkty")
-            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, ID_Parent=-1, Nazev=N'Stěrač Aerotwin', Nazev_2=N'600 mm', Kod_Zbozi='A600S', TecDoc_BrandName='BOSCH', ID_MJ_Zakladni=@p0, ID_SazbaDPH=3 WHERE ID=@p1", IDMJ, IDSkupina)
+            Execute("UPDATE SKLAD_Produkty SET ID_Level=1, ID_Parent=-1, Nazev=N'Stěrač Aerotwin', Nazev_2=N'600 mm', Kod_Zbozi='A600S', TecDoc_BrandName='BOSCH', ID_MJ_Zakladni=@p0, ID_SazbaDPH=16028 WHERE ID=@p1", IDMJ, IDSkupina)
             Dim IDProdukt As Integer = Database.NewID("SKLAD_Produkty")
             Execute("UPDATE SKLAD_Produkty SET ID_Level=2, ID_Parent=@p0, Kod_Zbozi='3397118911', Poznamka_Cenovka=N'Akce' WHERE ID=@p1", IDSkupina, IDProdukt)
             Execute("INSERT INTO SKLAD_Produkty_Ceny (ID, ID_Hladina, ID_Produkt, Cena_Prodejni) VALUES (@p0, 0, @p0, 500)", IDProdukt)

@@ -329,6 +329,28 @@ Namespace Tests
             Assert.True(NETCore.Sklad.Sklady.JePrazdny(IDPod))
         End Sub
 
+        <Fact>
+        Public Sub DeliveryGroupSavedByItsDialogIsOfferedForCash()
+            Connect()
+            Dim t As String = Tag()
+            ' settings > delivery methods > new: name it, allow cash payment, OK (the dialog writes its flags as 1 / 0)
+            Using p As New Setting.ActiveXControls.sctlSetDopravy
+                ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                              Dim d As Add_Doprava = TryCast(f, Add_Doprava)
+                                                              If d Is Nothing Then f.Close() : Return
+                                                              d.TxtNazev.Text = "Doprava " & t
+                                                              d.chkHotove.Checked = True
+                                                              d.BtnOK.PerformClick()
+                                                          End Sub, Sub() p.Add())
+            End Using
+            ' a cash document's delivery list offers it
+            ' (the combo overload by reflection: the other one takes an HtmlSelect, which the tests don't reference)
+            Dim c As New Infragistics.Win.UltraWinEditors.UltraComboEditor
+            GetType(Dopravy.Doprava).GetMethods().First(Function(m) m.Name = "ListOfDopravniSluzby" AndAlso m.GetParameters()(0).ParameterType Is c.GetType()) _
+                .Invoke(Nothing, New Object() {c, -1, True, False, False, Core.Enums.FormyUhrady.Uhrada_Hotove})
+            Assert.Contains("Doprava " & t, c.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DisplayText))
+        End Sub
+
     End Class
 
 End Namespace

@@ -125,6 +125,7 @@ CREATE TABLE DOKLADY (
     Podpis_LEVEL8_Datum datetime NULL,
     Podpis_LEVEL8_IDUzivatel int NULL,
     Poznamka nvarchar(max) NULL,
+    Poznamka_pro_tisk nvarchar(max) NULL,
     Printed int NULL DEFAULT 0,
     PrintedOnFiskal int NULL DEFAULT 0,
     PRJ_Banka_Nazev nvarchar(255) NULL,
@@ -158,7 +159,7 @@ CREATE TABLE DOKLADY_CIS_Druhy (
 CREATE TABLE DOKLADY_CIS_Druh_Prijmu (
     ID int NOT NULL PRIMARY KEY,
     Popis nvarchar(255) NULL,
-    Statistiky nvarchar(255) NULL
+    Statistiky int NULL
 );
 
 CREATE TABLE DOKLADY_CIS_FormyUhrady (
@@ -173,23 +174,23 @@ CREATE TABLE DOKLADY_CIS_Typy (
 
 CREATE TABLE DOKLADY_CustomInfo (
     ID int NOT NULL PRIMARY KEY,
-    BonusoveBody nvarchar(255) NULL,
+    BonusoveBody float NULL,
     ID_Doklad int NULL,
-    PohledavkyDL nvarchar(255) NULL,
-    PohledavkyFA nvarchar(255) NULL
+    PohledavkyDL float NULL,
+    PohledavkyFA float NULL
 );
 
 CREATE TABLE DOKLADY_DPH (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    Dan nvarchar(255) NULL,
-    Dan_Cizi nvarchar(255) NULL,
+    Dan float NULL,
+    Dan_Cizi float NULL,
     ID_Doklad int NULL,
-    Sazba nvarchar(255) NULL,
+    Sazba float NULL,
     Sazba_Nazev nvarchar(255) NULL,
-    SDani nvarchar(255) NULL,
-    SDani_Cizi nvarchar(255) NULL,
-    Zaklad nvarchar(255) NULL,
-    Zaklad_Cizi nvarchar(255) NULL
+    SDani float NULL,
+    SDani_Cizi float NULL,
+    Zaklad float NULL,
+    Zaklad_Cizi float NULL
 );
 
 CREATE TABLE DOKLADY_Factoring (
@@ -331,11 +332,11 @@ CREATE TABLE DOKLADY_Prejimka (
     ID_Doklad int NULL,
     ID_Polozka int NULL,
     ID_Produkt int NULL,
-    MJ_Dodano nvarchar(255) NULL,
-    MJ_Fakturace nvarchar(255) NULL,
-    MJ_Objednano nvarchar(255) NULL,
-    MJ_Rozdil nvarchar(255) NULL,
-    MJ_RozdilObjednavka nvarchar(255) NULL
+    MJ_Dodano float NULL,
+    MJ_Fakturace float NULL,
+    MJ_Objednano float NULL,
+    MJ_Rozdil float NULL,
+    MJ_RozdilObjednavka float NULL
 );
 
 CREATE TABLE DOKLADY_Prejimka_BarCodeDetails (
@@ -367,7 +368,7 @@ CREATE TABLE DOKLADY_Prijemky (
     Cislo nvarchar(255) NULL,
     Datum datetime NULL,
     Datum_Expedice datetime NULL,
-    DocGroup nvarchar(255) NULL,
+    DocGroup int NULL,
     DOKLADY_Prijemky nvarchar(255) NULL,
     ID_Dodavatel int NULL,
     ID_Doklad int NULL,
@@ -405,7 +406,7 @@ CREATE TABLE DOKLADY_Prijemky (
     PRJ_Mobil nvarchar(255) NULL,
     PRJ_Telefon nvarchar(255) NULL,
     PRJ_Www nvarchar(255) NULL,
-    StornoDocument nvarchar(255) NULL,
+    StornoDocument int NULL,
     StornoDocument_IDOrigin int NULL,
     UCT_Predkontovano int NULL DEFAULT 0,
     UCT_Zamek int NULL DEFAULT 0,
@@ -643,13 +644,13 @@ CREATE TABLE OBJEDNAVKY_Polozky (
     Mnozstvi_Odecet float NULL DEFAULT 0,
     Mnozstvi_Zakaznici float NULL DEFAULT 0,
     Mnozstvi_Zruseno float NULL DEFAULT 0,
-    Neobjednavat nvarchar(255) NULL,
-    Nerezervovat nvarchar(255) NULL,
+    Neobjednavat int NULL,
+    Nerezervovat int NULL,
     Poznamka nvarchar(max) NULL,
     Sleva_Castka float NULL DEFAULT 0,
     Sleva_Procenta float NULL DEFAULT 0,
     Termin datetime NULL,
-    Vychystano nvarchar(255) NULL
+    Vychystano int NULL
 );
 
 CREATE TABLE OBJEDNAVKY_Polozky_Odecty (
@@ -671,9 +672,9 @@ CREATE TABLE OBJEDNAVKY_Polozky_Vazby (
     ID_SkladKarta int NULL,
     ID_TypPolozky int NULL,
     Kod_Zbozi nvarchar(255) NULL,
-    Maximum_MJ nvarchar(255) NULL,
-    Minimum_MJ nvarchar(255) NULL,
-    MJ_FIFO nvarchar(255) NULL,
+    Maximum_MJ float NULL,
+    Minimum_MJ float NULL,
+    MJ_FIFO float NULL,
     Mnozstvi float NULL DEFAULT 0,
     Nazev_Polozky nvarchar(255) NULL
 );
@@ -707,23 +708,23 @@ CREATE TABLE VRACENKY (
 
 CREATE TABLE VRACENKY_Polozky (
     ID int NOT NULL PRIMARY KEY,
-    DT_Prijeti nvarchar(255) NULL,
+    DT_Prijeti datetime NULL,
     ID_Posouzeni int NULL,
     ID_Prijemka int NULL,
     ID_Pripad int NULL,
     ID_Reseni int NULL,
     ID_Vracenka int NULL,
     ID_Vydejka int NULL,
-    Kulance_Spoluucast nvarchar(255) NULL,
+    Kulance_Spoluucast float NULL,
     RS_Dobropis_ID int NULL,
-    STAV_IDStav nvarchar(255) NULL
+    STAV_IDStav int NULL
 );
 
 CREATE TABLE VRACENKY_Pravidla (
     ID int NOT NULL PRIMARY KEY,
     IDReseni int NULL,
     Pravidlo nvarchar(255) NULL,
-    VratitDodavateli nvarchar(255) NULL
+    VratitDodavateli int NULL
 );
 
 -- Code lists the documents show by ID (Doklady.Enums.Typy, Doklady.Enums.Druhy, FormaUhrady).
@@ -741,9 +742,10 @@ IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_FormyUhrady WHERE ID=2) INSERT INTO DOK
 -- Kinds of stock issue slips (Sklad.Enums.DruhVydeje; DOKLADY_Prijemky.ID_DruhVydeje).
 CREATE TABLE DOKLADY_CIS_Druh_Vydeje (
     ID int NOT NULL PRIMARY KEY,
-    Nazev nvarchar(255) NULL
+    Nazev nvarchar(255) NULL,
+    Statistiky int NULL
 );
-IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Vydeje WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Vydeje (ID, Nazev) VALUES (1, N'Běžný výdej');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Vydeje WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Vydeje (ID, Nazev, Statistiky) VALUES (1, N'Běžný výdej', 1);
 
 -- The VAT rate a document line takes from its product group (Produkty.Skupina: GLOBAL_DPH_Sazby.Sazba)
 -- and the currency of a partner's country (WorldRegions.Country.DefaultCurrency: a_Ciselnik_Staty_Meny.ID_Stat/ID_Mena).
@@ -793,9 +795,13 @@ CREATE VIEW std_Produkty AS
 SELECT P.ID, P.Kod_Zbozi, isnull(N.nazev, P.Nazev) AS Nazev_Polozky, P.Nazev_2 AS Nazev2, P.ID_Parent, P.ID_Level
 FROM SKLAD_Produkty P LEFT JOIN SKLAD_CIS_Nazvy N ON N.ID = P.ID_Nazev;
 GO
+-- The same for a document's lines on a fiscal receipt (Printing.Print GetParagonObsah_FM520/_FT4000).
+CREATE VIEW std_Produkty_fiskal AS
+SELECT ID, Kod_Zbozi, Nazev_Polozky, Nazev2, ID_Parent, ID_Level FROM std_Produkty;
+GO
 -- Kinds of receipt offered when a received document is put into stock (frmDruhPrijmu).
-IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (1, N'Nákup od dodavatele', N'1');
-IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=2) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (2, N'Vrácení od zákazníka', N'0');
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (1, N'Nákup od dodavatele', 1);
+IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=2) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (2, N'Vrácení od zákazníka', 0);
 GO
 -- The VAT rows seeded with their rate in Hodnota (db/parts/c14.sql) carry it in Sazba too, the
 -- column the document lines read.

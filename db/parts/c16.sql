@@ -24,13 +24,13 @@ CREATE TABLE CROSS_Import (
     ID int NOT NULL PRIMARY KEY,
     Datum datetime NULL,
     ID_Uzivatel int NULL,
-    Konec nvarchar(255) NULL,
+    Konec datetime NULL,
     Nazev nvarchar(255) NULL,
     Poznamka nvarchar(255) NULL,
     Report nvarchar(255) NULL,
     Soubor nvarchar(255) NULL,
-    Zacatek nvarchar(255) NULL,
-    Zruseno nvarchar(255) NULL,
+    Zacatek datetime NULL,
+    Zruseno int NULL,
     Zruseno_Datum datetime NULL
 );
 GO
@@ -81,44 +81,45 @@ CREATE TABLE DOPRAVA_CIS_SeznamDoprav (
     CP_KodSluzebDobirka nvarchar(255) NULL,
     CP_KodSluzebPrevodem nvarchar(255) NULL,
     CP_Podavatel nvarchar(255) NULL,
-    CP_PoradiExportu nvarchar(255) NULL,
+    CP_PoradiExportu int NULL,
     CP_SbernaPosta nvarchar(255) NULL,
     CP_UdanaCena float NULL,
     DOPRAVA_CIS_SeznamDoprav nvarchar(255) NULL,
-    DotazNa_CarovyKod nvarchar(255) NULL,
+    DotazNa_CarovyKod int NULL,
     NazevDopravy nvarchar(255) NULL,
     Pop nvarchar(255) NULL,
     Popis nvarchar(255) NULL,
-    Rozvoz nvarchar(255) NULL,
-    Rozvoz_IDRidic nvarchar(255) NULL,
+    Rozvoz int NULL,
+    Rozvoz_IDRidic int NULL,
     RT_Depo_Svoz nvarchar(255) NULL,
     RT_Kod_Zeme_Start nvarchar(255) NULL,
     RT_Trasa_Svoz nvarchar(255) NULL,
-    s_CarKod_Konec nvarchar(255) NULL,
-    s_CarKod_PocetMist nvarchar(255) NULL,
-    s_CarKod_Upozornit nvarchar(255) NULL,
-    s_CarKod_Vyuzito nvarchar(255) NULL,
+    s_CarKod_Konec bigint NULL,
+    s_CarKod_PocetMist int NULL,
+    s_CarKod_Upozornit int NULL,
+    s_CarKod_Vyuzito bigint NULL,
     s_CarKod_ZnakyPred nvarchar(255) NULL,
     s_CarKod_ZnakyZa nvarchar(255) NULL,
     SkupinaID int NULL,
-    Sledovani nvarchar(255) NULL,
+    Sledovani int NULL,
     Sledovani_Adresa nvarchar(255) NULL,
-    Tisknout_Slozenku nvarchar(255) NULL,
-    Tisknout_Stitek nvarchar(255) NULL,
+    Tisknout_Slozenku int NULL,
+    Tisknout_Stitek int NULL,
     Tiskopis_ID int NULL,
-    Tiskopis_ID_Slozenka nvarchar(255) NULL,
-    Tiskopis_ID_Stitek nvarchar(255) NULL,
-    UseBarCode int NULL
+    Tiskopis_ID_Slozenka int NULL,
+    Tiskopis_ID_Stitek int NULL,
+    UseBarCode int NULL,
+    Zakazat int NULL
 );
 GO
 CREATE TABLE DOPRAVA_CIS_SkupinyDoprav (
     ID int NOT NULL PRIMARY KEY,
-    HideOnEshop nvarchar(255) NULL,
+    HideOnEshop int NULL,
     IDSkupinaDoprav int NULL,
     NazevDopravy nvarchar(255) NULL,
-    Uhrada_Hotove nvarchar(255) NULL,
-    Uhrada_Prevodem nvarchar(255) NULL,
-    Zakazat nvarchar(255) NULL
+    Uhrada_Hotove int NULL,
+    Uhrada_Prevodem int NULL,
+    Zakazat int NULL
 );
 GO
 CREATE TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky (
@@ -183,9 +184,9 @@ GO
 CREATE TABLE PROVOZOVNY_CIS_SKLADY (
     ID int NOT NULL PRIMARY KEY,
     Archivace int NULL,
-    EshopFictiveState nvarchar(255) NULL,
-    EshopFictiveStateShow nvarchar(255) NULL,
-    EshopView nvarchar(255) NULL,
+    EshopFictiveState float NULL,
+    EshopFictiveStateShow int NULL,
+    EshopView int NULL,
     ID_Level int NULL,
     ID_Parent int NULL,
     ID_Prijemka int NULL,
@@ -193,7 +194,7 @@ CREATE TABLE PROVOZOVNY_CIS_SKLADY (
     ID_Sklad int NULL,
     ID_Stredisko int NULL,
     ID_Vydejka int NULL,
-    Locked nvarchar(255) NULL,
+    Locked int NULL,
     Ma nvarchar(255) NULL,
     Name nvarchar(255) NULL,
     NameEshop nvarchar(255) NULL,
@@ -267,8 +268,8 @@ CREATE TABLE SKLAD_Karty (
     ID_SkladKarta int NULL,
     Is_Archived int NULL,
     Is_Deleted int NULL,
-    Maximum_MJ nvarchar(255) NULL,
-    Minimum_MJ nvarchar(255) NULL,
+    Maximum_MJ float NULL,
+    Minimum_MJ float NULL,
     MJ_FIFO float NULL,
     MJ_Prijem float NULL,
     MJ_Rezervace float NULL,
@@ -299,10 +300,10 @@ GO
 CREATE TABLE SKLAD_Karty_Pozice (
     ID int NOT NULL PRIMARY KEY,
     Created_Date datetime NULL,
-    Created_IDUser nvarchar(255) NULL,
+    Created_IDUser int NULL,
     Deleted int NULL DEFAULT (0),
     Deleted_Date datetime NULL,
-    Deleted_IDUser nvarchar(255) NULL,
+    Deleted_IDUser int NULL,
     ID_Pozice int NULL,
     ID_SkladKarta int NULL
 );
@@ -330,7 +331,7 @@ CREATE TABLE SKLAD_Produkty (
     Cizi_Nazev nvarchar(255) NULL,
     Datum_Vytvoreni datetime NULL,
     Eshop_Popis nvarchar(255) NULL,
-    ExtraIndivCeny nvarchar(255) NULL,
+    ExtraIndivCeny int NULL,
     Has_Replacing int NULL,
     ID_Cenik int NULL,
     ID_Dodavatel int NULL,
@@ -368,13 +369,13 @@ CREATE TABLE SKLAD_Produkty (
     Price_Locked_Date datetime NULL,
     Price_Locked_IDUser int NULL,
     Price_MarzeLocked float NULL,
-    Priplatek1 nvarchar(255) NULL,
+    Priplatek1 int NULL,
     Priplatek1Castka float NULL,
     Priplatek1Popis nvarchar(255) NULL,
-    Priplatek2 nvarchar(255) NULL,
+    Priplatek2 int NULL,
     Priplatek2Castka float NULL,
     Priplatek2Popis nvarchar(255) NULL,
-    Priplatek3 nvarchar(255) NULL,
+    Priplatek3 int NULL,
     Priplatek3Castka float NULL,
     Priplatek3Popis nvarchar(255) NULL,
     RALMETEC nvarchar(255) NULL,
@@ -382,7 +383,7 @@ CREATE TABLE SKLAD_Produkty (
     TecDoc_BrandName nvarchar(255) NULL,
     TecDoc_Kod nvarchar(255) NULL,
     TecDoc_Kod_Pair nvarchar(255) NULL,
-    Tisk1ksSkladovehoStitku nvarchar(255) NULL,
+    Tisk1ksSkladovehoStitku int NULL,
     IdentifB nvarchar(255) NULL,
     Datum_Aktualizace datetime NULL,
     Kod_OE nvarchar(255) NULL
@@ -392,11 +393,11 @@ CREATE TABLE SKLAD_Produkty_Akce (
     ID int NOT NULL PRIMARY KEY,
     Datum_Do datetime NULL,
     Datum_Od datetime NULL,
-    DestUserType nvarchar(255) NULL,
-    DisableMinProfit nvarchar(255) NULL,
+    DestUserType int NULL,
+    DisableMinProfit int NULL,
     Nazev nvarchar(255) NULL,
-    Potvrdit_Dodavatele nvarchar(255) NULL,
-    Potvrdit_Odberatele nvarchar(255) NULL
+    Potvrdit_Dodavatele int NULL,
+    Potvrdit_Odberatele int NULL
 );
 GO
 CREATE TABLE SKLAD_Produkty_Akce_Dodavatele (
@@ -446,8 +447,8 @@ CREATE TABLE SKLAD_Produkty_Ceny (
     Rabat_Castka float NULL,
     Rabat_Procenta float NULL,
     Zmena_Datum datetime NULL,
-    Zmena_IDUzivatel nvarchar(255) NULL,
-    Zmena_Zpusob nvarchar(255) NULL
+    Zmena_IDUzivatel int NULL,
+    Zmena_Zpusob int NULL
 );
 GO
 CREATE TABLE SKLAD_Produkty_Meziskupiny (
@@ -465,7 +466,7 @@ CREATE TABLE SKLAD_Produkty_MinMax (
     MJ_Max float NULL,
     MJ_Min float NULL,
     ModifiedDate datetime NULL,
-    ModifiedIDUser nvarchar(255) NULL
+    ModifiedIDUser int NULL
 );
 GO
 CREATE TABLE SKLAD_Produkty_Nahrady (
@@ -485,7 +486,7 @@ GO
 CREATE TABLE SKLAD_Produkty_VazaneProdukty (
     ID int NOT NULL PRIMARY KEY,
     Cena float NULL,
-    Eshop nvarchar(255) NULL,
+    Eshop int NULL,
     ID_Produkt int NULL,
     ID_Produkt_Vazany int NULL,
     ID_Typ int NULL
@@ -496,32 +497,32 @@ CREATE TABLE SYSTEM_Kontakty (
     Splatnost_Typ int NULL DEFAULT (0),
     Splatnost int NULL DEFAULT (14),
     Archivace int NULL,
-    BarCode_NZ_Konec nvarchar(255) NULL,
-    BarCode_NZ_Pocatek nvarchar(255) NULL,
+    BarCode_NZ_Konec int NULL,
+    BarCode_NZ_Pocatek int NULL,
     BonusSystem_HodnotaDobrop float NULL,
     BonusSystem_HodnotaDobropis float NULL,
     BonusSystem_HodnotaFaktura float NULL,
-    BonusSystem_Individual nvarchar(255) NULL,
-    CenovaSkupina nvarchar(255) NULL,
+    BonusSystem_Individual int NULL,
+    CenovaSkupina int NULL,
     DatumZavedeni datetime NULL,
     DIC nvarchar(20) NULL,
     DIC_2 nvarchar(255) NULL,
-    Dodavatel_DobaDodaniDny nvarchar(255) NULL,
-    Dodavatel_DobaDodaniHodiny nvarchar(255) NULL,
+    Dodavatel_DobaDodaniDny int NULL,
+    Dodavatel_DobaDodaniHodiny int NULL,
     Dodavatel_ImportFields nvarchar(255) NULL,
     Dodavatel_MinMarze float NULL,
     Dodavatel_MinMarze_Hodnota float NULL,
-    Dodavatel_PouzivatVyrobce nvarchar(255) NULL,
+    Dodavatel_PouzivatVyrobce int NULL,
     Dodavatel_Procenta float NULL,
-    Doprava_Ostatni_Val nvarchar(255) NULL,
-    Eshop_IDSklad nvarchar(255) NULL,
-    Eshop_IDStredisko nvarchar(255) NULL,
-    Eshop_IndividualniZamykaniUctu nvarchar(255) NULL,
-    Eshop_LockDayDiscount nvarchar(255) NULL,
-    Eshop_PriceViewType nvarchar(255) NULL,
-    Eshop_PristupAutoelektrika nvarchar(255) NULL,
-    Eshop_PristupMechanika nvarchar(255) NULL,
-    Eshop_StockViewType nvarchar(255) NULL,
+    Doprava_Ostatni_Val int NULL,
+    Eshop_IDSklad int NULL,
+    Eshop_IDStredisko int NULL,
+    Eshop_IndividualniZamykaniUctu int NULL,
+    Eshop_LockDayDiscount int NULL,
+    Eshop_PriceViewType int NULL,
+    Eshop_PristupAutoelektrika int NULL,
+    Eshop_PristupMechanika int NULL,
+    Eshop_StockViewType int NULL,
     Eshop_ViewBonusInfo int NULL,
     Eshop_ViewDiscount int NULL,
     Eshop_ViewGroupNumber int NULL,
@@ -533,8 +534,8 @@ CREATE TABLE SYSTEM_Kontakty (
     EshopEmails nvarchar(255) NULL,
     Folders_IDs nvarchar(255) NULL,
     Folders_Names nvarchar(255) NULL,
-    FormaOrganizace nvarchar(255) NULL,
-    FormaPravOsoby nvarchar(255) NULL,
+    FormaOrganizace int NULL,
+    FormaPravOsoby int NULL,
     Fyzicka_Pomlcka nvarchar(255) NULL,
     ICO nvarchar(20) NULL,
     ID_Area int NULL,
@@ -564,24 +565,24 @@ CREATE TABLE SYSTEM_Kontakty (
     Objednavky_Skupina nvarchar(255) NULL,
     Okres nvarchar(255) NULL,
     OtherEmails nvarchar(255) NULL,
-    PlatceDPH nvarchar(255) NULL,
+    PlatceDPH int NULL,
     Poznamka_1 nvarchar(255) NULL,
-    Price_GlobalPricing nvarchar(255) NULL,
+    Price_GlobalPricing int NULL,
     Pridomek nvarchar(255) NULL,
     Prijmeni nvarchar(255) NULL,
     PSC nvarchar(255) NULL,
-    Stat nvarchar(255) NULL,
-    SyncIDCentralSystem nvarchar(255) NULL,
+    Stat int NULL,
+    SyncIDCentralSystem int NULL,
     TitulPredJmenem nvarchar(255) NULL,
     TitulZaJmenem nvarchar(255) NULL,
-    TvorbaCen_DeditSlevy nvarchar(255) NULL,
-    TvorbaCen_DeditSlevy_Zakladni nvarchar(255) NULL,
-    TvorbaCen_Podle nvarchar(255) NULL,
+    TvorbaCen_DeditSlevy int NULL,
+    TvorbaCen_DeditSlevy_Zakladni int NULL,
+    TvorbaCen_Podle int NULL,
     TvorbaCen_RidiciDodavatel nvarchar(255) NULL,
     TypKontaktu int NULL,
     Ulice nvarchar(255) NULL,
     UseWEB2_EDI int NULL,
-    VychoziFormaUhrady nvarchar(255) NULL,
+    VychoziFormaUhrady int NULL,
     WEB2_Log nvarchar(255) NULL,
     WEB2_Login nvarchar(255) NULL,
     WEB2_Pass nvarchar(255) NULL,
@@ -707,7 +708,7 @@ CREATE TABLE SYSTEM_Kontakty_Dodavatele_StavSkladu (
     ID_Produkt int NULL,
     ID_Skupina int NULL,
     Kod_Zbozi nvarchar(255) NULL,
-    MJ_Skladem nvarchar(255) NULL,
+    MJ_Skladem float NULL,
     Pobocka nvarchar(255) NULL,
     Znacka nvarchar(255) NULL
 );
@@ -741,10 +742,10 @@ CREATE TABLE SYSTEM_Kontakty_Osoby_SeznamKontaktu (
 GO
 CREATE TABLE SYSTEM_Kontakty_Settings (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    EDIDefaultImportType nvarchar(255) NULL,
-    EDIDontUseMinicross nvarchar(255) NULL,
-    EDIUseStrediskoLogin nvarchar(255) NULL,
-    EDIUseSupplierInternalCode nvarchar(255) NULL,
+    EDIDefaultImportType int NULL,
+    EDIDontUseMinicross int NULL,
+    EDIUseStrediskoLogin int NULL,
+    EDIUseSupplierInternalCode int NULL,
     IDPartner int NULL
 );
 GO
@@ -767,7 +768,7 @@ CREATE TABLE SYSTEM_Kontakty_Slevy (
     Marze_Procenta_Min float NULL,
     Rabat_Procenta float NULL,
     Rabat_Procenta_Min float NULL,
-    ValidTo nvarchar(255) NULL
+    ValidTo datetime NULL
 );
 GO
 CREATE TABLE a_Ciselnik_AnoNe (
