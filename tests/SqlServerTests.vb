@@ -235,6 +235,34 @@ Public Class SqlServerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AliasInBracketsOrQuotesKeepsItsSpaces()
+        ' the form of 005 frmCharts: Zahajene.Pocet as [Počet zahájených projektů]
+        Using cn = Open()
+            Using cm As New SqlCommand("SELECT 1 AS [Simple], 2 AS [Počet zahájených projektů], 3 AS 'a b', 4 + 1", cn)
+                Using rd = cm.ExecuteReader()
+                    Assert.Equal(New String() {"Simple", "Počet zahájených projektů", "a b", ""}, Enumerable.Range(0, rd.FieldCount).Select(Function(i) rd.GetName(i)).ToArray())
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextWrittenIntoTypedColumnsComparesAsItsType()
+        Dim t = ScratchName("SQLT_Typed")
+        Try
+            Using cn = Open()
+                Exec(cn, "CREATE TABLE [" & t & "] (ID int NOT NULL PRIMARY KEY, Aktivni bit NULL, Den date NULL, Sazba decimal(18, 2) NULL)")
+                Exec(cn, "INSERT INTO [" & t & "] (ID, Aktivni, Den, Sazba) VALUES (1, 'True', '2026-12-15 10:00:00', '21.004')")
+                Using cm As New SqlCommand("SELECT count(*) FROM [" & t & "] WHERE Aktivni = 1 AND Den = '15.12.2026' AND Sazba = 21", cn)
+                    Assert.Equal(1, Convert.ToInt32(cm.ExecuteScalar()))
+                End Using
+            End Using
+        Finally
+            DropQuietly(t)
+        End Try
+    End Sub
+
     Private Shared Function NewID(cn As SqlConnection, Table As String) As Integer
         Dim trn = cn.BeginTransaction(IsolationLevel.ReadCommitted)
         Dim sTable As String = Replace(Table, "]", "]]")

@@ -167,6 +167,26 @@ Public Module Ddl
         Dim sql = "CREATE " & If(isTemp, "TEMP ", "") & "TABLE " & nameTok.Render() & " (" & String.Join(", ", defs) & ")"
         Exec(s, sql)
         If Not isTemp Then s.Db.AddColumns(s.Cn, nameTok.Text, cols, True)
+        If Not isTemp Then TypeTriggers(s, nameTok.Text, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' SQL Server converts what is written into a bit, number or date column to the column's type ('True' is 1,
+    ''' '15.12.2026' a date, 21.456 in decimal(18, 2) 21.46); SQLite keeps a text that it can't read as a number. Two row
+    ''' triggers of the table store the converted values, so that the typed columns compare and sort as SQL Server's.
+    ''' </summary>
+    Private Sub TypeTriggers(s As Session, table As String, dropped As String)
+        Dim tbl = New Tok(TokKind.QIdent, table).Render()
+        Exec(s, "DROP TRIGGER IF EXISTS " & New Tok(TokKind.QIdent, "__types_" & table & "_i").Render())
+        Exec(s, "DROP TRIGGER IF EXISTS " & New Tok(TokKind.QIdent, "__types_" & table & "_u").Render())
+        Dim typed = {"bit", "money", "smallmoney", "decimal", "numeric", "float", "real", "datetime", "smalldatetime", "datetime2", "date"}
+        Dim cols = s.Db.FindTable(table).Columns.Where(Function(c) typed.Contains(c.DataType) AndAlso Not String.Equals(c.Name, dropped, StringComparison.OrdinalIgnoreCase)).ToList()
+        If cols.Count = 0 Then Return
+        Dim conv = cols.Select(Function(c) New Tok(TokKind.QIdent, c.Name).Render() & " = tsql_store('" & c.TypeText.Replace("'", "''") & "', NEW." & New Tok(TokKind.QIdent, c.Name).Render() & ")").ToList()
+        Dim body = " FOR EACH ROW BEGIN UPDATE " & tbl & " SET " & String.Join(", ", conv) & " WHERE rowid = NEW.rowid AND (" &
+                   String.Join(" OR ", conv.Select(Function(x) "NEW." & x.Replace(" = ", " IS NOT "))) & "); END"
+        Exec(s, "CREATE TRIGGER " & New Tok(TokKind.QIdent, "__types_" & table & "_i").Render() & " AFTER INSERT ON " & tbl & body)
+        Exec(s, "CREATE TRIGGER " & New Tok(TokKind.QIdent, "__types_" & table & "_u").Render() & " AFTER UPDATE OF " & String.Join(", ", cols.Select(Function(c) New Tok(TokKind.QIdent, c.Name).Render())) & " ON " & tbl & body)
     End Sub
 
     ''' <summary>One column definition: returns the SQLite text and fills c.</summary>
@@ -394,7 +414,9 @@ Public Module Ddl
                 Exec(s, "ALTER TABLE " & tbl.Render() & " ADD COLUMN " & def)
                 s.Db.AddColumns(s.Cn, tbl.Text, New List(Of ColCat) From {c}, False)
             Next
+            TypeTriggers(s, tbl.Text, Nothing)
         ElseIf t.Count > 5 AndAlso t(3).IsWord("DROP") AndAlso t(4).IsWord("COLUMN") Then
+            TypeTriggers(s, tbl.Text, t(5).Text)
             Exec(s, "ALTER TABLE " & tbl.Render() & " DROP COLUMN " & t(5).Render())
         ElseIf t.Count > 3 AndAlso (t(3).IsWord("DROP") OrElse t(3).IsWord("NOCHECK") OrElse t(3).IsWord("CHECK") OrElse t(3).IsWord("WITH")) Then
             ' constraints: not enforced

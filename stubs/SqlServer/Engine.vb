@@ -476,7 +476,7 @@ Public Class Session
             Return
         End If
         Dim sql = Render(rw)
-        Dim rs = RunQuery(sql, TypeMap.GuessSelectList(t, Db))
+        Dim rs = RunQuery(sql, TypeMap.GuessSelectList(t, Db), WrittenNames(rw))
         If FmtOnly Then rs.Rows.Clear()
         LastRowCount = rs.Rows.Count
         Emit(rs)
@@ -521,7 +521,7 @@ Public Class Session
         Next
     End Sub
 
-    Public Function RunQuery(sql As String, Optional guesses As List(Of String) = Nothing) As ResultSetEvent
+    Public Function RunQuery(sql As String, Optional guesses As List(Of String) = Nothing, Optional written As HashSet(Of String) = Nothing) As ResultSetEvent
         Dim rs As New ResultSetEvent
         Using cm = MakeCommand(sql)
             Using rd = cm.ExecuteReader()
@@ -551,11 +551,20 @@ Public Class Session
                 For i = 0 To n - 1
                     Dim nm = rd.GetName(i)
                     Dim guess = If(guesses IsNot Nothing AndAlso guesses.Count = n, guesses(i), Nothing)
-                    rs.Columns.Add(TypeMap.ColumnFor(If(IsGeneratedName(nm), "", nm), decl(i), rs.Rows, i, guess))
+                    rs.Columns.Add(TypeMap.ColumnFor(If(IsGeneratedName(nm) AndAlso Not (written IsNot Nothing AndAlso written.Contains(nm)), "", nm), decl(i), rs.Rows, i, guess))
                 Next
             End Using
         End Using
         Return rs
+    End Function
+
+    ''' <summary>Names written in brackets or quotes, and 'text' aliases: kept as written even with a space.</summary>
+    Private Shared Function WrittenNames(t As List(Of Tok)) As HashSet(Of String)
+        Dim r As New HashSet(Of String)(StringComparer.Ordinal)
+        For i = 0 To t.Count - 1
+            If t(i).Kind = TokKind.QIdent OrElse (t(i).Kind = TokKind.Str AndAlso i > 0 AndAlso t(i - 1).IsWord("AS")) Then r.Add(t(i).Text)
+        Next
+        Return r
     End Function
 
     ''' <summary>SQLite names an unnamed expression column by its text; SQL Server leaves it blank.</summary>

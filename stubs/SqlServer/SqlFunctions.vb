@@ -199,6 +199,19 @@ Public Module SqlFunctions
         Return v
     End Function
 
+    ''' <summary>A value written into a typed column, converted as SQL Server converts it on INSERT/UPDATE.</summary>
+    Public Function StoreAs(typeText As String, v As Object) As Object
+        Dim c = Database.ParseType(typeText)
+        If TypeOf v Is String AndAlso CStr(v).Trim() = "" AndAlso c.DataType <> "decimal" AndAlso c.DataType <> "numeric" Then
+            ' '' is 0 for a number or bit, 1.1.1900 for a date
+            If c.DataType.Contains("date") Then Return TSqlRewriter.FormatDate(New DateTime(1900, 1, 1))
+            Return 0L
+        End If
+        ' money takes commas as digit grouping: '1,234.5' is 1234.5
+        If TypeOf v Is String AndAlso c.DataType.EndsWith("money") Then v = CStr(v).Replace(",", "")
+        Return ConvertTo(typeText, v, 0)
+    End Function
+
     Private Function FormatStyle(d As DateTime, style As Integer) As String
         Select Case style
             Case 104 : Return d.ToString("dd.MM.yyyy", Inv)
@@ -246,6 +259,7 @@ Public Module SqlFunctions
                                End Function)
         Fn(cn, "tsql_convert", Function(a) ConvertTo(CStr(a(0)), a(1), If(a.Length > 2 AndAlso Not IsNull(a(2)), CInt(Num(a(2))), 0)))
         Fn(cn, "tsql_cast", Function(a) ConvertTo(CStr(a(1)), a(0), 0))
+        Fn(cn, "tsql_store", Function(a) StoreAs(CStr(a(0)), a(1)))
         Fn(cn, "tsql_len", Function(a) If(IsNull(a(0)), CObj(DBNull.Value), CLng(Convert.ToString(a(0), Inv).TrimEnd(" "c).Length)))
         Fn(cn, "tsql_datalength", Function(a)
                                       If IsNull(a(0)) Then Return DBNull.Value
