@@ -87,6 +87,48 @@ Namespace Tests
             End Try
         End Sub
 
+        ''' <summary>Types the text into the control as the keyboard does: one WM_CHAR each, through the control's window.</summary>
+        Friend Shared Sub TypeInto(ByVal c As Control, ByVal text As String)
+            For Each ch As Char In text
+                Dim m As Message = Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+                c.WindowTarget.OnMessage(m)
+            Next
+            Application.DoEvents()
+        End Sub
+
+        <Fact>
+        Public Sub NumberTypedIntoTheNumericEditorIsItsValue()
+            ' addFreeItem "Plánovaný pracovní čas": the form sets 0, the user goes into the box and types 6.
+            Dim nm As New UltraNumericEditor()
+            Dim f As Form = ShowOn(New TextBox())
+            f.Controls.Add(nm)
+            Try
+                nm.Value = 0
+                nm.Focus()
+                TypeInto(nm.Controls.OfType(Of TextBox)().First(), "6")
+                Assert.Equal(6, CInt(nm.Value))
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub DateTypedIntoTheDateEditorIsKeptWhenTheBoxIsLeft()
+            Dim dte As New UltraDateTimeEditor()
+            Dim f As Form = ShowOn(New TextBox())
+            f.Controls.Add(dte)
+            Try
+                dte.Value = New Date(2026, 1, 5)
+                dte.Focus()
+                TypeInto(dte, New Date(2026, 12, 20).ToShortDateString())
+                f.SelectNextControl(dte, True, True, True, True)
+                Assert.False(dte.Focused)
+                Assert.Equal(New Date(2026, 12, 20), dte.DateTime)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub CalendarComboClearsToDBNullByDefault()
             Dim cal As New Infragistics.Win.UltraWinSchedule.UltraCalendarCombo()

@@ -133,6 +133,33 @@ Namespace Tests
             Assert.Null(Scalar("SELECT ID FROM PROJECT_Items WHERE ID=@ID", "@ID", ID))
         End Sub
 
+        <Fact>
+        Public Sub RecurrenceCountTypedAfterTheMessageIsWritten()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U WHERE ID=@ID", "@N", "Recur typed", "@U", ProjectUsers.IDUser, "@ID", ID)
+            Dim f As New frmRecurrency(ID, New Date(2026, 1, 5))
+            Dim r As New Robot()
+            Try
+                f.Show()
+                ' The user types 0 and clicks OK; the message box is confirmed, then 4 is typed over the 0.
+                Dim Box = f.nmPocet.Controls.OfType(Of System.Windows.Forms.TextBox)().First()
+                f.nmPocet.Focus()
+                f.nmPocet.Select(0, 10)
+                InfragisticsTests.TypeInto(Box, "0")
+                f.btnOK.PerformClick()
+                Assert.Contains(r.Messages, Function(m) m.StartsWith("Zadejte počet opakování"))
+                f.nmPocet.Select(0, 10)
+                InfragisticsTests.TypeInto(Box, "4")
+                f.btnOK.PerformClick()
+                Assert.Equal(4, frmRecurrency.RecurrenceCount(ID))
+            Finally
+                r.Dispose()
+                f.Dispose()
+                Assert.True(ProjectCore.ProjectTasks.Delete(ID))
+            End Try
+        End Sub
+
 
         <Fact>
         Public Sub ANewTemplateLeftWithCancelIsDeletedWithItsSteps()

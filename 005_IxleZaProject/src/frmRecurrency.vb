@@ -142,12 +142,20 @@ Public Class frmRecurrency
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The count as the box shows it: once its Value has been read (the check below), Mono's NumericUpDown
+    ''' keeps that Value when the user then types a new number.
+    ''' </summary>
+    Private Function Pocet() As Integer
+        Return CInt(Val(nmPocet.Text))
+    End Function
+
     Private Function ValidateForm() As Boolean
         If dtStart.Value Is Nothing Then
             MsgBox("Zadejte datum prvního opakování.", MsgBoxStyle.Information)
             Return False
         End If
-        If nmPocet.Value < 1 Then
+        If Pocet() < 1 Then
             MsgBox("Zadejte počet opakování (alespoň 1).", MsgBoxStyle.Information)
             nmPocet.Focus()
             Return False
@@ -158,7 +166,7 @@ Public Class frmRecurrency
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         If Not ValidateForm() Then Exit Sub
         Try
-            CreateRecurrence(iIDItem, CDate(dtStart.Value), CType(cboTyp.SelectedItem.DataValue, RecurrenceType), CInt(nmInterval.Value), CInt(nmPocet.Value))
+            CreateRecurrence(iIDItem, CDate(dtStart.Value), CType(cboTyp.SelectedItem.DataValue, RecurrenceType), CInt(nmInterval.Value), Pocet())
             DialogResult = DialogResult.OK
             Me.Close()
         Catch ex As Exception

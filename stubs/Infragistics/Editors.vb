@@ -897,11 +897,11 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Protected Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
-            mAppearance = New AppearanceHolder(Me, Sub(a) TextAlign = AppearanceApplier.ToHorizontalAlignment(a.TextHAlign, TextAlign))
+            ' The text stays aligned left: Mono's spin box draws no text aligned right.
+            mAppearance = New AppearanceHolder(Me)
             mButtonsRight = New EditorButtonsCollection(Me, DockStyle.Right)
             Minimum = -999999999999D
             Maximum = 999999999999D
-            TextAlign = HorizontalAlignment.Right
         End Sub
 
         Public Property Appearance As Appearance
@@ -1024,7 +1024,9 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Private mUpdatingText As Boolean
 
-        ''' <summary>An empty editor shows no number.</summary>
+        ''' <summary>An empty editor shows no number. ChangingText is cleared after: Mono's spin box leaves it set when
+        ''' the text stays the same, and then takes the next typed key for its own change, so the typed number never
+        ''' becomes the value.</summary>
         Protected Overrides Sub UpdateEditText()
             If mUpdatingText Then Return
             mUpdatingText = True
@@ -1034,6 +1036,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 Else
                     MyBase.UpdateEditText()
                 End If
+                ChangingText = False
             Finally
                 mUpdatingText = False
             End Try
@@ -1052,6 +1055,12 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Sub SelectAll()
             Dim tb As TextBox = Controls.OfType(Of TextBox)().FirstOrDefault()
             If tb IsNot Nothing Then tb.SelectAll() Else [Select](0, Text.Length)
+        End Sub
+
+        ''' <summary>Entering the editor selects its number, so that a typed one replaces it.</summary>
+        Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+            MyBase.OnEnter(e)
+            SelectAll()
         End Sub
 
         Public Sub OnEditorButtonClick(ByVal button As EditorButton) Implements IEditorButtonOwner.OnEditorButtonClick
@@ -1120,6 +1129,65 @@ Namespace Infragistics.Win.UltraWinEditors
         End Property
     End Class
 
+    ''' <summary>What Mono's DateTimePicker lacks for the date editors: it takes no typed date, and its drop-down
+    ''' calendar leaves out each day whose text is taller than the font's Height (so at 8.25 pt; 8 pt fits).
+    ''' Typed digits and separators are shown as they are (as the custom format: the picker stays in Custom,
+    ''' since Mono makes it anew, losing the focus, on each change of Format) and become the value (through
+    ''' apply) when the box is left, Enter is pressed or the value is read.</summary>
+    Friend Class DatePickerTyping
+        Private ReadOnly mPicker As DateTimePicker
+        Private ReadOnly mApply As Action(Of Date)
+        Private mTyped As String
+        Private mCustomFormat As String
+
+        Public Sub New(ByVal picker As DateTimePicker, ByVal apply As Action(Of Date))
+            mPicker = picker
+            mApply = apply
+            picker.CalendarFont = New Font(picker.Font.FontFamily, 8.0F)
+            picker.CustomFormat = ShortDate
+            picker.Format = DateTimePickerFormat.Custom
+        End Sub
+
+        Public Shared ReadOnly Property ShortDate As String
+            Get
+                Return Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+            End Get
+        End Property
+
+        ''' <summary>True when the key was taken as typed text (the picker's own handling is then skipped).</summary>
+        Public Function KeyPress(ByVal e As KeyPressEventArgs) As Boolean
+            Dim c As Char = e.KeyChar
+            If mTyped Is Nothing Then
+                If Not Char.IsDigit(c) Then Return False
+                mCustomFormat = mPicker.CustomFormat
+                mTyped = ""
+            End If
+            If c = ChrW(13) Then
+                Commit()
+            ElseIf c = ChrW(8) Then
+                If mTyped.Length > 0 Then mTyped = mTyped.Substring(0, mTyped.Length - 1)
+            ElseIf Char.IsDigit(c) OrElse ".,/-: ".IndexOf(c) >= 0 Then
+                mTyped &= c
+            End If
+            If mTyped IsNot Nothing Then
+                mPicker.CustomFormat = If(mTyped = "", " ", mTyped)
+                mPicker.Invalidate()
+            End If
+            e.Handled = True
+            Return True
+        End Function
+
+        ''' <summary>A typed date becomes the value; text that is no date leaves the value as it was.</summary>
+        Public Sub Commit()
+            If mTyped Is Nothing Then Return
+            Dim t As String = mTyped
+            mTyped = Nothing
+            mPicker.CustomFormat = mCustomFormat
+            Dim d As Date
+            If Date.TryParse(t, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d) Then mApply(d)
+        End Sub
+    End Class
+
     ''' <summary>A date editor; Value is a Date or Nothing (empty), DateTime always a Date.</summary>
     Public Class UltraDateTimeEditor
         Inherits DateTimePicker
@@ -1129,13 +1197,14 @@ Namespace Infragistics.Win.UltraWinEditors
         Private mIsNull As Boolean
         Private mFormatString As String
         Private mSetting As Boolean
+        Private ReadOnly mTyping As DatePickerTyping
 
         Public Shadows Event ValueChanged As EventHandler
 
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             mAppearance = New AppearanceHolder(Me)
-            Format = DateTimePickerFormat.Short
+            mTyping = New DatePickerTyping(Me, Sub(d) Me.Value = d)
         End Sub
 
         Public Property Appearance As Appearance
@@ -1159,6 +1228,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Public Shadows Property Value As Object
             Get
+                mTyping.Commit()
                 If mIsNull Then Return Nothing
                 Return MyBase.Value
             End Get
@@ -1188,12 +1258,22 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Public Property DateTime As Date
             Get
+                mTyping.Commit()
                 Return MyBase.Value
             End Get
             Set(ByVal value As Date)
                 Me.Value = value
             End Set
         End Property
+
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            If Not mTyping.KeyPress(e) Then MyBase.OnKeyPress(e)
+        End Sub
+
+        Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+            mTyping.Commit()
+            MyBase.OnLeave(e)
+        End Sub
 
         Public Property BorderStyle As UIElementBorderStyle
         Public Property ButtonStyle As UIElementButtonStyle
@@ -1263,17 +1343,15 @@ Namespace Infragistics.Win.UltraWinEditors
         End Function
 
         Private Sub ShowFormat()
+            Format = DateTimePickerFormat.Custom
             If mIsNull Then
-                Format = DateTimePickerFormat.Custom
                 CustomFormat = " "
             ElseIf mAlwaysInEditMode Then
-                Format = DateTimePickerFormat.Custom
                 CustomFormat = MaskFormat()
             ElseIf Not String.IsNullOrEmpty(mFormatString) Then
-                Format = DateTimePickerFormat.Custom
                 CustomFormat = mFormatString.Replace("tt", "tt")
             Else
-                Format = DateTimePickerFormat.Short
+                CustomFormat = DatePickerTyping.ShortDate
             End If
         End Sub
 

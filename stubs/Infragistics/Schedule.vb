@@ -1301,9 +1301,11 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Event AfterDropDown(ByVal sender As Object, ByVal e As EventArgs)
         Public Event AfterCloseUp(ByVal sender As Object, ByVal e As EventArgs)
 
+        Private ReadOnly mTyping As Infragistics.Win.UltraWinEditors.DatePickerTyping
+
         Public Sub New()
-            Format = DateTimePickerFormat.Short
             ShowCheckBox = mAllowNull
+            mTyping = New Infragistics.Win.UltraWinEditors.DatePickerTyping(Me, Sub(d) Me.Value = d)
         End Sub
 
         Public ReadOnly Property DateButtons As Infragistics.Win.UltraWinSchedule.CalendarCombo.DateButtonsCollection
@@ -1315,6 +1317,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         ''' <summary>The chosen date (Date), or DBNull.Value when cleared (AllowNull, the default).</summary>
         Public Shadows Property Value As Object
             Get
+                mTyping.Commit()
                 If mIsNull Then Return DBNull.Value
                 Return MyBase.Value
             End Get
@@ -1341,9 +1344,19 @@ Namespace Infragistics.Win.UltraWinSchedule
         ''' <summary>The chosen date (today when empty).</summary>
         Public ReadOnly Property DateTime As Date
             Get
+                mTyping.Commit()
                 Return MyBase.Value
             End Get
         End Property
+
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            If mReadOnly OrElse Not mTyping.KeyPress(e) Then MyBase.OnKeyPress(e)
+        End Sub
+
+        Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+            mTyping.Commit()
+            MyBase.OnLeave(e)
+        End Sub
 
         Private mAllowNull As Boolean = True
         Public Property AllowNull As Boolean
