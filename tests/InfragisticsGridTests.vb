@@ -371,6 +371,62 @@ Namespace Tests
             End Using
         End Sub
 
+        <Fact>
+        Public Sub ExplorerBarGroupGetsItsContainerHeight()
+            ' As the 005 home page: a control-container group of ContainerHeight 210, built at EndInit.
+            Dim bar As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
+            Dim container As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl()
+            container.Controls.Add(New Button() With {.Text = "Aktualizovat", .Dock = DockStyle.Bottom})
+            bar.Controls.Add(container)
+            DirectCast(bar, System.ComponentModel.ISupportInitialize).BeginInit()
+            Dim g As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup()
+            g.Container = container
+            g.Settings.ContainerHeight = 210
+            g.Text = "Moje úkoly"
+            bar.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {g})
+            DirectCast(bar, System.ComponentModel.ISupportInitialize).EndInit()
+            Assert.Equal(210, container.Height)
+            ' The group's panel holds the whole container below its header.
+            Assert.True(container.Parent.Bottom <= container.Parent.Parent.Height)
+        End Sub
+
+        <Fact>
+        Public Sub SelectedListRowIsDrawnHighlightedWhileFocusIsElsewhere()
+            Using f As New Form()
+                Dim box As New TextBox() With {.Top = 250}
+                Dim lst As New Infragistics.Win.UltraWinListView.UltraListView() With {.Height = 200}
+                lst.MainColumn.Key = "Nazev"
+                Dim it As New Infragistics.Win.UltraWinListView.UltraListViewItem("1") With {.Value = "smlouva.pdf"}
+                lst.Items.Add(it)
+                f.Controls.Add(lst)
+                f.Controls.Add(box)
+                f.Show()
+                box.Focus()
+                ' The row chosen as in the files list, whose focus a dialog (Export) then takes away.
+                it.Selected = True
+                Application.DoEvents()
+                Assert.Equal(System.Drawing.SystemColors.Highlight, it.BackColor)
+                it.Selected = False
+                Assert.NotEqual(System.Drawing.SystemColors.Highlight, it.BackColor)
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub TemplateNodeShowsItsNameFirst()
+            ' As ctlProjectsTree: root column set ID, Name, Description; a template node fills Name and Description.
+            Dim tree As New Infragistics.Win.UltraWinTree.UltraTree()
+            Dim cs As New Infragistics.Win.UltraWinTree.UltraTreeColumnSet()
+            cs.Columns.Add("ID")
+            cs.Columns.Add("Name")
+            cs.Columns.Add("Description")
+            tree.ColumnSettings.RootColumnSet = cs
+            Dim node As New Infragistics.Win.UltraWinTree.UltraTreeNode("1", "Web zakazka")
+            tree.Nodes.Add(node)
+            node.Cells("Name").Value = "Web zakazka"
+            node.Cells("Description").Value = "Zakazka na web"
+            Assert.StartsWith("Web zakazka", node.Text)
+        End Sub
+
     End Class
 
 End Namespace

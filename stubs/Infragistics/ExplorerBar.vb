@@ -515,9 +515,10 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                     Next
                     body.Height = y + 4
                 End If
+                ' Sized before the docked body goes in: docking would fit the body to the panel's default height.
+                panel.Height = header.Height + If(g.Expanded, body.Height, 0)
                 panel.Controls.Add(body)
                 panel.Controls.Add(header)
-                panel.Height = header.Height + If(g.Expanded, body.Height, 0)
                 Controls.Add(panel)
                 mBuilt.Add(panel)
             Next

@@ -322,6 +322,19 @@ Namespace Infragistics.Win.UltraWinListView
             ApplyAppearance()
         End Sub
 
+        ''' <summary>Draws the row as selected also while the list has no focus (Mono hides it then, and
+        ''' gives no focus back to the list after a dialog).</summary>
+        Friend Sub ShowSelected()
+            If Selected Then
+                BackColor = SystemColors.Highlight
+                ForeColor = SystemColors.HighlightText
+            Else
+                BackColor = Color.Empty
+                ForeColor = If(mEnabled, Color.Empty, SystemColors.GrayText)
+                ApplyAppearance()
+            End If
+        End Sub
+
         Friend Sub ApplyAppearance()
             If mAppearance Is Nothing Then Return
             If Not mAppearance.ForeColor.IsEmpty Then ForeColor = mAppearance.ForeColor
@@ -1306,6 +1319,12 @@ Namespace Infragistics.Win.UltraWinListView
             End If
             mLastSelection = now
             RaiseEvent ItemSelectionChanged(Me, New ItemSelectionChangedEventArgs(New UltraListViewItemList(now)))
+        End Sub
+
+        Protected Overrides Sub OnItemSelectionChanged(ByVal e As ListViewItemSelectionChangedEventArgs)
+            MyBase.OnItemSelectionChanged(e)
+            Dim it As UltraListViewItem = TryCast(e.Item, UltraListViewItem)
+            If it IsNot Nothing Then it.ShowSelected()
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(ByVal e As MouseEventArgs)

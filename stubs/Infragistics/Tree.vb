@@ -438,6 +438,8 @@ Namespace Infragistics.Win.UltraWinTree
             Dim parts As New List(Of String)
             If cs IsNot Nothing Then
                 For Each c As UltraTreeNodeColumn In cs.Columns
+                    ' A first column named ID only identifies the node; the other cells make its label.
+                    If c Is cs.Columns(0) AndAlso cs.Columns.Count > 1 AndAlso c.Key.Equals("ID", StringComparison.OrdinalIgnoreCase) Then Continue For
                     If mCells.Contains(c.Key) AndAlso c.Visible Then
                         Dim t As String = mCells(c.Key).Text
                         If t <> "" Then parts.Add(t)
@@ -447,10 +449,6 @@ Namespace Infragistics.Win.UltraWinTree
                 For Each cell As UltraTreeNodeCell In mCells
                     If cell.Text <> "" Then parts.Add(cell.Text)
                 Next
-            End If
-            ' A column named ID only identifies the node; the other cells make its label.
-            If cs IsNot Nothing AndAlso cs.Columns.Count > 1 AndAlso cs.Columns(0).Key.Equals("ID", StringComparison.OrdinalIgnoreCase) AndAlso parts.Count > 1 Then
-                parts.RemoveAt(0)
             End If
             If parts.Count > 0 Then Text = String.Join(" - ", parts)
         End Sub
