@@ -52,10 +52,9 @@ Public Class MainWindow
         Cursor = c
     End Sub
 
+    ''' <summary>Core calls it without arguments when its operation has ended: the bar goes away.</summary>
     Public Sub RaiseProgress() Implements Core.NETCore.UserInterface.IxlezaInterface_MainForm.RaiseProgress
-        prgMain.Style = ProgressBarStyle.Marquee
-        prgMain.Visible = True
-        Application.DoEvents()
+        RaiseProgress(0, 0, "")
     End Sub
 
     Public Sub RaiseProgress(ByVal level As Core.NETCore.UserInterface.ProgressLevel) Implements Core.NETCore.UserInterface.IxlezaInterface_MainForm.RaiseProgress

@@ -21,6 +21,9 @@ start_servers() {
   mkdir -p "$dir/sql" "$dir/pws"
   local inits=()
   for f in db/schema.sql db/parts/*.sql db/seed.sql; do [ -f "$f" ] && inits+=(--init "$f"); done
+  # The program's web service URL (global setting 808810301) names the ProjectWS stand-in started below.
+  echo "UPDATE SETTING_Global SET SET_VALUE = 'http://127.0.0.1:$pwsport' WHERE SET_ID = 808810301" >"$dir/pws-url.sql"
+  inits+=(--init "$dir/pws-url.sql")
   dotnet "$(target_path stubs/SqlServer/SqlServer.vbproj)" --port "$sqlport" --data "$dir/sql" "${inits[@]}" >"$dir/sql.log" 2>&1 &
   SERVER_PIDS+=($!)
   wait_for_line "$dir/sql.log" "ready on" $! || return 1

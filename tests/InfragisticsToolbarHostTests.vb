@@ -1,4 +1,4 @@
-' Tests of the Infragistics stand-in (stubs/Infragistics): a control container tool on a toolbar strip.
+' Tests of the Infragistics stand-in (stubs/Infragistics): toolbar strips (a control container tool, room for the tools).
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinToolbars
@@ -42,6 +42,41 @@ Namespace Tests
                 Assert.Equal(75, hostItem.GetPreferredSize(Size.Empty).Width)
                 Assert.Equal(ToolStripItemPlacement.Main, hostItem.Placement)
                 Assert.Equal(ToolStripItemPlacement.Main, saveItem.Placement)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        ''' <summary>005 Projekty: at the list pane's width in a 1400 px window every tool, "Aktualizovat" too, stays on the strip.</summary>
+        <Fact>
+        Public Sub ProjectListToolbarShowsAllToolsAtItsPaneWidth()
+            Dim f As New Form() With {.ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .ClientSize = New Size(1000, 500)}
+            f.Controls.Add(New IxleZa.Project.ctlProjects() With {.Dock = DockStyle.Fill})
+            f.Show()
+            Application.DoEvents()
+            Try
+                Dim strip As ToolStrip = FindStrip(f.Controls(0).Controls.Find("pnProjectList", True)(0))
+                strip.PerformLayout()
+                Assert.InRange(strip.Width, 400, 450)
+                Assert.All(strip.Items.Cast(Of ToolStripItem)(), Sub(i) Assert.Equal(ToolStripItemPlacement.Main, i.Placement))
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        ''' <summary>005 Moje úlohy: the priority slider on the toolbar is drawn on the strip's colour, not see-through
+        ''' (under Mono a see-through slider shows the strip's first tool, a second "Upravit").</summary>
+        <Fact>
+        Public Sub MyTasksPrioritySliderHidesNoToolUnderIt()
+            Dim f As New Form() With {.ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .ClientSize = New Size(1000, 500)}
+            Dim ctl As New IxleZa.Project.ctlLastEvents() With {.Dock = DockStyle.Fill}
+            f.Controls.Add(ctl)
+            f.Show()
+            Application.DoEvents()
+            Try
+                Dim slider As Control = ctl.Controls.Find("tbPriority", True)(0)
+                Assert.IsAssignableFrom(Of ToolStrip)(slider.Parent)
+                Assert.Equal(255, CInt(slider.BackColor.A))
             Finally
                 f.Close()
             End Try

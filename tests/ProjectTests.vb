@@ -548,6 +548,43 @@ Namespace Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub ANewTaskWindowListsItsFilesFromTheWebServiceOfTheGlobalSetting()
+            SignIn()
+            ' As the start does after the sign-in: the client at the URL of the global settings.
+            InitProjectWS()
+            Dim r As New Robot()
+            Dim Loaded As Boolean = False
+            Try
+                Using f As New addFreeItem(Core.NETCore.Database.NewID("PROJECT_Items"), -1, True)
+                    AddHandler f.CtlFilesView1.OnFileCountChange, Sub(n) Loaded = True
+                    f.Show()
+                    PumpUntil(10, Function() Loaded)
+                    f.Close()
+                End Using
+            Finally
+                r.Dispose()
+            End Try
+            Assert.True(Loaded)
+            Assert.DoesNotContain(r.Messages, Function(m) m.StartsWith("Chyba v"))
+        End Sub
+
+        <Fact>
+        Public Sub AnOccurrenceOfATaskRecurringFourTimesShowsOneOfFour()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U WHERE ID=@ID", "@N", "Recur label", "@U", ProjectUsers.IDUser, "@ID", ID)
+            Try
+                frmRecurrency.CreateRecurrence(ID, New Date(2026, 12, 15), frmRecurrency.RecurrenceType.Weekly, 1, 4)
+                Dim First As Integer = CInt(Scalar("SELECT Min(ID) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID", "@ID", ID))
+                Using f As New addFreeItem(ID, First, False)
+                    Assert.EndsWith("(1 z 4)", f.lblRecurrenceInfo.Text)
+                End Using
+            Finally
+                Assert.True(ProjectCore.ProjectTasks.Delete(ID))
+            End Try
+        End Sub
+
     End Class
 
 End Namespace

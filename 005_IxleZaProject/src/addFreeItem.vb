@@ -206,8 +206,7 @@ Public Class addFreeItem
                 Read.Close()
 
                 lblRecurrenceInfo.Visible = True
-                ' Example: recurrence rows 10, 11 and 12 with the current one 11 give "2 z 4". The
-                ' count adds one to the number of rows.
+                ' Example: recurrence rows 10, 11 and 12 with the current one 11 give "2 z 3".
                 lblRecurrenceInfo.Text = "Platí pouze pro toto opakování (" & RecurrenceIndexOfCurrent() & " z " & RecurrenceCount() & ")"
 
             Else
@@ -482,7 +481,7 @@ Public Class addFreeItem
         Try
             Cmd.CommandText = "SELECT Count(ID) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=" & iID
             Cmd.Connection = Database.Connection
-            RecurrenceCount = Val(Cmd.ExecuteScalar() & "") + 1
+            RecurrenceCount = Val(Cmd.ExecuteScalar() & "")
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
         Finally

@@ -294,6 +294,26 @@ Namespace Infragistics.Win.UltraWinEditors
             mButtonsLeft = New EditorButtonsCollection(Me, DockStyle.Left)
         End Sub
 
+        ' A font given to an editor is kept for the program's life (one per kind): Mono lays an undisposed dialog that
+        ' owned a message box out again in its finalizer, and the text box then measures with its font, which must not
+        ' have been finalized before it.
+        Private Shared ReadOnly KeptFonts As New Dictionary(Of Font, Font)
+
+        Public Overrides Property Font As Font
+            Get
+                Return MyBase.Font
+            End Get
+            Set(ByVal value As Font)
+                If value IsNot Nothing Then
+                    SyncLock KeptFonts
+                        Dim Kept As Font = Nothing
+                        If KeptFonts.TryGetValue(value, Kept) Then value = Kept Else KeptFonts(value) = value
+                    End SyncLock
+                End If
+                MyBase.Font = value
+            End Set
+        End Property
+
         Public Property Appearance As Appearance
             Get
                 Return mAppearance.Value

@@ -1305,6 +1305,12 @@ Namespace Infragistics.Win.UltraWinToolbars
             If Not AutoSize Then Return Size
             Return MyBase.GetPreferredSize(constrainingSize)
         End Function
+
+        ''' <summary>A see-through control gets the strip's back colour (Mono fills it with the strip's first tools).</summary>
+        Protected Overrides Sub OnParentChanged(ByVal oldParent As ToolStrip, ByVal newParent As ToolStrip)
+            MyBase.OnParentChanged(oldParent, newParent)
+            If newParent IsNot Nothing AndAlso Control.BackColor.A < 255 Then Control.BackColor = newParent.BackColor
+        End Sub
     End Class
 
     ''' <summary>A drop-down button whose drop-down shows a control of the form.</summary>
@@ -2098,6 +2104,9 @@ Namespace Infragistics.Win.UltraWinToolbars
 
         Private Function BuildStrip(ByVal tb As UltraToolbar, ByVal position As DockedPosition) As ToolStrip
             Dim strip As ToolStrip = If(tb.IsMainMenuBar, New MenuStrip(), New ToolStrip())
+            ' The strip takes its window's font: Mono gives each new strip an 11 pt font of its own, too wide for the
+            ' designers' toolbars (their last tools went behind the overflow arrow).
+            strip.ResetFont()
             strip.Text = tb.Text
             strip.Enabled = mEnabled
             strip.GripStyle = ToolStripGripStyle.Hidden
