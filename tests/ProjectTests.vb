@@ -118,6 +118,10 @@ Namespace Tests
                 Assert.Equal(3, frmRecurrency.RecurrenceCount(ID))
                 Assert.Equal(1, CInt(Scalar("SELECT isnull(Recurrence,0) FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
                 Assert.Equal(New Date(2026, 3, 31), CDate(Scalar("SELECT Max(RecurDate) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID", "@ID", ID)).Date)
+                ' The task window names an occurrence by its place among them.
+                Using f As New addFreeItem(ID, CInt(Scalar("SELECT Min(ID) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID", "@ID", ID)), False)
+                    Assert.EndsWith("(1 z 3)", f.lblRecurrenceInfo.Text)
+                End Using
                 ' A started occurrence stays when the recurrence is set again; the open ones are replaced.
                 Scalar("UPDATE PROJECT_Items_Recurrence SET TaskStarted=1 WHERE IDProjectItem=@ID AND RecurDate=(SELECT Min(RecurDate) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID)", "@ID", ID)
                 Assert.Equal(1, frmRecurrency.CreateRecurrence(ID, Start, frmRecurrency.RecurrenceType.Weekly, 1, 2))
@@ -567,22 +571,6 @@ Namespace Tests
             End Try
             Assert.True(Loaded)
             Assert.DoesNotContain(r.Messages, Function(m) m.StartsWith("Chyba v"))
-        End Sub
-
-        <Fact>
-        Public Sub AnOccurrenceOfATaskRecurringFourTimesShowsOneOfFour()
-            SignIn()
-            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
-            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U WHERE ID=@ID", "@N", "Recur label", "@U", ProjectUsers.IDUser, "@ID", ID)
-            Try
-                frmRecurrency.CreateRecurrence(ID, New Date(2026, 12, 15), frmRecurrency.RecurrenceType.Weekly, 1, 4)
-                Dim First As Integer = CInt(Scalar("SELECT Min(ID) FROM PROJECT_Items_Recurrence WHERE IDProjectItem=@ID", "@ID", ID))
-                Using f As New addFreeItem(ID, First, False)
-                    Assert.EndsWith("(1 z 4)", f.lblRecurrenceInfo.Text)
-                End Using
-            Finally
-                Assert.True(ProjectCore.ProjectTasks.Delete(ID))
-            End Try
         End Sub
 
     End Class
