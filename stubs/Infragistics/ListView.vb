@@ -330,7 +330,7 @@ Namespace Infragistics.Win.UltraWinListView
                 ForeColor = SystemColors.HighlightText
             Else
                 BackColor = Color.Empty
-                ForeColor = If(mEnabled, Color.Empty, SystemColors.GrayText)
+                Enabled = mEnabled
                 ApplyAppearance()
             End If
         End Sub

@@ -182,11 +182,12 @@ Public Module Ddl
         Dim typed = {"bit", "money", "smallmoney", "decimal", "numeric", "float", "real", "datetime", "smalldatetime", "datetime2", "date"}
         Dim cols = s.Db.FindTable(table).Columns.Where(Function(c) typed.Contains(c.DataType) AndAlso Not String.Equals(c.Name, dropped, StringComparison.OrdinalIgnoreCase)).ToList()
         If cols.Count = 0 Then Return
-        Dim conv = cols.Select(Function(c) New Tok(TokKind.QIdent, c.Name).Render() & " = tsql_store('" & c.TypeText.Replace("'", "''") & "', NEW." & New Tok(TokKind.QIdent, c.Name).Render() & ")").ToList()
-        Dim body = " FOR EACH ROW BEGIN UPDATE " & tbl & " SET " & String.Join(", ", conv) & " WHERE rowid = NEW.rowid AND (" &
-                   String.Join(" OR ", conv.Select(Function(x) "NEW." & x.Replace(" = ", " IS NOT "))) & "); END"
+        Dim names = cols.Select(Function(c) New Tok(TokKind.QIdent, c.Name).Render()).ToList()
+        Dim stored = cols.Select(Function(c, i) "tsql_store('" & c.TypeText.Replace("'", "''") & "', NEW." & names(i) & ")").ToList()
+        Dim body = " FOR EACH ROW BEGIN UPDATE " & tbl & " SET " & String.Join(", ", names.Select(Function(n, i) n & " = " & stored(i))) &
+                   " WHERE rowid = NEW.rowid AND (" & String.Join(" OR ", names.Select(Function(n, i) "NEW." & n & " IS NOT " & stored(i))) & "); END"
         Exec(s, "CREATE TRIGGER " & New Tok(TokKind.QIdent, "__types_" & table & "_i").Render() & " AFTER INSERT ON " & tbl & body)
-        Exec(s, "CREATE TRIGGER " & New Tok(TokKind.QIdent, "__types_" & table & "_u").Render() & " AFTER UPDATE OF " & String.Join(", ", cols.Select(Function(c) New Tok(TokKind.QIdent, c.Name).Render())) & " ON " & tbl & body)
+        Exec(s, "CREATE TRIGGER " & New Tok(TokKind.QIdent, "__types_" & table & "_u").Render() & " AFTER UPDATE OF " & String.Join(", ", names) & " ON " & tbl & body)
     End Sub
 
     ''' <summary>One column definition: returns the SQLite text and fills c.</summary>
