@@ -1,4 +1,4 @@
-' Tests of the Infragistics stand-in (stubs/Infragistics), parts 1 and 2: editors, toolbars, tree.
+﻿' Tests of the Infragistics stand-in (stubs/Infragistics), parts 1 and 2: editors, toolbars, tree.
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports Infragistics.Win
@@ -124,6 +124,54 @@ Namespace Tests
                 f.SelectNextControl(dte, True, True, True, True)
                 Assert.False(dte.Focused)
                 Assert.Equal(New Date(2026, 12, 20), dte.DateTime)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        ''' <summary>Dark pixels (text) of a control's picture inside the rectangle.</summary>
+        Private Shared Function DarkPixels(ByVal c As Control, ByVal area As Rectangle) As Integer
+            Using bmp As New Bitmap(c.Width, c.Height)
+                c.DrawToBitmap(bmp, New Rectangle(Point.Empty, c.Size))
+                Dim dark As Integer = 0
+                For y As Integer = area.Top To area.Bottom - 1
+                    For x As Integer = area.Left To area.Right - 1
+                        Dim px As Color = bmp.GetPixel(x, y)
+                        If px.R < 100 AndAlso px.G < 100 AndAlso px.B < 100 Then dark += 1
+                    Next
+                Next
+                Return dark
+            End Using
+        End Function
+
+        ''' <summary>005 addFreeItem "Zahájit kdy": the appearance gives the box 14 pt, and F4 drops down a calendar
+        ''' that draws its day rows (between the weekday names and "Today").</summary>
+        <Fact>
+        Public Sub DateEditorAtFourteenPointDropsDownACalendarThatDrawsItsDays()
+            Dim dte As New UltraDateTimeEditor()
+            dte.Appearance.FontData.SizeInPoints = 14
+            Dim f As Form = ShowOn(dte)
+            Try
+                dte.Focus()
+                dte.WindowTarget.OnMessage(Message.Create(dte.Handle, &H100, New IntPtr(Keys.F4), IntPtr.Zero))
+                Dim mc As MonthCalendar = CType(GetType(DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dte), MonthCalendar)
+                Assert.True(mc.Visible)
+                Assert.InRange(DarkPixels(mc, Rectangle.FromLTRB(0, mc.Height \ 3, mc.Width, mc.Height * 3 \ 4)), 200, Integer.MaxValue)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        ''' <summary>005 frmConfirmEmailInfo: the 25×22 "+" button in Tahoma 10 pt bold draws its caption.</summary>
+        <Fact>
+        Public Sub SmallBoldButtonDrawsItsCaption()
+            Dim b As New Infragistics.Win.Misc.UltraButton() With {.Size = New Size(25, 22), .Text = "+"}
+            b.Appearance.FontData.BoldAsString = "True"
+            b.Appearance.FontData.Name = "Tahoma"
+            b.Appearance.FontData.SizeInPoints = 10
+            Dim f As Form = ShowOn(b)
+            Try
+                Assert.InRange(DarkPixels(b, New Rectangle(4, 4, 17, 14)), 10, Integer.MaxValue)
             Finally
                 f.Close()
             End Try

@@ -1,4 +1,4 @@
-' Tests of the Infragistics stand-in (stubs/Infragistics): toolbar strips (a control container tool, room for the tools).
+﻿' Tests of the Infragistics stand-in (stubs/Infragistics): toolbar strips (a control container tool, room for the tools).
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinToolbars
@@ -77,6 +77,26 @@ Namespace Tests
                 Dim slider As Control = ctl.Controls.Find("tbPriority", True)(0)
                 Assert.IsAssignableFrom(Of ToolStrip)(slider.Parent)
                 Assert.Equal(255, CInt(slider.BackColor.A))
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        ''' <summary>Core's grid frame hides some tools that begin a group: their separators are not drawn, so each
+        ''' separator shown stands between visible tools.</summary>
+        <Fact>
+        Public Sub GridFrameDrawsNoSeparatorOfAHiddenTool()
+            Dim f As New Form() With {.ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .ClientSize = New Size(1000, 500)}
+            f.Controls.Add(New Core.AXFindBar() With {.Dock = DockStyle.Top})
+            f.Show()
+            Application.DoEvents()
+            Try
+                ' The tools as the strip shows them, left to right.
+                Dim items As List(Of ToolStripItem) = FindStrip(f).Items.Cast(Of ToolStripItem)().Where(Function(i) i.Available).OrderBy(Function(i) i.Bounds.Left).ToList()
+                Assert.Contains(items, Function(i) TypeOf i Is ToolStripSeparator)
+                For i As Integer = 0 To items.Count - 1
+                    If TypeOf items(i) Is ToolStripSeparator Then Assert.False(i = 0 OrElse i = items.Count - 1 OrElse TypeOf items(i + 1) Is ToolStripSeparator, "separator " & i)
+                Next
             Finally
                 f.Close()
             End Try

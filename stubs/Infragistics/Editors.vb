@@ -1,4 +1,4 @@
-' Stand-in for Infragistics.Win.UltraWinEditors (outside code): the text, combo, check, option,
+﻿' Stand-in for Infragistics.Win.UltraWinEditors (outside code): the text, combo, check, option,
 ' numeric, currency, date, colour, picture and track-bar editors and their editor buttons, each on
 ' the nearest WinForms control, showing and editing its value and raising the events the code handles.
 Imports Infragistics.Win
@@ -1163,9 +1163,16 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Sub New(ByVal picker As DateTimePicker, ByVal apply As Action(Of Date))
             mPicker = picker
             mApply = apply
-            picker.CalendarFont = New Font(picker.Font.FontFamily, 8.0F)
+            SetCalendarFont(picker, EventArgs.Empty)
+            AddHandler picker.FontChanged, AddressOf SetCalendarFont
             picker.CustomFormat = ShortDate
             picker.Format = DateTimePickerFormat.Custom
+        End Sub
+
+        ''' <summary>The drop-down calendar keeps 8 pt whatever font the box is given (Mono's calendar takes the box's).</summary>
+        Private Shared Sub SetCalendarFont(ByVal sender As Object, ByVal e As EventArgs)
+            Dim picker As DateTimePicker = CType(sender, DateTimePicker)
+            picker.CalendarFont = New Font(picker.Font.FontFamily, 8.0F)
         End Sub
 
         Public Shared ReadOnly Property ShortDate As String

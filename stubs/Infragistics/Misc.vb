@@ -1,4 +1,4 @@
-' Stand-in for Infragistics.Win.Misc (outside code): UltraLabel, UltraButton, UltraGroupBox,
+﻿' Stand-in for Infragistics.Win.Misc (outside code): UltraLabel, UltraButton, UltraGroupBox,
 ' UltraPanel, UltraDropDownButton, UltraSplitter and UltraPopupControlContainer, each on the
 ' nearest WinForms control, applying the appearance values that WinForms can show.
 Imports Infragistics.Win
@@ -143,6 +143,10 @@ Namespace Infragistics.Win.Misc
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             mAppearance = New AppearanceHolder(Me, AddressOf ApplyExtra)
+            ' Mono draws a button's caption with the text-box line limit, which leaves out a line taller than the
+            ' text rectangle (a small button's whole caption); without it the line is drawn, clipped to the button.
+            Dim flags = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If flags IsNot Nothing Then flags.SetValue(Me, CType(flags.GetValue(Me), TextFormatFlags) And Not TextFormatFlags.TextBoxControl)
         End Sub
 
         Public Property Appearance As Appearance

@@ -1,4 +1,4 @@
-' Stand-in for Infragistics.Win.UltraWinToolbars (outside code): UltraToolbarsManager with its tools
+﻿' Stand-in for Infragistics.Win.UltraWinToolbars (outside code): UltraToolbarsManager with its tools
 ' and toolbars. The manager turns its toolbars into real ToolStrips (a MenuStrip for the main menu
 ' bar) in its dock areas, popup menus into drop-downs and context menus; a click on a tool raises
 ' ToolClick with that tool, a changed combo/text/state value raises ToolValueChanged.
@@ -473,6 +473,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             End If
             item.Enabled = sp.Enabled
             item.Visible = inst.VisibleResolved
+            If item.Owner IsNot Nothing Then UltraToolbarsManager.ShowGroupSeparators(item.Owner.Items)
             item.ToolTipText = If(String.IsNullOrEmpty(sp.ToolTipText), Nothing, sp.ToolTipText)
             If Not TypeOf item Is ToolStripControlHost Then
                 Dim img As Image = GetImage(info IsNot Nothing AndAlso info.Large AndAlso Not inMenu)
@@ -1997,8 +1998,25 @@ Namespace Infragistics.Win.UltraWinToolbars
                 items.Add(it)
                 first = False
             Next
+            ShowGroupSeparators(items)
             Return True
         End Function
+
+        ''' <summary>A separator shows only where a visible tool begins a group after another visible tool (items
+        ''' aligned right stand in the collection from the far end).</summary>
+        Friend Shared Sub ShowGroupSeparators(ByVal items As ToolStripItemCollection)
+            Dim all As List(Of ToolStripItem) = items.Cast(Of ToolStripItem)().ToList()
+            Dim ordered As List(Of ToolStripItem) = all.Where(Function(x) x.Alignment = ToolStripItemAlignment.Left) _
+                .Concat(all.Where(Function(x) x.Alignment = ToolStripItemAlignment.Right).Reverse()).ToList()
+            Dim toolBefore As Boolean = False
+            For i As Integer = 0 To ordered.Count - 1
+                If TypeOf ordered(i) Is ToolStripSeparator Then
+                    ordered(i).Visible = toolBefore AndAlso i + 1 < ordered.Count AndAlso ordered(i + 1).Available
+                ElseIf ordered(i).Available Then
+                    toolBefore = True
+                End If
+            Next
+        End Sub
 
         Private Sub AddListToolItems(ByVal items As ToolStripItemCollection, ByVal lt As ListTool)
             If lt.InstanceProps.IsFirstInGroup AndAlso items.Count > 0 Then items.Add(New ToolStripSeparator())
@@ -2150,6 +2168,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 afterSpring(i).Alignment = ToolStripItemAlignment.Right
                 strip.Items.Add(afterSpring(i))
             Next
+            ShowGroupSeparators(strip.Items)
             tb.Strip = strip
             Return strip
         End Function
