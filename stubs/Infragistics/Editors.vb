@@ -125,6 +125,7 @@ Namespace Infragistics.Win.UltraWinEditors
                     mControl.Cursor = Cursors.Default
                     mControl.FlatStyle = FlatStyle.Flat
                     mControl.FlatAppearance.BorderSize = 0
+                    AppearanceApplier.DrawWholeCaption(mControl)
                     Sync()
                 End If
                 Return mControl

@@ -143,10 +143,7 @@ Namespace Infragistics.Win.Misc
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             mAppearance = New AppearanceHolder(Me, AddressOf ApplyExtra)
-            ' Mono draws a button's caption with the text-box line limit, which leaves out a line taller than the
-            ' text rectangle (a small button's whole caption); without it the line is drawn, clipped to the button.
-            Dim flags = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If flags IsNot Nothing Then flags.SetValue(Me, CType(flags.GetValue(Me), TextFormatFlags) And Not TextFormatFlags.TextBoxControl)
+            AppearanceApplier.DrawWholeCaption(Me)
         End Sub
 
         Public Property Appearance As Appearance

@@ -1,4 +1,4 @@
-' Stand-in for the root namespace Infragistics.Win (outside code): appearances, value lists,
+﻿' Stand-in for the root namespace Infragistics.Win (outside code): appearances, value lists,
 ' DefaultableBoolean and the alignment, border, button-style, gradient and rendering enums.
 ' Appearance values that match a WinForms property (colours, font, image, alignment) are
 ' applied to the controls through AppearanceApplier; the rest are kept and have no effect.
@@ -757,6 +757,13 @@ Namespace Infragistics.Win
     ''' <summary>Applies the values of an appearance that WinForms can show to a control.</summary>
     Public NotInheritable Class AppearanceApplier
         Private Sub New()
+        End Sub
+
+        ''' <summary>Mono draws a button's caption with the text-box line limit, which leaves out a line taller than
+        ''' the text rectangle (a small button's whole caption); without it the line is drawn, clipped to the button.</summary>
+        Friend Shared Sub DrawWholeCaption(ByVal button As ButtonBase)
+            Dim flags = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If flags IsNot Nothing Then flags.SetValue(button, CType(flags.GetValue(button), TextFormatFlags) And Not TextFormatFlags.TextBoxControl)
         End Sub
 
         Public Shared Sub Apply(ByVal target As Control, ByVal appearance As Appearance)
