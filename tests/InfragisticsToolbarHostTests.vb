@@ -1,4 +1,4 @@
-﻿' Tests of the Infragistics stand-in (stubs/Infragistics): toolbar strips (a control container tool, room for the tools).
+' Tests of the Infragistics stand-in (stubs/Infragistics): toolbar strips (a control container tool, room for the tools).
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinToolbars

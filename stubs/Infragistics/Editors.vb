@@ -1,4 +1,4 @@
-﻿' Stand-in for Infragistics.Win.UltraWinEditors (outside code): the text, combo, check, option,
+' Stand-in for Infragistics.Win.UltraWinEditors (outside code): the text, combo, check, option,
 ' numeric, currency, date, colour, picture and track-bar editors and their editor buttons, each on
 ' the nearest WinForms control, showing and editing its value and raising the events the code handles.
 Imports Infragistics.Win

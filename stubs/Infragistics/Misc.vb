@@ -1,4 +1,4 @@
-﻿' Stand-in for Infragistics.Win.Misc (outside code): UltraLabel, UltraButton, UltraGroupBox,
+' Stand-in for Infragistics.Win.Misc (outside code): UltraLabel, UltraButton, UltraGroupBox,
 ' UltraPanel, UltraDropDownButton, UltraSplitter and UltraPopupControlContainer, each on the
 ' nearest WinForms control, applying the appearance values that WinForms can show.
 Imports Infragistics.Win

@@ -1,4 +1,4 @@
-﻿' Stand-in for Infragistics.Win.UltraWinToolbars (outside code): UltraToolbarsManager with its tools
+' Stand-in for Infragistics.Win.UltraWinToolbars (outside code): UltraToolbarsManager with its tools
 ' and toolbars. The manager turns its toolbars into real ToolStrips (a MenuStrip for the main menu
 ' bar) in its dock areas, popup menus into drop-downs and context menus; a click on a tool raises
 ' ToolClick with that tool, a changed combo/text/state value raises ToolValueChanged.
@@ -472,8 +472,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If Not TypeOf item Is ToolStripControlHost Then item.Text = inst.CaptionResolved.Replace("&&", "&")
             End If
             item.Enabled = sp.Enabled
+            Dim wasAvailable As Boolean = item.Available
             item.Visible = inst.VisibleResolved
-            If item.Owner IsNot Nothing Then UltraToolbarsManager.ShowGroupSeparators(item.Owner.Items)
+            If item.Available <> wasAvailable AndAlso item.Owner IsNot Nothing Then UltraToolbarsManager.ShowGroupSeparators(item.Owner.Items)
             item.ToolTipText = If(String.IsNullOrEmpty(sp.ToolTipText), Nothing, sp.ToolTipText)
             If Not TypeOf item Is ToolStripControlHost Then
                 Dim img As Image = GetImage(info IsNot Nothing AndAlso info.Large AndAlso Not inMenu)

@@ -1,4 +1,4 @@
-﻿' Stand-in for the root namespace Infragistics.Win (outside code): appearances, value lists,
+' Stand-in for the root namespace Infragistics.Win (outside code): appearances, value lists,
 ' DefaultableBoolean and the alignment, border, button-style, gradient and rendering enums.
 ' Appearance values that match a WinForms property (colours, font, image, alignment) are
 ' applied to the controls through AppearanceApplier; the rest are kept and have no effect.
