@@ -72,6 +72,7 @@ Public Class DBConnector
                 .ActiveConnectFile = Nothing
             End If
         End With
+        frmConnect.Dispose()
 
     End Function
 
