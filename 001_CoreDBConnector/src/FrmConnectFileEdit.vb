@@ -218,6 +218,7 @@ Public Class FrmConnectFileEdit
 
         Exit Sub
 ErrorHandler:
+        MsgBox("Skript se nepodařilo uložit: " & Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 End Class
