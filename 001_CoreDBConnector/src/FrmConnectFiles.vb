@@ -117,6 +117,10 @@ Public Class FrmConnectFiles
         Call Set_Tlacitka()
     End Sub
 
+    Private Sub LstFiles_ItemSelectionChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinListView.ItemSelectionChangedEventArgs) Handles LstFiles.ItemSelectionChanged
+        Call Set_Tlacitka()
+    End Sub
+
     Private Sub Add()
         Try
             Dim frmNew As New FrmConnectFileEdit
