@@ -108,6 +108,18 @@ Public Class ConnectorLoginTests
         Assert.Equal("127.0.0.1,14350", cf.DBFilesServerName)
     End Sub
 
+    <Fact>
+    Public Sub TranslateContainerGoesOnPastAControlWhoseTagIsNotText()
+        Using frm As New Form
+            Dim numbered As New Label With {.Tag = 5, .Text = "x"}
+            Dim tagged As New Label With {.Tag = "<LS:53#>", .Text = "x"}
+            frm.Controls.Add(numbered)
+            frm.Controls.Add(tagged)
+            Core.DBConnector.Translator.TranslateContainer(frm)
+            Assert.Equal(Core.DBConnector.Translator.LocalizedStringByKey("<LS:53#>"), tagged.Text)
+        End Using
+    End Sub
+
     ' ---------------- Login dialog against the SQL Server stand-in ----------------
 
     Private Shared Sub UseStandIn()

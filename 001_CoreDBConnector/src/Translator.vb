@@ -206,10 +206,9 @@ Terminator:
                     CType(Key, UltraButton).Appearance.TextTrimming = TextTrimming.EllipsisWord
                 End If
 
-                If Not Key.Tag Is Nothing Then
-                    ' Tag is Object, so Contains is late-bound. A Tag that is not a string can
-                    ' throw here, and the empty Catch then ends the whole walk, leaving the
-                    ' remaining controls untranslated.
+                If TypeOf Key.Tag Is String Then
+                    ' Tag is Object, so Contains is late-bound. Only string Tags reach this
+                    ' call; other Tags are skipped.
                     If Key.Tag.Contains("<LS:") Then
                         Key.Text = LocalizedStringByKey(Key.Tag)
                     End If

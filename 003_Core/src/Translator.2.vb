@@ -19,9 +19,9 @@ Partial Public Class Translator
                     DirectCast(child_control, Infragistics.Win.Misc.UltraButton).Appearance.TextTrimming = CType(9, Infragistics.Win.TextTrimming)
                 End If
 
-                If Not child_control.Tag Is Nothing Then
-                    ' Only tags containing "<LS:" are translated; the whole tag, not just the
-                    ' marker, is passed as the key.
+                If TypeOf child_control.Tag Is String Then
+                    ' Only string tags containing "<LS:" are translated; the whole tag, not just
+                    ' the marker, is passed as the key.
                     If child_control.Tag.Contains("<LS:") Then
                         child_control.Text = LocalizedStringByKey(child_control.Tag)
                     End If
