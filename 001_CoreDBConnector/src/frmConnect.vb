@@ -125,7 +125,7 @@ Friend Class frmConnect
     Function TestScript() As Boolean
         Dim ber As DBConnector.ConnectFile
         Dim sConnStr As String
-        Dim oConn As ADODB.Connection
+        Dim oConn, oConnF As ADODB.Connection
         Dim sqlConn, sqlConnF As SqlClient.SqlConnection
 
         ' The steps run on the UI thread. Without the Refresh calls, the label and bar would not
@@ -166,19 +166,20 @@ Friend Class frmConnect
             Me.Refresh()
 
             oConn = Nothing
-            ' These two are assigned before they open. If a later open fails, they stay set even
-            ' though TestScript returns False.
-            Connections.ADODB = New ADODB.ConnectionClass
-            Connections.ADODB.ConnectionTimeout = 5000000
-            Connections.ADODB.Open(Get_ConnectionString(ber.DBServerName, ber.DBDatabaseName), ber.DBUserName, ber.DBUserPwd)
-            Connections.ADODBFiles = New ADODB.ConnectionClass
-            Connections.ADODBFiles.ConnectionTimeout = 5000000
-            Connections.ADODBFiles.Open(Get_ConnectionString(ber.DBFilesServerName, ber.DBFilesDatabaseName), ber.DBFilesUserName, ber.DBFilesUserPwd)
+            ' These two are opened into locals and published only after every connection has opened.
+            oConn = New ADODB.ConnectionClass
+            oConn.ConnectionTimeout = 5000000
+            oConn.Open(Get_ConnectionString(ber.DBServerName, ber.DBDatabaseName), ber.DBUserName, ber.DBUserPwd)
+            oConnF = New ADODB.ConnectionClass
+            oConnF.ConnectionTimeout = 5000000
+            oConnF.Open(Get_ConnectionString(ber.DBFilesServerName, ber.DBFilesDatabaseName), ber.DBFilesUserName, ber.DBFilesUserPwd)
 
             sqlConn = New SqlClient.SqlConnection("server=" & ber.DBServerName & ";Database=" & ber.DBDatabaseName & ";User ID=" & ber.DBUserName & ";password=" & ber.DBUserPwd & ";")
             sqlConnF = New SqlClient.SqlConnection("server=" & ber.DBFilesServerName & ";Database=" & ber.DBFilesDatabaseName & ";User ID=" & ber.DBFilesUserName & ";password=" & ber.DBFilesUserPwd & ";")
             sqlConn.Open()
             sqlConnF.Open()
+            Connections.ADODB = oConn
+            Connections.ADODBFiles = oConnF
             ' The SqlClient connections are published only after both have opened.
             Connections.NETSQL = sqlConn
             Connections.NETSQLFiles = sqlConnF
@@ -187,6 +188,9 @@ Friend Class frmConnect
             UP1.Visible = False ' BacControl
             TestScript = True
         Catch
+            If oConn IsNot Nothing AndAlso oConn.State = Global.ADODB.ObjectStateEnum.adStateOpen Then oConn.Close()
+            If oConnF IsNot Nothing AndAlso oConnF.State = Global.ADODB.ObjectStateEnum.adStateOpen Then oConnF.Close()
+            If sqlConn IsNot Nothing Then sqlConn.Close()
             LblInfo.Text = "4. Nelze otevřít databázi...CHYBA"
             UP1.Value = 4
             Me.Refresh()
@@ -268,6 +272,8 @@ Friend Class frmConnect
     Private Sub cboJazyk_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboJazyk.ValueChanged
         ' This also fires when FillLanguageCombo sets SelectedIndex, so the global language
         ' follows the list at once.
-        TranslatorDefaults.LangID = cboJazyk.SelectedItem.DataValue
+        If cboJazyk.SelectedItem IsNot Nothing Then
+            TranslatorDefaults.LangID = cboJazyk.SelectedItem.DataValue
+        End If
     End Sub
 End Class
