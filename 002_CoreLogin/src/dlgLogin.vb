@@ -32,6 +32,8 @@ Public Class dlgLogin
                 CboRozhrani.SelectedIndex = 2
             Case Enums.InterfaceTypes.Presentation
                 CboRozhrani.SelectedIndex = 3
+            Case Enums.InterfaceTypes.Server
+                CboRozhrani.SelectedIndex = 4
             Case Enums.InterfaceTypes.Terminal
                 CboRozhrani.SelectedIndex = 5
 
