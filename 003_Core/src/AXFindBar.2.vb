@@ -126,12 +126,11 @@ Partial Public Class AXFindBar
 
 #Region "FilterValueVisible Receive - Set"
     ''' <summary>
-    ''' The getter reads the ChkCastka control itself. The setter changes the toolbar tools, so the
-    ''' two can disagree.
+    ''' The getter reads the VAL_Od toolbar tool. The setter changes the toolbar tools together.
     ''' </summary>
     Public Property FilterValueVisible() As Boolean
         Get
-            Return Me.ChkCastka.Visible
+            Return Me.UltraToolbarsManager1.Tools("VAL_Od").SharedProps.Visible
         End Get
         Set(ByVal value As Boolean)
             Select Case value
@@ -363,7 +362,7 @@ Partial Public Class AXFindBar
             Next
 
             For y As Integer = 0 To Me.CboUCTMesic.Items.Count - 1
-                If Me.CboUCTMesic.Items(y).DataValue = Year(Now) Then
+                If Me.CboUCTMesic.Items(y).DataValue = Month(Now) Then
                     'nalezen option v filtru
                     Me.CboUCTMesic.SelectedIndex = y
                     Loaded = True
@@ -673,8 +672,8 @@ Partial Public Class AXFindBar
     ''' tells the host the search did not come from the toolbar button.
     ''' </summary>
     Private Sub TxtFind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtFind_t.KeyPress
-        ' Exceptions from the host's Find handler are swallowed here, unlike in the amount and
-        ' date KeyPress handlers below.
+        ' Exceptions from the host's Find handler are shown in a message box here, unlike in the
+        ' amount and date KeyPress handlers below.
         Try
             If Asc(e.KeyChar) = 13 Then
                 RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
@@ -684,7 +683,8 @@ Partial Public Class AXFindBar
             If Asc(e.KeyChar) = 27 Then
 
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -778,7 +778,8 @@ Partial Public Class AXFindBar
             If Loaded = True Then
                 RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -787,7 +788,8 @@ Partial Public Class AXFindBar
             If Loaded = True Then
                 RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -796,20 +798,23 @@ Partial Public Class AXFindBar
             If Loaded = True Then
                 RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
     ''' <summary>
     ''' Together with the three combo handlers above, this handler starts a search on every user
-    ''' change once Loaded is True. Exceptions thrown by the host's Find handler are swallowed here.
+    ''' change once Loaded is True. Exceptions thrown by the host's Find handler are shown in a
+    ''' message box here.
     ''' </summary>
     Private Sub DtUcetni_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DtUcetni.ValueChanged
         Try
             If Loaded = True Then
                 RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
