@@ -126,8 +126,9 @@ Partial Public Class AXFindBar
         Else
             chkFilteringRow.Checked = False
         End If
+        ' The cell size from the layout override is shown; when it is unset the base size is used.
         ' A size of 0 is shown as 8 points, so the editor never starts at zero.
-        nmFontSize.Value = IIf(iGrid.DisplayLayout.Appearance.FontData.SizeInPoints = 0, 8, iGrid.DisplayLayout.Appearance.FontData.SizeInPoints)
+        nmFontSize.Value = IIf(iGrid.DisplayLayout.Override.CellAppearance.FontData.SizeInPoints <> 0, iGrid.DisplayLayout.Override.CellAppearance.FontData.SizeInPoints, IIf(iGrid.DisplayLayout.Appearance.FontData.SizeInPoints = 0, 8, iGrid.DisplayLayout.Appearance.FontData.SizeInPoints))
 
         CboPosun.Items.Clear()
         ' Both entries carry DataValue 1, so the value can't tell them apart. Everything goes by

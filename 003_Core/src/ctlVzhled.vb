@@ -857,9 +857,10 @@ MazaniFirst:
             chkFilteringRow.Checked = False
         End If
 
+        ' The cell size from the layout override is shown; when it is unset the base size is used.
         ' A font size of 0 means no size is set, and the editor then shows 8. The editor accepts 1
         ' to 26.
-        nmFontSize.Value = IIf(iGrid.DisplayLayout.Appearance.FontData.SizeInPoints = 0, 8, iGrid.DisplayLayout.Appearance.FontData.SizeInPoints)
+        nmFontSize.Value = IIf(iGrid.DisplayLayout.Override.CellAppearance.FontData.SizeInPoints <> 0, iGrid.DisplayLayout.Override.CellAppearance.FontData.SizeInPoints, IIf(iGrid.DisplayLayout.Appearance.FontData.SizeInPoints = 0, 8, iGrid.DisplayLayout.Appearance.FontData.SizeInPoints))
 
         CboPosun.Items.Clear()
         ' Both items carry the data value 1, so the scroll mode is told apart only by
