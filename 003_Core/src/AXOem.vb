@@ -36,6 +36,7 @@ Public Class AXOem
             Else
                 Dim jRs As New ADODB.Recordset
                 jRs.Open("SELECT * from CROSS_Oem where ID=" & iIDOem, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                Try
                 If Not jRs.EOF Then
                     ' Appending "" turns a DBNull field into an empty string.
                     Me.LblCislo.Text = Trim(jRs.Fields("OEM_Cislo").Value & "")
@@ -50,7 +51,9 @@ Public Class AXOem
                     Me.TxtNazev.Text = Translator.LocalizedStringByKey("<LS:2203#>")
                     Me.LblVyrobce.Text = Translator.LocalizedStringByKey("<LS:2203#>")
                 End If
+                Finally
                 jRs.Close()
+                End Try
                 jRs = Nothing
             End If
 
@@ -74,6 +77,7 @@ Public Class AXOem
             jRs.Open("SELECT * from CROSS_Oem " & _
                      "WHERE      OEM_Cislo  like '" & Replace(Me.TxtKodZbozi.Text, "'", "''") & "%' " & _
                      "             ", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+            Try
             If Not jRs.EOF Then
                 ' RecordCount is reliable here because the cursor is keyset; a forward-only cursor
                 ' would report -1.
@@ -89,10 +93,13 @@ Public Class AXOem
                 Hledat = -1
                 MsgBox(Translator.LocalizedStringByKey("<LS:2210#>"), MsgBoxStyle.Information)
             End If
+            Finally
             jRs.Close()
+            End Try
             jRs = Nothing
 
         Catch ex As Exception
+            Hledat = -1
             Core.NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Function
