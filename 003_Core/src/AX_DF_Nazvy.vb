@@ -240,7 +240,7 @@ Public Class AX_DF_Nazvy
     Public Function GetIDSpravnyNazev(ByVal Nazev As String) As Integer
         Dim rs As New ADODB.Recordset
 
-        rs.Open("SELECT * from SKLAD_CIS_Nazvy where Nazev like '" & Replace(Trim(Nazev), "'", "''") & "'", CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open("SELECT * from SKLAD_CIS_Nazvy where Nazev = '" & Replace(Trim(Nazev), "'", "''") & "'", CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If Not rs.EOF Then
             GetIDSpravnyNazev = CInt(rs.Fields("ID").Value)

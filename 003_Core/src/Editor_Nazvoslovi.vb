@@ -129,7 +129,7 @@ Public Class Editor_Nazvoslovi
     Private Sub SetNazevSpravny(ByVal Nazev As String)
         Dim Rs As ADODB.Recordset = New ADODB.Recordset
         ' Quotes are doubled so the name stays inside the SQL string literal.
-        Rs.Open("SELECT * from SKLAD_CIS_Nazvy where Nazev Like '" & Strings.Replace(Nazev, "'", "''") & "' ", mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Rs.Open("SELECT * from SKLAD_CIS_Nazvy where Nazev = '" & Strings.Replace(Nazev, "'", "''") & "' ", mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If (Rs.EOF = False) Then
             ' Only the first matching row is flagged as approved.
             Rs.Fields("Je_Spravny").Value = 1
