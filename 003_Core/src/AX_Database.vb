@@ -137,6 +137,10 @@ Public Class AX_Database
             RaiseEvent OnDatabaseOpen()
         Catch
             LblDBState.Text = "Chyba : " & Err.Number
+            Try
+                If iConnection.State = 1 Then iConnection.Close()
+            Catch
+            End Try
             BtnClose.Enabled = False
             BtnDBOpen.Enabled = True
             CboDatabase.Items.Clear()
@@ -172,6 +176,8 @@ Public Class AX_Database
             ElseIf Err.Number = -2147467259 Then
                 CboDatabase.Clear()
                 MsgBox("Zdrojovou databázi nelze nalézt .", MsgBoxStyle.Information)
+            Else
+                Throw
             End If
         End Try
     End Sub
