@@ -110,6 +110,20 @@ Namespace Tests
         End Function
 
         <Fact>
+        Public Sub ReadOnlyDocumentAndCaseLinksOfferNoPickWhenEmpty()
+            Connect()
+            Using d As New AX_Doklad, p As New AX_ObchodniPripad
+                d.IsReadOnly = True
+                d.IDDoklad = -1
+                Assert.False(d.btnGet.Enabled)
+                p.IsReadOnly = True
+                p.IDPripad = -1
+                Assert.False(p.BtnGet.Enabled)
+                Assert.False(p.BtnNew.Enabled)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub IxleZaGridLoadsRowsFromAQuery()
             Connect()
             Dim Base As Integer = 910000 + New Random().Next(1, 9999) * 10

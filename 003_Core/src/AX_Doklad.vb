@@ -207,14 +207,14 @@ Public Class AX_Doklad
 
         Try
             ' Any ID below 1 counts as no document. The gray placeholder is shown, and only Get is
-            ' left enabled.
+            ' left enabled, unless the control is read-only.
             If iIDDoklad < 1 Then
                 Me.LblDoklad.Text = Translator.LocalizedStringByKey("<LS:2301#>")
                 Me.LblDoklad.Appearance.ForeColor = Color.Gray
 
                 btnClear.Enabled = False
                 btnEdit.Enabled = False
-                btnGet.Enabled = True
+                btnGet.Enabled = Not iReadOnly
 
                 Me.lblUhrada.Text = ""
             Else
@@ -276,6 +276,7 @@ Public Class AX_Doklad
                     ' returns -1, not the value that was set.
                     iIDDoklad = -1
                     Me.LblDoklad.Text = "<--->"
+                    Me.lblUhrada.Text = ""
                     btnClear.Enabled = False
                     btnEdit.Enabled = False
                     btnGet.Enabled = True
@@ -291,8 +292,8 @@ Public Class AX_Doklad
 
                 End If
 
-                ' When the payment status is hidden, lblUhrada keeps its previous text because
-                ' this block is skipped.
+                ' When the payment status is hidden, lblUhrada keeps its previous text for a found
+                ' document because this block is skipped.
                 If View_StavUhrady = True Then
                     Dim aDokladCastka As NETCore.Doklady.UniversalController.CastkaDokladu = NETCore.Doklady.UniversalController.Castka(iIDDoklad)
                     Select Case aDokladCastka.Uhrada
