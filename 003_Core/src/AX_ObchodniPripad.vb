@@ -125,16 +125,17 @@ Public Class AX_ObchodniPripad
     End Property
 
     Private Sub nacist()
+        Dim nRs As ADODB.Recordset = Nothing
         Try
             If iIDPripad < 1 Then
                 LblDoklad.Text = Translator.LocalizedStringByKey("<LS:2309#>")
                 btnClear.Enabled = False
                 BtnEdit.Enabled = False
-                BtnGet.Enabled = True
-                BtnNew.Enabled = True
+                BtnGet.Enabled = Not iReadOnly
+                BtnNew.Enabled = Not iReadOnly
                 Exit Sub
             End If
-            Dim nRs As ADODB.Recordset = New ADODB.Recordset()
+            nRs = New ADODB.Recordset()
             nRs.Open("SELECT     PRIPADY.Cislo, " & _
                           "           PRIPADY.Datum " & _
                          " FROM       PRIPADY WHERE      ID=" & iIDPripad, CurrentConnection.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
@@ -183,6 +184,10 @@ Public Class AX_ObchodniPripad
             End If
         Catch
             NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+        Finally
+            If Not nRs Is Nothing AndAlso (nRs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then
+                nRs.Close()
+            End If
         End Try
     End Sub
 
