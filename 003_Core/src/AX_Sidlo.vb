@@ -69,6 +69,7 @@ Public Class AX_Sidlo
                 TxtPSC.Text = Trim(RsData.Fields("PSC").Value & "")
                 TxtICO.Text = Trim(RsData.Fields("ICO").Value & "")
                 TxtDic.Text = Trim(RsData.Fields("DIC").Value & "")
+                iPlatceDPH = (Val(RsData.Fields("PlatceDPH").Value & "") <> 0)
             End If
             RsData.Close()
             RsData = Nothing
