@@ -81,6 +81,7 @@ Public Class AX_Zamek
             ' The table name is the enum member's name, so DBTables members must be spelled
             ' exactly like the tables.
             RecZamek.Open("SELECT * from " & iTbl.ToString & " where ID=" & CStr(iIDZanznam), CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Try
             ' If no row has this ID, the display and buttons are left as they were and no event is
             ' raised.
             If RecZamek.EOF = False Then
@@ -107,7 +108,9 @@ Public Class AX_Zamek
 
                 End If
             End If
-            RecZamek.Close()
+            Finally
+                RecZamek.Close()
+            End Try
             RecZamek = Nothing
         Catch
             NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:2358#>"), System.Reflection.MethodBase.GetCurrentMethod, True)
@@ -132,6 +135,7 @@ Public Class AX_Zamek
         End Select
         Dim RecZamek As New Recordset
         RecZamek.Open("SELECT * from " + iTbl.ToString + " where ID=" + CStr(iIDZanznam), CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Try
         If RecZamek.EOF = False Then
             RecZamek.Fields(PodepsanoField).Value = 1
             RecZamek.Fields(PodepsanoIDField).Value = CurrentConnection.mdCurrent.User.ID
@@ -139,7 +143,9 @@ Public Class AX_Zamek
             RecZamek.Fields(PodepsanoDatumField).Value = Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime()
             RecZamek.Update()
         End If
-        RecZamek.Close()
+        Finally
+            RecZamek.Close()
+        End Try
         RecZamek = Nothing
     End Sub
     ''' <summary>
@@ -165,7 +171,7 @@ Public Class AX_Zamek
             RecZamek.Fields(PodepsanoField).Value = 0
             ' -1 marks that no user holds the signature.
             RecZamek.Fields(PodepsanoIDField).Value = -1
-            RecZamek.Fields(PodepsanoDatumField).Value = Nothing
+            RecZamek.Fields(PodepsanoDatumField).Value = DBNull.Value
             RecZamek.Update()
         End If
         RecZamek.Close()
