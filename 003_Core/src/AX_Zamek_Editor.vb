@@ -24,8 +24,8 @@ Public Class AX_Zamek_Editor
     End Sub
 
     Private Sub BtnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRemove.Click
-        For lIndex As Integer = 0 To Me.ListBox2.SelectedItems.Count - 1
-            Me.ListBox1.Items.Add(Me.ListBox2.SelectedItems(lIndex))
+        For lIndex As Integer = Me.ListBox2.SelectedItems.Count - 1 To 0 Step -1
+            Me.ListBox2.Items.Remove(Me.ListBox2.SelectedItems(lIndex))
         Next
     End Sub
 
@@ -34,8 +34,8 @@ Public Class AX_Zamek_Editor
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
-        For lIndex As Integer = 0 To Me.ListBox2.SelectedItems.Count - 1
-            Me.iCtrl.SetValue(New String(CType(Me.ListBox2.SelectedItems(lIndex), Char())), Me.iCtrl.Length)
+        For lIndex As Integer = 0 To Me.ListBox2.Items.Count - 1
+            Me.iCtrl.SetValue(New String(CType(Me.ListBox2.Items(lIndex), Char())), Me.iCtrl.Length)
         Next
         Me.Close()
     End Sub
