@@ -29,6 +29,7 @@ Public Class AddPobocka
     ''' newly switched on.
     ''' </summary>
     Private RegisterExtension As Boolean = False
+    Private LoadFailed As Boolean = False
 
     Public Sub New(ByVal ID As Integer, ByVal AddNewMode As Boolean, ByVal pbxtype As PBX.PBXInterfaceType)
 
@@ -122,7 +123,9 @@ Public Class AddPobocka
 
             End If
 
-        Catch
+        Catch ex As Exception
+            LoadFailed = True
+            MsgBox("Nepodařilo se načíst údaje pobočky: " & ex.Message)
         Finally
             NETCore.Database.Close(RDR, sqq)
         End Try
@@ -153,7 +156,7 @@ Public Class AddPobocka
             sqq.Connection = NETCore.Database.Connection
             sqq.ExecuteNonQuery()
         Catch
-
+            Throw
         Finally
             NETCore.Database.Close(sqq)
         End Try
@@ -207,9 +210,7 @@ Public Class AddPobocka
         ' -1 means no line uses this computer. The current line's own ID is also accepted, so
         ' re-saving the same line does not count as a duplicate.
         If Phone.UI.GetLineIDByComputerName(cboComputerName.Text) <> iID Then
-            If Phone.UI.GetLineIDByComputerName(cboComputerName.Text) = -1 Then
-                Return True
-            Else
+            If Phone.UI.GetLineIDByComputerName(cboComputerName.Text) <> -1 Then
                 MsgBox("Zadali jste jméno počítače, který je již přiřazen k jiné pobočce. Odeberte prosím počítač z předešlého umístění.")
                 Return False
             End If
@@ -240,8 +241,13 @@ Public Class AddPobocka
             NETCore.Database.Close(SQL)
 
         End If
-        If Me.DialogResult = Windows.Forms.DialogResult.OK Then
-            Ulozit()
+        If Me.DialogResult = Windows.Forms.DialogResult.OK AndAlso Not LoadFailed Then
+            Try
+                Ulozit()
+            Catch ex As Exception
+                MsgBox("Nepodařilo se uložit údaje pobočky: " & ex.Message)
+                e.Cancel = True
+            End Try
         End If
 
     End Sub
