@@ -117,13 +117,13 @@ Public Class AddSortimentUmisteni
         rec = Nothing
 
         For i = 0 To CboSortiment.Items.Count - 1
-            ' If no item matches, nothing is selected. NacistSklady instead falls back to the
-            ' "Žádný" entry.
+            ' If no item matches, the "Žádný" entry is selected, as in NacistSklady.
             If CboSortiment.Items(i).DataValue = ID Then
                 CboSortiment.SelectedIndex = i
                 Exit Sub
             End If
         Next i
+        CboSortiment.SelectedIndex = 0
 
     End Sub
 
@@ -162,6 +162,7 @@ Public Class AddSortimentUmisteni
         rec.Open("SELECT * FROM SKLAD_CIS_Sortimenty_Umisteni WHERE ID_Sklad=" & CboSklad.SelectedItem.DataValue & " AND ID<>" & iID & " AND Poradi=" & Val(nmPoradi.Text & ""), mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rec.EOF Then
             Dim Odpoved As MsgBoxResult = MsgBox(cmsg, MsgBoxStyle.YesNoCancel)
+            rec.Close()
             Select Case Odpoved
                 Case MsgBoxResult.Yes
                     ' Shifts every position at or above the chosen one in this warehouse. For
@@ -182,6 +183,7 @@ Public Class AddSortimentUmisteni
         ' placement of the same assortment passes without a prompt.
         If Not rec.EOF And AddNewMode = True Then
             Dim Odpoved As MsgBoxResult = MsgBox("Sortiment " & " " & CboSortiment.SelectedItem.DisplayText & " již je umístěn na sklad " & " " & CboSklad.SelectedItem.DisplayText & " " & Translator.Translate(" Chcete umístění odstranit ? ") & vbCrLf, MsgBoxStyle.YesNoCancel)
+            rec.Close()
             Select Case Odpoved
                 Case MsgBoxResult.Yes
                     Return True
