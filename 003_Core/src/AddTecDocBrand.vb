@@ -4,6 +4,8 @@ Public Class AddTecDocBrand
   Private iID As Integer = -1
   Private iTecDocID As Integer = -1
   Private iAddNewMode As Boolean = False
+  Private iOrigTecDocID As Integer = 0
+  Private sOrigName As String = ""
 
   Public ReadOnly Property TecDocID() As Integer
     Get
@@ -32,6 +34,8 @@ Public Class AddTecDocBrand
       ' Appending "" turns a DBNull column into an empty string before Trim.
       txtTecDocID.Text = Trim(dr("TecDoc_ID") & "")
       txtTecDocName.Text = Trim(dr("Name") & "")
+      iOrigTecDocID = Val(txtTecDocID.Text & "")
+      sOrigName = txtTecDocName.Text
     End If
     NETCore.Database.Close(dr, cmd)
   End Sub
@@ -47,13 +51,13 @@ Public Class AddTecDocBrand
     Dim iTecDocID As Integer = Val(txtTecDocID.Text & "")
     ' Val gives 0 for empty or non-numeric text, so the ID check only runs for positive IDs. For
     ' example, "12abc" gives 12.
-    If Val(txtTecDocID.Text & "") > 0 AndAlso NETCore.TecDoc.UI.TestBrandExist(iTecDocID) Then
+    If Val(txtTecDocID.Text & "") > 0 AndAlso iTecDocID <> iOrigTecDocID AndAlso NETCore.TecDoc.UI.TestBrandExist(iTecDocID) Then
       MsgBox(Translator.LocalizedStringByKey("<LS:2943#>"))
       ValidateForm = False
       Exit Function
     End If
 
-    If NETCore.TecDoc.UI.TestBrandExist(Trim(txtTecDocName.Text & "")) Then
+    If Trim(txtTecDocName.Text & "") <> sOrigName AndAlso NETCore.TecDoc.UI.TestBrandExist(Trim(txtTecDocName.Text & "")) Then
       MsgBox(Translator.LocalizedStringByKey("<LS:2944#>"))
       ValidateForm = False
       Exit Function
@@ -88,5 +92,13 @@ Public Class AddTecDocBrand
     End If
     Me.DialogResult = Windows.Forms.DialogResult.Cancel
     Close()
+  End Sub
+
+  Private Sub AddTecDocBrand_FormClosed(ByVal sender As Object, ByVal e As Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    If iAddNewMode AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
+      Dim cmd As New SqlCommand("DELETE TecDoc_Brands WHERE ID=" & iID, NETCore.Database.Connection)
+      cmd.ExecuteNonQuery()
+      NETCore.Database.Close(cmd)
+    End If
   End Sub
 End Class
