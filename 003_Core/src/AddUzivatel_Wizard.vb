@@ -120,8 +120,9 @@ Public Class AddUzivatel_Wizard
                 Return True
 
             End If
-            ' A match that is neither a user nor an employee reaches this line without updating or
-            ' deleting anything.
+            ' A match that is neither a user nor an employee reaches this line without updating
+            ' anything, so the record this dialog was given is removed.
+            DeleteOnCancelNew()
             Return True
         End If
     End Function
