@@ -3,6 +3,7 @@ Imports System.Data.SqlClient
 Public Class Add_Doprava
     Private iID As Integer = -1
     Private AddNewMode As Boolean = False
+    Private UlozitOK As Boolean = False
 
     Public Sub New(ByVal ID As Integer, AddNewMode As Boolean)
         InitializeComponent()
@@ -68,6 +69,7 @@ Public Class Add_Doprava
     End Sub
     Private Sub Ulozit()
         Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand
+        UlozitOK = False
 
         Try
 
@@ -84,6 +86,7 @@ Public Class Add_Doprava
 
             cmd.Connection = NETCore.Database.Connection
             cmd.ExecuteNonQuery()
+            UlozitOK = True
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CS_PRIVATE Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
@@ -123,8 +126,12 @@ Public Class Add_Doprava
         Select Case Me.DialogResult
             Case Windows.Forms.DialogResult.OK
                 If ValidateForm() = True Then
-                    ' A failed UPDATE is only reported here. The dialog still closes with OK.
+                    ' A failed UPDATE is reported, and the dialog stays open.
                     Ulozit()
+                    If Not UlozitOK Then
+                        DialogResult = Windows.Forms.DialogResult.None
+                        e.Cancel = True
+                    End If
                 Else
                     ' Resetting to None keeps the dialog open, and a later close is not read
                     ' as OK.
@@ -138,9 +145,9 @@ Public Class Add_Doprava
         End Select
     End Sub
     Private Sub DeleteOnCancelNew()
-
+        Dim cmd As SqlClient.SqlCommand = Nothing
         Try
-            Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand("DELETE FROM DOPRAVA_CIS_SkupinyDoprav WHERE ID=" & iID, NETCore.Database.Connection)
+            cmd = New SqlClient.SqlCommand("DELETE FROM DOPRAVA_CIS_SkupinyDoprav WHERE ID=" & iID, NETCore.Database.Connection)
             cmd.ExecuteNonQuery()
             NETCore.Database.Close(cmd)
 
@@ -148,7 +155,6 @@ Public Class Add_Doprava
             ' exceptions delete.
             cmd = New SqlClient.SqlCommand("DELETE FROM DOPRAVA_CIS_SkupinyDoprav_Vyjimky WHERE IDSkupinaDoprav=" & iID, NETCore.Database.Connection)
             cmd.ExecuteNonQuery()
-            NETCore.Database.Close(cmd)
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CS_PRIVATE Then
@@ -156,6 +162,8 @@ Public Class Add_Doprava
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             End If
+        Finally
+            If cmd IsNot Nothing Then NETCore.Database.Close(cmd)
         End Try
     End Sub
 
