@@ -2,6 +2,7 @@ Public Class Add_Doprava_Polozka
     Private iID As Integer = -1
     Private iIDDoprava As Integer = -1
     Private AddNewMode As Boolean = False
+    Private bUlozeno As Boolean = False
     ''' <summary>
     ''' Opens the editor for the delivery-method row ID in group IDDoprava. When AddNewMode is set,
     ''' the row is deleted again if the dialog closes any way other than OK.
@@ -220,6 +221,7 @@ Public Class Add_Doprava_Polozka
     ''' </summary>
     Private Sub Ulozit()
         Dim Comm As New SqlClient.SqlCommand
+        bUlozeno = False
         Try
             ' SkupinaID is overwritten with iIDDoprava, which moves the row into the group the
             ' dialog was opened for.
@@ -269,13 +271,14 @@ Public Class Add_Doprava_Polozka
             Comm.Parameters.AddWithValue("@CP_KodAviza", Trim(txtCP_KodAviza.Text & ""))
             Comm.Connection = Core.NETCore.Database.Connection
             Comm.ExecuteNonQuery()
+            bUlozeno = True
 
 
 
 
         Catch ex As Exception
-            ' Errors are reported here and not rethrown. The closing handler therefore still saves
-            ' the print settings and closes the dialog.
+            ' Errors are reported here and not rethrown. The closing handler then keeps the dialog
+            ' open and does not save the print settings.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString)
             Else
@@ -359,7 +362,12 @@ Public Class Add_Doprava_Polozka
             If ValidateForm() = True Then
                 ' The row is updated before the print settings are stored.
                 Ulozit()
-                UlozitTiskopisy()
+                If bUlozeno = True Then
+                    UlozitTiskopisy()
+                Else
+                    Me.DialogResult = Windows.Forms.DialogResult.None
+                    e.Cancel = True
+                End If
             Else
                 ' Resetting DialogResult together with e.Cancel keeps the form open for
                 ' correction.
