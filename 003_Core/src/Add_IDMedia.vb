@@ -59,6 +59,8 @@ Public Class Add_IDMedia
             End If
 
         End If
+        rst.Close()
+        rst = Nothing
     End Sub
 
     Private Sub Ulozit()
@@ -150,6 +152,7 @@ Public Class Add_IDMedia
 
         rst = New ADODB.Recordset
         rst2 = New ADODB.Recordset
+        Try
         'Pokud se kod již vyskytuje tak zjistim od kterého uživatele je, a pokud se jedná o uživatele mechanizmu test potencialního prekryti
         rst.Open(KodCommand("SELECT COUNT(ID) as Pocet from Uzivatele_IDMedia WHERE Kod = ?", KodKarty), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -195,6 +198,10 @@ Public Class Add_IDMedia
 
             Return True
         End If
+        Finally
+            If rst.State = ADODB.ObjectStateEnum.adStateOpen Then rst.Close()
+            If rst2.State = ADODB.ObjectStateEnum.adStateOpen Then rst2.Close()
+        End Try
 
     End Function
 
