@@ -45,6 +45,7 @@ Public Class Add_Kurz
 
         myRecordset = New ADODB.Recordset
         myRecordset.Open("SELECT * from GLOBAL_KurzyMen where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If myRecordset.EOF = False Then
             myRecordset.Fields("ID_Mena").Value = CboMena.SelectedItem.DataValue
             ' Mena holds the currency text from the code list, so it is rewritten together with
@@ -56,7 +57,9 @@ Public Class Add_Kurz
             myRecordset.Fields("Datum").Value = Format(Datum.Value, "d.M.yyyy")
             myRecordset.Update()
         End If
+        Finally
         myRecordset.Close()
+        End Try
         myRecordset = Nothing
     End Sub
 
