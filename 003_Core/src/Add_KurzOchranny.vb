@@ -81,6 +81,7 @@ Public Class Add_KurzOchranny
         rsTmp.Open("SELECT * FROM GLOBAL_KurzyMen_Koeficienty where ID<>" & iID & " AND ID_Mena=" & CboMena.SelectedItem.DataValue, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not rsTmp.EOF Then
+            rsTmp.Close()
             MsgBox(Translator.LocalizedStringByKey("<LS:606#>"), MsgBoxStyle.Information) : Return False
         End If
 
