@@ -14,6 +14,7 @@ Public Class Add_Nazev
     ''' </summary>
     Dim Loaded As Boolean = False
     Dim Merged As Boolean = False
+    Dim SaveFailed As Boolean = False
 
     Public Sub New(ByVal ID As Integer, ByVal AddNewMode As Boolean)
 
@@ -81,6 +82,7 @@ Public Class Add_Nazev
     ''' ID, so the approved flag below must be written after that reassignment.
     ''' </summary>
     Private Sub Ulozit()
+        SaveFailed = False
         Try
 
 
@@ -104,6 +106,7 @@ Public Class Add_Nazev
             Nazev.JeSpravny(iID) = Me.ChkSchvaleny.Checked
 
         Catch ex As Exception
+            SaveFailed = True
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.UserFriendly Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
@@ -155,10 +158,15 @@ Public Class Add_Nazev
         CboSortiment.SelectedIndex = 0
     End Sub
     ''' <summary>
-    ''' The permission check runs on mouse down, before the click can toggle the box. Without the
+    ''' The permission check runs on mouse down and when the box gets focus, before a click or a key
+    ''' can toggle the box. Without the
     ''' permission the box is disabled.
     ''' </summary>
     Private Sub ChkSchvaleny_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ChkSchvaleny.MouseDown
+        If Not Uzivatele.Opravneni.OveritOpravneni(210) Then Me.ChkSchvaleny.Enabled = False
+    End Sub
+
+    Private Sub ChkSchvaleny_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkSchvaleny.Enter
         If Not Uzivatele.Opravneni.OveritOpravneni(210) Then Me.ChkSchvaleny.Enabled = False
     End Sub
     ''' <summary>
@@ -217,6 +225,7 @@ Public Class Add_Nazev
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             If ValidateForm() = True Then
                 If Merged = False Then Ulozit()
+                If Merged = False AndAlso SaveFailed Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
