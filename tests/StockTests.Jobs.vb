@@ -330,6 +330,22 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub SubWarehouseDialogSavesTheTransferLock()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDSklad As Integer = AddWarehouse("L" & t.Substring(0, 4), "Sklad " & t, -1)
+            Dim IDPod As Integer = AddWarehouse("L" & t.Substring(0, 4) & "A", "Regál " & t, IDSklad)
+            ' editing the sub-warehouse: tick "no individual transfers", OK
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                          Dim d As Add_Podsklad = TryCast(f, Add_Podsklad)
+                                                          If d Is Nothing Then f.Close() : Return
+                                                          d.ChkLockTransfer.Checked = True
+                                                          d.BtnOK.PerformClick()
+                                                      End Sub, Sub() Call New Add_Podsklad(IDPod, IDSklad, False).ShowDialog())
+            Assert.Equal(1, CInt(Val(Scalar("SELECT Locked_Transfer FROM PROVOZOVNY_CIS_Sklady WHERE ID=" & IDPod) & "")))
+        End Sub
+
+        <Fact>
         Public Sub DeliveryGroupSavedByItsDialogIsOfferedForCash()
             Connect()
             Dim t As String = Tag()

@@ -13,6 +13,7 @@ Public Class Add_Podsklad
     Dim iID As Integer = -1
     Dim iIDSklad As Integer = -1
     Dim AddNewMode As Boolean = False
+    Dim bUlozeno As Boolean = False
 
     Public Sub New(ByVal ID As Integer, ByVal IDSklad As Integer, ByVal AddNewMode As Boolean)
         MyBase.New()
@@ -76,6 +77,7 @@ Public Class Add_Podsklad
     ''' </summary>
     Private Sub Ulozit()
         Dim Com As New SqlCommand
+        bUlozeno = False
         Try
 
             Com.CommandText = "UPDATE     PROVOZOVNY_CIS_Sklady " & _
@@ -88,6 +90,7 @@ Public Class Add_Podsklad
                                               "                   ID_Provozovna=" & CurrentConnection.mdCurrent.IDProvozovna & ", " & _
                                               "                   EshopView=" & IIf(chkViewOnEshop.Checked, 1, 0) & ", " & _
                                               "                   EshopFictiveStateShow=" & IIf(ShowFictiveStateOnShop.Checked, 1, 0) & ", " & _
+                                              "                   Locked_Transfer=" & IIf(ChkLockTransfer.Checked, 1, 0) & ", " & _
                                               "                   EshopFictiveState=@EshopFictiveState " & _
                                               "WHERE      ID=" & iID
             ' The stock value goes as a parameter holding the raw text; appending "" turns Nothing
@@ -96,6 +99,7 @@ Public Class Add_Podsklad
 
             Com.Connection = NETCore.Database.Connection
             Com.ExecuteNonQuery()
+            bUlozeno = True
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._private Then
@@ -106,15 +110,21 @@ Public Class Add_Podsklad
         Finally
             NETCore.Database.Close(Com)
         End Try
-        ' This runs after the Try block, so cost-centre access is granted even when the UPDATE
-        ' above failed and was caught.
-        Call NETCore.Sklad.Sklady.PovolitPristupStrediska(iID, CurrentConnection.mdCurrent.IDStredisko)
+        ' This runs after the Try block, and cost-centre access is granted only when the UPDATE
+        ' above succeeded.
+        If bUlozeno Then
+            Call NETCore.Sklad.Sklady.PovolitPristupStrediska(iID, CurrentConnection.mdCurrent.IDStredisko)
+        End If
     End Sub
 
     Private Sub Add_Sklad_Closing(ByVal sender As System.Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
         ' Saving happens while closing, so every path that closes with OK writes the record.
         If DialogResult = Windows.Forms.DialogResult.OK Then
             Ulozit()
+            If Not bUlozeno Then
+                e.Cancel = True
+                Exit Sub
+            End If
         End If
         ' This fires on any cancelled close, including the window's close box, so a new record is
         ' removed unless it was saved.
