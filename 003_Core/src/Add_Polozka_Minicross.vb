@@ -4,6 +4,7 @@ Public Class Add_Polozka_Minicross
     Dim AddNewMode As Boolean = False
     Dim iID As Integer = -1
     Dim iIDDodavatel As Integer = -1
+    Dim bUlozeno As Boolean = False
 
     ''' <summary>
     ''' After OK this is the ID of the saved link. In add mode it is the ID allocated in the
@@ -26,6 +27,8 @@ Public Class Add_Polozka_Minicross
         iIDDodavatel = IDDodavatel
         TxtCiziKod.Text = Kod
         TxtCiziNazev.Text = Nazev
+        txtZnacka.Text = Znacka
+        Me.CtlProductGroup1.IDSkupina = IDSkupina
         ' Přidejte libovolný inicializační kód po volání InitializeComponent()
     End Sub
     Public Sub New(ByVal ID As Integer)
@@ -49,9 +52,8 @@ Public Class Add_Polozka_Minicross
             ' If no row matches iID, the fields keep their designer defaults and IDSkupina stays
             ' -1.
             If oDataReader.Read Then
-                ' A NULL ID_Produkt becomes "" and then 0, not -1. With 0, ValidateForm treats a
-                ' group as already chosen.
-                Me.CtlProductGroup1.IDSkupina = CInt(Val(oDataReader("ID_Produkt") & ""))
+                ' A NULL ID_Produkt becomes -1, so ValidateForm still asks for a group.
+                Me.CtlProductGroup1.IDSkupina = CInt(IIf(IsDBNull(oDataReader("ID_Produkt")), -1, Val(oDataReader("ID_Produkt") & "")))
                 TxtCiziNazev.Text = Trim(oDataReader("Cizi_Nazev") & "")
                 TxtCiziKod.Text = Trim(oDataReader("Cizi_Kod") & "")
                 txtZnacka.Text = Trim(oDataReader("Znacka") & "")
@@ -90,6 +92,7 @@ Public Class Add_Polozka_Minicross
 
             oCommand.Connection = Database.Connection
             oCommand.ExecuteNonQuery()
+            bUlozeno = True
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Telefon Then
@@ -145,6 +148,9 @@ Public Class Add_Polozka_Minicross
             Case Windows.Forms.DialogResult.OK
                 If ValidateForm() Then
                     Ulozit()
+                    If Not bUlozeno Then
+                        e.Cancel = True
+                    End If
                 Else
                     ' Keeps the dialog open so the user can correct the input. Nothing is saved or
                     ' deleted.
