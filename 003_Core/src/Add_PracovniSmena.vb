@@ -58,6 +58,8 @@ Public Class Add_PracovniSmena
 
             NETCore.Strediska.UI.LoadList_Strediska(cboStredisko, CInt(Val(mrs.Fields("ID_Stredisko").Value & "")))
         End If
+        mrs.Close()
+        mrs = Nothing
         ' Breaks are loaded even when no shift row was found.
         AX_PracovniSmenyPrestavky1.nacist(iID)
         ' This is set only after all fields are filled, so the one UpdateData call below runs on
