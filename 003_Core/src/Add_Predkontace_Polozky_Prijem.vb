@@ -32,6 +32,7 @@ Public Class Add_Predkontace_Polozky_Prijem
     Private Sub Ulozit()
         Dim rsD As New ADODB.Recordset
         rsD.Open("SELECT * FROM UCTO_SET_Predkontace_Polozky_Prijem WHERE ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         ' Only an existing row with this ID is updated. When no row matches, nothing is written.
         If Not rsD.EOF Then
             rsD.Fields("UCT_Ucet_Zbozi_MD").Value = AX_Predkontace_Zbozi.Ucet.Ucet
@@ -42,7 +43,9 @@ Public Class Add_Predkontace_Polozky_Prijem
             rsD.Fields("ID_Stredisko").Value = iIDStredisko
             rsD.Update()
         End If
-        rsD.Close()
+        Finally
+            rsD.Close()
+        End Try
         rsD = Nothing
     End Sub
 
