@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Public Class Add_Sklad
     Private iID As Integer = -1
     Private AddNewMode As Boolean = False
+    Private bUlozeno As Boolean = False
 
     Public Sub New(ByVal ID As Integer, ByVal AddNewMode As Boolean)
 
@@ -55,6 +56,7 @@ Public Class Add_Sklad
     'Ulozeni do DB
     Public Sub Ulozit()
         Dim cmd As New SqlCommand
+        bUlozeno = False
         Try
             ' Every save resets ID_Level to 1 and ID_Parent to -1, so this warehouse is always
             ' stored as top level under the current establishment.
@@ -81,6 +83,7 @@ Public Class Add_Sklad
             Cmd.Parameters.AddWithValue("@EshopFictiveState", Val(Me.nmEshopState.Text))
             Cmd.Connection = Core.NETCore.Database.Connection
             Cmd.ExecuteNonQuery()
+            bUlozeno = True
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PrivateInterface Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
@@ -98,8 +101,12 @@ Public Class Add_Sklad
     ''' </summary>
     Private Sub Add_Sklad_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
-            ' If saving fails, the error is reported but the form still closes.
+            ' If saving fails, the error is reported and the form stays open.
             Me.Ulozit()
+            If Not bUlozeno Then
+                e.Cancel = True
+                Exit Sub
+            End If
         End If
         If Me.DialogResult = Windows.Forms.DialogResult.Cancel Then
             If AddNewMode = True Then
