@@ -10,6 +10,12 @@ Public Class Add_Skupina
     'zda se jedna o nove vlozeni
     Private AddNewMode As Boolean = False
 
+    'zda nacteni zaznamu selhalo
+    Private bChybaNacteni As Boolean = False
+
+    'zda ulozeni zaznamu selhalo
+    Private bChybaUlozeni As Boolean = False
+
     ''' <summary>
     ''' Konstruktor
     ''' </summary>
@@ -38,6 +44,7 @@ Public Class Add_Skupina
             End If
             NETCore.Database.Close(SQLReader, SQLCmd)
         Catch ex As Exception
+            bChybaNacteni = True
             ' Errors go to the event log in a single-PC interface and to a message box otherwise;
             ' the form keeps running either way.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.SinglePCApplication Then
@@ -49,6 +56,7 @@ Public Class Add_Skupina
     End Sub
 
     Private Sub Ulozit()
+        bChybaUlozeni = False
         Try
             ' Every save also writes ID_Typ=2, whatever the row held before.
             Dim SqlCmd As New SqlClient.SqlCommand("UPDATE     UZIVATELE_ucty " & _
@@ -58,10 +66,11 @@ Public Class Add_Skupina
                                                    "WHERE      ID=" & iID, NETCore.Database.Connection)
             SqlCmd.Parameters.AddWithValue("@Login", TxtNazev.Text)
             SqlCmd.Parameters.AddWithValue("@Popis", TxtPopis.Text)
-            ' If this fails, the error is only reported and the dialog still closes.
+            ' If this fails, the error is reported and the dialog stays open.
             SqlCmd.ExecuteNonQuery()
             NETCore.Database.Close(SqlCmd)
         Catch ex As Exception
+            bChybaUlozeni = True
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.SinglePCApplication Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
@@ -113,9 +122,10 @@ Public Class Add_Skupina
     Private Sub Add_Skupina_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Select Case DialogResult
             Case Windows.Forms.DialogResult.OK
-                ' ValidateForm returns True for every input, so OK always saves.
-                If ValidateForm() = True Then
+                ' ValidateForm returns True for every input; OK saves unless loading failed.
+                If ValidateForm() = True AndAlso Not bChybaNacteni Then
                     Ulozit()
+                    If bChybaUlozeni Then e.Cancel = True
                 Else
                     e.Cancel = True
                 End If
