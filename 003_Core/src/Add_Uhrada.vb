@@ -7,6 +7,7 @@ Public Class Add_Uhrada
 
     Private iIDTypUhrady As Uhrady.ZpusobyUhrady = Uhrady.ZpusobyUhrady.neni_
     Private iIDUhrady As Integer = -1
+    Private iUlozeno As Boolean = False 'posledni ulozeni probehlo
 
 
     Public Sub New(ByVal ID As Integer, ByVal AddNewMode As Boolean)
@@ -31,7 +32,7 @@ Public Class Add_Uhrada
         Else
             'novy zaznam pokud  cas nastav nastav na aktualni cas
             'u novych se nebere v uvahu, uzamcene obdodi
-            DT_Uhrada.Value = Now
+            If iIDUhrady < 1 Then DT_Uhrada.Value = Now
         End If
         Me.Loaded = True
     End Sub
@@ -81,9 +82,11 @@ Public Class Add_Uhrada
     ''' nothing is filled.
     ''' </summary>
     Private Sub Nacist()
+        Dim Command As SqlClient.SqlCommand = Nothing
+        Dim Reader As SqlClient.SqlDataReader = Nothing
         Try
-            Dim Command As New SqlClient.SqlCommand("SELECT * from DOKLADY_Uhrady where ID=" & iID, Core.NETCore.Database.Connection)
-            Dim Reader As SqlClient.SqlDataReader = Command.ExecuteReader
+            Command = New SqlClient.SqlCommand("SELECT * from DOKLADY_Uhrady where ID=" & iID, Core.NETCore.Database.Connection)
+            Reader = Command.ExecuteReader
             If Reader.Read() = True Then
 
                 ' Val of an empty or null column gives 0, so a missing type or link reads as 0
@@ -215,6 +218,7 @@ Public Class Add_Uhrada
             NETCore.Database.Close(Reader, Command)
             Me.SetTlacitka()
         Catch ex As Exception
+            If Command IsNot Nothing Then NETCore.Database.Close(Reader, Command)
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.DEBUG Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString)
             Else
@@ -228,9 +232,10 @@ Public Class Add_Uhrada
     ''' already exist, including in new mode. ID_Mena_Uhrady and ID_Mena_Cizi both get the selected
     ''' currency, and Castka_Cizi and Castka_Uhrady both get the entered amount. User, payment type
     ''' and ID_Uhrada_Druh are written only in new mode. Errors are reported here and not returned,
-    ''' so Add_Uhrada_Closing still lets the form close after a failed save.
+    ''' so Add_Uhrada_Closing checks iUlozeno and keeps the form open after a failed save.
     ''' </summary>
     Public Sub Ulozit()
+        iUlozeno = False
         Try
             Dim Cmd As New SqlClient.SqlCommand("UPDATE     DOKLADY_Uhrady " & _
                                                 "SET        ID_Mena_Uhrady=" & Me.CboMena.SelectedItem.DataValue & ", " & _
@@ -254,6 +259,7 @@ Public Class Add_Uhrada
             ' Clearing new mode means later cancels and closes no longer delete the row that was
             ' just saved.
             AddNewMode = False
+            iUlozeno = True
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.DEBUG Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString)
@@ -334,6 +340,7 @@ Public Class Add_Uhrada
             Case System.Windows.Forms.DialogResult.OK
                 If Me.ValidateForm = True Then
                     Me.Ulozit()
+                    If iUlozeno = False Then e.Cancel = True
                 Else
                     e.Cancel = True
                 End If
