@@ -44,7 +44,7 @@ Public Class UI
         End Try
     End Sub
     ''' <summary>
-    ''' Same list as a popup menu. Any exception here is swallowed, so a failure leaves the menu
+    ''' Same list as a popup menu. Any exception here is reported, and a failure may leave the menu
     ''' partly built.
     ''' </summary>
     Public Shared Sub GetStyleList(ByVal Menu As Infragistics.Win.UltraWinToolbars.PopupMenuTool)
@@ -58,7 +58,7 @@ Public Class UI
             tt.Tag = "_"
             ' A tool must be in the ToolbarsManager's collection before Menu.Tools.AddTool can
             ' refer to it by key.
-            Menu.ToolbarsManager.Tools.Add(tt)
+            If Not Menu.ToolbarsManager.Tools.Exists("_STYLE") Then Menu.ToolbarsManager.Tools.Add(tt)
             Menu.Tools.AddTool("_STYLE")
 
             Dim AppStylePath As String
@@ -71,7 +71,7 @@ Public Class UI
                     ' next line must build the same key.
                     tt = New Infragistics.Win.UltraWinToolbars.ButtonTool(MdCore.df.STRING_UnicodeFormat(AppStylePath & F, False) & "_STYLE")
                     tt.SharedProps.Caption = F
-                    Menu.ToolbarsManager.Tools.Add(tt)
+                    If Not Menu.ToolbarsManager.Tools.Exists(tt.Key) Then Menu.ToolbarsManager.Tools.Add(tt)
                     Menu.Tools.AddTool(MdCore.df.STRING_UnicodeFormat(AppStylePath & F, False) & "_STYLE")
                 End If
                 F = Dir()
@@ -89,7 +89,7 @@ Public Class UI
             Next
 
         Catch ex As Exception
-
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
 
