@@ -35,9 +35,10 @@ Namespace Banky
                                       "WHERE      Year(Datum_Splatnost)=" & Year(Datum) & " AND " & _
                                       "           Month(Datum_Splatnost)=" & Month(Datum) & " AND " & _
                                       "           Day(Datum_Splatnost)=" & Microsoft.VisualBasic.Day(Datum) & " AND " & _
-                                      "           convert(int(4),Castka)=" & Val(Castka) & " AND " & _
+                                      "           convert(float,Castka)=@Castka AND " & _
                                       "           convert(numeric(9),VarSymbol)=" & Val(VarSymbol) & " " & _
                                     "", NETCore.Database.Connection)
+            cmd.Parameters.AddWithValue("@Castka", Castka)
             Dim rdr As SqlDataReader = cmd.ExecuteReader
             If rdr.Read Then
                 ValidateMovement = Enums.MovementValidatorResult.Exist
