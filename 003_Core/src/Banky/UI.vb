@@ -22,6 +22,7 @@ Namespace Banky
                                       , NETCore.Database.Connection)
             Dim rdr As SqlDataReader
             rdr = cmd.ExecuteReader
+            Try
             If rdr.Read Then
                 ' Appending "" turns a DBNull field into an empty string before conversion.
                 Dim dblCastka As Double = NETCore.Database.cSysnum(rdr.Item("Castka") & "")
@@ -29,10 +30,13 @@ Namespace Banky
                 Dim ID_Mena As Integer = CInt(Val(rdr.Item("ID_Mena") & ""))
 
                 Uhrady.Uhrada.AddNew(dtDatum_Splatnost, Uhrady.ZpusobyUhrady.BankovniPrevod, IDDoklad, dblCastka, ID_Mena, IDBankVypis)
+                Sparovat = True
 
             End If
+            Finally
             ' The reader and command are closed whether or not a row was found.
             NETCore.Database.Close(rdr, cmd)
+            End Try
         End Function
     End Class
 End Namespace
