@@ -116,7 +116,12 @@ Partial Public Class ctlCenoveHladiny
         Case "Aktualizovat"
           Nacist()
       End Select
-    Catch
+    Catch ex As Exception
+      If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
+        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
+      Else
+        MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)
+      End If
     End Try
   End Sub
 
@@ -143,7 +148,12 @@ Partial Public Class ctlCenoveHladiny
 
       Edit()
 
-    Catch
+    Catch ex As Exception
+      If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
+        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
+      Else
+        MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)
+      End If
     End Try
   End Sub
 
