@@ -129,7 +129,15 @@ Public Class ctlCenoveOblasti
                     Nacist()
                     Exit Sub
             End Select
-        Catch
+        Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, _
+                                                            "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
+                                                            " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
+                       " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
     End Sub
 
@@ -150,7 +158,15 @@ Public Class ctlCenoveOblasti
 
         Try
             Edit()
-        Catch
+        Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, _
+                                                            "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
+                                                            " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
+                       " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
     End Sub
 
@@ -183,6 +199,7 @@ Public Class ctlCenoveOblasti
             Exit Sub
         End If
         Dim rst As New ADODB.Recordset
+        Try
 
         ' Counts the contacts still assigned to this area; the area is deleted only when that
         ' count is zero, otherwise the user is shown the count. If the query returns no row,
@@ -197,8 +214,10 @@ Public Class ctlCenoveOblasti
                 Nacist()
             End If
         End If
-        rst.Close()
-        rst = Nothing
+        Finally
+            If rst.State = ADODB.ObjectStateEnum.adStateOpen Then rst.Close()
+            rst = Nothing
+        End Try
     End Sub
 
 
