@@ -2,6 +2,7 @@ Namespace Ceny
 Public Class EditCenovaHladina
     Dim iID As Integer = -1
     Dim AddNewMode As Boolean = False
+    Dim bChybaUlozeni As Boolean = False
 
     ''' <summary>
     ''' For a new entry the row must already exist under ID: saving only updates an existing row,
@@ -50,8 +51,9 @@ Public Class EditCenovaHladina
     End Sub
 
     Public Sub Ulozit()
+        bChybaUlozeni = False
+        Dim oRs As New ADODB.Recordset
         Try
-            Dim oRs As New ADODB.Recordset
             oRs.Open("SELECT * from GLOBAL_CenoveHladiny where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' With no matching row nothing is written and no error is raised.
@@ -65,10 +67,16 @@ Public Class EditCenovaHladina
             oRs.Close()
             oRs = Nothing
         Catch ex As Exception
+            bChybaUlozeni = True
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.INDEX Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
+        Finally
+            If oRs IsNot Nothing AndAlso oRs.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If oRs.EditMode <> ADODB.EditModeEnum.adEditNone Then oRs.CancelUpdate()
+                oRs.Close()
             End If
         End Try
     End Sub
@@ -101,6 +109,7 @@ Public Class EditCenovaHladina
                     ' validation cancels the close, so the dialog stays open for correction.
                     If ValidateForm() Then
                         Ulozit()
+                        If bChybaUlozeni Then e.Cancel = True
                     Else
                         e.Cancel = True
                     End If
