@@ -52,9 +52,8 @@ Public Class CleneniDPH_Doklad
 
 
     Private Sub Ulozit()
+        Dim rsC As ADODB.Recordset = New ADODB.Recordset
         Try
-
-            Dim rsC As ADODB.Recordset = New ADODB.Recordset
             rsC.Open("SELECT * from DOKLADY where ID=" & iIDDoklad, CurrentConnection.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
 
@@ -75,6 +74,10 @@ Public Class CleneniDPH_Doklad
             rsC = Nothing
 
         Catch ex As Exception
+            If rsC.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If rsC.EditMode <> ADODB.EditModeEnum.adEditNone Then rsC.CancelUpdate()
+                rsC.Close()
+            End If
             NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
