@@ -2,6 +2,7 @@ Imports Infragistics.Win
 
 Public Class CleneniDPH_Doklad
     Dim iIDDoklad As Integer = -1
+    Dim bChybaUlozeni As Boolean = False
 
 
     Public Sub New(ByVal IDDoklad As Integer)
@@ -52,13 +53,14 @@ Public Class CleneniDPH_Doklad
 
 
     Private Sub Ulozit()
+        bChybaUlozeni = False
         Dim rsC As ADODB.Recordset = New ADODB.Recordset
         Try
             rsC.Open("SELECT * from DOKLADY where ID=" & iIDDoklad, CurrentConnection.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
 
                 ' If a combo has no selected item, this throws. The catch reports it, and the form
-                ' still closes without saving.
+                ' stays open.
                 rsC.Fields("Castka_IDCleneni_Zakladni").Value = Me.CboCleneniDPHZakladni.SelectedItem.DataValue
                 rsC.Fields("Castka_IDCleneni_Snizena").Value = Me.CboCleneniDPHSnizena.SelectedItem.DataValue
                 ' 1 marks the document as classified by a user, and Nacist then shows the date and
@@ -74,6 +76,7 @@ Public Class CleneniDPH_Doklad
             rsC = Nothing
 
         Catch ex As Exception
+            bChybaUlozeni = True
             If rsC.State = ADODB.ObjectStateEnum.adStateOpen Then
                 If rsC.EditMode <> ADODB.EditModeEnum.adEditNone Then rsC.CancelUpdate()
                 rsC.Close()
@@ -115,6 +118,7 @@ Public Class CleneniDPH_Doklad
 
             If Me.ValidateForm Then
                 Call Ulozit()
+                If bChybaUlozeni Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -126,6 +130,7 @@ Public Class CleneniDPH_Doklad
 
             If Me.ValidateForm Then
                 Call Ulozit()
+                If bChybaUlozeni Then e.Cancel = True
             Else
                 e.Cancel = True
             End If

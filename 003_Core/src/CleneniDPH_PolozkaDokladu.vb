@@ -1,5 +1,6 @@
 Public Class CleneniDPH_PolozkaDokladu
     Dim iID As Int32 = -1
+    Dim bChybaUlozeni As Boolean = False
 
     Public Sub New(ByVal IDPolozka As Int32)
 
@@ -41,8 +42,9 @@ Public Class CleneniDPH_PolozkaDokladu
         End Try
     End Sub
     Private Sub Ulozit()
+        bChybaUlozeni = False
+        Dim rs As New ADODB.Recordset
         Try
-            Dim rs As New ADODB.Recordset
             rs.Open("SELECT * from DOKLADY_Polozky where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
                 ' If no item is selected, SelectedItem is Nothing. The Catch then reports the
@@ -57,7 +59,14 @@ Public Class CleneniDPH_PolozkaDokladu
             rs.Close()
             rs = Nothing
         Catch
+            bChybaUlozeni = True
             NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+        Finally
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+                rs.Close()
+            End If
+            rs = Nothing
         End Try
     End Sub
 
@@ -83,12 +92,13 @@ Public Class CleneniDPH_PolozkaDokladu
 
     ''' <summary>
     ''' Cancel closes without saving. OK and Retry both save here, as the dialog closes.
-    ''' ValidateForm always returns True, so saving always runs and the close is never cancelled.
+    ''' ValidateForm always returns True, so saving always runs; the close is cancelled only when saving fails.
     ''' </summary>
     Private Sub Add_Polozka_Zbozi_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If DialogResult = Windows.Forms.DialogResult.OK Then
             If Me.ValidateForm() Then
                 Call Ulozit()
+                If bChybaUlozeni Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -96,6 +106,7 @@ Public Class CleneniDPH_PolozkaDokladu
         If DialogResult = Windows.Forms.DialogResult.Retry Then
             If ValidateForm() Then
                 Call Ulozit()
+                If bChybaUlozeni Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
