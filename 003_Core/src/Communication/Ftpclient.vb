@@ -190,9 +190,11 @@ Namespace Communication
             Public Sub CloseConnection()
                 If lngFTPSession <> 0 Then
                     InternetCloseHandle(lngFTPSession)
+                    lngFTPSession = 0
                 End If
                 If lngInternetSession <> 0 Then
                     InternetCloseHandle(lngInternetSession)
+                    lngInternetSession = 0
                 End If
             End Sub
 
@@ -441,6 +443,7 @@ Namespace Communication
                     chk.CloseConnection()
                     Return True
                 End If
+                chk.CloseConnection()
                 Return False
 
             End Function
@@ -452,6 +455,7 @@ Namespace Communication
                     chk.CloseConnection()
                     Return True
                 End If
+                chk.CloseConnection()
                 Return False
 
             End Function
@@ -463,12 +467,14 @@ Namespace Communication
             ''' </summary>
             Public Shared Function SendFileViaFtp(ByVal FTP_Server As String, ByVal FTP_User As String, ByVal FTP_Pass As String, ByVal File_attach_full_path As String) As Boolean
                 Dim chk As New Ftpclient
-                If chk.ConnectToServer(FTP_Server, 21, ConnectionModes.Active, FTP_User, FTP_Pass) Then
-                    chk.PutFile(File_attach_full_path, StripFilename(File_attach_full_path))
+                Try
+                    If chk.ConnectToServer(FTP_Server, 21, ConnectionModes.Active, FTP_User, FTP_Pass) Then
+                        Return chk.PutFile(File_attach_full_path, StripFilename(File_attach_full_path))
+                    End If
+                    Return False
+                Finally
                     chk.CloseConnection()
-                    Return True
-                End If
-                Return False
+                End Try
             End Function
 
         End Class
