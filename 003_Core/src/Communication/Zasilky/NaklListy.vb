@@ -19,8 +19,8 @@ Public Class NaklListy
         End Get
     End Property
     Public Sub SendInfo()
+        Dim rec As New ADODB.Recordset
         Try
-            Dim rec As New ADODB.Recordset
             Dim iIDPrijemce As Integer = -1
             Dim strBody As String = ""
             With rec
@@ -35,7 +35,7 @@ Public Class NaklListy
                     ' and the carrier offers online tracking. Other rows are skipped and keep
                     ' EmailOdeslan=0.
                     If df.KONTAKTY_ZasilatNaklListy(iIDPrijemce) And Doprava.Info.CustomInstance(ADO).SledovaniOnline(.Fields("ID_Doprava").Value) Then
-                        strBody = Core.Communication.Zasilky.NaklListy.CustomInstance(ADO).GetHTMLString(.Fields("ID_Doklad").Value, .Fields("ID_Doprava").Value, .Fields("EAN_Dynamic").Value, .Fields("Prijemce_NazevFirmy").Value, .Fields("Prijemce_Ulice").Value, .Fields("Prijemce_Mesto").Value, .Fields("Prijemce_PSC").Value, .Fields("Cena_Zasilky").Value)
+                        strBody = Core.Communication.Zasilky.NaklListy.CustomInstance(ADO).GetHTMLString(.Fields("ID_Doklad").Value, .Fields("ID_Doprava").Value, .Fields("EAN_Dynamic").Value & "", .Fields("Prijemce_NazevFirmy").Value & "", .Fields("Prijemce_Ulice").Value & "", .Fields("Prijemce_Mesto").Value & "", .Fields("Prijemce_PSC").Value & "", .Fields("Cena_Zasilky").Value & "")
                         ' On success the row is flagged 1. A failed send leaves it 0, so it is
                         ' selected again by a later run that day.
                         If Mail.MailServices.sendmail(Settings.System.Email.SMTPSetting, df.KONTAKTY_EmailNaklListy(iIDPrijemce), "Informace o zásilce ", strBody, "none", True) = True Then
@@ -54,6 +54,7 @@ Public Class NaklListy
             rec = Nothing
         Catch
             ' Any error ends the loop. Rows already updated keep their flag.
+            If rec IsNot Nothing AndAlso rec.State <> 0 Then rec.Close()
             NETCore.UserInterface.UI.RaiseErr(Err.Description, Reflection.MethodBase.GetCurrentMethod, False)
         End Try
     End Sub
@@ -77,7 +78,7 @@ Public Class NaklListy
         sTBody = sTBody & "<html>"
         sTBody = sTBody & "<head>"
         sTBody = sTBody & "<meta http-equiv='Content-Language' content='cs'>"
-        sTBody = sTBody & "<meta http-equiv='Content-Type' content='text/html; charset=windows-125'>"
+        sTBody = sTBody & "<meta http-equiv='Content-Type' content='text/html; charset=utf-8'>"
         sTBody = sTBody & "<title>Informace o zásilce</title>"
         sTBody = sTBody & "</head>"
         sTBody = sTBody & "<body>"
