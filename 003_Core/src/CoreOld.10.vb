@@ -136,5 +136,6 @@ Partial Public Class CoreOld
         Dim frm As New MessageBox(TypZpravy, Tlacitka, Nadpis, Text)
         frm.ShowDialog()
         MSG = frm.Resp
+        frm.Dispose()
     End Function
 End Class
