@@ -173,7 +173,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
             Dim rstDB0 As New ADODB.Recordset
             rst.Open("SELECT Stat from SYSTEM_Kontakty where ID=" & CStr(IDKontakt), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rstDB0.Open("SELECT Stat from SYSTEM_Kontakty where ID=0", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            If Not rst.EOF Then
+            If Not rst.EOF AndAlso Not rstDB0.EOF Then
                 If Val(rst.Fields("Stat").Value & "") = Val(rstDB0.Fields("Stat").Value & "") Then
                     KONTAKTY_JeZahranicni = False
                 Else
