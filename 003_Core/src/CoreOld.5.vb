@@ -35,7 +35,8 @@ Partial Public Class CoreOld
 
         s2 = "SELECT     ID_Doklad,            ID_Typ,             SUM(Cena_Celkem) AS Castka  " & _
         "FROM       dbo.DOKLADY_Polozky " & _
-        "GROUP BY   ID_Doklad,             ID_Typ,             Cena_Celkem              "
+        "WHERE      ID_Doklad=" & IDDoklad & " " & _
+        "GROUP BY   ID_Doklad,             ID_Typ              "
 
         rst.Open(s2, Core.CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
@@ -50,8 +51,7 @@ Partial Public Class CoreOld
             ' type are ignored.
             Select Case Val(rst.Fields("ID_Typ").Value & "")
                 Case 1
-                    ' Each row assigns rather than adds, so the last row read for a type sets
-                    ' its amount.
+                    ' The query gives one row per type, holding that type's total.
                     Castka_Zbozi = NETCore.Database.cSysnum(rst.Fields("Castka").Value & "")
                 Case 2
                     Castka_Sluzby = NETCore.Database.cSysnum(rst.Fields("Castka").Value & "")
@@ -394,8 +394,11 @@ Partial Public Class CoreOld
         Dim rst As New Recordset
         rst.Open("SELECT * from SKLAD_Produkty where ID=" & cProduktID, Core.CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
         If rst.EOF = False Then
-            Return Trim(rst.Fields("Kod_Zbozi").Value & "")
+            Dim kod As String = Trim(rst.Fields("Kod_Zbozi").Value & "")
+            rst.Close()
+            Return kod
         End If
+        rst.Close()
         Return ""
     End Function
 
@@ -519,6 +522,8 @@ Partial Public Class CoreOld
         Else
             PRODUKTY_IsTopLevelProduct = False
         End If
+        rst.Close()
+        rst = Nothing
     End Function
 
 
