@@ -68,6 +68,17 @@ Namespace Tests
             Assert.Equal(15, NETCore.Sklad.SkladoveKarty.Karta.MJSkladem(Karta), 3)
         End Sub
 
+        <Fact>
+        Public Sub CardRecountWritesAFractionalQuantity()
+            Connect()
+            Dim s As StockScene = ReceiptAndIssue(Tag())
+            ' a third receipt line of 2.5 pieces: the recount's totals are not whole numbers
+            Assert.True(Core.Sklad.Prijem.CreateItem(s.Prijemka, s.Produkt, s.Karta, -1, 2.5, "", 600, 600, 0) > 0)
+            MdCore.df.ForDelete_SKLAD_PrepocetKarty(s.Karta, True)
+            Assert.Equal(17.5, CDbl(Scalar("SELECT MJ_Prijem FROM SKLAD_Karty WHERE ID=" & s.Karta)), 3)
+            Assert.Equal(12, CDbl(Scalar("SELECT MJ_Vydej FROM SKLAD_Karty WHERE ID=" & s.Karta)), 3)
+        End Sub
+
         ''' <summary>The rows of a receipt of 10 at 600 and 5 at 620 and an issue of 12 on one card, made as StockCardCountsReceiptsAndIssues makes them.</summary>
         Private Class StockScene
             Public Sklad, Dodavatel, Odberatel, Skupina, Produkt, Karta, Prijemka, Vydejka, Polozka As Integer

@@ -119,11 +119,13 @@ Partial Public Class CoreOld
         ' Blank or whitespace-only codes return -1 without touching the database.
         If Trim(Cislo) = "" Then Return -1
         Dim rs As New ADODB.Recordset
-        ' LIKE is used without added wildcards, but any % or _ inside Cislo still acts as a
-        ' wildcard. An existing card is returned instead of creating a duplicate.
-        rs.Open("SELECT * from SKLAD_Produkty where Kod_Zbozi like '" & Replace(Cislo, "'", "''") & "'", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' The code is compared exactly, so any % or _ inside Cislo matches only itself.
+        ' An existing card is returned instead of creating a duplicate.
+        rs.Open("SELECT * from SKLAD_Produkty where Kod_Zbozi = '" & Replace(Cislo, "'", "''") & "'", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
-            Return Val(rs("ID").Value)
+            Dim IDExist As Integer = Val(rs("ID").Value)
+            rs.Close()
+            Return IDExist
         Else
             rs.Close()
             ' No AddNew is called. The row with the new ID is edited in place, so it must
@@ -143,7 +145,9 @@ Partial Public Class CoreOld
             rs("Have_Image").Value = 0
             rs("ID_Import").Value = -1
             rs.Update()
-            Return Val(rs("ID").Value)
+            Dim IDNovy As Integer = Val(rs("ID").Value)
+            rs.Close()
+            Return IDNovy
         End If
 
 
@@ -229,10 +233,11 @@ Partial Public Class CoreOld
 
                 FileSystem.FileClose(2)
 
-                ' Image.FromFile keeps the file open while the image lives, so the Delete
-                ' below can raise. The empty Catch then returns the loaded image and leaves
-                ' the file behind.
-                img = System.Drawing.Image.FromFile(PATH)
+                ' The image is copied into memory and the file is released before the
+                ' Delete below.
+                Using tmp As System.Drawing.Image = System.Drawing.Image.FromFile(PATH)
+                    img = New System.Drawing.Bitmap(tmp)
+                End Using
 
                 System.IO.File.Delete(PATH)
             End If
@@ -286,6 +291,7 @@ Partial Public Class CoreOld
             rs.Close()
             rs = Nothing
             cil = ""
+            PRODUKTY_SaveObrazek = True
         Catch
             ' Closes file 1 in case FileOpen succeeded before the failure.
             FileSystem.FileClose(1)
@@ -364,8 +370,8 @@ Partial Public Class CoreOld
         ' The totals are overwritten, not added to. Callers pass full sums, as PrepocetKarty
         ' does.
         rs.Open("UPDATE SKLAD_Karty SET " & _
-                "   MJ_Prijem=" & MJ_Prijem & ", " & _
-                "       MJ_Vydej=" & MJ_Vydej & " " & _
+                "   MJ_Prijem=" & MJ_Prijem.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _
+                "       MJ_Vydej=" & MJ_Vydej.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                 "WHERE " & _
                 " ID=" & ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rs = Nothing
