@@ -32,12 +32,14 @@ Partial Public Class CoreOld
         Else
             CROSS_Vlastnosti_Nazev = ""
         End If
+        rs.Close()
     End Function
     Public Function CROSS_UpresnitCislo(ByVal Cislo As String) As Integer
         Dim Frm As New Core.Frm_Upresnit_Cross
         Frm.Nacist(Cislo)
         Frm.ShowDialog()
         CROSS_UpresnitCislo = Val(Frm.Tag & "")
+        Frm.Dispose()
     End Function
 #End Region
 #Region "RS MODULE WORK"
@@ -61,7 +63,7 @@ Partial Public Class CoreOld
                 FileOpen(2, Soubor, OpenMode.Binary, OpenAccess.Write)
                 FilePut(2, TheBytes)
                 FileClose(2)
-                cImg = Image.FromFile(Soubor)
+                cImg = Image.FromStream(New MemoryStream(File.ReadAllBytes(Soubor)))
                 File.Delete(Soubor)
                 CROSS_GetObrazek = cImg
             End If
@@ -106,6 +108,7 @@ Partial Public Class CoreOld
             rs = Nothing
 
             VSubor = ""
+            CROSS_SaveObrazek = True
         Catch
             FileClose(1)
             NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod(), True)
@@ -265,9 +268,9 @@ Partial Public Class CoreOld
         Try
             Dim rs As New ADODB.Recordset
             Dim lID As Integer = -1
-            ' The date is turned into text with the current culture, so the SQL literal depends on
-            ' the machine's regional settings.
-            rs.Open("SELECT * from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND        Datum_Od<='" & DateSerial(Datum.Year, Datum.Month, Datum.Day) & " 23:59:59' AND        Datum_Do>='" & DateSerial(Datum.Year, Datum.Month, Datum.Day) & " 00:00:01' AND        ID_Stredisko=" & Core.CurrentConnection.mdCurrent.IDStredisko & " ORDER BY  ID Desc ", Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            ' The date is written as yyyyMMdd with the invariant culture, so the SQL literal does
+            ' not depend on the machine's regional settings.
+            rs.Open("SELECT * from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND        Datum_Od<='" & Datum.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59' AND        Datum_Do>='" & Datum.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:01' AND        ID_Stredisko=" & Core.CurrentConnection.mdCurrent.IDStredisko & " ORDER BY  ID Desc ", Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
                 rs("ID_Aktual").Value = 1
                 rs.Update()
