@@ -275,6 +275,20 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub NumberForAPastDateComesFromTheSeriesValidThen()
+            Connect()
+            ' the centre's only series of this kind ran through 2021 and has ended
+            Dim Druh = CoreOld.enums_DokladyDruhy.VyuctVymahaniPohledevek
+            Execute("DELETE FROM GLOBAL_CiselneRady WHERE ID_Typ=" & CInt(Druh))
+            Execute("UPDATE GLOBAL_CiselneRady SET ID_Typ=" & CInt(Druh) & ", ID_Stredisko=" & CurrentConnection.mdCurrent.IDStredisko & ", Nazev='Rada 2021', Prefix='VP', Sufix='', NCount=4, ID_Aktual=7, Datum_Od='2021-01-01', Datum_Do='2021-12-31' WHERE ID=" & Database.NewID("GLOBAL_CiselneRady"))
+            Dim r As New Robot()
+            Dim Cislo As String = CoreOld.CislenaRada_Konecna(Druh, New Date(2021, 6, 15))
+            r.Dispose()
+            Assert.Empty(r.Messages)
+            Assert.Equal("VP0007", Cislo)
+        End Sub
+
+        <Fact>
         Public Sub LockingALevelAsksThePasswordAndUnlockClearsIt()
             Connect()
             Dim r As New Robot()

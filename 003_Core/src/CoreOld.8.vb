@@ -31,15 +31,16 @@ Partial Public Class CoreOld
             cID = Val(cCm.ExecuteScalar & "")
             NETCore.Database.Close(cCm)
          ElseIf cCount > 1 Then
-            Dim mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, CurrentConnection.mdCurrent.IDStredisko)
-            If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-               ' The ID comes from the first selected row of the dialog grid.
-               cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
-            Else
-               MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
-               mRC = "N/A"
-               Return mRC
-            End If
+            Using mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, CurrentConnection.mdCurrent.IDStredisko)
+               If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                  ' The ID comes from the first selected row of the dialog grid.
+                  cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
+               Else
+                  MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
+                  mRC = "N/A"
+                  Return mRC
+               End If
+            End Using
          ElseIf cCount = 0 Then
             cCm = New SqlCommand("SELECT Count(ID) from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND" &
                         "        Datum_Od<=GetDate() AND" &
@@ -55,25 +56,26 @@ Partial Public Class CoreOld
                cID = Val(cCm.ExecuteScalar & "")
                NETCore.Database.Close(cCm)
             ElseIf cCount > 1 Then
-               Dim mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, -1)
-               If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                  cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
-               Else
-                  MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
-                  mRC = "N/A"
-                  Return mRC
-               End If
+               Using mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, -1)
+                  If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                     cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
+                  Else
+                     MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
+                     mRC = "N/A"
+                     Return mRC
+                  End If
+               End Using
             ElseIf cCount = 0 Then
                ' With no series at all, -1 is looked up below, and no row for it gives the "N/A"
                ' message.
                cID = -1
             End If
          End If
-         cCm = New SqlCommand("SELECT * from GLOBAL_CiselneRady with (nolock) WHERE  ID=" & cID, NETCore.Database.Connection)
+         cCm = New SqlCommand("UPDATE  GLOBAL_CiselneRady SET ID_Aktual=isnull(ID_Aktual,0) + 1 OUTPUT deleted.* WHERE ID=" & cID, NETCore.Database.Connection)
          cRd = cCm.ExecuteReader
          If cRd.Read Then
             mRC = Trim(cRd("Prefix") & "")
-            ' The number is the value of ID_Aktual before the update below raises it. A null
+            ' The number is the value of ID_Aktual before the same statement raises it. A null
             ' ID_Aktual gives 0 here, and the update counts on from 0 as well.
             mRC = mRC & NUMERIC_FormatInt(Val(cRd("ID_Aktual") & ""), Val(cRd("NCount") & ""))
             mRC = mRC & Trim(cRd("Sufix") & "")
@@ -91,12 +93,6 @@ Partial Public Class CoreOld
          End If
          NETCore.Database.Close(cRd, cCm)
 
-         ' This runs only after a row was read, so a cancelled or missing series never advances
-         ' its counter.
-         cCm = New SqlCommand("UPDATE  GLOBAL_CiselneRady SET ID_Aktual=isnull(ID_Aktual,0) + 1 WHERE ID=" & cID, NETCore.Database.Connection)
-         cCm.ExecuteNonQuery()
-         NETCore.Database.Close(cCm)
-
       Catch ex As Exception
          MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
          mRC = "N/A"
@@ -105,8 +101,8 @@ Partial Public Class CoreOld
    End Function
 
    ''' <summary>
-   ''' Same as the overload above. Here only the first count filters by Datum, from the start of
-   ''' that day to 23:59:59.
+   ''' Same as the overload above. Here only the first count and the ID lookup after it filter by
+   ''' Datum, from the start of that day to 23:59:59.
    ''' </summary>
    Public Shared Function CislenaRada_Konecna(ByVal DruhDokladuID As enums_DokladyDruhy, ByVal Datum As Date) As String
       Dim mRC As String = ""
@@ -126,20 +122,23 @@ Partial Public Class CoreOld
          Dim cRd As SqlDataReader
          If cCount = 1 Then
             cCm = New SqlCommand("SELECT ID from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND" &
-                                  "        Datum_Od<=GetDate() AND" &
-                                  "        Datum_Do>=GetDate() AND" &
+                                  "        Datum_Od<=@DatumOd AND" &
+                                  "        Datum_Do>=@DatumDo AND" &
                                   "        ID_Stredisko=" & CurrentConnection.mdCurrent.IDStredisko, NETCore.Database.Connection)
+            cCm.Parameters.AddWithValue("@DatumOd", DateSerial(Datum.Year, Datum.Month, Datum.Day))
+            cCm.Parameters.AddWithValue("@DatumDo", DateSerial(Datum.Year, Datum.Month, Datum.Day).Add(New TimeSpan(23, 59, 59)))
             cID = Val(cCm.ExecuteScalar & "")
             NETCore.Database.Close(cCm)
          ElseIf cCount > 1 Then
-            Dim mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, CurrentConnection.mdCurrent.IDStredisko)
-            If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-               cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
-            Else
-               MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
-               mRC = "N/A"
-               Return mRC
-            End If
+            Using mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, CurrentConnection.mdCurrent.IDStredisko)
+               If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                  cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
+               Else
+                  MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
+                  mRC = "N/A"
+                  Return mRC
+               End If
+            End Using
          ElseIf cCount = 0 Then
             cCm = New SqlCommand("SELECT Count(ID) from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND" &
                         "        Datum_Od<=GetDate() AND" &
@@ -155,19 +154,20 @@ Partial Public Class CoreOld
                cID = Val(cCm.ExecuteScalar & "")
                NETCore.Database.Close(cCm)
             ElseIf cCount > 1 Then
-               Dim mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, -1)
-               If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                  cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
-               Else
-                  MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
-                  mRC = "N/A"
-                  Return mRC
-               End If
+               Using mForm = New CustomForms.Vyber_CiselneRady(DruhDokladuID, -1)
+                  If mForm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                     cID = mForm.Grd.Selected.Rows(0).Cells("ID").Value
+                  Else
+                     MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & Err.Description, vbCritical)
+                     mRC = "N/A"
+                     Return mRC
+                  End If
+               End Using
             ElseIf cCount = 0 Then
                cID = -1
             End If
          End If
-         cCm = New SqlCommand("SELECT * from GLOBAL_CiselneRady with (nolock) WHERE  ID=" & cID, NETCore.Database.Connection)
+         cCm = New SqlCommand("UPDATE  GLOBAL_CiselneRady SET ID_Aktual=isnull(ID_Aktual,0) + 1 OUTPUT deleted.* WHERE ID=" & cID, NETCore.Database.Connection)
          cRd = cCm.ExecuteReader
          If cRd.Read Then
             mRC = Trim(cRd("Prefix") & "")
@@ -184,10 +184,6 @@ Partial Public Class CoreOld
             Return mRC
          End If
          NETCore.Database.Close(cRd, cCm)
-
-         cCm = New SqlCommand("UPDATE  GLOBAL_CiselneRady SET ID_Aktual=isnull(ID_Aktual,0) + 1 WHERE ID=" & cID, NETCore.Database.Connection)
-         cCm.ExecuteNonQuery()
-         NETCore.Database.Close(cCm)
 
       Catch ex As Exception
          MsgBox(Translator.LocalizedStringByKey("<LS:901#>") & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -293,20 +289,22 @@ Partial Public Class CoreOld
 
    Public Function UZIVATELE_PotvrzeniHeslem() As Boolean
 
-      Dim cForm As New FrmHesloPotvrzeni
-      If cForm.ShowDialog = DialogResult.OK Then
-         Return True
-      Else
-         Return False
-      End If
+      Using cForm As New FrmHesloPotvrzeni
+         If cForm.ShowDialog = DialogResult.OK Then
+            Return True
+         Else
+            Return False
+         End If
+      End Using
 
    End Function
 
 
    Public Sub UZIVATELE_ZmenaHesel()
-      Dim cForm As New FrmZmenaHesel
-      cForm.Nacist()
-      cForm.ShowDialog()
+      Using cForm As New FrmZmenaHesel
+         cForm.Nacist()
+         cForm.ShowDialog()
+      End Using
    End Sub
 
    ''' <summary>
@@ -324,7 +322,7 @@ Partial Public Class CoreOld
       Try
 
          Dim mRC As String = ""
-         For i = 1 To Len(Trim(Retezec))
+         For i = 1 To Len(Retezec)
             If Asc(Mid(Retezec, i, 1)) >= 48 And Asc(Mid(Retezec, i, 1)) <= 57 Then mRC = mRC & Mid(Retezec, i, 1)
             If Asc(Mid(Retezec, i, 1)) >= 65 And Asc(Mid(Retezec, i, 1)) <= 90 Then mRC = mRC & Mid(Retezec, i, 1)
             If Asc(Mid(Retezec, i, 1)) >= 97 And Asc(Mid(Retezec, i, 1)) <= 122 Then mRC = mRC & Mid(Retezec, i, 1)
