@@ -63,6 +63,7 @@ Partial Public Class CoreOld
             UKOLY_GetPocetUkolu.Nesplnene = UKOLY_GetPocetUkolu.NesplnenePoTerminu + UKOLY_GetPocetUkolu.NesplneneNaDnes
 
         Catch
+            If RST IsNot Nothing AndAlso (RST.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RST.Close()
             UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
         End Try
 
