@@ -8,6 +8,7 @@ Partial Public Class CoreOld
     ''' </summary>
     Public Sub internal_Automat_Vyhodnotit(ID_Doklad As Integer, ID_Produkt As Integer, IDKontakt As Integer, ID_Doprava As Integer, ID_Stat As Integer, Castka As Double)
         Dim RsAutomat As New ADODB.Recordset
+        Dim sCastka As String = Castka.ToString(System.Globalization.CultureInfo.InvariantCulture)
         ' Only the first row of a forward-only cursor is read. With no ORDER BY, the database
         ' decides which of several equally ranked rules is applied. Both amount bounds are
         ' inclusive, so Castka 100 matches a rule with Pod_CastkaOd=100 and Pod_CastkaDo=100.
@@ -15,8 +16,8 @@ Partial Public Class CoreOld
                        "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                        "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                        "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                       "           Pod_CastkaOd<=" & Castka & " AND " & _
-                       "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                       "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                       "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             ' Appending "" turns a Null field into an empty string, so Val gives 0 for a missing
             ' ID_Akce instead of failing on DBNull.
@@ -33,8 +34,8 @@ Partial Public Class CoreOld
                        "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                        "           Pod_ID_Doprava=-1  AND " & _
                        "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                       "           Pod_CastkaOd<=" & Castka & " AND " & _
-                       "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                       "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                       "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
@@ -47,8 +48,8 @@ Partial Public Class CoreOld
                        "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                        "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                        "           Pod_ID_Stat=-1 AND " & _
-                       "           Pod_CastkaOd<=" & Castka & " AND " & _
-                       "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                       "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                       "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
@@ -79,8 +80,8 @@ Partial Public Class CoreOld
                        "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                        "           Pod_ID_Doprava=-1 AND " & _
                        "           Pod_ID_Stat=-1 AND " & _
-                       "           Pod_CastkaOd<=" & Castka & " AND " & _
-                       "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                       "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                       "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
@@ -121,8 +122,8 @@ Partial Public Class CoreOld
                    "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                    "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                    "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                   "           Pod_CastkaOd<=" & Castka & " AND " & _
-                   "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                   "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                   "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
@@ -134,8 +135,8 @@ Partial Public Class CoreOld
                    "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                    "           Pod_ID_Doprava=-1  AND " & _
                    "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                   "           Pod_CastkaOd<=" & Castka & " AND " & _
-                   "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                   "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                   "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
@@ -147,8 +148,8 @@ Partial Public Class CoreOld
                    "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                    "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                    "           Pod_ID_Stat=-1 AND " & _
-                   "           Pod_CastkaOd<=" & Castka & " AND " & _
-                   "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+                   "           Pod_CastkaOd<=" & sCastka & " AND " & _
+                   "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
@@ -174,8 +175,8 @@ Partial Public Class CoreOld
                "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                "           Pod_ID_Doprava=-1 AND " & _
                "           Pod_ID_Stat=-1 AND " & _
-               "           Pod_CastkaOd<=" & Castka & " AND " & _
-               "           Pod_CastkaDo>=" & Castka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+               "           Pod_CastkaOd<=" & sCastka & " AND " & _
+               "           Pod_CastkaDo>=" & sCastka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If RsAutomat.EOF = False Then
             Me.AddItem(Val(RsAutomat.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_PevnaCena").Value & ""), Core.NETCore.Database.cSysnum(RsAutomat.Fields("RS_Sleva").Value & ""), IDKontakt)
             RsAutomat.Close()
