@@ -282,6 +282,8 @@ Namespace CurrentConnection
                     tmpComputer.ComputerID = -1
                     tmpComputer.ComputerName = ""
                 End If
+                oRecordSet.Close()
+                oRecordSet = Nothing
                 Return tmpComputer
 
             End Get
