@@ -34,8 +34,8 @@ Public Class Vyber_CiselneRady
                    "           dbo.PROVOZOVNY_CIS_Strediska ON dbo.GLOBAL_CiselneRady.ID_Stredisko = dbo.PROVOZOVNY_CIS_Strediska.ID LEFT OUTER JOIN " & _
                    "           dbo.GLOBAL_CiselneRady_Typy ON dbo.GLOBAL_CiselneRady.ID_Typ = dbo.GLOBAL_CiselneRady_Typy.ID " & _
                    "WHERE     dbo.GLOBAL_CiselneRady.ID_Typ=" & iIDDruhDokladu & _
-                   " AND            dbo.GLOBAL_CiselneRady.Datum_Od<='" & DateSerial(ServerDateTime.DefaultInstance.GetServerDateTime.Year, ServerDateTime.DefaultInstance.GetServerDateTime.Month, ServerDateTime.DefaultInstance.GetServerDateTime.Day) & " 00:00:00' AND " & _
-                   "           dbo.GLOBAL_CiselneRady.Datum_Do>='" & DateSerial(ServerDateTime.DefaultInstance.GetServerDateTime.Year, ServerDateTime.DefaultInstance.GetServerDateTime.Month, ServerDateTime.DefaultInstance.GetServerDateTime.Day) & " 23:59:59' AND " & _
+                   " AND            dbo.GLOBAL_CiselneRady.Datum_Od<='" & DateSerial(ServerDateTime.DefaultInstance.GetServerDateTime.Year, ServerDateTime.DefaultInstance.GetServerDateTime.Month, ServerDateTime.DefaultInstance.GetServerDateTime.Day).ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND " & _
+                   "           dbo.GLOBAL_CiselneRady.Datum_Do>='" & DateSerial(ServerDateTime.DefaultInstance.GetServerDateTime.Year, ServerDateTime.DefaultInstance.GetServerDateTime.Month, ServerDateTime.DefaultInstance.GetServerDateTime.Day).ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59' AND " & _
                    "           dbo.GLOBAL_CiselneRady.ID_Stredisko=" & iIDStredisko & _
                    " ORDER BY   dbo.GLOBAL_CiselneRady.ID DESC "
 
