@@ -48,10 +48,10 @@ Public Class DPHCleneni
 
         e.Layout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
         e.Layout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
-        ' This replaces the designer's SortSingle. With external sorting the grid shows sort
-        ' indicators but does not reorder rows, so the order stays as the query returned it (by
+        ' This replaces the designer's SortSingle. The grid reorders rows on a header click; until
+        ' then the order stays as the query returned it (by
         ' Nazev).
-        e.Layout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.ExternalSortMulti
+        e.Layout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortMulti
         ' Hidden by position, not by name: ID must stay the first column of the SELECT in Nacist,
         ' or another column is hidden instead.
         Grd.DisplayLayout.Bands(0).Columns(0).Hidden = True
