@@ -371,6 +371,7 @@ Namespace DateTime
                     If Not RS.EOF Then
                         GetServerDateTime = DateTimeFromString(RS.Fields("DT").Value & "")
                     End If
+                    RS.Close()
 
                 Catch
                     ' Any failure falls back to the local machine clock. An empty result leaves
@@ -396,18 +397,38 @@ Namespace DateTime
             Sub New(ByVal AdoCn As ADODB.Connection)
                 ADO = AdoCn
             End Sub
+            Private Function CountWorkDays(ByVal Od As Date, ByVal Dni As Integer, ByVal WithSaturday As Boolean, ByVal WithSunday As Boolean) As Integer
+                Dim RS As New ADODB.Recordset
+                Dim Svatky As New List(Of String)
+                RS.Open("SELECT Den, Mesic FROM PERIODY_CIS_Svatky", ADO, 1, 1)
+                While Not RS.EOF
+                    Svatky.Add(Val(RS.Fields("Den").Value & "") & "." & Val(RS.Fields("Mesic").Value & ""))
+                    RS.MoveNext()
+                End While
+                RS.Close()
+                RS = Nothing
+                Dim Pondeli As Date = Velikonoce(Od.Year)
+                CountWorkDays = 0
+                For i As Integer = 0 To Dni - 1
+                    Dim Den As Date = Od.AddDays(i)
+                    If Den.DayOfWeek = System.DayOfWeek.Saturday And Not WithSaturday Then Continue For
+                    If Den.DayOfWeek = System.DayOfWeek.Sunday And Not WithSunday Then Continue For
+                    If Den = Pondeli Or Svatky.Contains(Den.Day & "." & Den.Month) Then Continue For
+                    CountWorkDays += 1
+                Next
+            End Function
             Default ReadOnly Property WorkDaysInYear(ByVal Year As Integer, ByVal WithSaturday As Boolean, ByVal WithSunday As Boolean) As Integer
                 Get
-                    ' The year's day count (365 or 366) minus GetPocetSvatkuRoku.
-                    Return DateSerial(Year, 12, 31).DayOfYear - GetPocetSvatkuRoku(Year)
+                    ' The year's days, less excluded weekend days and holidays.
+                    Return CountWorkDays(DateSerial(Year, 1, 1), DateSerial(Year, 12, 31).DayOfYear, WithSaturday, WithSunday)
                 End Get
             End Property
 
             ReadOnly Property WorkDaysInMonth(ByVal Year As Integer, ByVal Month As Integer, ByVal WithSaturday As Boolean, ByVal WithSunday As Boolean) As Integer
                 Get
-                    ' For an April holding Easter Monday and no table rows, this gives 30 - 1 =
-                    ' 29.
-                    Return Date.DaysInMonth(Year, Month) - GetPocetSvatkuMesice(Year, Month)
+                    ' With both flags set, an April holding Easter Monday and no table rows gives
+                    ' 30 - 1 = 29.
+                    Return CountWorkDays(DateSerial(Year, Month, 1), Date.DaysInMonth(Year, Month), WithSaturday, WithSunday)
                 End Get
             End Property
 
