@@ -2,10 +2,10 @@ Partial Public Class CoreOld
 
 
     Public Function internal_AddPrevodVydejka(ByVal IDSklad As Integer, ByVal ID_SkladCilovy As Integer, Optional ByVal Poznamka As String = "") As Integer
+        Dim RS As New ADODB.Recordset
         Try
             Dim NewID As Integer = Core.NETCore.Database.NewID("DOKLADY_Prijemky")
             Dim OldID As Integer = -1
-            Dim RS As New ADODB.Recordset
 
             ' The row for NewID must already exist, because this recordset only edits it and never
             ' adds one. ADO cursor type 2 is dynamic and lock type 3 is optimistic, which lets
@@ -50,6 +50,7 @@ Partial Public Class CoreOld
 
             ' An error also returns -1, so callers cannot tell it apart from a missing row.
             Core.NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:894#>") & Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+            If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
             Return -1
         End Try
     End Function
@@ -58,10 +59,10 @@ Partial Public Class CoreOld
     Public Function internal_AddPohyb_Polozka(ByVal IDPohyb As Integer, ByVal IDSkladKarta As Integer, ByVal Mnozstvi As Double, ByVal Poznamka As String, ByVal CenaMJ As Double, ByVal CenaMJ_Pult As Double, ByVal Pohyb As enums_DruhPohybu, ByVal SourceGUID As Object) As Integer
 
 
+        Dim RS As New ADODB.Recordset
         Try
             Dim OldID As Integer = -1
 
-            Dim RS As New ADODB.Recordset
             RS.Open("SELECT * from DOKLADY_Polozky Where ID=" & Core.NETCore.Database.NewID("DOKLADY_Polozky"), CurrentConnection.mdCurrent.ADO, 2, 3)
 
 
@@ -147,6 +148,7 @@ Partial Public Class CoreOld
         Catch
 
             Core.NETCore.UserInterface.UI.RaiseErr(Translator.LocalizedStringByKey("<LS:896#>") & Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+            If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
             Return -1
         End Try
 
@@ -205,6 +207,7 @@ Partial Public Class CoreOld
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            Throw
         Finally
             Core.NETCore.Database.Close(CMD)
         End Try
