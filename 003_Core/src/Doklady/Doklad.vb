@@ -177,7 +177,7 @@ Public Class Doklad
         Dim cms As New SqlClient.SqlCommand
         cms.Connection = NETCore.Database.Connection
         Try
-            cms.CommandText = "DELETE      DOKLADY_DPH WHERE		Sazba=" & Sazba & " AND 						ID_Doklad=" & IDDoklad
+            cms.CommandText = "DELETE      DOKLADY_DPH WHERE		Sazba=" & NETCore.Database.cSQLnum(Sazba) & " AND 						ID_Doklad=" & IDDoklad
             cms.ExecuteNonQuery()
             ' The with-tax columns are base plus tax, e.g. 1000 + 210 gives 1210, in both
             ' currencies.
@@ -205,7 +205,7 @@ Public Class Doklad
                                 "			"
             cms.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Throw
         Finally
             NETCore.Database.Close(cms)
         End Try
@@ -310,7 +310,7 @@ Public Class Doklad
 "						ISNULL(DOKLADY_Polozky.Je_Zaokrouhleni,0) != 1 "
             Get_Dan_Nezaokrouhlena = NETCore.Database.cSysnum(cms.ExecuteScalar & "")
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Throw
         Finally
             NETCore.Database.Close(cms)
         End Try
@@ -328,7 +328,7 @@ Public Class Doklad
 "						ISNULL(DOKLADY_Polozky.Je_Zaokrouhleni,0) != 1 "
             Get_Dan_Nezaokrouhlena_Cizi = NETCore.Database.cSysnum(cms.ExecuteScalar & "")
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Throw
         Finally
             NETCore.Database.Close(cms)
         End Try
