@@ -60,7 +60,10 @@ Public Class Setting
 			Dim rec As New Recordset
 			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 			If Not rec.EOF Then
-				Return IO.Converter.ByteToStream(rec.Fields("Data").Value)
+				Dim result As System.IO.Stream = IO.Converter.ByteToStream(rec.Fields("Data").Value)
+				rec.Close()
+				rec = Nothing
+				Return result
 			Else
 				rec.Close()
 				rec = Nothing
