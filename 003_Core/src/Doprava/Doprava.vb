@@ -36,6 +36,7 @@ Namespace Doprava
             ' stays inside the SQL string literal. IDZasilky selects the consignment note row.
             Rs.Open("UPDATE DOPRAVA_NakladoveListy SET Hmotnost_Zasilky='" & Replace(Trim(Vaha), "'", "''") & "' WHERE ID=" & IDZasilky, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
             Rs = Nothing
+            PridatVahukNakladovemuListu = True
         End Function
 
         'for mail
@@ -106,13 +107,15 @@ Namespace Doprava
                 ' Same rule as the send flags: only a stored 1 enables online tracking, and a
                 ' missing row means no tracking.
                 If Val(rs("Sledovani").Value & "") = 1 Then
-                    Return True
+                    SledovaniOnline = True
                 Else
-                    Return False
+                    SledovaniOnline = False
                 End If
             Else
-                Return False
+                SledovaniOnline = False
             End If
+            rs.Close()
+            rs = Nothing
         End Function
 
         Public Function DopravaNazev(ByVal ID As Integer) As String
