@@ -312,17 +312,17 @@ Public Class Exporter
 
                 'con_name
                 AttributeX = xmlDoc.CreateAttribute("con_name")
-                AttributeX.Value = Core.NETCore.Database.CorrectSQLString(Replace(grd.Rows(i).Cells("Prijemce").Value, ",", ""), 15)
+                AttributeX.Value = Left(Replace(grd.Rows(i).Cells("Prijemce").Value, ",", ""), 15)
                 Node.Attributes.Append(AttributeX)
 
                 'con_street
                 AttributeX = xmlDoc.CreateAttribute("con_street")
-                AttributeX.Value = Core.NETCore.Database.CorrectSQLString(Replace(grd.Rows(i).Cells("Ulice").Value, ",", ""), 30)
+                AttributeX.Value = Left(Replace(grd.Rows(i).Cells("Ulice").Value, ",", ""), 30)
                 Node.Attributes.Append(AttributeX)
 
                 'con_city
                 AttributeX = xmlDoc.CreateAttribute("con_city")
-                AttributeX.Value = Core.NETCore.Database.CorrectSQLString(Replace(grd.Rows(i).Cells("Mesto").Value, ",", ""), 30)
+                AttributeX.Value = Left(Replace(grd.Rows(i).Cells("Mesto").Value, ",", ""), 30)
                 Node.Attributes.Append(AttributeX)
 
                 'vlozi sa do zoznamu
@@ -415,7 +415,7 @@ Public Class Exporter
         Dim iPrijemce_Fax As String, iPrijemce_Fax_Predvolba As String
         Dim iDobirka_Castka As String, iDobirka_Castka_Mena As String
         Dim iDobirka_Castka_Pred_Desetinou As Integer
-        Dim iVariabilniSymbol As Integer
+        Dim iVariabilniSymbol As String
         Dim iCislo_Konta As String, iNazev_Peniz_Ust As String, iKod_Banky As String
         Dim iNazev_Uctu As String
 
@@ -431,6 +431,7 @@ Public Class Exporter
                 ' Every visible row is re-read from DOPRAVA_NakladoveListy by its grid ID, reusing
                 ' one Recordset that is closed after each row.
                 RS.Open("SELECT * FROM DOPRAVA_NakladoveListy where ID=" & CLng(Val(Grd.Rows(i).Cells("ID").Value & "")), ADO, 2, 3)
+                Try
                 If RS.EOF = False Then
                     If PocetDokladu = 1 Then
                         ' The batch number is the first record's ID, zero-padded to nine digits
@@ -516,7 +517,9 @@ Public Class Exporter
                 End If
                 ' The recordset is closed for found and missing rows alike, so the next Open
                 ' always starts on a closed recordset.
+                Finally
                 RS.Close()
+                End Try
                 ' The counter advances for every visible row, whether or not its record was found.
                 ' If the first visible row has no record, the #FILE, #VERSION and #DEF header
                 ' lines are never written.
@@ -765,10 +768,9 @@ Public Class Exporter
                     RS.Parameters.AddWithValue("@ID", Grd.Rows(i).Cells("ID").Value)
                     RSData = RS.ExecuteReader
 
-                    ' When no record is found for a grid row, the line below is still appended,
-                    ' built from the values left over from the previous found row, or from empty
-                    ' strings if no row has been found yet.
-                    If RSData.Read Then
+                    ' When no record is found for a grid row, no line is appended for it.
+                    Dim bNalezeno As Boolean = RSData.Read
+                    If bNalezeno Then
                         strID = Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostStringFormated(Trim(RSData("EAN_Dynamic") & ""), 13, Core.NETCore.Dopravy.Doprava.CzechPost.PaddingString.Right)
                         strJmenoPrijemce = Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostStringFormated(Trim(RSData("Prijemce_NazevFirmy") & ""), 30, Core.NETCore.Dopravy.Doprava.CzechPost.PaddingString.Right)
                         strPSC_Prijemce = Core.NETCore.Dopravy.Doprava.CzechPost.GetCzechPostStringFormated(Trim(RSData("Prijemce_PSC") & ""), 5, Core.NETCore.Dopravy.Doprava.CzechPost.PaddingString.Right)
@@ -804,6 +806,7 @@ Public Class Exporter
                     End If
                     RSData.Close()
 
+                    If bNalezeno Then
                     soubor_cp = soubor_cp _
                     & strID _
                     & strVytvoreniDavky_Datum _
@@ -832,6 +835,7 @@ Public Class Exporter
                     & strVolne_11 _
                     & strCisloVS _
                     & vbCrLf
+                    End If
                 End If
             Next
 
