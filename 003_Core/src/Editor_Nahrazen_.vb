@@ -53,8 +53,8 @@ Public Class Editor_Nahrazení
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Errors are reported here and not rethrown, so BtnOK_Click goes on to the later steps even if
-    ''' this one fails.
+    ''' Errors are reported here and rethrown, so BtnOK_Click stops before the later steps if this
+    ''' one fails.
     ''' </summary>
     Private Sub SetNazev2()
         Dim i As Integer
@@ -86,6 +86,7 @@ Public Class Editor_Nahrazení
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -269,8 +270,8 @@ Public Class Editor_Nahrazení
     End Sub
 
     ''' <summary>
-    ''' KeyPreview is on, so this handler sees keys before Grd_KeyDown. Neither handler sets
-    ''' Handled, so a key pressed in the grid reaches both handlers.
+    ''' KeyPreview is on, so this handler sees keys before Grd_KeyDown. Only Ctrl+F is marked
+    ''' Handled here, so other keys pressed in the grid reach both handlers.
     ''' </summary>
     Private Sub Editor_Nahrazení_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
@@ -282,6 +283,7 @@ Public Class Editor_Nahrazení
                     BtnReturn_Click(sender, New System.EventArgs)
                     Grd.Focus()
                 Case Keys.Control Or Keys.F
+                    e.Handled = True
                     Button1_Click(sender, New System.EventArgs)
             End Select
 
