@@ -17,6 +17,7 @@ Public Class FrmHesloPokladna
     Private Function ValidateForm() As Boolean
         Dim RSO As New ADODB.Recordset
         RSO.Open("SELECT * from UZIVATELE_Ucty where ID=" & mdCurrent.User.IDAccount, mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If Not RSO.EOF Then
             If Trim(RSO.Fields("Heslo_3").Value & "") = TxtHeslo.Text Then
                 Return True
@@ -32,6 +33,9 @@ Public Class FrmHesloPokladna
             TxtHeslo.Focus()
             Return False
         End If
+        Finally
+            RSO.Close()
+        End Try
     End Function
 
     Private Sub FrmHesloPotvrzeni_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
