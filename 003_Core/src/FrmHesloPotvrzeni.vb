@@ -18,6 +18,7 @@ Public Class FrmHesloPotvrzeni
         cmd.CommandText = "SELECT * from UZIVATELE_Ucty where ID=?"
         cmd.Parameters.Append(cmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , CurrentConnection.mdCurrent.User.IDAccount))
         rs.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
 
         If rs.EOF = False Then
             If Trim(rs.Fields("Heslo_2").Value & "") = TxtHeslo.Text Then
@@ -34,6 +35,9 @@ Public Class FrmHesloPotvrzeni
             TxtHeslo.Focus()
             Return False
         End If
+        Finally
+            rs.Close()
+        End Try
     End Function
 
     Private Sub FrmHesloPotvrzeni_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
