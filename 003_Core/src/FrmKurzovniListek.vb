@@ -103,6 +103,7 @@ Public Class FrmKurzovniListek
             pnMesicniKurz.Visible = False
             pnRocniKurz.Visible = False
             pnTydenniKurz.Visible = False
+            Synaptic_Kurzy_Platne4.Enabled = True
             Select Case CboTypKurzu.SelectedItem.DataValue
                 Case Periody.Enums.Perioda.Den
                     pnDenniKurz.Visible = True
