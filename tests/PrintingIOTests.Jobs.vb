@@ -96,6 +96,21 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReportLibrary_SearchFindsAWordInsideTheName()
+            Connect()
+            Execute("INSERT INTO PRINT_Report_Skupiny (ID, Nazev) SELECT 1710, N'Knihovna c17' WHERE NOT EXISTS (SELECT 1 FROM PRINT_Report_Skupiny WHERE ID=1710)")
+            NewInvoiceReport("Knihovní dobropis C17", 1710)
+            Using f As New FrmPrintLibrary
+                f.Show()
+                ' The text is in the middle of the name: the group and the report under it are both listed.
+                f.AxFindBar1.FindedText = "dobropis C17"
+                f.GetType().GetMethod("Nacist").Invoke(f, Nothing)
+                Dim Skupina = f.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Nazev").Value) = "Knihovna c17")
+                Assert.Contains(Skupina.ChildBands(0).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow), Function(r) CStr(r.Cells("Nazev").Value) = "Knihovní dobropis C17")
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub StockLabel_IsPrintedWithItsTexts()
             Connect()
             Dim Rpt As Byte() = System.Text.Encoding.UTF8.GetBytes("CRYSTAL-STANDIN-REPORT" & vbLf & "Name=Štítek C17" & vbLf &

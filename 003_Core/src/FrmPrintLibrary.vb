@@ -44,7 +44,7 @@ Public Class FrmPrintLibrary
 
 
 
-            ' Reports match by name prefix. With an empty search text the pattern becomes '%' and
+            ' Reports match by name substring. With an empty search text the pattern becomes '%%' and
             ' every report is returned.
             sSQL_Reporty = "SELECT     ID, " & _
                                        "           ID_Skupina , " & _
@@ -52,7 +52,7 @@ Public Class FrmPrintLibrary
                                        "            '' as Ikona , " & _
                                        "           Default_Printer as Popis" & _
                 " FROM       PRINT_Report" & _
-                " WHERE      Nazev Like @Hledat + '%' " & _
+                " WHERE      Nazev Like '%' + @Hledat + '%' " & _
                 " ORDER BY   Nazev "
 
 
@@ -76,7 +76,7 @@ Public Class FrmPrintLibrary
 
             ' Adding the relation checks that every report's ID_Skupina exists in Skupiny. A
             ' report pointing at a missing group makes it throw, and the catch below shows the
-            ' error. A prefix match is also a substring match, so while searching the group of
+            ' error. Both queries match by substring, so while searching the group of
             ' every listed report is always loaded.
             dssum.Relations.Add("Band 1", dssum.Tables("Skupiny").Columns("ID"), dssum.Tables("Reporty").Columns("ID_Skupina"))
 
@@ -226,8 +226,8 @@ Public Class FrmPrintLibrary
     End Sub
 
     Private Sub Grd_AfterSelectChange(sender As Object, e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs) Handles Grd.AfterSelectChange
-        ' Exceptions from loading the preview are swallowed. Set_Tlacitka is then skipped here,
-        ' but the key and mouse handlers refresh the buttons as well.
+        ' Exceptions from loading the preview are reported, the viewer is cleared and the
+        ' buttons are refreshed.
         Try
 
 
@@ -240,7 +240,10 @@ Public Class FrmPrintLibrary
 
             Call Set_Tlacitka()
 
-        Catch
+        Catch ex As Exception
+            CrystalReportViewer1.ReportSource = Nothing
+            Call Set_Tlacitka()
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.SModalities Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
         End Try
     End Sub
 
