@@ -74,12 +74,14 @@ Public Class FrmProgress
     End Property
 
     ''' <summary>
-    ''' Closing never disposes the form: it is only hidden, so the same instance can be shown again
-    ''' and its state survives.
+    ''' Closing by the user never disposes the form: it is only hidden, so the same instance can be
+    ''' shown again and its state survives.
     ''' </summary>
     Private Sub FrmProgress_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub iTasks_ItemChanged(ByVal Item As NETCore.UserInterface.MultitaskProgressItem) Handles iTasks.ItemChanged
