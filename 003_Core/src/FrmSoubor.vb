@@ -14,6 +14,10 @@ Public Class FrmSoubor
         Nacist()
     End Sub
 
+    Private Sub FrmSoubor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Modal = False Then Me.MinimizeBox = True Else Me.MinimizeBox = False
+    End Sub
+
     Private Sub Nacist()
 
         If Modal = False Then Me.MinimizeBox = True Else Me.MinimizeBox = False
@@ -21,6 +25,7 @@ Public Class FrmSoubor
         Dim rsData As New ADODB.Recordset
 
         rsData.Open("SELECT * from FILES where ID=" & iIDFile & " ", Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If rsData.EOF = False Then
 
 
@@ -84,8 +89,10 @@ Public Class FrmSoubor
             End If
 
         End If
+        Finally
         rsData.Close()
         rsData = Nothing
+        End Try
         ' Called explicitly because CheckedChanged does not fire when the loaded value equals the
         ' default (unchecked), so the version-count editor would otherwise keep its
         ' designer-enabled state.
