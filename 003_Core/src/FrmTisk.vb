@@ -159,8 +159,8 @@ Public Class FrmTisk
                 Me.chkUsePrintServer.Checked = False
             End If
 
-            ' SetLayout runs right after this, so the email group's final Enabled state follows
-            ' chkSendByEmail rather than this setting.
+            ' SetLayout runs right after this and keeps the email group disabled when this setting
+            ' does not allow sending documents via email.
             If SettingForPrint.AllowSendDocumentsViaEmail Then
                 Me.gbSendEmail.Enabled = True
             Else
@@ -180,10 +180,10 @@ Public Class FrmTisk
                 IsUseTCPServer = Enums.PrinterUseTCPServer.uTrue
             End If
 
-            ' The email is sent only when the box is checked and the address list is not blank;
-            ' appending "" turns a Nothing text into an empty string. Any failure while building
-            ' or sending the PDF is swallowed, and printing below still runs.
-            If Me.chkSendByEmail.Checked And Trim(Me.txtEmailAdress.Text & "") <> "" Then
+            ' The email is sent only when sending is allowed, the box is checked and the address
+            ' list is not blank; appending "" turns a Nothing text into an empty string. Any
+            ' failure while building or sending the PDF is reported below and printing does not run.
+            If SettingForPrint.AllowSendDocumentsViaEmail And Me.chkSendByEmail.Checked And Trim(Me.txtEmailAdress.Text & "") <> "" Then
                 Try
                     Dim soubor As String = Print.CreatePDF(CboDokument.SelectedItem.DataValue, iQry, iQry2, iQry3, iQry4, iQry5, Printing.Enums.QryType.Vychozi, iDocName, True)
                     Core.Communication.Mail.MailServices.sendmail(Core.Settings.System.Email.SMTPSetting, Me.txtEmailAdress.Text, SettingForPrint.Subject(iPrintGroup), SettingForPrint.EmailBody(iPrintGroup), soubor, False)
@@ -196,6 +196,7 @@ Public Class FrmTisk
                     Catch
                     End Try
                 Catch
+                    Throw
                 End Try
             End If
 
@@ -338,7 +339,7 @@ Public Class FrmTisk
             Me.gbPrint.Enabled = False
         End If
 
-        If Me.chkSendByEmail.Checked Then
+        If Me.chkSendByEmail.Checked AndAlso SettingForPrint.AllowSendDocumentsViaEmail Then
             Me.gbSendEmail.Enabled = True
         Else
             Me.gbSendEmail.Enabled = False
