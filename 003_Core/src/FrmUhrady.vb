@@ -37,7 +37,7 @@ Public Class FrmUhrady
 
             LblDoklad.Text = Trim(rs.Fields("Cislo_Dokladu").Value & "")
             LblDatum.Text = Trim(rs.Fields("Datum").Value & "")
-            LblOdberatel.Text = Core.NETCore.Partneri.Partner.Nazev(Val(rs.Fields("ID_Kontakt").Value) & "")
+            LblOdberatel.Text = Core.NETCore.Partneri.Partner.Nazev(Val(rs.Fields("ID_Kontakt").Value & "") & "")
 
             Select Case Val(rs.Fields("ID_DruhDokladu").Value & "")
                 Case 1, 2, 3 '-- OP
