@@ -100,6 +100,26 @@ Namespace Tests
             Assert.Equal(3, Zpravy)
         End Sub
 
+        <Fact>
+        Public Sub LoginChangeRefusesALoginOfSpacesOnly()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
+            Prihlasit(IDUzivatel, IDUcet, IDSkupina)
+            Dim Zpravy As Integer
+            Using f As New FrmZmenaHesel
+                f.Nacist()
+                Dialog(f, Sub()
+                              Prvek(f, "TxtLogin").Text = "     "
+                              Klik(f, "BtnZmenitLogin")
+                              f.Close()
+                          End Sub, Zpravy)
+            End Using
+            ' the blank login is told and the old one stays
+            Assert.Equal(1, Zpravy)
+            Assert.Equal("test" & IDUcet, CStr(Scalar("SELECT Login FROM UZIVATELE_Ucty WHERE ID=" & IDUcet)))
+        End Sub
+
     End Class
 
 End Namespace

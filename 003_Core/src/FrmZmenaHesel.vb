@@ -18,7 +18,7 @@ Public Class FrmZmenaHesel
     Private Sub ZmenitLogin()
         Dim RS1 As New ADODB.Recordset
 
-        If Trim(TxtLogin.Text = "") Then
+        If Trim(TxtLogin.Text) = "" Then
             MsgBox(Translator.LocalizedStringByKey("<LS:833#>"), MsgBoxStyle.Information)
             Return
         End If
