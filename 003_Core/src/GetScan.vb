@@ -235,15 +235,17 @@ Public Class GetScan
         ' an integer cast to colormode.
         result = WiaScan.WiaScancl.ScanImageviaWIA(CStr(CboScanner.SelectedItem.DataValue), CInt(CboRozliseni.SelectedItem.DataValue), CType(CInt(CboBarvy.SelectedItem.DataValue), WiaScan.colormode))
 
-        Dim img As System.Drawing.Bitmap = result.img
+        Using img As System.Drawing.Bitmap = result.img
 
-        If result.errstring Then
-            Dim img_compressed As System.Drawing.Image = WiaScan.WiaScancl.ConvertAndCompressBitmap(img, 75)
-            WiaScan.WiaScancl.SaveToPDF(img_compressed, document)
-            Return True
-        Else
-            Return False
-        End If
+            If result.errstring Then
+                Using img_compressed As System.Drawing.Image = WiaScan.WiaScancl.ConvertAndCompressBitmap(img, 75)
+                    WiaScan.WiaScancl.SaveToPDF(img_compressed, document)
+                End Using
+                Return True
+            Else
+                Return False
+            End If
+        End Using
     End Function
 
     ''' <summary>
