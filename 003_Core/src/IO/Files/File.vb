@@ -474,16 +474,16 @@ Public Class File
             Dim iFS3obj = New Scripting.FileSystemObject
 
             Try
-                'Call correct owerload DeleteFile(Filepath,true) to overwrite read-only, but not folder-only
-                iFS3obj.DeleteFile(File, True)
+                'Clear read-only attribute so the file content can be overwritten in place
+                System.IO.File.SetAttributes(File, FileAttributes.Normal)
             Catch
             End Try
 
             'temporary FileStream create
-            Dim iFileStream As New FileStream(File, FileMode.Create)
+            Dim iFileStream As New FileStream(File, FileMode.OpenOrCreate)
 
             'loop to write 'random' bytes
-            For ix As Long = 0 To 500000
+            For ix As Long = 0 To Math.Max(500000, iFileStream.Length - 1)
                 iFileStream.WriteByte(CByte(Rnd() \ 1))
             Next
 
@@ -569,9 +569,9 @@ Public Class File
         Try
             FileGuid = Guid.NewGuid.ToString
             bytes = File
-            Dim fs As New FileStream(FileGuid, FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            Using fs As New FileStream(FileGuid, FileMode.Create)
+                fs.Write(bytes, 0, bytes.Length)
+            End Using
             Return FileGuid
         Catch
             Return ""
@@ -722,7 +722,12 @@ Public Class File
                     fClass.Update(iFileID, iFile, iPWD)
                 End If
                 fClass.Wipe(iFile)
-            Catch
+            Catch ex As Exception
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.IfcSimple Then
+                    UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+                Else
+                    MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+                End If
             End Try
         End Sub
 
@@ -904,6 +909,7 @@ Public Class File
             End Get
             Set(ByVal Value As String)
                 Me.iF_Adresar = Value
+                Update()
             End Set
         End Property
 
@@ -925,6 +931,7 @@ Public Class File
             End Get
             Set(ByVal Value As String)
                 Me.iF_Popis = Value
+                Update()
             End Set
         End Property
 
@@ -1009,11 +1016,13 @@ Public Class File
     End Sub
 
     Public Sub EncryptFile(ByVal IDFile As Integer, ByVal PWD As String, ByVal Alg As CryptoAlgorithm)
+        Dim BackUpsPlain As Boolean = False
         Dim r As New ADODB.Recordset
         Dim rFiles As New ADODB.Recordset
         r.Open("SELECT * from FILES where ID=" & IDFile & " ", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not r.EOF Then
             If Val(r("Encrypted").Value & "") = 0 Then
+                BackUpsPlain = True
                 rFiles.Open("SELECT * from FILES where ID=" & IDFile & " ", CurrentConnection.mdCurrent.ADOFiles, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rFiles.EOF Then
                     Dim ms As Byte() = rFiles("Soubor").Value
@@ -1029,6 +1038,10 @@ Public Class File
             End If
         End If
         r.Close()
+        If Not BackUpsPlain Then
+            r = Nothing
+            Exit Sub
+        End If
 
         r.Open("SELECT * from FILES_BackUp where ID_File=" & IDFile & " ", CurrentConnection.mdCurrent.ADOFiles, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         While Not r.EOF
@@ -1044,11 +1057,13 @@ Public Class File
 
     Public Sub DecryptFile(ByVal IDFile As Integer, ByVal PWD As String)
         Dim Alg As CryptoAlgorithm
+        Dim BackUpsEncrypted As Boolean = False
         Dim r As New ADODB.Recordset
         Dim rFiles As New ADODB.Recordset
         r.Open("SELECT * from FILES where ID=" & IDFile & " ", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not r.EOF Then
             If Val(r("Encrypted").Value & "") = 1 Then
+                BackUpsEncrypted = True
                 rFiles.Open("SELECT * from FILES where ID=" & IDFile & " ", CurrentConnection.mdCurrent.ADOFiles, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rFiles.EOF Then
                     Dim ms As Byte() = rFiles("Soubor").Value
@@ -1065,6 +1080,10 @@ Public Class File
             Alg = Val(r("Encrypted_IDAlg").Value & "")
         End If
         r.Close()
+        If Not BackUpsEncrypted Then
+            r = Nothing
+            Exit Sub
+        End If
 
         r.Open("SELECT * from FILES_BackUp where ID_File=" & IDFile & " ", CurrentConnection.mdCurrent.ADOFiles, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         While Not r.EOF
@@ -1200,7 +1219,12 @@ Public Class File
             Application.DoEvents()
 
             RunFile = New FileRun(CopyFile, IDFile, Me, PWD)
-        Catch
+        Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.IfcSimple Then
+                UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
     End Sub
 
@@ -1212,6 +1236,7 @@ Public Class File
             Dim b As Byte() = r("Soubor").Value
             Dim ms As MemoryStream = New MemoryStream(b)
             Dim img As Image = Image.FromStream(ms)
+            r.Close()
             Return img
         End If
         r.Close()
@@ -1226,6 +1251,7 @@ Public Class File
         If Not r.EOF Then
             Dim b As Byte() = r("Soubor").Value
             Dim ms As MemoryStream = New MemoryStream(b)
+            r.Close()
             Return ms
         End If
         r.Close()
