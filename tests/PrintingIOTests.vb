@@ -159,6 +159,22 @@ Namespace Tests
             End Using
         End Sub
 
+        <Fact>
+        Public Sub FolderDeletedForGood_TakesItsWholeSubtreeWithTheFiles()
+            Connect()
+            Dim Archiv As Integer = IO.Folders.Folder.AddNew("Archiv C17", 1)
+            Dim Rok As Integer = IO.Folders.Folder.AddNew("Rok 2024", Archiv)
+            Dim Leden As Integer = IO.Folders.Folder.AddNew("Leden", Rok)
+            Dim Src As String = Path.Combine(Work, "c17-leden.txt")
+            File.WriteAllText(Src, "Faktury za leden")
+            Dim Files As New IO.Files.File
+            Files.Insert(Src, Leden, False)
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM FILES WHERE ID_Folder=@p0", Leden)))
+            IO.Folders.Folder.DeleteFolder(Archiv, True, True)
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM FILES_Slozky WHERE ID IN (@p0, @p1, @p2)", Archiv, Rok, Leden)))
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM FILES WHERE ID_Folder=@p0", Leden)))
+        End Sub
+
     End Class
 
 End Namespace

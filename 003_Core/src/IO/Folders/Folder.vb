@@ -83,9 +83,11 @@ Namespace IO.Folders
         Public Shared Function ImportFolderStructure(ByVal FolderPath As String, ByVal WithFiles As Boolean, ByVal ParentFolder As Integer) As Boolean
             Try
                 Dim FSlozka As DirectoryInfo = New DirectoryInfo(FolderPath)
-                ' The chosen folder becomes a new child of ParentFolder. Files are imported only
-                ' from its subfolders, never from the chosen folder itself.
-                ImportSubfolders(FSlozka.FullName, AddNew(FSlozka.Name, ParentFolder), WithFiles)
+                ' The chosen folder becomes a new child of ParentFolder. Files are imported from
+                ' the chosen folder itself and from its subfolders.
+                Dim NewID As Integer = AddNew(FSlozka.Name, ParentFolder)
+                If WithFiles = True Then ImportFiles(FSlozka.FullName, NewID)
+                ImportSubfolders(FSlozka.FullName, NewID, WithFiles)
                 Return True
             Catch
                 Return False
@@ -120,7 +122,7 @@ Namespace IO.Folders
         End Sub
         '--------------------------------------------------------------------------------------------------------
         Public Shared Function DeleteFolder(ByVal ID As Integer, ByVal WithFiles As Boolean, ByVal Permanent As Boolean) As Boolean
-            ' Permanent removes the row and reaches its direct children through DeleteSubFolders.
+            ' Permanent removes the row and reaches all its descendants through DeleteSubFolders.
             ' Otherwise only this folder is flagged. Its descendants are then seen as recycled
             ' through IsFolderInRecycled, and WithFiles has no effect.
             Dim RS As ADODB.Recordset = New ADODB.Recordset
@@ -143,8 +145,9 @@ Namespace IO.Folders
             RS.Open("SELECT * FROM FILES_Slozky WHERE ID_Parent=" & IDParent, CurrentConnection.mdCurrent.ADO, _
                      ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not RS.EOF
-                ' Files of direct children are deleted whether or not WithFiles was set.
+                ' Files of all descendants are deleted whether or not WithFiles was set.
                 If Permanent = True Then DeleteFiles(RS("ID").Value)
+                If Permanent = True Then DeleteSubFolders(RS("ID").Value, Permanent)
                 RS.MoveNext()
             Loop
             RS.Close()
