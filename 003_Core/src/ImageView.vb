@@ -108,6 +108,7 @@ Public Class ImageView
                 Nacist()
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
     ''' <summary>
@@ -121,6 +122,7 @@ Public Class ImageView
             Core.Images.BinaryImages.Delete(CType(UltraToolbarsManager1.Tools("CboImage"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).Value)
             Nacist()
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 #End Region
@@ -240,9 +242,9 @@ Public Class ImageView
             Else
                 pc_Picture.Left = 0
                 PanelScrollHorizontal.Visible = True
-                ' The scroll range equals the overflow. A picture 1000 wide in a panel 629 wide
-                ' gives Maximum 371, and the scroll handler then moves Left from 0 down to -371.
-                SB_Horiz.Maximum = pc_Picture.Width - pn_Image.Width
+                ' The reachable scroll range equals the overflow. A picture 1000 wide in a panel 629 wide
+                ' gives a reachable value of 371, and the scroll handler then moves Left from 0 down to -371.
+                SB_Horiz.Maximum = pc_Picture.Width - pn_Image.Width + SB_Horiz.LargeChange - 1
                 SB_Horiz.SmallChange = 1
             End If
         Catch
@@ -257,7 +259,7 @@ Public Class ImageView
                 pc_Picture.Top = 0
                 SB_Vert.Visible = True
                 pnRoh.Visible = True
-                SB_Vert.Maximum = pc_Picture.Height - pn_Image.Height
+                SB_Vert.Maximum = pc_Picture.Height - pn_Image.Height + SB_Vert.LargeChange - 1
                 SB_Vert.SmallChange = 1
             End If
         Catch
@@ -507,11 +509,10 @@ Public Class ImageView
             Set_Tlacitka()
             ZoomOptimal()
             pn_Image_Resize(New Object, New EventArgs)
-            ' OriginalSize is captured after ZoomOptimal, so it holds the fitted size, not the
-            ' bitmap's pixel size. Zoom(Percent) scales from this fitted size: fitted 400x300 and
-            ' Zoom(50) gives 200x150.
-            OriginalSize_Height = pc_Picture.Height
-            OriginalSize_Width = pc_Picture.Width
+            ' OriginalSize holds the bitmap's pixel size. Zoom(Percent) scales from this size:
+            ' a 400x300 bitmap and Zoom(50) gives 200x150.
+            OriginalSize_Height = pc_Picture.Image.Height
+            OriginalSize_Width = pc_Picture.Image.Width
             Set_Tlacitka()
         Catch
             MsgBox(Err.Description)
