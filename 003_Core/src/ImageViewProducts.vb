@@ -119,6 +119,7 @@ Public Class ImageViewProducts
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
@@ -138,6 +139,7 @@ Public Class ImageViewProducts
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
@@ -323,9 +325,10 @@ Public Class ImageViewProducts
             Else
                 Me.pc_Picture.Left = 0
                 Me.PanelScrollHorizontal.Visible = True
-                ' The scroll range equals the overflow. For example, picture 800 and panel 602
-                ' give Maximum 198. The scroll handler maps values 0..198 to Left 0..-198.
-                Me.SB_Horiz.Maximum = (Me.pc_Picture.Width - Me.pn_Image.Width)
+                ' The reachable scroll range equals the overflow. For example, picture 800 and
+                ' panel 602 give values 0..198, and the scroll handler maps them to Left 0..-198.
+                Me.SB_Horiz.LargeChange = Me.pn_Image.Width
+                Me.SB_Horiz.Maximum = (Me.pc_Picture.Width - Me.pn_Image.Width) + Me.pn_Image.Width - 1
                 Me.SB_Horiz.SmallChange = 1
             End If
         Catch
@@ -344,7 +347,8 @@ Public Class ImageViewProducts
                 Me.pc_Picture.Top = 0
                 Me.SB_Vert.Visible = True
                 Me.pnRoh.Visible = True
-                Me.SB_Vert.Maximum = (Me.pc_Picture.Height - Me.pn_Image.Height)
+                Me.SB_Vert.LargeChange = Me.pn_Image.Height
+                Me.SB_Vert.Maximum = (Me.pc_Picture.Height - Me.pn_Image.Height) + Me.pn_Image.Height - 1
                 Me.SB_Vert.SmallChange = 1
             End If
         Catch
@@ -665,15 +669,21 @@ Public Class ImageViewProducts
     Private Sub eh_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles eh.ProgressChanged
     End Sub
 
+    Private Sub SetPicture(ByVal img As Image)
+        Dim old As Image = Me.pc_Picture.Image
+        Me.pc_Picture.Image = img
+        If old IsNot Nothing AndAlso old IsNot img Then old.Dispose()
+    End Sub
+
     Private Sub eh_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles eh.RunWorkerCompleted
 
-        ' When no image comes back, the placeholder is shown at its natural size.
+        ' When no image comes back or the load fails, the placeholder is shown at its natural size.
         ' OriginalSize_Width and OriginalSize_Height keep the previous picture's values.
-        If e.Result Is Nothing Then
-            Me.pc_Picture.Image = My.Resources.noimage
+        If e.Error IsNot Nothing OrElse e.Result Is Nothing Then
+            Me.SetPicture(My.Resources.noimage)
             Me.Zoom_Original()
         Else
-            Me.pc_Picture.Image = CType(e.Result, Image)
+            Me.SetPicture(CType(e.Result, Image))
             Me.Set_Tlacitka()
             Me.ZoomOptimal()
             Me.pn_Image_Resize(New Object, New EventArgs)
@@ -693,7 +703,7 @@ Public Class ImageViewProducts
         Try
             ' The load indicator is shown at its natural size until RunWorkerCompleted replaces
             ' it.
-            Me.pc_Picture.Image = My.Resources.load_indicator_orange
+            Me.SetPicture(My.Resources.load_indicator_orange)
             Me.Zoom_Original()
 
             ' RunWorkerAsync throws InvalidOperationException while a previous load is still
@@ -728,11 +738,13 @@ Public Class ImageViewProducts
 
     Private Sub BtnZpet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnZpet.Click
         CType(Me.UltraToolbarsManager1.Tools("CboImage"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).SelectedIndex -= 1
+        Me.Set_Tlacitka()
 
     End Sub
 
     Private Sub BtnDalsi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDalsi.Click
         CType(Me.UltraToolbarsManager1.Tools("CboImage"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).SelectedIndex += 1
+        Me.Set_Tlacitka()
 
     End Sub
 
