@@ -14,6 +14,7 @@ Public Class BinaryImagesProducts
     ''' </summary>
     ''' <returns>ID vlozeneho dokumentu</returns>
     Public Shared Function Insert(ByVal Soubor As String, ByVal IDProdukt As Integer, ByVal Nazev As String, ByVal Popis As String) As Integer
+        Dim rsImage As New ADODB.Recordset()
         Try
             Dim Jmeno() As String
             Dim Jmeno2() As String
@@ -22,7 +23,6 @@ Public Class BinaryImagesProducts
             Jmeno2 = Split(Jmeno(Jmeno.Length - 1), ".")
             FileName = Jmeno2(0)
 
-            Dim rsImage As New ADODB.Recordset()
             Dim ID As Integer = NETCore.Database.NewID("SKLAD_Produkty_Obrazky")
             rsImage.Open("SELECT * from SKLAD_Produkty_Obrazky where ID=" & ID, Core.CurrentConnection.mdCurrent.ADO, 2, 3)
             ' As in BinaryImages.Insert, fields are written only when a row with the new ID
@@ -45,6 +45,7 @@ Public Class BinaryImagesProducts
         Finally
             ' Runs after success and failure alike. The count is recomputed from the table, so an
             ' extra call does no harm.
+            If (rsImage.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsImage.Close()
             UpdateProductImagesCount(IDProdukt)
         End Try
     End Function
