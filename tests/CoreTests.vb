@@ -141,6 +141,26 @@ Namespace Tests
             Execute("DELETE FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9))
         End Sub
 
+        <Fact>
+        Public Sub IxleZaGridReloadedForEditingHasEditableColumnsOfTheNewQueryOnly()
+            Connect()
+            Dim Base As Integer = 920000 + New Random().Next(1, 9999) * 10
+            Execute("DELETE FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9))
+            Execute("INSERT INTO _Sysevents (ID_Event, Datum, UsersDestination) VALUES (" & Base & ", GetDate(), 'row0')")
+            Using f As New System.Windows.Forms.Form
+                Dim g As New IxleZaGrid
+                f.Controls.Add(g)
+                g.LoadData("SELECT ID_Event, Datum, UsersDestination FROM _Sysevents WHERE ID_Event = " & Base, True)
+                ' the same grid reloaded with another query, this time for editing
+                g.LoadData("SELECT ID_Event, UsersDestination FROM _Sysevents WHERE ID_Event = " & Base, False)
+                Dim t As System.Data.DataTable = g.iDataSet.Tables("TABLE1")
+                Assert.Equal({"ID_Event", "UsersDestination"}, t.Columns.Cast(Of System.Data.DataColumn).Select(Function(c) c.ColumnName).ToArray())
+                Assert.False(t.Columns("UsersDestination").ReadOnly)
+                Assert.Equal("row0", CStr(g.Rows(0).Cells("UsersDestination").Value))
+            End Using
+            Execute("DELETE FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9))
+        End Sub
+
     End Class
 
 End Namespace

@@ -122,7 +122,7 @@ Partial Public Class IxleZaGrid
         Black
         GrayLight = 5
         Gray = 6
-        GrayDark = 6
+        GrayDark
         Green = 10
         GreenLight
         RedDark = 50
@@ -159,8 +159,8 @@ Partial Public Class IxleZaGrid
                 Me.DisplayLayout.Appearances.Add(a2)
             End If
 
-            If Me.DisplayLayout.Appearances.Exists(RowIndicatorColor.Gray.ToString) = False Then
-                Dim a1 As New Infragistics.Win.Appearance(RowIndicatorColor.Gray.ToString)
+            If Me.DisplayLayout.Appearances.Exists(RowIndicatorColor.GrayDark.ToString) = False Then
+                Dim a1 As New Infragistics.Win.Appearance(RowIndicatorColor.GrayDark.ToString)
                 a1.BorderColor = Color.DarkGray
                 a1.BackColor = Color.DarkGray
                 a1.BackGradientStyle = GradientStyle.None
@@ -463,6 +463,7 @@ Partial Public Class IxleZaGrid
             If iDataSet Is Nothing Then
                 iDataSet = New System.Data.DataSet()
             Else
+                Me.DataSource = Nothing
                 iDataSet.BeginInit()
                 Me.ClearData()
             End If
@@ -512,8 +513,8 @@ Partial Public Class IxleZaGrid
             If Me.Rows.Count >= iScrollPosition Then Me.ActiveRowScrollRegion.ScrollPosition = iScrollPosition
             'rollback
             If HoldSelection Then LoadSelection()
-            Me.EndUpdate()
         Catch ex As Exception
+            If iDataSet IsNot Nothing Then iDataSet.EndInit()
             'ak je chyba zapisu do databazy tak zastavit loading
             If (Err.Number = 5 And Err.LastDllError = 0) = False Then
                 If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Production Then
@@ -521,10 +522,13 @@ Partial Public Class IxleZaGrid
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
+            Else
+                Throw
             End If
         Finally
             ' The adapters are passed to Database.Close after every load, whether it succeeded or
             ' failed. OnAsyncLoadEnd and HideProgress also run in every case.
+            Me.EndUpdate()
             If Not iAdapter1 Is Nothing Then Core.NETCore.Database.Close(iAdapter1)
             If Not iAdapter2 Is Nothing Then Core.NETCore.Database.Close(iAdapter2)
             RaiseEvent OnAsyncLoadEnd()
@@ -553,6 +557,7 @@ Partial Public Class IxleZaGrid
     ''' <remarks></remarks>
     Public Sub LoadDataAsync(Qry As String, DataReadOnly As Boolean)
         Try
+            If GridLoader.IsBusy Then Exit Sub
             IsSuspended = True
             RaiseEvent OnAsyncLoadStart()
             RaiseEvent OnAppearanceCreate()
@@ -567,6 +572,7 @@ Partial Public Class IxleZaGrid
             If GridLoader.IsBusy = False Then
                 ShowProgress(True)
                 Me.BeginUpdate()
+                Me.DataSource = Nothing
                 Me.GridLoader.WorkerSupportsCancellation = True
                 Me.GridLoader.RunWorkerAsync()
             End If
@@ -586,6 +592,7 @@ Partial Public Class IxleZaGrid
     ''' <remarks></remarks>
     Public Sub LoadDataAsync(Qry1 As String, Qry2 As String, ParentColumn As String, ChildColumn As String, DataReadOnly As Boolean)
         Try
+            If GridLoader.IsBusy Then Exit Sub
             IsSuspended = True
             RaiseEvent OnAsyncLoadStart()
             RaiseEvent OnAppearanceCreate()
@@ -600,6 +607,7 @@ Partial Public Class IxleZaGrid
             If GridLoader.IsBusy = False Then
                 ShowProgress(True)
                 Me.BeginUpdate()
+                Me.DataSource = Nothing
                 Me.GridLoader.WorkerSupportsCancellation = True
                 Me.GridLoader.RunWorkerAsync()
             End If
@@ -608,18 +616,19 @@ Partial Public Class IxleZaGrid
         End Try
     End Sub
     ''' <summary>
-    ''' Removes the rows from every table and drops the relations, but keeps the table schemas.
+    ''' Removes the rows, the relations and the tables, so the next load builds its schemas again.
     ''' Relations must be dropped so the next hierarchical load can add its relation again.
     ''' </summary>
     Public Sub ClearData()
         If iDataSet IsNot Nothing Then
             iDataSet.Clear()
             iDataSet.Relations.Clear()
+            iDataSet.Reset()
         End If
     End Sub
     ''' <summary>
-    ''' Runs on the worker thread. It fills the same iDataSet the grid may still be bound to, which
-    ''' is why LoadDataAsync calls BeginUpdate before starting the worker. RunWorkerCompleted then
+    ''' Runs on the worker thread. It fills iDataSet, which LoadDataAsync unbinds from the grid
+    ''' before starting the worker. RunWorkerCompleted then
     ''' binds only when this method did not set e.Cancel.
     ''' </summary>
     Private Sub GridLoader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles GridLoader.DoWork
@@ -676,7 +685,7 @@ Partial Public Class IxleZaGrid
         Finally
             If Not iAdapter1 Is Nothing Then Core.NETCore.Database.Close(iAdapter1)
             If Not iAdapter2 Is Nothing Then Core.NETCore.Database.Close(iAdapter2)
-            ResetInfoPanel()
+            If Not Me.InvokeRequired Then ResetInfoPanel()
         End Try
     End Sub
     ''' <summary>
@@ -1070,7 +1079,7 @@ Partial Public Class IxleZaGrid
                 If Me.DisplayLayout.Appearances.Exists(RowIndicatorColor.Black.ToString) Then e.Row.RowSelectorAppearance = Me.DisplayLayout.Appearances(RowIndicatorColor.Black.ToString)
 
             ElseIf Val(e.Row.Cells(RowIndicatorFieldData).Value & "") = RowIndicatorCondition_GrayDark Then
-                If Me.DisplayLayout.Appearances.Exists(RowIndicatorColor.Gray.ToString) Then e.Row.RowSelectorAppearance = Me.DisplayLayout.Appearances(RowIndicatorColor.Gray.ToString)
+                If Me.DisplayLayout.Appearances.Exists(RowIndicatorColor.GrayDark.ToString) Then e.Row.RowSelectorAppearance = Me.DisplayLayout.Appearances(RowIndicatorColor.GrayDark.ToString)
             ElseIf Val(e.Row.Cells(RowIndicatorFieldData).Value & "") = RowIndicatorCondition_Gray Then
                 If Me.DisplayLayout.Appearances.Exists(RowIndicatorColor.Gray.ToString) Then e.Row.RowSelectorAppearance = Me.DisplayLayout.Appearances(RowIndicatorColor.Gray.ToString)
             ElseIf Val(e.Row.Cells(RowIndicatorFieldData).Value & "") = RowIndicatorCondition_GrayLight Then
