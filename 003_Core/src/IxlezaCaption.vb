@@ -155,12 +155,12 @@ Public Class IxlezaCaption
                 Me.dtTo.Value = Now
 
             Case Is = StartDateRanges.LastCompleteWeek
-                Me.dtFrom.Value = Now.AddYears(-1)
-                Me.dtTo.Value = Now
+                Me.dtFrom.Value = Now.AddDays(-Weekday(Now, FirstDayOfWeek.Monday) - 6)
+                Me.dtTo.Value = Now.AddDays(-Weekday(Now, FirstDayOfWeek.Monday))
 
             Case Is = StartDateRanges.LastCompleteMonth
-                Me.dtFrom.Value = Now.AddYears(-1)
-                Me.dtTo.Value = Now
+                Me.dtFrom.Value = DateSerial(Now.Year, Now.Month - 1, 1)
+                Me.dtTo.Value = DateSerial(Now.Year, Now.Month, 0)
 
             Case Is = StartDateRanges.LastCompleteQuarter
             Case Is = StartDateRanges.LastCompleteSixMonths
@@ -1029,8 +1029,9 @@ Public Class IxlezaCaption
         End Get
         Set(ByVal Value As TopSelectEnum)
             iTOPSelect = Value
-            If (umVzhled.Tools.Exists(Value.ToString)) Then
-                CType(umVzhled.Tools(Value.ToString), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
+            Dim toolKey As String = If(Value = TopSelectEnum.vAll, "v_-1", Value.ToString)
+            If (umVzhled.Tools.Exists(toolKey)) Then
+                CType(umVzhled.Tools(toolKey), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
             End If
             SetTOPButtonLayout()
         End Set
