@@ -124,7 +124,7 @@ Partial Public Class AXFindBar
         Dim i As Integer
         ' Doubling single quotes keeps the search text inside the SQL literal. For example, O'Neil
         ' becomes O''Neil.
-        Dim SafeText As String = Replace(FindedText, "'", "''")
+        Dim SafeText As String = Replace(Replace(Replace(Replace(FindedText, "'", "''"), "[", "[[]"), "%", "[%]"), "_", "[_]")
 
         If OptText.CheckedItem.DataValue = "<ALL>" Then
             Qry = "SELECT * FROM (" & OrigQry & ") DTBL WHERE "

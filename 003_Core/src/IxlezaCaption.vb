@@ -700,7 +700,7 @@ Public Class IxlezaCaption
         Dim SearchString As String = ""
         Dim Content As String = ""
         ' Apostrofy v hledaném textu se zdvojí, aby nemohly ukončit řetězec v SQL
-        Dim SafeText As String = Replace(txtSearch.Text, "'", "''")
+        Dim SafeText As String = Replace(Replace(Replace(Replace(txtSearch.Text, "'", "''"), "[", "[[]"), "%", "[%]"), "_", "[_]")
 
         ' Vytvoření pattern pro vyhledávaný text
         Select Case UltraOptionSet1.CheckedItem.DataValue

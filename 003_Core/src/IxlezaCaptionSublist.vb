@@ -228,7 +228,7 @@ Public Class IxlezaCaptionSublist
         Dim LikeValue As String = ""
         ' Single quotes are doubled so the text stays inside the quoted literal, e.g. O'Neil
         ' becomes O''Neil.
-        Dim SearchValue As String = Replace(Me.txtSearch.Text, "'", "''")
+        Dim SearchValue As String = Replace(Replace(Replace(Replace(Me.txtSearch.Text, "'", "''"), "[", "[[]"), "%", "[%]"), "_", "[_]")
         ' DataValue 1 to 4 comes from the option set items; DefaultSearchMode relies on DataValue
         ' being CheckedIndex + 1.
         Select Case (UltraOptionSet1.CheckedItem.DataValue)

@@ -246,7 +246,7 @@ Public Class ctlAllTasks
         If txtHledani.Text.Length > 0 Then
             ' Doubling single quotes keeps a typed apostrophe inside the LIKE literal instead of
             ' ending it. "O'Neil" becomes "O''Neil".
-            Dim sHledani As String = Replace(txtHledani.Text, "'", "''")
+            Dim sHledani As String = Replace(Replace(Replace(Replace(txtHledani.Text, "'", "''"), "[", "[[]"), "%", "[%]"), "_", "[_]")
             SQL = "SELECT * FROM (" & SQL & ") DTBL WHERE TaskName Like '%" & sHledani & "%'  OR ProjectName Like '%" & sHledani & "%' OR TaskID Like '%" & sHledani & "%' "
         End If
         ' Sorting happens in this outermost wrapper, so the newest task IDs come first whichever

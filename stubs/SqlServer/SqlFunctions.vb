@@ -230,7 +230,38 @@ Public Module SqlFunctions
         End Select
     End Function
 
+    Private ReadOnly LikePatterns As New Concurrent.ConcurrentDictionary(Of String, Text.RegularExpressions.Regex)
+
+    ''' <summary>T-SQL LIKE, case-insensitive: % and _ are wildcards, [abc], [a-z] and [^a] character sets ([%] is a plain %).</summary>
+    Private Function TsqlLike(pattern As Object, value As Object) As Object
+        If IsNull(pattern) OrElse IsNull(value) Then Return DBNull.Value
+        Dim re = LikePatterns.GetOrAdd(Convert.ToString(pattern, Inv),
+            Function(p)
+                Dim sb As New Text.StringBuilder("^")
+                Dim i = 0
+                While i < p.Length
+                    Dim e = If(p(i) = "["c AndAlso i + 2 < p.Length, p.IndexOf("]"c, i + 2), -1)
+                    If p(i) = "%"c Then
+                        sb.Append(".*")
+                    ElseIf p(i) = "_"c Then
+                        sb.Append(".")
+                    ElseIf e > 0 Then
+                        Dim body = p.Substring(i + 1, e - i - 1)
+                        Dim neg = body.StartsWith("^") AndAlso body.Length > 1
+                        sb.Append(If(neg, "[^", "[")).Append(If(neg, body.Substring(1), body).Replace("\", "\\").Replace("[", "\[").Replace("^", "\^")).Append("]")
+                        i = e
+                    Else
+                        sb.Append(Text.RegularExpressions.Regex.Escape(p(i)))
+                    End If
+                    i += 1
+                End While
+                Return New Text.RegularExpressions.Regex(sb.Append("$").ToString(), Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline Or Text.RegularExpressions.RegexOptions.CultureInvariant)
+            End Function)
+        Return If(re.IsMatch(Convert.ToString(value, Inv)), 1L, 0L)
+    End Function
+
     Public Sub Register(cn As SqliteConnection, ses As Session)
+        cn.CreateFunction(Of Object, Object, Object)("like", Function(p, v) TsqlLike(p, v), True)
         Fn(cn, "tsql_add", Function(a) AddValues(a(0), a(1), False))
         Fn(cn, "tsql_sub", Function(a) AddValues(a(0), a(1), True))
         Fn(cn, "getdate", Function(a) TSqlRewriter.FormatDate(If(ses.StatementTime, DateTime.Now)))
