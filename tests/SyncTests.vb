@@ -180,6 +180,41 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub UniversalPartsTopFolderIsNotASubfolderOfTheSameName()
+            Connect()
+            Dim t As String = Tag()
+            ' the universal parts import asks for each folder by name under its parent (-1 on the top level)
+            Dim m As New IxlezaSyncManager(New IxlezaSyncManagerConfiguration(-1))
+            Dim GetFolder = GetType(IxlezaSyncManager).GetMethod("GetEshopStructure", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim Koren As Integer = CInt(GetFolder.Invoke(m, New Object() {"Díly " & t, -1}))
+            Dim Pod As Integer = CInt(GetFolder.Invoke(m, New Object() {"Brzdy " & t, Koren}))
+            ' a top-level folder of the same name as that subfolder is a folder of its own
+            Dim Horni As Integer = CInt(GetFolder.Invoke(m, New Object() {"Brzdy " & t, -1}))
+            Assert.True(Koren > 0 AndAlso Pod > 0)
+            Assert.NotEqual(Pod, Horni)
+            Assert.Equal(-1, CInt(Scalar("SELECT ID_Parent FROM SKLAD_Produkty_EshopStructure WHERE ID=" & Horni)))
+            Assert.Equal(Koren, CInt(Scalar("SELECT ID_Parent FROM SKLAD_Produkty_EshopStructure WHERE ID=" & Pod)))
+        End Sub
+
+        <Fact>
+        Public Sub SyncConfigurationKeepsItsPercentageInAnotherCulture()
+            Connect()
+            Dim t As String = Tag()
+            Dim Kultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Try
+                ' saved by a task that runs in an English culture, read on a Czech workstation
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                Dim cfg As New IxlezaSyncManagerConfiguration(-1)
+                cfg.PrimarySupplierPercentAdd = 2.5
+                Dim ID As Integer = cfg.ConfigurationSaveAs("Sync " & t, "test")
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("cs-CZ")
+                Assert.Equal(2.5, New IxlezaSyncManagerConfiguration(ID).PrimarySupplierPercentAdd, 3)
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = Kultura
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub TurnoverIdentifiersOfGroups()
             Connect()
             Dim t As String = Tag()

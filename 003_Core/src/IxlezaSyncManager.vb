@@ -1032,8 +1032,8 @@ Public Class IxlezaSyncManager
 
                     ' Each level is handled only when the previous level's name is not empty. If a
                     ' lookup returned -1 or 0, that value is passed as the parent of the next
-                    ' level. The next level is then matched by name alone and, if created, stored
-                    ' with that value as its parent.
+                    ' level. The next level is then matched by name under that parent (by name
+                    ' alone for 0) and, if created, stored with that value as its parent.
                     If Struktura1.Length > 0 Then
                         ID1 = GetEshopStructure(Struktura1, -1)
                         ' SortIndex comes through isnull, so CInt never receives DBNull.
@@ -1212,7 +1212,7 @@ Public Class IxlezaSyncManager
         Dim cmd As New SqlCommand
         Try
 
-            cmd.CommandText = "IF NOT EXISTS (SELECT ID FROM SKLAD_Produkty_EshopStructure WHERE Nazev Like @Name " & IIf(IDParent > 0, " AND ID_Parent=" & IDParent, "") & ") " & _
+            cmd.CommandText = "IF NOT EXISTS (SELECT ID FROM SKLAD_Produkty_EshopStructure WHERE Nazev Like @Name " & IIf(IDParent <> 0, " AND ID_Parent=" & IDParent, "") & ") " & _
                               "BEGIN   " & _
                               "INSERT INTO        SKLAD_Produkty_EshopStructure " & _
                               "                           (" & _
@@ -1236,7 +1236,7 @@ Public Class IxlezaSyncManager
                               "                          1, " & _
                               "                          0 " & _
                               "END " & _
-                              "SELECT ID FROM SKLAD_Produkty_EshopStructure where Nazev Like @Name " & IIf(IDParent > 0, " AND ID_Parent=" & IDParent, "") & " "
+                              "SELECT ID FROM SKLAD_Produkty_EshopStructure where Nazev Like @Name " & IIf(IDParent <> 0, " AND ID_Parent=" & IDParent, "") & " "
             cmd.Parameters.AddWithValue("@Name", Trim(Name))
             cmd.Connection = Database.Connection
             GetEshopStructure = Val(cmd.ExecuteScalar & "")
