@@ -258,8 +258,7 @@ Public Class IxlezaSyncManagerConfiguration
             ItemX.Attributes.Append(nodeAttribute)
 
             ' The Double converts to text using the current culture. With a comma-decimal culture,
-            ' 2.5 becomes "2,5", and loading reads it back with whatever culture is current at
-            ' that time.
+            ' 2.5 becomes "2,5"; loading tries the invariant culture first, then the current one.
             Item = "PrimarySupplierPercentAdd"
             nodeAttribute = Document.CreateAttribute(Item)
             nodeAttribute.Value = PrimarySupplierPercentAdd
@@ -398,8 +397,9 @@ Public Class IxlezaSyncManagerConfiguration
 
                 End Try
 
-                ' Brands is appended to, not cleared. Loading twice into the same instance
-                ' duplicates the entries. A missing ConfigurationBrands element aborts the load.
+                ' Brands is cleared before it is filled, so loading again replaces the entries.
+                ' A missing ConfigurationBrands element aborts the load.
+                Brands.Clear()
                 For Each B As Xml.XmlNode In Document.SelectSingleNode("Configuration").SelectSingleNode("ConfigurationBrands").ChildNodes
                     Brands.Add(B.Attributes("BrandName").Value)
                 Next
@@ -415,8 +415,9 @@ Public Class IxlezaSyncManagerConfiguration
 
                 chkDodavatele_Dostupnost = Document.SelectSingleNode("Configuration").Attributes("chkDodavatele_Dostupnost").Value
 
-                ' Suppliers accumulates the same way. Each Supplier needs all three attributes,
+                ' Suppliers is cleared the same way. Each Supplier needs all three attributes,
                 ' and its IDs must convert to Integer, or the load aborts.
+                Suppliers.Clear()
                 For Each S As Xml.XmlNode In Document.SelectSingleNode("Configuration").SelectSingleNode("ConfigurationSuppliers").ChildNodes
                     Dim SupplierIDOnCentral As String = S.Attributes("SupplierIDOnCentralServer").Value
                     Dim SupplierIDLocal As String = S.Attributes("SupplierIDLocal").Value
@@ -456,9 +457,15 @@ Public Class IxlezaSyncManagerConfiguration
                 Catch
                 End Try
                 Try
-                    ' Converted using the current culture, so it only reads correctly when the
-                    ' text matches the number format that culture expects.
-                    PrimarySupplierPercentAdd = Document.SelectSingleNode("Configuration").Attributes("PrimarySupplierPercentAdd").Value
+                    ' Read with the invariant culture first. Text that does not fit it, such as
+                    ' older values written with a comma, is converted using the current culture.
+                    Dim PercentText As String = Document.SelectSingleNode("Configuration").Attributes("PrimarySupplierPercentAdd").Value
+                    Dim Percent As Double
+                    If Double.TryParse(PercentText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Percent) Then
+                        PrimarySupplierPercentAdd = Percent
+                    Else
+                        PrimarySupplierPercentAdd = PercentText
+                    End If
                 Catch
                 End Try
                 Try
@@ -588,6 +595,7 @@ Public Class IxlezaSyncManagerConfiguration
                 Catch ex As Exception
                     ' Attempts 0, 1 and 2 retry immediately, with no delay. Attempt 3 rethrows, so
                     ' at most 4 tries are made in total.
+                    Conn.Close()
                     If Attempt < 3 Then
                         Return Connection(Attempt + 1)
                     Else
