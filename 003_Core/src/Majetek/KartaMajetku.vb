@@ -146,7 +146,7 @@ Public Class KartaMajetku
     Public Sub AddDanovyOdpis(ByVal ID As Integer, ByVal IDMajetek As Integer, ByVal datum As Date, ByVal Castka As Double, ByVal Poznamka As String, ByVal AddNewMode As Boolean)
         ' Writes only into an existing row with the given ID; if none exists nothing is stored.
         ' AddNewMode also sets asset, user, date and type; otherwise only amount and note change.
-        ' Errors end silently, so the caller cannot tell whether the write happened.
+        ' Errors are passed on to the caller.
         Try
             Dim Rs As ADODB.Recordset = New ADODB.Recordset
             Rs.Open("SELECT * from MAJETEK_Odpisy where ID=" & ID, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -167,6 +167,7 @@ Public Class KartaMajetku
             Rs = Nothing
 
         Catch
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -194,6 +195,7 @@ Public Class KartaMajetku
             Rs = Nothing
 
         Catch
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -212,11 +214,15 @@ Public Class KartaMajetku
 
         Rs.Open(SQL, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        If Rs.EOF = False Then
-            Return Val(Rs.Fields("CenaPorizovaci").Value & "")
-        Else
-            Return 0
-        End If
+        Try
+            If Rs.EOF = False Then
+                Return Val(Rs.Fields("CenaPorizovaci").Value & "")
+            Else
+                Return 0
+            End If
+        Finally
+            Rs.Close()
+        End Try
     End Function
 
 
@@ -237,20 +243,23 @@ Public Class KartaMajetku
 
         Rs.Open(SQL, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        If Rs.EOF = False Then
-            Return Val(Rs.Fields("CenaZustatku").Value & "")
-        Else
-            Return 0
-        End If
+        Try
+            If Rs.EOF = False Then
+                Return Val(Rs.Fields("CenaZustatku").Value & "")
+            Else
+                Return 0
+            End If
+        Finally
+            Rs.Close()
+        End Try
     End Function
 
     ''' <summary>
     ''' Vrací vstupní cenu majetku
     ''' </summary>
     Public Function GetVstupniCenu(ByVal IDMajetek As Integer) As Integer
-        ' Acquisition price is read through DefaultInstance, i.e. the current connection's ADO,
-        ' not this instance's connection.
-        Dim PorizovaciCena As Double = DefaultInstance.GetPorizovaciCenu(IDMajetek)
+        ' Acquisition price is read through this instance's connection.
+        Dim PorizovaciCena As Double = Me.GetPorizovaciCenu(IDMajetek)
         Dim Rs As ADODB.Recordset = New ADODB.Recordset
         Dim SQL As String
         Dim VstupniCena As Double
@@ -271,6 +280,10 @@ Public Class KartaMajetku
         Else
             GetVstupniCenu = 0
         End If
+
+        'Zavřeme recordset
+        Rs.Close()
+        Rs = Nothing
 
         'Pořizovací cena je vždy součásti vstupní ceny !
         VstupniCena = VstupniCena + PorizovaciCena
@@ -310,7 +323,7 @@ Public Class KartaMajetku
     Public Sub UpdateCenaVstupni(ByVal IDMajetek As Integer, ByVal Castka As String)
         ' These UPDATE statements run through Recordset.Open; no rows are read back.
         Dim Rs As ADODB.Recordset = New ADODB.Recordset
-        Rs.Open("UPDATE MAJETEK SET Cena_Vstupni=" & cSysnum(Castka) & "WHERE ID=" & IDMajetek, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs.Open("UPDATE MAJETEK SET Cena_Vstupni=" & Str(cSysnum(Castka)) & " WHERE ID=" & IDMajetek, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 
 
@@ -319,7 +332,7 @@ Public Class KartaMajetku
     ''' </summary>
     Public Sub UpdateCenaZustatku(ByVal IDMajetek As Integer, ByVal Castka As String)
         Dim Rs As ADODB.Recordset = New ADODB.Recordset
-        Rs.Open("UPDATE MAJETEK SET Cena_Zustatku=" & cSysnum(Castka) & "WHERE ID=" & IDMajetek, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs.Open("UPDATE MAJETEK SET Cena_Zustatku=" & Str(cSysnum(Castka)) & " WHERE ID=" & IDMajetek, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
     ''' <summary>
     ''' Aktualizuje odpisovou skupinu u majetku
