@@ -36,9 +36,9 @@ Public Class MessageBox
             Case Enums.MSGButon.AnoNe
 
                 Me.BtnCancel.Visible = True
-                Me.BtnOK.Visible = False
-                Me.BtnCancel.Text = Translator.LocalizedStringByKey("<LS:2378#>")
-                Me.BtnOK.Text = ""
+                Me.BtnOK.Visible = True
+                Me.BtnCancel.Text = Translator.LocalizedStringByKey("<LS:2377#>")
+                Me.BtnOK.Text = Translator.LocalizedStringByKey("<LS:2376#>")
 
             Case Enums.MSGButon.Zavrit
 
