@@ -95,6 +95,7 @@ Partial Public Class Vyplata
             ' below still runs and writes items under IDNavrh. The dynamic cursor (2) with an
             ' optimistic lock (3) is what makes the found row updatable.
             IDNavrh = NETCore.Database.NewID("MZDY_Navrhy")
+            NavrhnoutVyplatu = IDNavrh
             RST.Open("SELECT * FROM MZDY_Navrhy WHERE ID=" & IDNavrh, ADO, 2, 3)
             If RST.EOF = False Then
                 RST.Fields("ID_Uzivatel").Value = CurrentConnection.mdCurrent.User.ID
@@ -125,10 +126,10 @@ Partial Public Class Vyplata
 
 
             Dim Navrh As NavrhMzdy
-            ' With no active employment the recordset is empty and MoveFirst raises an ADO error.
-            ' The Catch then reports it, MultitaskHide is not reached, and the header row written
+            ' With no active employment the recordset is empty, so MoveFirst is skipped, the loop
+            ' does not run, and the header row written
             ' above is left with no items.
-            RST.MoveFirst()
+            If Not RST.BOF Then RST.MoveFirst()
             While RST.EOF = False
                 'vypocet prijemci 20 hodin
 
@@ -955,7 +956,7 @@ Partial Public Class Vyplata
                     & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & ") DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -976,7 +977,7 @@ Partial Public Class Vyplata
                                    & "        ) DTBL " _
                                    , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1000,7 +1001,7 @@ Partial Public Class Vyplata
                    & "        SYSTEM_Kontakty.ID_Vlastnik=" & IDOsoba & ") DTBL " _
                    , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1020,7 +1021,7 @@ Partial Public Class Vyplata
                     & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & ") DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1039,7 +1040,7 @@ Partial Public Class Vyplata
                     & "        ) DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
                     Else
                         GetPromenna = 0.0
                     End If
@@ -1059,7 +1060,7 @@ Partial Public Class Vyplata
                                         & "        SYSTEM_Kontakty.ID_Vlastnik=" & IDOsoba & ") DTBL " _
                                         , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1079,7 +1080,7 @@ Partial Public Class Vyplata
                     & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & ") DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1098,7 +1099,7 @@ Partial Public Class Vyplata
                     & "        ) DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
                     Else
                         GetPromenna = 0.0
                     End If
@@ -1112,13 +1113,13 @@ Partial Public Class Vyplata
                     & "        DOKLADY_Polozky with (nolock) ON DOKLADY_Polozky.ID_Prijemka=DOKLADY_Prijemky.ID " _
                     & "        LEFT JOIN " _
                     & "        SYSTEM_Kontakty ON DOKLADY_Prijemky.ID_Dodavatel = SYSTEM_Kontakty.ID WHERE " _
-                    & "        DOKLADY_Prijemky.ID_Typ=" & NETCore.DocumentsCore.HdDocumentsCommons.TypeHd.IssuedInvoice & " AND " _
+                    & "        DOKLADY_Prijemky.ID_Typ=" & NETCore.DocumentsCore.HdDocumentsCommons.TypeHd.IssuedInvoice & " AND isnull(DOKLADY_Prijemky.ID_Doklad,-1)> 0 AND" _
                     & "        Datum>='" & Format(DateSerial(RokVyplaty, MesicVyplaty - 11, 1), "dd.MM.yyyy") & " 00:00:01' AND " _
                     & "        Datum<='" & Format(DateSerial(RokVyplaty, MesicVyplaty, Date.DaysInMonth(RokVyplaty, MesicVyplaty)), "dd.MM.yyyy") & " 23:59:59' AND " _
                     & "        SYSTEM_Kontakty.ID_Vlastnik=" & IDOsoba & ") DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1141,7 +1142,7 @@ Partial Public Class Vyplata
                                                   & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & " GROUP BY DOKLADY_Prijemky.ID) DTBL " _
                                                   , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
                     Else
                         GetPromenna = 0.0
                     End If
@@ -1159,7 +1160,7 @@ Partial Public Class Vyplata
                      & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & " GROUP BY DOKLADY_Prijemky.ID) DTBL " _
                      , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
                     Else
                         GetPromenna = 0.0
                     End If
@@ -1177,7 +1178,7 @@ Partial Public Class Vyplata
                     & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & " GROUP BY DOKLADY_Prijemky.ID) DTBL " _
                     , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
                     Else
                         GetPromenna = 0.0
                     End If
@@ -1197,7 +1198,7 @@ Partial Public Class Vyplata
                                               & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & " GROUP BY DOKLADY_Polozky.ID) DTBL " _
                                               , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1216,7 +1217,7 @@ Partial Public Class Vyplata
                      & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & " GROUP BY DOKLADY_Polozky.ID) DTBL " _
                      , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1235,7 +1236,7 @@ Partial Public Class Vyplata
                                & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & " GROUP BY DOKLADY_Polozky.ID) DTBL " _
                                , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1255,7 +1256,7 @@ Partial Public Class Vyplata
                       & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & ") DTBL " _
                       , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1274,7 +1275,7 @@ Partial Public Class Vyplata
                           & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & ") DTBL " _
                           , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1293,7 +1294,7 @@ Partial Public Class Vyplata
                           & "        DOKLADY_Polozky.ID_Prodejce=" & IDOsoba & ") DTBL " _
                           , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1320,7 +1321,7 @@ Partial Public Class Vyplata
                              & "        ) DTBL " _
                              , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1344,7 +1345,7 @@ Partial Public Class Vyplata
                             & "        ) DTBL " _
                             , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1368,7 +1369,7 @@ Partial Public Class Vyplata
                             & "        ) DTBL " _
                             , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
@@ -1392,7 +1393,7 @@ Partial Public Class Vyplata
                      & "        DOKLADY_Polozky.ID_Prodejce=-55) DTBL " _
                      , ADO, 2, 1)
                     If RST.EOF <> True Then
-                        Return NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
+                        GetPromenna = NETCore.Database.cSysnum(RST.Fields("cid").Value & "")
 
                     Else
                         GetPromenna = 0.0
