@@ -190,7 +190,8 @@ Public Class Mzdy_Nastaveni
         Dim rst As New ADODB.Recordset
 
         ' One DELETE runs per selected row, read from the grid before Nacist rebinds it. An
-        ' exception ends the loop, so earlier deletes stay and the reload is skipped.
+        ' exception ends the loop, so earlier deletes stay and the reload is skipped here; the
+        ' toolbar's Catch then reloads the grid and reports the error.
         For i = 0 To Grd.Selected.Rows.Count - 1
             rst.Open("DELETE GLOBAL_PERSONALISTIKA_MZDY_Nastaveni WHERE ID=" & CInt(Grd.Selected.Rows(i).Cells("ID").Value), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Next
@@ -214,8 +215,9 @@ Public Class Mzdy_Nastaveni
                     ' Export changes nothing, so it ignores the read-only lock.
                     Exporting.DataExporter.ExportGrid(Grd, "", Enums.ExportVyber.Vse)
             End Select
-        Catch
-
+        Catch ex As Exception
+            If e.Tool.Key = "Delete" Then Nacist()
+            UI.RaiseErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
 
     End Sub
