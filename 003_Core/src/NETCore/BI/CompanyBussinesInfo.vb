@@ -358,7 +358,7 @@ Namespace NETCore.BI
                     SQL &= "					SUM(cena_mj_nakupni * mnozstvi_vydej) as CastkaNakup, "
                     'S-1-2012: Oprava kodu odkazujici na DOKLADY_Prijemky.ID_Dodavatel
                     If def.FlagCCSP = True Then
-                        SQL &= "					DOKLADY_Prijemky.ID_KontaktPlatce as IDPartner "
+                        SQL &= "					Isnull(DOKLADY_Prijemky.ID_KontaktPlatce,-1) as IDPartner "
                     Else
                         SQL &= "					Isnull(DOKLADY_Prijemky.ID_Dodavatel,Isnull(DOKLADY.ID_Kontakt,-1)) as IDPartner "
                     End If
@@ -375,7 +375,7 @@ Namespace NETCore.BI
 
                     'S-1-2012: Oprava kodu odkazujici na DOKLADY_Prijemky.ID_Dodavatel
                     If def.FlagCCSP = True Then
-                        SQL &= "GROUP BY	DOKLADY_Prijemky.ID_KontaktPlatce  "
+                        SQL &= "GROUP BY	Isnull(DOKLADY_Prijemky.ID_KontaktPlatce,-1)  "
                     Else
                         SQL &= "GROUP BY	Isnull(DOKLADY_Prijemky.ID_Dodavatel,Isnull(DOKLADY.ID_Kontakt,-1))  "
                     End If
