@@ -30,8 +30,8 @@ Public Class CompanyPlans
                                            "(SELECT ID,Year(Datum) as Rok, Month(Datum) as Mesic " & _
                                              "FROM DOKLADY_Prijemky with (nolock) " & _
                                              "WHERE  ID_Typ=2 AND Je_Interni !=1 AND " & _
-                                                "(month(Datum) =(month,-13,GetDate() " & _
-                                                 "OR month(Datum) =(month,-13,GetDate() OR)) " & _
+                                                "(month(Datum) = month(DATEADD(month,-13,GetDate())) " & _
+                                                 "OR month(Datum) = month(DATEADD(month,-13,GetDate()))) " & _
                                                 ") Vydejky                        " & _
                                        "Left Join " & _
                                        " (SELECT ID_Prijemka as ID_Vydejka, Sum (Cena_Celkem_PoSleve) as Cena " & _
