@@ -82,7 +82,9 @@ Namespace NETCore.BonusSystem
                                         ' after discount of 1000 at rate 50 gives 20 points.
                                         Body = Body + Math.Abs(cSysnum(myReader.Item("Cena_Celkem_PoSleve") & "")) / HodnotaBoduDodavatel
                                     Else
-                                        Body = Body - Math.Abs(cSysnum(myReader.Item("Cena_Celkem_PoSleve") & "")) / HodnotaBoduDodavatel
+                                        Dim HodnotaDobropisDodavatel As Double = Math.Abs(cSysnum(myReader.Item("BonusSystem_HodnotaDobropis_Dodavatel") & ""))
+                                        If HodnotaDobropisDodavatel <= 0.0 Then HodnotaDobropisDodavatel = HodnotaBoduDodavatel
+                                        Body = Body - Math.Abs(cSysnum(myReader.Item("Cena_Celkem_PoSleve") & "")) / HodnotaDobropisDodavatel
                                     End If
                                 Else
                                     'pouziju standartni hodnotu bodu
