@@ -32,13 +32,14 @@ Public Class UI
             SqlCmd.Connection = Database.Connection
             SqlCmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' The error is shown or logged depending on the interface type and is not rethrown, so
-            ' the new ID is returned even when the update failed.
+            ' The error is shown or logged depending on the interface type and is then rethrown, so
+            ' no ID is returned when the update failed.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.XPRACTICAL Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            Throw
         Finally
             ' Runs on success and failure alike.
             Database.Close(SqlCmd)
