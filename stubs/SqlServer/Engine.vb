@@ -573,7 +573,7 @@ Public Class Session
     End Function
 
     Private Sub Dml(t As List(Of Tok))
-        Dim outAt = TopLevelWord(t, 1, "OUTPUT")
+        Dim outAt = TSqlRewriter.TopLevelIndex(t, 1, t.Count, Function(x) x.IsWord("OUTPUT"))
         If outAt > 0 AndAlso Not t(0).IsWord("INSERT") Then DmlOutput(t, outAt) : Return
         Dim rw = RewriteDml(t)
         Dim cmd = If(rw(0).IsWord("INSERT"), &HC3, If(rw(0).IsWord("DELETE"), &HC4, &HC5))
@@ -588,12 +588,12 @@ Public Class Session
     ''' <summary>UPDATE T SET … OUTPUT deleted.…|inserted.… [WHERE …] and DELETE [FROM] T OUTPUT deleted.… [WHERE …]:
     ''' the rows the statement changes are found by rowid and read before (deleted) or after (inserted) it.</summary>
     Private Sub DmlOutput(t As List(Of Tok), outAt As Integer)
-        Dim endAt = TopLevelWord(t, outAt, "WHERE")
+        Dim endAt = TSqlRewriter.TopLevelIndex(t, outAt, t.Count, Function(x) x.IsWord("WHERE"))
         If endAt < 0 Then endAt = t.Count
         Dim list = t.GetRange(outAt + 1, endAt - outAt - 1)
         Dim rw = RewriteDml(t.Take(outAt).Concat(t.Skip(endAt)).ToList())
         Dim tbl = rw(If(rw(0).IsWord("DELETE"), 2, 1)).Render()
-        Dim wAt = TopLevelWord(rw, 1, "WHERE")
+        Dim wAt = TSqlRewriter.TopLevelIndex(rw, 1, rw.Count, Function(x) x.IsWord("WHERE"))
         Dim ids = RunQuery("SELECT rowid FROM " & tbl & If(wAt < 0, "", " WHERE " & Render(rw.Skip(wAt + 1)))).Rows.Select(Function(r) r(0))
         Dim sel = Tokenize("SELECT")
         For i = 0 To list.Count - 1
@@ -601,24 +601,16 @@ Public Class Session
         Next
         sel.AddRange(Tokenize("FROM " & tbl & " WHERE rowid IN (" & String.Join(",", ids) & ")"))
         Dim after = list.Any(Function(x) x.IsWord("inserted"))
-        Dim rs = If(after, Nothing, RunQuery(Render(TSqlRewriter.Rewrite(sel)), TypeMap.GuessSelectList(sel, Db)))
+        Dim selSql = Render(TSqlRewriter.Rewrite(sel))
+        Dim guesses = TypeMap.GuessSelectList(sel, Db)
+        Dim rs = If(after, Nothing, RunQuery(selSql, guesses))
         Using cm = MakeCommand(Render(rw))
             LastRowCount = cm.ExecuteNonQuery()
         End Using
-        If after Then rs = RunQuery(Render(TSqlRewriter.Rewrite(sel)), TypeMap.GuessSelectList(sel, Db))
+        If after Then rs = RunQuery(selSql, guesses)
         Emit(rs)
         Emit(New DoneEvent With {.Count = LastRowCount, .HasCount = Not NoCount, .Cmd = If(rw(0).IsWord("DELETE"), &HC4, &HC5)})
     End Sub
-
-    Private Shared Function TopLevelWord(t As List(Of Tok), a As Integer, w As String) As Integer
-        Dim d = 0
-        For i = a To t.Count - 1
-            If t(i).IsOp("(") Then d += 1
-            If t(i).IsOp(")") Then d -= 1
-            If d = 0 AndAlso t(i).IsWord(w) Then Return i
-        Next
-        Return -1
-    End Function
 
     ''' <summary>An INSERT, UPDATE or DELETE in SQLite's form.</summary>
     Public Shared Function RewriteDml(t As List(Of Tok)) As List(Of Tok)

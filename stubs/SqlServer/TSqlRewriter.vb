@@ -290,7 +290,7 @@ Public Module TSqlRewriter
         Return t
     End Function
 
-    Private Function TopLevelIndex(t As List(Of Tok), a As Integer, b As Integer, f As Func(Of Tok, Boolean)) As Integer
+    Public Function TopLevelIndex(t As List(Of Tok), a As Integer, b As Integer, f As Func(Of Tok, Boolean)) As Integer
         Dim d = 0
         For i = a To b - 1
             If t(i).IsOp("(") Then d += 1
