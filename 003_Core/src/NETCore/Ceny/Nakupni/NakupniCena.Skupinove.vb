@@ -127,6 +127,7 @@ Namespace NETCore.Ceny.Nakupni
                     If dr.Read Then
                         Return New RefferencePriceRule(dr("RuleName") & "", Val(dr("RuleMode") & ""), Database.cSysnum(dr("RulePercent") & ""), dr("RuleContent") & "")
                     End If
+                    Return New RefferencePriceRule
 
                 Catch ex As Exception
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
@@ -667,6 +668,7 @@ Namespace NETCore.Ceny.Nakupni
             Try
 
                 Dim priceRule As RefferencePriceRule = Rule(IDPravidlo)
+                If Not priceRule.Valid Then Return 0
                 Dim sql_uk1 As String = "" : Dim sql_uk1_stock As String = "" : Dim sqlv1_opts As String = "Cena_Nakupni"
                 Dim sql_uk2 As String = "" : Dim sql_uk2_stock As String = "" : Dim sqlv2_opts As String = "Cena_Nakupni"
                 Dim sql_uk3 As String = "" : Dim sql_uk3_stock As String = "" : Dim sqlv3_opts As String = "Cena_Nakupni"
@@ -839,19 +841,19 @@ Namespace NETCore.Ceny.Nakupni
             "				isnull(min(P2.Cena_Nakupni),min(P1.Cena_Nakupni)) as NC2, " &
             "				isnull(isnull(min(P3.Cena_Nakupni),min(P2.Cena_Nakupni)),min(P1.Cena_Nakupni)) as NC3, " &
             "				isnull(isnull(isnull(min(P4.Cena_Nakupni),min(P3.Cena_Nakupni)),min(P2.Cena_Nakupni)),min(P1.Cena_Nakupni)) as NC4 " &
-            "FROM		(SELECT ID_Parent, Cena_Nakupni, SKLAD_Karty.FIFO_Cena FROM SKLAD_Produkty with (nolock) " &
+            "FROM		(SELECT ID_Parent, " & sqlv1_opts & " FROM SKLAD_Produkty with (nolock) " &
             "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
             "WHERE SYSTEM_Kontakty_Dodavatele_StavSkladu.MJ_Skladem > 0.0 " & IIf(sql_uk1_stock.Length > 0, " AND " & sql_uk1_stock, "") & ") P1  " &
             "				LEFT JOIN  " &
-            "				(SELECT ID_Parent, Cena_Nakupni, SKLAD_Karty.FIFO_Cena FROM SKLAD_Produkty with (nolock) " &
+            "				(SELECT ID_Parent, " & sqlv2_opts & " FROM SKLAD_Produkty with (nolock) " &
             "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
             "WHERE SYSTEM_Kontakty_Dodavatele_StavSkladu.MJ_Skladem > 0.0 " & IIf(sql_uk2_stock.Length > 0, " AND " & sql_uk2_stock, "") & ") P2  ON P1.ID_Parent = P2.ID_Parent AND P1.Cena_Nakupni<P2.Cena_Nakupni  " &
             "				LEFT JOIN  " &
-            "				(SELECT ID_Parent, Cena_Nakupni, SKLAD_Karty.FIFO_Cena FROM SKLAD_Produkty with (nolock) " &
+            "				(SELECT ID_Parent, " & sqlv3_opts & " FROM SKLAD_Produkty with (nolock) " &
             "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
