@@ -313,6 +313,8 @@ Public Class Produktove
                 Dim Pult As Double
                 ' Example: counter 200 with amount 50 gives 100 / 200 * 50 = 25 % and price 150.
                 Pult = PultovaCena(IDProdukt, IDArea)
+                ' The percentage divides by the counter price, so nothing is written without one.
+                If Pult = 0 Then Exit Property
 
                 CMD = New SqlClient.SqlCommand("UPDATE " & _
                 "            SKLAD_Produkty_Ceny " & _
@@ -562,7 +564,7 @@ Public Class Produktove
                 SQL &= "       (SELECT * FROM SYSTEM_Kontakty_Cenik WHERE ID_Kontakt=@IDDodavatel) SYSTEM_Kontakty_Cenik  "
                 SQL &= "       ON SYSTEM_Kontakty_Cenik.Cizi_Kod=SYSTEM_Kontakty_Cross.Cizi_Kod  "
                 SQL &= "	JOIN "
-                SQL &= "	(SELECT -1 as IDTempParent,  ID, ID_Parent FROM SKLAD_Produkty WHERE ID_Dodavatel=@IDDodavatel AND ID_Level=2 ) Produkty "
+                SQL &= "	(SELECT -1 as IDTempParent,  ID, ID_Parent FROM SKLAD_Produkty WHERE ID_Dodavatel=@IDDodavatel AND ID_Level=2 AND ID=" & IDProdukt & " ) Produkty "
                 SQL &= "	ON SYSTEM_Kontakty_Cross.ID_Produkt=Produkty.ID_Parent "
                 SQL &= "	JOIN "
                 SQL &= "	(SELECT ID, ID_Parent,ID_Nazev FROM SKLAD_Produkty WHERE ID_Level=1) Skupiny "
@@ -730,7 +732,7 @@ Public Class Produktove
                 ' Locked margin: the price follows the cost. Example: cost 80 with margin 25 gives
                 ' 100.
                 PultovaCena(IDskupina, IDArea) = CenaNakupni + (CenaNakupni / 100 * PultovaMarze(IDskupina, IDArea))
-            Else
+            ElseIf CenaNakupni <> 0 Then
                 ' Free margin: the margin follows the price. Example: cost 80 and counter price
                 ' 100 give 100 / 80 * 20 = 25.
                 PultovaMarze(IDskupina, IDArea) = 100 / CenaNakupni * (PultovaCena(IDskupina, IDArea) - CenaNakupni)
