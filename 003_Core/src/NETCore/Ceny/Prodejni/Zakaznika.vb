@@ -1617,8 +1617,8 @@ Namespace NETCore.Ceny.Prodejni
                              "FROM       SYSTEM_Kontakty_Indivceny_Ms with (nolock) " & _
                              "WHERE      ID_Kontakt=" & IDZakaznik & " AND " & _
                              "           ID_Podprodukt = " & IDPodprodukt & " AND " & _
-                             "           MJ_Od<=" & Mnozstvi & " AND" & _
-                             "           MJ_Do>=" & Mnozstvi & "    " & _
+                             "           MJ_Od<=" & Mnozstvi.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND" & _
+                             "           MJ_Do>=" & Mnozstvi.ToString(System.Globalization.CultureInfo.InvariantCulture) & "    " & _
                              "", Database.Connection)
                 Dim Rabat As Double
                 Rabat = Database.cSysnum(cmd.ExecuteScalar() & "")
@@ -1761,7 +1761,7 @@ Namespace NETCore.Ceny.Prodejni
                         AkcniCena.NazevAkce = ""
                         AkcniCena.AkcniCena = 0
                     End If
-                    Database.Close(cmd)
+                    Database.Close(dbResult, cmd)
 
                 Catch ex As Exception
                     If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Automat Then
