@@ -51,6 +51,7 @@ Public Class Database
 
                 Return cn
             Catch ex As Exception
+                cn.Dispose()
                 If Attempt < 3 Then
                     Return Connection(Attempt + 1)
                 Else
@@ -174,17 +175,23 @@ Public Class Database
     ''' <returns></returns>
     ''' <remarks>Vraci ID zaznamu v tabulce Table - pozor jina databaze !!!</remarks>
     Public Shared Function NewIDFiles(ByVal Table As String) As Integer
+        Dim cn As SqlClient.SqlConnection = Nothing
         Try
             Dim sTable As String = Replace(Table, "]", "]]")
             Dim cm As SqlClient.SqlCommand
-            ' The second SELECT reads Max(ID) again rather than the inserted value.
-            cm = New SqlClient.SqlCommand("INSERT INTO [" + sTable + "] (ID) (SELECT isnull((SELECT Max(ID) FROM [" + sTable + "]),0) + 1); SELECT Max(ID) as ID FROM [" + sTable + "]", ConnectionFiles)
+            ' Max(ID) is read under an update lock held until commit, and the inserted value is returned.
+            cn = ConnectionFiles
+            Dim trn As SqlClient.SqlTransaction = cn.BeginTransaction()
+            cm = New SqlClient.SqlCommand("DECLARE @ID int ; SET @ID = isnull((SELECT Max(ID) FROM [" + sTable + "] WITH (UPDLOCK, HOLDLOCK)),0) + 1 ; INSERT INTO [" + sTable + "] (ID) SELECT @ID ; SELECT @ID", cn, trn)
             NewIDFiles = cm.ExecuteScalar
+            trn.Commit()
             ' This closes the connection opened by ConnectionFiles.
             Close(cm)
         Catch
             MsgBox(LocalizedStringByKey("<LS:2437#>") & Err.Description, MsgBoxStyle.Critical)
             NewIDFiles = -1
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Function
 
@@ -287,6 +294,7 @@ Public Class Database
         Try
             ' Strings.Format is qualified because the Format parameter hides the function. Any
             ' formatting failure returns NullText.
+            If d Is Nothing Then Return NullText
             Return Strings.Format(d, Format)
         Catch
             Return NullText
@@ -343,7 +351,10 @@ Public Class Database
             s = Replace(Replace(Replace(Replace(Replace(s, " ", ""), ".", ""), ",", ""), "-", ""), "_", "")
         End If
         CorrectSQLString = Replace(Replace(Replace(s, "'", "''"), "[", ""), "]", "")
-        If CorrectSQLString.Length > MaxLen And MaxLen > 0 Then CorrectSQLString = Left(CorrectSQLString, MaxLen)
+        If CorrectSQLString.Length > MaxLen And MaxLen > 0 Then
+            CorrectSQLString = Left(CorrectSQLString, MaxLen)
+            If (CorrectSQLString.Length - CorrectSQLString.TrimEnd("'"c).Length) Mod 2 = 1 Then CorrectSQLString = Left(CorrectSQLString, MaxLen - 1)
+        End If
     End Function
 
     Public Shared Function cConvertFindField(ByVal Field As String) As String
