@@ -51,10 +51,13 @@ Public Class Print
                 "Guid=@Guid WHERE ID=" & ID
 
             Dim query As New Data.SqlClient.SqlCommand(strsql, Database.Connection)
-            ' A Nothing Guid is stored as an empty string.
-            query.Parameters.AddWithValue("@Guid", If(Guid, ""))
-            query.ExecuteNonQuery()
-            Database.Close(query)
+            Try
+                ' A Nothing Guid is stored as an empty string.
+                query.Parameters.AddWithValue("@Guid", If(Guid, ""))
+                query.ExecuteNonQuery()
+            Finally
+                Database.Close(query)
+            End Try
             Exit Sub
         Catch
             MsgBox(Err.Description)
