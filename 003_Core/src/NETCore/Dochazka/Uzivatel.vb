@@ -16,17 +16,20 @@ Public Class Uzivatel
         ' exactly 0:00:00 or 23:59:59 is not matched.
         cmd = New SqlClient.SqlCommand("SELECT ID_Smena,isnull(Datum,'1.1.1900 00:00:00') as DatumPocatek , isnull(DatumProtiAkce,'1.1.1900 00:00:00') as DatumKonec FROM PERSONALISTIKA_VykazPrace_Detaily WHERE ID_Akce=1 AND ID_Uzivatel=" & IDUzivatel & " AND Datum > ' " & Den.Day & "." & Den.Month & "." & Den.Year & " 0:00:00' AND Datum  < '" & Den.Day & "." & Den.Month & "." & Den.Year & " 23:59:59'  ", Database.Connection)
         dr = cmd.ExecuteReader
-        ' When several rows match, only the first one read is used.
-        If dr.Read Then
-            Casy.ZacatekPracovniDoby = dr.Item("DatumPocatek")
-            Casy.KonecPracovniDoby = dr.Item("DatumKonec")
-            Casy.IDsmena = dr.Item("ID_Smena")
-        Else
-            Casy.ZacatekPracovniDoby = monthDateStart
-            Casy.KonecPracovniDoby = monthDateStart
-            Casy.IDsmena = -1
-        End If
-        Database.Close(dr, cmd)
+        Try
+            ' When several rows match, only the first one read is used.
+            If dr.Read Then
+                Casy.ZacatekPracovniDoby = dr.Item("DatumPocatek")
+                Casy.KonecPracovniDoby = dr.Item("DatumKonec")
+                Casy.IDsmena = dr.Item("ID_Smena")
+            Else
+                Casy.ZacatekPracovniDoby = monthDateStart
+                Casy.KonecPracovniDoby = monthDateStart
+                Casy.IDsmena = -1
+            End If
+        Finally
+            Database.Close(dr, cmd)
+        End Try
 
         'Zjistit pro každý den začátek a konec přestávky
         cmd = New SqlClient.SqlCommand("SELECT isnull(Datum,'1.1.1900 00:00:00') as DatumPocatek, isnull(DatumProtiAkce,'1.1.1900 00:00:00') as DatumKonec FROM PERSONALISTIKA_VykazPrace_Detaily WHERE ID_Akce=3 AND ID_Uzivatel=" & IDUzivatel & " AND Datum > ' " & Den.Day & "." & Den.Month & "." & Den.Year & " 0:00:00' AND Datum  < '" & Den.Day & "." & Den.Month & "." & Den.Year & " 23:59:59'  ", Database.Connection)
