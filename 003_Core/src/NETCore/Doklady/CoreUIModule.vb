@@ -16,6 +16,7 @@ Namespace NETCore.Doklady
 
             frm = New frmItemHistoryInfo(ID)
             frm.ShowDialog()
+            frm.Dispose()
 
         End Sub
 
@@ -418,24 +419,27 @@ Namespace NETCore.Doklady
                                                             "WHERE ID_Doklad=" & IDDocument &
                                                             " ORDER BY Datum Asc ", Database.Connection)
                     Dim rdrItem As SqlClient.SqlDataReader = cmdItem.ExecuteReader
-                    While rdrItem.Read
+                    Try
+                        While rdrItem.Read
 
-                        ' The payment date minus the due date. A payment on the due date gives 0.
-                        Dim _timeSpan As New TimeSpan(CDate(rdrItem("Datum")).Ticks - _datepayed.Ticks)
-                        ' Example: total 1000 and payments of 300 then 700 give ValueToPay 1000
-                        ' for the first and 700 for the second.
-                        Dim _listitem As New PaymentListItem(rdrItem("ID"), Database.cSysnum(rdrItem("Castka") & ""), _valueToPay_Total - _valuetoPay, rdrItem("Datum"))
-                        ' TotalDays is a Double, and assigning it to an Integer rounds to the
-                        ' nearest day instead of truncating.
-                        _listitem.DaysAfterPaymentDate = _timeSpan.TotalDays
+                            ' The payment date minus the due date. A payment on the due date gives 0.
+                            Dim _timeSpan As New TimeSpan(CDate(rdrItem("Datum")).Ticks - _datepayed.Ticks)
+                            ' Example: total 1000 and payments of 300 then 700 give ValueToPay 1000
+                            ' for the first and 700 for the second.
+                            Dim _listitem As New PaymentListItem(rdrItem("ID"), Database.cSysnum(rdrItem("Castka") & ""), _valueToPay_Total - _valuetoPay, rdrItem("Datum"))
+                            ' TotalDays is a Double, and assigning it to an Integer rounds to the
+                            ' nearest day instead of truncating.
+                            _listitem.DaysAfterPaymentDate = _timeSpan.TotalDays
 
-                        _list.Add(_listitem)
-                        ' Accumulated after the item is built, so the current payment is not
-                        ' subtracted from its own ValueToPay.
-                        _valuetoPay += Database.cSysnum(rdrItem("Castka") & "")
+                            _list.Add(_listitem)
+                            ' Accumulated after the item is built, so the current payment is not
+                            ' subtracted from its own ValueToPay.
+                            _valuetoPay += Database.cSysnum(rdrItem("Castka") & "")
 
-                    End While
-                    Database.Close(rdrItem, cmdItem)
+                        End While
+                    Finally
+                        Database.Close(rdrItem, cmdItem)
+                    End Try
 
                     Return _list
 
@@ -555,13 +559,15 @@ Namespace NETCore.Doklady
                                      ViewZapocty, ViewFactoring, ViewInterniDoklady, FiltrovatDatum,
                                      DatumOd, DatumDo, ViewStavUhrady, iViewPrijateDodaciListy)
 
-            If _grm.ShowDialog = DialogResult.OK Then
-                ' Assumes OK is returned only with at least one row selected. Val turns a
-                ' non-numeric cell into 0.
-                Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
-            Else
-                Return -1
-            End If
+            Using _grm
+                If _grm.ShowDialog = DialogResult.OK Then
+                    ' Assumes OK is returned only with at least one row selected. Val turns a
+                    ' non-numeric cell into 0.
+                    Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
+                Else
+                    Return -1
+                End If
+            End Using
 
         End Function
 
@@ -577,15 +583,16 @@ Namespace NETCore.Doklady
                                         ByVal ViewStavUhrady As Global.Core.Doklady.Enums.StavUhrady) As Integer
 
 
-            Dim _grm As New GrmGetDoklady(IDKontakt, TypFiltru, ViewPrijateDoklady, ViewVydaneDoklady,
+            Using _grm As New GrmGetDoklady(IDKontakt, TypFiltru, ViewPrijateDoklady, ViewVydaneDoklady,
                                           ViewZapocty, ViewFactoring, ViewInterniDoklady, _
                                           ViewStavUhrady)
 
-            If _grm.ShowDialog = DialogResult.OK Then
-                Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
-            Else
-                Return -1
-            End If
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
+                Else
+                    Return -1
+                End If
+            End Using
 
         End Function
 #End Region
@@ -598,13 +605,14 @@ Namespace NETCore.Doklady
                                         ByVal FiltrovatDatum As Boolean, ByVal DatumOd As Date, ByVal DatumDo As Date, _
                                         ByVal ViewStavUhrady As Global.Core.Doklady.Enums.StavUhrady) As Integer
 
-            Dim _grm As New GrmGetDoklady(IDKontakt, TypFiltru, FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
+            Using _grm As New GrmGetDoklady(IDKontakt, TypFiltru, FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
 
-            If _grm.ShowDialog = DialogResult.OK Then
-                Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
-            Else
-                Return -1
-            End If
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
+                Else
+                    Return -1
+                End If
+            End Using
 
         End Function
 #End Region
@@ -616,13 +624,14 @@ Namespace NETCore.Doklady
         Public Shared Function ListItem(ByVal FiltrovatDatum As Boolean, ByVal DatumOd As Date, ByVal DatumDo As Date, _
                                         ByVal ViewStavUhrady As Global.Core.Doklady.Enums.StavUhrady) As Integer
 
-            Dim _grm As New GrmGetDoklady(FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
+            Using _grm As New GrmGetDoklady(FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
 
-            If _grm.ShowDialog = DialogResult.OK Then
-                Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
-            Else
-                Return -1
-            End If
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
+                Else
+                    Return -1
+                End If
+            End Using
 
         End Function
 #End Region
@@ -632,12 +641,13 @@ Namespace NETCore.Doklady
         ''' Picker with the dialog's default filters. Returns -1 on cancel.
         ''' </summary>
         Public Shared Function ListItem() As Integer
-            Dim _grm As New GrmGetDoklady
-            If _grm.ShowDialog = DialogResult.OK Then
-                Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
-            Else
-                Return -1
-            End If
+            Using _grm As New GrmGetDoklady
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Return Val(_grm.Seznam_Doklady1.Grd.Selected.Rows(0).Cells("ID").Value)
+                Else
+                    Return -1
+                End If
+            End Using
         End Function
 #End Region
 
@@ -658,16 +668,18 @@ Namespace NETCore.Doklady
                                      ViewZapocty, ViewFactoring, ViewInterniDoklady, FiltrovatDatum, DatumOd,
                                      DatumDo, ViewStavUhrady, iViewPrijateDodaciListy)
 
-            If _grm.ShowDialog = DialogResult.OK Then
-                Dim _coll As New Collection
-                For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
-                    _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
-                Next
-                Return New Global.Core.Global.SelectedIDs(_coll)
-            Else
-                ' On cancel the parameterless SelectedIDs is returned, not Nothing.
-                Return New Global.Core.Global.SelectedIDs
-            End If
+            Using _grm
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Dim _coll As New Collection
+                    For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
+                        _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
+                    Next
+                    Return New Global.Core.Global.SelectedIDs(_coll)
+                Else
+                    ' On cancel the parameterless SelectedIDs is returned, not Nothing.
+                    Return New Global.Core.Global.SelectedIDs
+                End If
+            End Using
 
         End Function
 #End Region
@@ -681,18 +693,19 @@ Namespace NETCore.Doklady
                                          ByVal ViewZapocty As Boolean, ByVal ViewFactoring As Boolean,
                                          ByVal ViewInterniDoklady As Boolean, ByVal ViewStavUhrady As Global.Core.Doklady.Enums.StavUhrady) As Global.Core.Global.SelectedIDs
 
-            Dim _grm As New GrmGetDoklady(IDKontakt, TypFiltru, ViewPrijateDoklady, ViewVydaneDoklady,
+            Using _grm As New GrmGetDoklady(IDKontakt, TypFiltru, ViewPrijateDoklady, ViewVydaneDoklady,
                                           ViewZapocty, ViewFactoring, ViewInterniDoklady, ViewStavUhrady)
 
-            If _grm.ShowDialog = DialogResult.OK Then
-                Dim _coll As New Collection
-                For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
-                    _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
-                Next
-                Return New Global.Core.Global.SelectedIDs(_coll)
-            Else
-                Return New Global.Core.Global.SelectedIDs
-            End If
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Dim _coll As New Collection
+                    For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
+                        _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
+                    Next
+                    Return New Global.Core.Global.SelectedIDs(_coll)
+                Else
+                    Return New Global.Core.Global.SelectedIDs
+                End If
+            End Using
 
         End Function
 #End Region
@@ -706,17 +719,18 @@ Namespace NETCore.Doklady
                                          ByVal DatumDo As Date, _
                                          ByVal ViewStavUhrady As Global.Core.Doklady.Enums.StavUhrady) As Global.Core.Global.SelectedIDs
 
-            Dim _grm As New GrmGetDoklady(IDKontakt, TypFiltru,
+            Using _grm As New GrmGetDoklady(IDKontakt, TypFiltru,
                                     FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
-            If _grm.ShowDialog = DialogResult.OK Then
-                Dim _coll As New Collection
-                For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
-                    _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
-                Next
-                Return New Global.Core.Global.SelectedIDs(_coll)
-            Else
-                Return New Global.Core.Global.SelectedIDs
-            End If
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Dim _coll As New Collection
+                    For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
+                        _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
+                    Next
+                    Return New Global.Core.Global.SelectedIDs(_coll)
+                Else
+                    Return New Global.Core.Global.SelectedIDs
+                End If
+            End Using
 
         End Function
 #End Region
@@ -729,16 +743,17 @@ Namespace NETCore.Doklady
                                          ByVal DatumOd As Date, ByVal DatumDo As Date, _
                                          ByVal ViewStavUhrady As Global.Core.Doklady.Enums.StavUhrady) As Global.Core.Global.SelectedIDs
 
-            Dim _grm As New GrmGetDoklady(FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
-            If _grm.ShowDialog = DialogResult.OK Then
-                Dim _coll As New Collection
-                For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
-                    _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
-                Next
-                Return New Global.Core.Global.SelectedIDs(_coll)
-            Else
-                Return New Global.Core.Global.SelectedIDs
-            End If
+            Using _grm As New GrmGetDoklady(FiltrovatDatum, DatumOd, DatumDo, ViewStavUhrady)
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Dim _coll As New Collection
+                    For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
+                        _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
+                    Next
+                    Return New Global.Core.Global.SelectedIDs(_coll)
+                Else
+                    Return New Global.Core.Global.SelectedIDs
+                End If
+            End Using
 
         End Function
 #End Region
@@ -749,16 +764,17 @@ Namespace NETCore.Doklady
         ''' </summary>
         Public Shared Function ListGroup() As Global.Core.Global.SelectedIDs
 
-            Dim _grm As New GrmGetDoklady
-            If _grm.ShowDialog = DialogResult.OK Then
-                Dim _coll As New Collection
-                For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
-                    _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
-                Next
-                Return New Global.Core.Global.SelectedIDs(_coll)
-            Else
-                Return New Global.Core.Global.SelectedIDs
-            End If
+            Using _grm As New GrmGetDoklady
+                If _grm.ShowDialog = DialogResult.OK Then
+                    Dim _coll As New Collection
+                    For i As Integer = 0 To _grm.Seznam_Doklady1.Grd.Selected.Rows.Count - 1
+                        _coll.Add(_grm.Seznam_Doklady1.Grd.Selected.Rows(i).Cells("ID").Value)
+                    Next
+                    Return New Global.Core.Global.SelectedIDs(_coll)
+                Else
+                    Return New Global.Core.Global.SelectedIDs
+                End If
+            End Using
 
         End Function
 #End Region
