@@ -224,6 +224,10 @@ Public Class ImportZavazekPohledavka
             ' Any exception ends the whole import at row index c. Rows already written stay in the
             ' database.
             MsgBox("Chyba při importu index(" & c & ") : " & Err.Description.ToString)
+            Started = False
+            Stopped = False
+            SetProgress()
+            SetTlacitka()
         End Try
 
     End Sub
