@@ -56,13 +56,13 @@ Public Class LevelLock
                 Return _return
             Catch ex As Exception
                 ' For this interface type the error goes to the event log instead of a message
-                ' box. Either way the property returns False, so a failed query reads as unlocked.
+                ' box. Either way the property returns True, so a failed query reads as locked.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.naIvice Then
                     UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
-                Return False
+                Return True
             End Try
         End Get
     End Property
