@@ -39,10 +39,11 @@ Public Class InterniDoklad
     End Sub
 
     Public Shared Shadows Function Delete(ByVal ID As Integer) As Boolean
+        Dim cmd As SqlClient.SqlCommand = Nothing
         Try
             ' The document row and its UCTO_Denik journal rows are deleted in one batch between
             ' BEGIN TRAN and COMMIT.
-            Dim cmd As New SqlClient.SqlCommand(" BEGIN TRAN " & _
+            cmd = New SqlClient.SqlCommand(" SET XACT_ABORT ON BEGIN TRAN " & _
                                                  "DELETE DOKLADY" & _
                                                  " WHERE ID=" & ID & _
                                                  " DELETE UCTO_Denik" & _
@@ -50,10 +51,11 @@ Public Class InterniDoklad
                                                  " COMMIT ", _
                                                  Database.Connection)
             cmd.ExecuteNonQuery()
-            Database.Close(cmd)
             Return True
         Catch
             Return False
+        Finally
+            If cmd IsNot Nothing Then Database.Close(cmd)
         End Try
     End Function
 
