@@ -52,6 +52,7 @@ Namespace NETCore.Doklady.Prijate
             Cmd = New SqlCommand("UPDATE DOKLADY_Polozky SET ID_Doklad=" & CInt(IDDoklad) & " WHERE ID_DodaciList=" & IDDodaciList, Database.Connection)
             Cmd.ExecuteNonQuery()
             Database.Close(Cmd)
+            Return True
         End Function
 
         Public Shared Function GetListPrijemky(IDDodaciList As Integer) As Collection
