@@ -8,11 +8,13 @@ Public Class Prejimka
     ''' is reported there and still ends here with True.
     ''' </summary>
     Public Shared Function UpdateItem(ByVal ID As Integer, ByVal TypPolozek As Enums.TypZobrazeniPolozek) As Boolean
+        Dim cmd As SqlClient.SqlCommand = Nothing
+        Dim dr As SqlDataReader = Nothing
         Try
             ' Only items flagged PrijmoutNaSklad=1 are read. A missing or unflagged item removes
             ' its check row in the Else branch.
-            Dim cmd As New SqlClient.SqlCommand("SELECT     ID,                    ID_Doklad,                    ID_DodaciList,                    ID_Produkt,                   Mnozstvi_Prijem,                    Cena_MJ_PoSleve_Cizi FROM               DOKLADY_Polozky with (nolock) WHERE              PrijmoutNaSklad=1 AND                    ID=" & ID, Database.Connection)
-            Dim dr As SqlDataReader = cmd.ExecuteReader
+            cmd = New SqlClient.SqlCommand("SELECT     ID,                    ID_Doklad,                    ID_DodaciList,                    ID_Produkt,                   Mnozstvi_Prijem,                    Cena_MJ_PoSleve_Cizi FROM               DOKLADY_Polozky with (nolock) WHERE              PrijmoutNaSklad=1 AND                    ID=" & ID, Database.Connection)
+            dr = cmd.ExecuteReader
             If dr.Read Then
                 Dim IDPolozka As Integer = Val(dr("ID") & "")
                 ' TypPolozek chooses which document keys the check row: ID_Doklad for document
@@ -30,6 +32,7 @@ Public Class Prejimka
             Database.Close(dr, cmd)
             Return True
         Catch ex As Exception
+            If cmd IsNot Nothing Then Database.Close(dr, cmd)
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Service Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
