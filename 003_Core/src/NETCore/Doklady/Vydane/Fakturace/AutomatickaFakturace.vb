@@ -4,12 +4,13 @@ Public Class AutomatickaFakturace
     ''' Cancelling returns the settings passed in, so callers can always assign the result back.
     ''' </summary>
     Public Shared Function ShowAFDialog(ByVal AFs As AFSetting) As AFSetting
-        Dim volby As New frmFakturace_Automaticka_Volby(AFs)
-        If volby.ShowDialog = DialogResult.OK Then
-            Return volby.AFs
-        Else
-            Return AFs
-        End If
+        Using volby As New frmFakturace_Automaticka_Volby(AFs)
+            If volby.ShowDialog = DialogResult.OK Then
+                Return volby.AFs
+            Else
+                Return AFs
+            End If
+        End Using
     End Function
 End Class
 End Namespace
