@@ -235,7 +235,7 @@ Public Class Polozka
             End If
 
             Dim IDOdberatel As Integer = Doklad.IDOdberatel(IDDoklad)
-            Dim DPH As Ucto.DPH.SazbaDPH = Produkty.Skupina.DPHSazba(IDSluzba)
+            Dim DPH As Ucto.DPH.SazbaDPH = Produkty.Skupina.DPHSazba(Produkty.Produkt.IDSkupina(IDSluzba))
             Dim CenaPoSleve As InterfaceDefinition.RALMETEC.CatalogItemPrice = Ceny.Prodejni.Zakaznika.Cena(IDOdberatel, IDSluzba)
 
             ' A custom price replaces the customer price list only when it is above 0.
@@ -777,8 +777,9 @@ Public Class Polozka
         Dim oCon As SqlClient.SqlConnection = Connection
         Dim oTrn As SqlClient.SqlTransaction = oCon.BeginTransaction
         Try
-            ' The deleted-list entry is created before the DELETE, while the line still exists to
-            ' be read.
+            ' The document ID and the deleted-list entry are taken before the DELETE, while the
+            ' line still exists to be read.
+            Dim IDDokladPolozky As Integer = IDDoklad(ID)
             Sklad.Vydejka.CreateItem_DeletedList(ID)
             Dim oCmd As New SqlClient.SqlCommand("DELETE     DOKLADY_Polozky WHERE ID=" & ID & " ", oCon, oTrn)
             oCmd.ExecuteNonQuery()
@@ -786,7 +787,7 @@ Public Class Polozka
             ' These steps run after Commit. If one of them throws, the delete stays committed, yet
             ' the function reports the error and returns False.
             BonusSystem.BonusPoints.RemoveUsedPointsByDocumentItemID(ID)
-            BonusSystem.BonusPoints.RecountPoints(IDDoklad(ID))
+            BonusSystem.BonusPoints.RecountPoints(IDDokladPolozky)
             Return True
         Catch ex As Exception
             Try
@@ -812,6 +813,7 @@ Public Class Polozka
         Dim oCon As SqlClient.SqlConnection = Connection
         Dim oTrn As SqlClient.SqlTransaction = oCon.BeginTransaction
         Try
+            Dim IDDokladPolozky As Integer = IDDoklad(ID)
             Sklad.Vydejka.CreateItem_DeletedList(ID)
             ' The row is kept with ID_Doklad -1, so it belongs to no document but can still be
             ' found by its ID.
@@ -819,7 +821,7 @@ Public Class Polozka
             oCmd.ExecuteNonQuery()
             oTrn.Commit()
             BonusSystem.BonusPoints.RemoveUsedPointsByDocumentItemID(ID)
-            BonusSystem.BonusPoints.RecountPoints(IDDoklad(ID))
+            BonusSystem.BonusPoints.RecountPoints(IDDokladPolozky)
             Return True
         Catch ex As Exception
             Try
