@@ -158,6 +158,18 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub CzechPostFeesOfACarrierWithoutThemAreZero()
+            Connect()
+            ' a carrier whose Czech Post fees and declared value were never filled in
+            Dim ID As Integer = NextID("DOPRAVA_CIS_SeznamDoprav")
+            Execute("INSERT INTO DOPRAVA_CIS_SeznamDoprav (ID, NazevDopravy) VALUES (" & ID & ", 'Pošta " & Tag() & "')")
+            Assert.Equal(0D, Dopravy.Doprava.CzechPost.GetCzechPostVyplatnePrevodem(ID))
+            Assert.Equal(0D, Dopravy.Doprava.CzechPost.GetCzechPostVyplatneDobirka(ID))
+            Assert.Equal(0D, Dopravy.Doprava.CzechPost.GetCzechPostUdanaCena(ID))
+            Execute("DELETE FROM DOPRAVA_CIS_SeznamDoprav WHERE ID=" & ID)
+        End Sub
+
+        <Fact>
         Public Sub CzechPostBarcodeCheckDigit()
             ' weights 1,8,6,4,2,3,5,9,7 over the last nine digits, mod 11; 0 gives 5, 1 gives 0
             Assert.Equal(4, Dopravy.Doprava.CzechPost.GetCzechPostControlCharModulo11("123456789"))

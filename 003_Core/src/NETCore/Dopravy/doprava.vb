@@ -481,9 +481,9 @@ Namespace NETCore.Dopravy
                     Dim RetVal As Decimal
                     Dim ReaderSQL As SqlDataReader = PrikazSQL.ExecuteReader
                     If ReaderSQL.Read Then
-                        RetVal = ReaderSQL.Item("CP_CenaPrevodem")
+                        RetVal = IIf(IsDBNull(ReaderSQL.Item("CP_CenaPrevodem")), 0, ReaderSQL.Item("CP_CenaPrevodem"))
                     Else
-                        ' A missing row gives 0. Otherwise the column value is converted directly
+                        ' A missing row or NULL gives 0. Otherwise the column value is converted
                         ' to Decimal, as in the next two getters.
                         RetVal = 0
                     End If
@@ -502,7 +502,7 @@ Namespace NETCore.Dopravy
                     Dim RetVal As Decimal
                     Dim ReaderSQL As SqlDataReader = PrikazSQL.ExecuteReader
                     If ReaderSQL.Read Then
-                        RetVal = ReaderSQL.Item("CP_CenaDobirka")
+                        RetVal = IIf(IsDBNull(ReaderSQL.Item("CP_CenaDobirka")), 0, ReaderSQL.Item("CP_CenaDobirka"))
                     Else
                         RetVal = 0
                     End If
@@ -520,7 +520,7 @@ Namespace NETCore.Dopravy
                     Dim RetVal As Decimal
                     Dim ReaderSQL As SqlDataReader = PrikazSQL.ExecuteReader
                     If ReaderSQL.Read Then
-                        RetVal = ReaderSQL.Item("CP_UdanaCena")
+                        RetVal = IIf(IsDBNull(ReaderSQL.Item("CP_UdanaCena")), 0, ReaderSQL.Item("CP_UdanaCena"))
                     Else
                         RetVal = 0
                     End If
