@@ -7,7 +7,7 @@ Public Class BlackList
         Dim sc As SqlClient.SqlCommand
         Dim i As Integer = -1
         sc = New SqlClient.SqlCommand("SELECT ID FROM SHOP_BlackList with (nolock) WHERE IPAdresa=@IPAdresa ", Connection)
-        sc.Parameters.AddWithValue("@IPAdresa", If(IPAdresa, ""))
+        sc.Parameters.AddWithValue("@IPAdresa", Left(If(IPAdresa, ""), 20))
         i = Val(sc.ExecuteScalar & "")
         Database.Close(sc)
 
@@ -29,7 +29,7 @@ Public Class BlackList
         Dim sc As SqlClient.SqlCommand
         Dim i As Integer = -1
         sc = New SqlClient.SqlCommand("SELECT ID FROM SHOP_BlackList with (nolock) WHERE IPAdresa=@IPAdresa ", Connection)
-        sc.Parameters.AddWithValue("@IPAdresa", If(IPAdresa, ""))
+        sc.Parameters.AddWithValue("@IPAdresa", Left(If(IPAdresa, ""), 20))
         i = Val(sc.ExecuteScalar & "")
         Database.Close(sc)
 
@@ -44,7 +44,7 @@ Public Class BlackList
         ' Deletes every row holding this address. An address that is not listed changes nothing,
         ' and Nothing matches rows holding an empty string.
         Dim sc As New SqlClient.SqlCommand("DELETE SHOP_BlackList where IPAdresa = @IPAdresa", Connection)
-        sc.Parameters.AddWithValue("@IPAdresa", If(IPAdresa, ""))
+        sc.Parameters.AddWithValue("@IPAdresa", Left(If(IPAdresa, ""), 20))
         sc.ExecuteNonQuery()
         Database.Close(sc)
     End Sub
