@@ -30,8 +30,8 @@ Friend Module EventsWatcher
         Try
             If iState = Enums.SyseventsHandlerState.Stoped Then Exit Sub
             iTimer.Enabled = False
-            SyseventsUsers.LogOut()
             iState = Enums.SyseventsHandlerState.Stoped
+            SyseventsUsers.LogOut()
             cClass.GenerateEvent_eStopHandling()
             cClass.GenerateEvent_eStateChanged(Enums.SyseventsHandlerState.Stoped)
         Catch
@@ -39,9 +39,11 @@ Friend Module EventsWatcher
     End Sub
 
     Private Sub PopulateEvents()
+        Dim Cmd As System.Data.SqlClient.SqlCommand = Nothing
+        Dim SDR As System.Data.SqlClient.SqlDataReader = Nothing
         Try
-            Dim Cmd As New System.Data.SqlClient.SqlCommand("SELECT Datum, ID_Event  FROM _Sysevents with (nolock) ", Database.Connection)
-            Dim SDR As System.Data.SqlClient.SqlDataReader = Cmd.ExecuteReader
+            Cmd = New System.Data.SqlClient.SqlCommand("SELECT Datum, ID_Event  FROM _Sysevents with (nolock) ", Database.Connection)
+            SDR = Cmd.ExecuteReader
             While SDR.Read
                 If ControlEventsCollection.Contains("K_" & SDR("ID_Event")) = False Then
                     ControlEventsCollection.Add(SDR("Datum"), "K_" & SDR("ID_Event"))
@@ -49,6 +51,10 @@ Friend Module EventsWatcher
             End While
             Database.Close(SDR, Cmd)
         Catch
+        Finally
+            If Not Cmd Is Nothing Then
+                Database.Close(SDR, Cmd)
+            End If
         End Try
 
     End Sub
