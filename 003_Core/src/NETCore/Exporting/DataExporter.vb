@@ -165,6 +165,15 @@ Namespace NETCore.Exporting
 
                 Else
                     OutputFile = File
+                    ' Without the dialog the format follows the file extension.
+                    Select Case LCase(Path.GetExtension(File))
+                        Case ".xlsx"
+                            ExportFormat = Core.NETCore.Exporting.DataExporter.ExportType.InfragisticsExcel2007
+                        Case ".csv"
+                            ExportFormat = Core.NETCore.Exporting.DataExporter.ExportType.CSVSemiColonDelimiter
+                        Case Else
+                            ExportFormat = Core.NETCore.Exporting.DataExporter.ExportType.InfragisticsExcel2003
+                    End Select
                 End If
 
                 ' Only Excel exports prompt above 20,000 top-level rows. CSV is always written
@@ -263,7 +272,7 @@ Namespace NETCore.Exporting
                         Dim rows() As Infragistics.Win.UltraWinGrid.UltraGridRow = Grd.Rows.GetFilteredInNonGroupByRows
                         ' Overwrites any existing file. Encoding.UTF8 writes a byte-order mark
                         ' first.
-                        Dim sr As New StreamWriter(OutputFile, False, System.Text.Encoding.UTF8)
+                        Using sr As New StreamWriter(OutputFile, False, System.Text.Encoding.UTF8)
 
                         Dim i As Integer = 1
 
@@ -288,6 +297,7 @@ Namespace NETCore.Exporting
                         Next
 
                         sr.Close()
+                        End Using
 
                 End Select
 
@@ -384,7 +394,7 @@ Namespace NETCore.Exporting
 
 
                         Dim rows() As Infragistics.Win.UltraWinGrid.UltraGridRow = Grd.Rows.GetFilteredInNonGroupByRows
-                        Dim sr As New StreamWriter(OutputFile, False, System.Text.Encoding.UTF8)
+                        Using sr As New StreamWriter(OutputFile, False, System.Text.Encoding.UTF8)
 
                         Dim i As Integer = 1
 
@@ -406,6 +416,7 @@ Namespace NETCore.Exporting
                         Next
 
                         sr.Close()
+                        End Using
 
                 End Select
             Catch ex As Exception
