@@ -76,7 +76,7 @@ Public Class CenikDodavatele
             ' once per line. IDs are the current maximum plus 30 plus the identity: a maximum of
             ' 500 gives 531, 532 and so on.
             SQLString = _
-                " DECLARE @MaxID int ; SET @MaxID = isnull((SELECT Max(ID) FROM SYSTEM_Kontakty_Cenik with (nolock)),0) + 30 " & _
+                " BEGIN TRAN ; DECLARE @MaxID int ; SET @MaxID = isnull((SELECT Max(ID) FROM SYSTEM_Kontakty_Cenik with (updlock, holdlock)),0) + 30 " & _
                     "DECLARE @TempTable Table (ID int identity(1,1), ID_Kontakt int, Cizi_Kod nvarchar(60),Cizi_Nazev nvarchar(250), Cena decimal(19,5), Znacka nvarchar(80), MinMnozstvi decimal(18,2)) " & _
                " INSERT INTO    @TempTable " & _
                 "                (" & _
@@ -123,7 +123,8 @@ Public Class CenikDodavatele
                 "               GetDate(), " & _
                 "               Znacka, " & _
                 "               MinMnozstvi " & _
-                "FROM           @TempTable  "
+                "FROM           @TempTable  " & _
+                " COMMIT TRAN "
 
             Dim cmd As SqlClient.SqlCommand
             cmd = New SqlClient.SqlCommand(SQLString, Database.Connection)
