@@ -39,8 +39,9 @@ Public Class DifferencialDatabase
             End If
         End If
 
+        Dim SQLcmd As SqlCommand = Nothing
         Try
-            Dim SQLcmd As New SqlCommand("INSERT INTO    IMPORT_KartySkupin   " & _
+            SQLcmd = New SqlCommand("INSERT INTO    IMPORT_KartySkupin   " & _
                               "             (" & _
                               "               ID_Import ," & _
                               "               Kod_Zbozi, " & _
@@ -81,6 +82,12 @@ Public Class DifferencialDatabase
             SQLcmd.ExecuteNonQuery()
             Close(SQLcmd)
         Catch ex As Exception
+            If SQLcmd IsNot Nothing Then Close(SQLcmd)
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+                EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
     End Sub
 
@@ -98,7 +105,7 @@ Public Class DifferencialDatabase
                           "                 (SELECT ID,Kod_Zbozi, TecDoc_BrandName FROM SKLAD_Produkty with (nolock) WHERE ID_Level=1 AND Kod_Zbozi != '')  Skupiny " & _
                           "                 ON IMPORT_KartySkupin.Kod_Zbozi=Skupiny.Kod_Zbozi AND IMPORT_KartySkupin.Znacka=Skupiny.TecDoc_BrandName" & _
                           " WHERE      IMPORT_KartySkupin.ID_Import=" & IDImport & "   ", Connection)
-        SQLcmd.CommandTimeout = 10 * 60 * 1000
+        SQLcmd.CommandTimeout = 10 * 60
         SQLcmd.ExecuteNonQuery()
         Close(SQLcmd)
     End Sub
@@ -118,7 +125,7 @@ Public Class DifferencialDatabase
                       "                 LEFT JOIN  " & _
                       "                 (SELECT ID, ID_Parent FROM SKLAD_Produkty WHERE ID_Level=2 AND ID_Dodavatel=" & IDDodavatel & ")  Produkty " & _
                       "                 ON Produkty.ID_Parent=Skupiny.ID WHERE       IMPORT_KartySkupin.ID_Import=" & IDImport & "  ", Connection)
-        SQLcmd.CommandTimeout = 10 * 60 * 1000
+        SQLcmd.CommandTimeout = 10 * 60
         SQLcmd.ExecuteNonQuery()
         Close(SQLcmd)
     End Sub
@@ -138,7 +145,7 @@ Public Class DifferencialDatabase
                       "                 LEFT JOIN  " & _
                       "                 (SELECT ID, ID_Parent FROM SKLAD_Produkty WHERE ID_Level=2 AND ID_Dodavatel=" & IDDodavatel & ")  Produkty " & _
                       "                 ON Produkty.ID_Parent=Prevodnik.ID_Skupina WHERE       IMPORT_KartySkupin.ID_Import=" & IDImport & "  ", Connection)
-        SQLcmd.CommandTimeout = 10 * 60 * 1000
+        SQLcmd.CommandTimeout = 10 * 60
         SQLcmd.ExecuteNonQuery()
         Close(SQLcmd)
     End Sub
@@ -215,7 +222,7 @@ Public Class DifferencialDatabase
         SQLcmd.CommandTimeout = 100 * 60 * 1000
         Try
             If IDImport > 0 Then
-                SQLcmd.CommandText = "DELETE IMPORT_KartySkupin WHERE ID_Import=" & IDImport & " DBCC CHECKIDENT (IMPORT_KartySkupin, RESEED, 0) "
+                SQLcmd.CommandText = "DELETE IMPORT_KartySkupin WHERE ID_Import=" & IDImport & " IF NOT EXISTS (SELECT 1 FROM IMPORT_KartySkupin) DBCC CHECKIDENT (IMPORT_KartySkupin, RESEED, 0) "
                 SQLcmd.ExecuteNonQuery()
             Else
                 SQLcmd.CommandText = "DELETE IMPORT_KartySkupin  DBCC CHECKIDENT (IMPORT_KartySkupin, RESEED, 0) "
@@ -454,7 +461,7 @@ Public Class DifferencialDatabase
             Try
                 SQLcmd.CommandText = Batch
                 SQLcmd.Connection = Connection
-                SQLcmd.ExecuteNonQuery()
+                If Batch.Length > 0 Then SQLcmd.ExecuteNonQuery()
                 If Clear Then ClearBatch()
                 Return True
 
