@@ -28,8 +28,12 @@ Public Class NCSkupiny
 
 
                 cmd = New SqlClient.SqlCommand(SQLString, Database.Connection)
-                cmd.CommandTimeout = 100000
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.CommandTimeout = 100000
+                    cmd.ExecuteNonQuery()
+                Finally
+                    Database.Close(cmd)
+                End Try
 
                 Result.OK = True
                 Result.ErrText = ""
