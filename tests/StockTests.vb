@@ -158,6 +158,32 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub PriceLockFromAnImportSkipsLockedProductsAndCountsEach()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDDod As Integer = AddPartner("Dodavatel " & t, "3" & t.Substring(0, 7), "L" & t.Substring(0, 4), 0)
+            Dim IDNazev As Integer = AddStructureRows("Zámky " & t, "Kotouče " & t, "Přední " & t, "Kotouč " & t)
+            Dim g1 As Integer = AddGroupCard("L1" & t, "BOSCH", IDNazev)
+            Dim g2 As Integer = AddGroupCard("L2" & t, "BOSCH", IDNazev)
+            Dim p1 As Integer = Produkty.Produkt.GetID(g1, IDDod, True)
+            Dim p2 As Integer = Produkty.Produkt.GetID(g2, IDDod, True)
+            ' p1's price was locked earlier by user 7
+            Execute("UPDATE SKLAD_Produkty SET Price_Locked=1, Price_Locked_IDUser=7 WHERE ID=" & p1)
+            Dim IDImport As Integer = Import.ImportSessions.CreateSession("Zámky " & t, "test", "cenik.csv")
+            Execute("INSERT INTO IMPORT_KartySkupin (ID_Import, Kod_Zbozi, Znacka, ID_Skupina, ID_Produkt) VALUES (" & IDImport & ", 'L1" & t & "', 'BOSCH', " & g1 & ", " & p1 & ")")
+            Execute("INSERT INTO IMPORT_KartySkupin (ID_Import, Kod_Zbozi, Znacka, ID_Skupina, ID_Produkt) VALUES (" & IDImport & ", 'L2" & t & "', 'BOSCH', " & g2 & ", " & p2 & ")")
+
+            ' without rewriting locked ones only p2 is locked, and p1 keeps its lock's user
+            Dim r As Import.ImportResult = Import.Produkty.SetPriceLockByImportDifferentialDatabase(IDImport, IDDod, True, False)
+            Assert.True(r.OK, r.ErrText)
+            Assert.Equal(1, r.RowsAffected)
+            Assert.Equal(7, CInt(Scalar("SELECT Price_Locked_IDUser FROM SKLAD_Produkty WHERE ID=" & p1)))
+            Assert.Equal(1, CInt(Scalar("SELECT Price_Locked FROM SKLAD_Produkty WHERE ID=" & p2)))
+            ' unlocking with rewriting counts both products
+            Assert.Equal(2, Import.Produkty.SetPriceLockByImportDifferentialDatabase(IDImport, IDDod, False, True).RowsAffected)
+        End Sub
+
+        <Fact>
         Public Sub CzechPostFeesOfACarrierWithoutThemAreZero()
             Connect()
             ' a carrier whose Czech Post fees and declared value were never filled in

@@ -12,11 +12,13 @@ Public Class Produkty
   Public Shared Function CreateByImportDifferentialDatabase(ByVal IDImport As Integer, ByVal IDDodavatel As Integer, ByVal SetAsNew As Boolean) As ImportResult
     Dim oResult As New ImportResult
 
+    Dim oCommand As New System.Data.SqlClient.SqlCommand
+
     Try
       ' New product IDs start after both the highest product ID and the highest import card ID,
       ' each plus 30. For example, with max product ID 1000 and max card ID 500, @MaxID is 1030,
       ' @MaxID2 is 530, and the first temp row (identity 1) becomes product 1561.
-      Dim oCommand As New System.Data.SqlClient.SqlCommand(" DECLARE @MaxID int " & _
+      oCommand = New System.Data.SqlClient.SqlCommand(" DECLARE @MaxID int " & _
                                                            "; SET @MaxID = isnull((SELECT Max(ID) FROM SKLAD_Produkty with (nolock)),0) + 30 " & _
                                                            "DECLARE @MaxID2 int " & _
                                                            "; SET @MaxID2 = isnull((SELECT Max(ID) FROM IMPORT_KartySkupin with (nolock)),0) + 30 " & _
@@ -83,7 +85,6 @@ Public Class Produkty
       oResult.RowsAffected = IIf(oResult.RowsAffected > 0, oResult.RowsAffected / 2, oResult.RowsAffected)
 
 
-      Database.Close(oCommand)
       oResult.OK = True
       oResult.ErrText = ""
 
@@ -93,6 +94,8 @@ Public Class Produkty
       oResult.RowsAffected = 0
       oResult.OK = False
       oResult.ErrText = Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.Message.ToString
+    Finally
+      Database.Close(oCommand)
     End Try
 
     Return oResult
@@ -126,12 +129,10 @@ Public Class Produkty
                                                       "                   IMPORT_KartySkupin.ID_Produkt != -1 AND " & _
                                                       "                   IMPORT_KartySkupin.ID_Skupina != -1 AND " & _
                                                       "                   SKLAD_Produkty.ID_Dodavatel=" & IDDodavatel & " " & _
-                                                      "                   " & " ", Database.Connection)
+                                                      "                   " & IIf(RewriteLocked, "", " AND isnull(SKLAD_Produkty.Price_Locked,0) = 0 ") & " ", Database.Connection)
       oCommand.CommandTimeout = 600000
 
       oResult.RowsAffected = oCommand.ExecuteNonQuery
-
-      oResult.RowsAffected = IIf(oResult.RowsAffected > 0, oResult.RowsAffected / 2, oResult.RowsAffected)
 
       oResult.OK = True
       oResult.ErrText = ""
