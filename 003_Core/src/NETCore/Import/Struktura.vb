@@ -10,8 +10,8 @@ Namespace NETCore.Import
         ''' </summary>
         Public Shared Function CreateStructureByImportDifferentialDatabase(IDImport As Integer, OnlyNew As Boolean) As ImportResult
             Dim result As ImportResult
-            Dim cmd As SqlClient.SqlCommand
-            Dim reader As SqlClient.SqlDataReader
+            Dim cmd As SqlClient.SqlCommand = Nothing
+            Dim reader As SqlClient.SqlDataReader = Nothing
             Dim sSQL As String
 
             sSQL = ""
@@ -91,14 +91,14 @@ Namespace NETCore.Import
 
                 cmd = New SqlClient.SqlCommand(sSQL, Database.Connection)
                 cmd.CommandTimeout = 600000
-                cmd.ExecuteNonQuery()
+                result.RowsAffected = cmd.ExecuteNonQuery()
                 Database.Close(reader, cmd)
 
-                result.RowsAffected = reader.RecordsAffected
                 result.OK = True
                 result.ErrText = ""
 
             Catch exc As Exception
+                If cmd IsNot Nothing Then Database.Close(reader, cmd)
                 result.RowsAffected = 0
                 result.OK = False
                 ' The error text starts with the method signature.
