@@ -10,6 +10,10 @@ Public Class Zameny
         S.CommandTimeout = 600000
 
         Try
+            If DeleteOld Then
+                S.CommandText = "DELETE FROM SKLAD_Produkty_Nahrady WHERE ID_Import <> " & IDImport
+                S.ExecuteNonQuery()
+            End If
             ' Each new ID is the current maximum ID plus the import row's ID. For example, with a
             ' maximum of 500, import row 7 gets 507. Pairs already stored in either direction are
             ' skipped. Both codes must match level-1 products by code and brand.
