@@ -218,7 +218,7 @@ Namespace NETCore.Nabidky.Odberatele
         End Function
 
         ''' <summary>
-        ''' Unlike the other members, this property has no Try block, so database errors reach the
+        ''' Unlike the other members, this property has no Catch block, so database errors reach the
         ''' caller.
         ''' </summary>
         Public Shared Property Tisknuto(ByVal ID As Integer) As Boolean
@@ -229,14 +229,20 @@ Namespace NETCore.Nabidky.Odberatele
                 ' Only a value that Val reads as 1 counts as printed. A missing row makes
                 ' ExecuteScalar return Nothing, which becomes "" and then 0, so the result is
                 ' False.
-                Tisknuto = IIf(Val(ocmd.ExecuteScalar & "") = 1, True, False)
-                Database.Close(ocmd)
+                Try
+                    Tisknuto = IIf(Val(ocmd.ExecuteScalar & "") = 1, True, False)
+                Finally
+                    Database.Close(ocmd)
+                End Try
             End Get
             Set(ByVal value As Boolean)
                 ' Setting the flag for an ID with no row updates nothing and raises no error.
                 Dim ocmd As New System.Data.SqlClient.SqlCommand("UPDATE NABIDKY SET Printed=" & IIf(value, 1, 0) & "  WHERE ID=" & ID, Connection)
-                ocmd.ExecuteNonQuery()
-                Database.Close(ocmd)
+                Try
+                    ocmd.ExecuteNonQuery()
+                Finally
+                    Database.Close(ocmd)
+                End Try
             End Set
         End Property
 
