@@ -186,6 +186,7 @@ Public Class ctlShortCutObjednavka
 
     Private Sub nacist()
 
+        Dim rs As ADODB.Recordset = Nothing
         Try
             ' The localized placeholder marks a deliberately empty link. "<--->" below marks an id
             ' that was not found.
@@ -196,7 +197,7 @@ Public Class ctlShortCutObjednavka
                 BtnGet.Enabled = True
                 Exit Sub
             End If
-            Dim rs As New ADODB.Recordset
+            rs = New ADODB.Recordset
             rs.Open("SELECT         ID,ID_Typ, Datum,Cislo_Objednavky " & _
                                     "FROM           OBJEDNAVKY WHERE          OBJEDNAVKY.ID=" & iIDObjednavka, _
                 CurrentConnection.mdCurrent.ADO, _
@@ -260,6 +261,7 @@ Public Class ctlShortCutObjednavka
             End If
 
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             Global.Core.NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
