@@ -98,6 +98,7 @@ Public Class Exporter
                         Else
                             Obsah = ""
                             MainForm.GetNew.RaiseProgress()
+                            RST.Close()
                             Exit Sub
                         End If
 
@@ -188,6 +189,7 @@ Public Class Exporter
                         Else
                             Obsah = ""
                             MainForm.GetNew.RaiseProgress()
+                            RST.Close()
                             Exit Sub
                         End If
 
