@@ -46,8 +46,8 @@ Public Class Objednavka
     End Function
 
     Public Function Open(ByVal ID As Integer) As Boolean Implements IxlezaInterface_Objednavky.Open
-        ' Without right 104 the screen is not called and True is returned.
-        If Core.Uzivatele.Opravneni.OveritOpravneni(104) = False Then Return True
+        ' Without right 104 the screen is not called and False is returned.
+        If Core.Uzivatele.Opravneni.OveritOpravneni(104) = False Then Return False
 
         Open = iInterfaceClass_ObjednavkyDodavatele.Open(ID)
     End Function

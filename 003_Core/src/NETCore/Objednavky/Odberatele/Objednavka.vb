@@ -97,7 +97,7 @@ Public Class Objednavka
     ''' <param name="ID"></param>
     ''' <returns></returns>
     Public Function Open(ByVal ID As Integer) As Boolean Implements IxlezaInterface_Objednavky.Open
-        If Core.Uzivatele.Opravneni.OveritOpravneni(105) = False Then Return True
+        If Core.Uzivatele.Opravneni.OveritOpravneni(105) = False Then Return False
         Return IxlezaInterfaceClass_ObjednavkaOdberatele.iInterfaceClass_ObjednavkaOdberatele.Open(ID)
     End Function
     ''' <summary>
