@@ -17,72 +17,102 @@ Public Class Polozka
             ' ExecuteScalar gives Nothing when no row has this ID and DBNull when the column is
             ' NULL; appending "" turns both into "", so callers cannot tell a missing item from an
             ' empty field.
-            Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-            Database.Close(SQL)
-            Return vratit
+            Try
+                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
+                Return vratit
+            Finally
+                Database.Close(SQL)
+            End Try
         End Get
         Set(ByVal value As String)
             Dim SQL As New SqlCommand("UPDATE OBJEDNAVKY_Polozky SET CustomerInfo1='" & Database.CorrectSQLString(value, 50) & "' WHERE ID=" & IDPolozka, Database.Connection)
             ' An ID with no matching row updates nothing and raises no error, because the
             ' affected-row count is ignored.
-            SQL.ExecuteNonQuery()
-            Database.Close(SQL)
+            Try
+                SQL.ExecuteNonQuery()
+            Finally
+                Database.Close(SQL)
+            End Try
         End Set
     End Property
 
     Public Shared Property CustomerInfo2(ByVal IDPolozka As Integer) As String
         Get
             Dim SQL As New SqlCommand("SELECT CustomerInfo2 FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
-            Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-            Database.Close(SQL)
-            Return vratit
+            Try
+                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
+                Return vratit
+            Finally
+                Database.Close(SQL)
+            End Try
         End Get
         Set(ByVal value As String)
             Dim SQL As New SqlCommand("UPDATE OBJEDNAVKY_Polozky SET CustomerInfo2='" & Database.CorrectSQLString(value, 50) & "' WHERE ID=" & IDPolozka, Database.Connection)
-            SQL.ExecuteNonQuery()
-            Database.Close(SQL)
+            Try
+                SQL.ExecuteNonQuery()
+            Finally
+                Database.Close(SQL)
+            End Try
         End Set
     End Property
 
     Public Shared Property CustomerInfo3(ByVal IDPolozka As Integer) As String
         Get
             Dim SQL As New SqlCommand("SELECT CustomerInfo3 FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
-            Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-            Database.Close(SQL)
-            Return vratit
+            Try
+                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
+                Return vratit
+            Finally
+                Database.Close(SQL)
+            End Try
         End Get
         Set(ByVal value As String)
             Dim SQL As New SqlCommand("UPDATE OBJEDNAVKY_Polozky SET CustomerInfo3='" & Database.CorrectSQLString(value, 50) & "' WHERE ID=" & IDPolozka, Database.Connection)
-            SQL.ExecuteNonQuery()
-            Database.Close(SQL)
+            Try
+                SQL.ExecuteNonQuery()
+            Finally
+                Database.Close(SQL)
+            End Try
         End Set
     End Property
 
     Public Shared Property CustomerCode(ByVal IDPolozka As Integer) As String
         Get
             Dim SQL As New SqlCommand("SELECT CustomerCode FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
-            Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-            Database.Close(SQL)
-            Return vratit
+            Try
+                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
+                Return vratit
+            Finally
+                Database.Close(SQL)
+            End Try
         End Get
         Set(ByVal value As String)
             Dim SQL As New SqlCommand("UPDATE OBJEDNAVKY_Polozky SET CustomerCode='" & Database.CorrectSQLString(value, 50) & "' WHERE ID=" & IDPolozka, Database.Connection)
-            SQL.ExecuteNonQuery()
-            Database.Close(SQL)
+            Try
+                SQL.ExecuteNonQuery()
+            Finally
+                Database.Close(SQL)
+            End Try
         End Set
     End Property
 
     Public Shared Property CustomerCodeBrand(ByVal IDPolozka As Integer) As String
         Get
             Dim SQL As New SqlCommand("SELECT CustomerCodeBrand FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
-            Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-            Database.Close(SQL)
-            Return vratit
+            Try
+                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
+                Return vratit
+            Finally
+                Database.Close(SQL)
+            End Try
         End Get
         Set(ByVal value As String)
             Dim SQL As New SqlCommand("UPDATE OBJEDNAVKY_Polozky SET CustomerCodeBrand='" & Database.CorrectSQLString(value, 50) & "' WHERE ID=" & IDPolozka, Database.Connection)
-            SQL.ExecuteNonQuery()
-            Database.Close(SQL)
+            Try
+                SQL.ExecuteNonQuery()
+            Finally
+                Database.Close(SQL)
+            End Try
         End Set
     End Property
 
@@ -102,8 +132,11 @@ Public Class Polozka
                                   "                       CustomerCodeBrand='" & Database.CorrectSQLString(CustomerCodeBrand, 50) & "' " & _
                                   " WHERE " & _
                                   "         ID=" & IDPolozka, Database.Connection)
-        PRIKAZ.ExecuteNonQuery()
-        Database.Close(PRIKAZ)
+        Try
+            PRIKAZ.ExecuteNonQuery()
+        Finally
+            Database.Close(PRIKAZ)
+        End Try
 
     End Sub
 
