@@ -428,6 +428,10 @@ Public Class SeznamPartneri
                     UltraToolbarsManager1.Tools("GroupSetting").SharedProps.Enabled = True
                     UltraToolbarsManager1.Tools("Informace").SharedProps.Enabled = True
                     UltraToolbarsManager1.Tools("SendMail").SharedProps.Enabled = True
+                    UltraToolbarsManager1.Tools("SetVlastnik").SharedProps.Enabled = True
+                    UltraToolbarsManager1.Tools("SetPriceArea").SharedProps.Enabled = True
+                    UltraToolbarsManager1.Tools("SetPriceList").SharedProps.Enabled = True
+                    UltraToolbarsManager1.Tools("SetOrdersGroup").SharedProps.Enabled = True
                 Else
                     UltraToolbarsManager1.Tools("Edit").SharedProps.Enabled = True
                     UltraToolbarsManager1.Tools("Delete").SharedProps.Enabled = False
@@ -447,6 +451,10 @@ Public Class SeznamPartneri
                 UltraToolbarsManager1.Tools("GroupSetting").SharedProps.Enabled = False
                 UltraToolbarsManager1.Tools("Informace").SharedProps.Enabled = False
                 UltraToolbarsManager1.Tools("SendMail").SharedProps.Enabled = False
+                UltraToolbarsManager1.Tools("SetVlastnik").SharedProps.Enabled = False
+                UltraToolbarsManager1.Tools("SetPriceArea").SharedProps.Enabled = False
+                UltraToolbarsManager1.Tools("SetPriceList").SharedProps.Enabled = False
+                UltraToolbarsManager1.Tools("SetOrdersGroup").SharedProps.Enabled = False
             End If
         Catch
 
