@@ -196,7 +196,7 @@ Public Class Dodavatel
                 ' If no contact row is found, the default False is returned.
                 tR = dr("UseWEB2_EDI")
             End If
-            Close(cmd)
+            Close(dr, cmd)
             Return tR
         End Get
         Set(ByVal value As Boolean)
@@ -210,7 +210,7 @@ Public Class Dodavatel
     Shared ReadOnly Property EDIGetLoginData(ByVal IDPartner As Integer) As EDILoginData
         Get
             Dim cmd As New SqlClient.SqlCommand
-            Dim dr As SqlClient.SqlDataReader
+            Dim dr As SqlClient.SqlDataReader = Nothing
             Dim tR As New EDILoginData
             Try
                 ' The source of the login depends on the EDIUseStrediskoLogin flag. When it is
@@ -258,6 +258,7 @@ Public Class Dodavatel
                 tR.Loaded = False
                 Return tR
             Finally
+                If dr IsNot Nothing Then dr.Close()
                 Close(cmd)
             End Try
         End Get
