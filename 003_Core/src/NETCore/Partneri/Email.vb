@@ -146,9 +146,11 @@ Public Class Email
     ''' from a partner without settings.
     ''' </summary>
     Public Shared Function GetPartnerEmailingSettings(ByVal IDPartner As Integer) As EmailingSettings
+        Dim oCMD As SqlClient.SqlCommand = Nothing
+        Dim oDR As SqlClient.SqlDataReader = Nothing
         Try
-            Dim oCMD As New SqlClient.SqlCommand("SELECT * FROM SYSTEM_KONTAKTY_Emailing WHERE IDKontakt=" & IDPartner, Database.Connection)
-            Dim oDR As SqlClient.SqlDataReader = oCMD.ExecuteReader
+            oCMD = New SqlClient.SqlCommand("SELECT * FROM SYSTEM_KONTAKTY_Emailing WHERE IDKontakt=" & IDPartner, Database.Connection)
+            oDR = oCMD.ExecuteReader
             If oDR.Read Then
 
                 'Vystupni doklady
@@ -219,6 +221,7 @@ Public Class Email
 
         Catch ex As Exception
             ' The exception is swallowed without any message or log entry.
+            If oCMD IsNot Nothing Then Database.Close(oDR, oCMD)
             Return New EmailingSettings(New ClassDefiniton.VydaneDoklady(False, False, False, Exporting.DataExporter.ExportType.CSVSemiColonDelimiter, ""), New ClassDefiniton.DodaciListy(False, False, False, Exporting.DataExporter.ExportType.CSVSemiColonDelimiter, ""))
 
         End Try
@@ -313,6 +316,7 @@ Public Class Email
                 Else
                     MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
+                Return New Collection
             End Try
         Finally
             Database.Close(oDR, oCMD)
@@ -348,6 +352,7 @@ Public Class Email
                         End If
                     End If
                 Next
+                If sEshopEmails.EndsWith(";") Then sEshopEmails = sEshopEmails.Substring(0, sEshopEmails.Length - 1)
             End If
             If _iotherEmails.Count > 0 Then
                 For Y = 1 To _iotherEmails.Count
@@ -364,6 +369,7 @@ Public Class Email
                         End If
                     End If
                 Next
+                If sOtherEmails.EndsWith(";") Then sOtherEmails = sOtherEmails.Substring(0, sOtherEmails.Length - 1)
             End If
             ' The lists are passed as parameters, so any characters in the addresses are stored
             ' literally.
