@@ -38,10 +38,10 @@ Namespace NETCore.Partneri
                 cmd.ExecuteNonQuery()
                 Database.Close(cmd)
 
-                ' A Nothing argument throws at .Length. The empty Catch then ends the sub
-                ' silently, and the remaining contact entries are not written. Updates already
+                ' A Nothing argument counts as empty. Any error reaches the caller, and the
+                ' remaining contact entries are not written. Updates already
                 ' executed stay, because no transaction wraps these commands.
-                If Email1.Length > 0 Then
+                If Len(Email1) > 0 Then
                     ' Every non-empty e-mail or phone gets its own row, addressed by a new ID from
                     ' Database.NewID. Both e-mails are written with TypKontaktuID 424 and both
                     ' phones with 421.
@@ -60,7 +60,7 @@ Namespace NETCore.Partneri
                     Database.Close(cmd)
                 End If
 
-                If Email2.Length > 0 Then
+                If Len(Email2) > 0 Then
                     cmd = New SqlClient.SqlCommand("UPDATE SYSTEM_Kontakty_SeznamKontaktu  " & _
                                                     "SET TypKontaktuID=" & 424 & ", " & _
                                                     "KontaktID=" & IDPartnera & ", " & _
@@ -73,7 +73,7 @@ Namespace NETCore.Partneri
                     Database.Close(cmd)
                 End If
 
-                If Telefon1.Length > 0 Then
+                If Len(Telefon1) > 0 Then
                     cmd = New SqlClient.SqlCommand("UPDATE SYSTEM_Kontakty_SeznamKontaktu  " & _
                                                     "SET TypKontaktuID=" & 421 & ", " & _
                                                     "KontaktID=" & IDPartnera & ", " & _
@@ -86,7 +86,7 @@ Namespace NETCore.Partneri
                     Database.Close(cmd)
                 End If
 
-                If Telefon2.Length > 0 Then
+                If Len(Telefon2) > 0 Then
                     cmd = New SqlClient.SqlCommand("UPDATE SYSTEM_Kontakty_SeznamKontaktu  " & _
                                                     "SET TypKontaktuID=" & 421 & ", " & _
                                                     "KontaktID=" & IDPartnera & ", " & _
@@ -99,6 +99,7 @@ Namespace NETCore.Partneri
                     Database.Close(cmd)
                 End If
             Catch
+                Throw
             End Try
 
         End Sub
