@@ -142,6 +142,22 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub CompetitorPriceOfACodeWithAnUnderscoreGetsItsOwnRow()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDKon As Integer = AddPartner("Konkurent " & t, "4" & t.Substring(0, 7), "", 0)
+            Dim a As Integer = Partneri.Konkurence.Cenik.Create(IDKon, "AX" & t, "BOSCH", 5, "100", 1, 100, True)
+            Assert.True(a > 0)
+            ' the underscore is a character of the code: a row of its own, the other code keeps its price
+            Dim b As Integer = Partneri.Konkurence.Cenik.Create(IDKon, "A_" & t, "BOSCH", 5, "200", 1, 200, True)
+            Assert.True(b > 0 AndAlso b <> a)
+            Assert.Equal(100, CDbl(Scalar("SELECT Cena FROM SYSTEM_Kontakty_ConcurencyPriceList WHERE ID=" & a)), 2)
+            ' the same code again updates its own row
+            Assert.Equal(b, Partneri.Konkurence.Cenik.Create(IDKon, "A_" & t, "BOSCH", 5, "250", 1, 250, True))
+            Assert.Equal(250, CDbl(Scalar("SELECT Cena FROM SYSTEM_Kontakty_ConcurencyPriceList WHERE ID=" & b)), 2)
+        End Sub
+
+        <Fact>
         Public Sub SupplierPriceListIntoTheDifferentialDatabase()
             Connect()
             Dim t As String = Tag()

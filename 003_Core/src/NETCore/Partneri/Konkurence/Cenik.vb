@@ -30,12 +30,10 @@ Namespace NETCore.Partneri.Konkurence
                     Return False
                 End If
 
-                ' LIKE treats % and _ in the code or supplier as wildcards, so one value can match
-                ' several rows.
                 Dim SQL As New SqlClient.SqlCommand("SELECT     ID " & _
                                              "FROM       SYSTEM_Kontakty_ConcurencyPriceList " & _
-                                             "WHERE      Kod_Polozky like @Kod AND " & _
-                                             "           Dodavatel Like @Dodavatel AND  " & _
+                                             "WHERE      Kod_Polozky = @Kod AND " & _
+                                             "           Dodavatel = @Dodavatel AND  " & _
                                              "           ID_Skupina=" & IDSkupina & " AND " & _
                                              "           ID_Partner=" & IDPartner & " " & _
                                              "           " & IIf(IgnoreID > 0, " AND ID<>" & IgnoreID, "") _
@@ -74,8 +72,8 @@ Namespace NETCore.Partneri.Konkurence
                 If TestExist Then
                     Dim SQL As New SqlClient.SqlCommand("SELECT     ID " & _
                                                         "FROM       SYSTEM_Kontakty_ConcurencyPriceList " & _
-                                                        "WHERE      Kod_Polozky like @Kod AND " & _
-                                                        "           Dodavatel Like @Dodavatel AND " & _
+                                                        "WHERE      Kod_Polozky = @Kod AND " & _
+                                                        "           Dodavatel = @Dodavatel AND " & _
                                                         "           ID_Skupina=" & IDSkupina & " AND " & _
                                                         "           ID_Partner=" & IDPartner, Connection)
                     SQL.Parameters.AddWithValue("@Kod", Kod)
