@@ -71,6 +71,7 @@ Namespace NETCore.Partneri
         ''' </summary>
         ReadOnly Property PercentageDebts() As Integer
             Get
+                If CreditTotal = 0 Then Return 0
                 Return CInt(Val(100 / CreditTotal * (iDebtsBefore + iDebtsAfter + iDebstWOInvoice)))
             End Get
         End Property
@@ -81,6 +82,7 @@ Namespace NETCore.Partneri
         ''' </summary>
         ReadOnly Property PercentageDebtsAfter() As Integer
             Get
+                If iCreditAfter = 0 Then Return 0
                 Return CInt(Val(100 / iCreditAfter * iDebtsAfter))
             End Get
         End Property
