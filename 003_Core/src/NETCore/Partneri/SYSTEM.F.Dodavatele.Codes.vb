@@ -61,10 +61,9 @@ Public Class BarCodes
         Set(ByVal Value As Single)
             'vychozi
             Dim Rs As New ADODB.Recordset
-            ' The setter writes through the current application connection, not the one given to
-            ' the constructor. With CustomInstance, reads and writes can therefore go to different
-            ' connections.
-            Rs.Open("UPDATE SYSTEM_Kontakty SET BarCode_NZ_Pocatek=" & Value & " WHERE ID=" & IDDodavatel, Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
+            ' The setter writes through the connection given to the constructor. With
+            ' CustomInstance, reads and writes therefore use the same connection.
+            Rs.Open("UPDATE SYSTEM_Kontakty SET BarCode_NZ_Pocatek=" & Value & " WHERE ID=" & IDDodavatel, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
             Rs = Nothing
         End Set
     End Property
@@ -84,7 +83,7 @@ Public Class BarCodes
         Set(ByVal Value As Single)
             'vychozi
             Dim Rs As New ADODB.Recordset
-            Rs.Open("UPDATE SYSTEM_Kontakty SET BarCode_NZ_Konec=" & Value & " WHERE ID=" & IDDodavatel, Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
+            Rs.Open("UPDATE SYSTEM_Kontakty SET BarCode_NZ_Konec=" & Value & " WHERE ID=" & IDDodavatel, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
             Rs = Nothing
         End Set
     End Property
