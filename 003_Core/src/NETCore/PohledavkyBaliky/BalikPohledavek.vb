@@ -59,12 +59,14 @@ Namespace NETCore.PohledavkyBaliky
                 ' CreateByPartnerID runs further commands on Database.Connection while this reader
                 ' is still open, which SqlClient only allows when multiple active result sets are
                 ' enabled on that connection.
-                While SQLDataReader1.Read
-                    ' ted si udelame jeden balik pro tohoto zakaznika
-                    CreateByPartnerID(Val(SQLDataReader1("ID_Kontakt") & ""))
-                End While
-
-                Database.Close(SQLDataReader1, SQLCommand)
+                Try
+                    While SQLDataReader1.Read
+                        ' ted si udelame jeden balik pro tohoto zakaznika
+                        CreateByPartnerID(Val(SQLDataReader1("ID_Kontakt") & ""))
+                    End While
+                Finally
+                    Database.Close(SQLDataReader1, SQLCommand)
+                End Try
             Catch ex As Exception
                 ' Errors go to the event log for command-line users and to a message box
                 ' otherwise. The method then returns normally, so one failure here ends the loop
@@ -104,14 +106,16 @@ Namespace NETCore.PohledavkyBaliky
                     " WHERE          std_Doklady.ID_TypDokladu=2 and std_Doklady.ID_DruhDokladu=1 AND                isnull(std_Doklady.ID_Pohledavka,-1)= -1                AND                isnull(std_Doklady.Je_Storno,0)=0                     AND                std_Doklady.Datum_Splatnost<=dateadd(day," & toleranceSplatnost & ",GetDate()) AND                std_Doklady.Datum_Splatnost>=dateadd(year,-4,GetDate())  AND                (isnull(DOKLADY.Castka,0) - isnull(DOKLADY_Uhrady.Castka,0))>" & Database.cSQLnum(toleranceCastka) & " AND                std_Doklady.ID_Kontakt=" & IDPartner, Database.Connection)
                 SQLDataReader1 = SQLCommand.ExecuteReader
 
-                While SQLDataReader1.Read
-                    ' Rows without a positive ID are not linked.
-                    If Val(SQLDataReader1("ID") & "") > 0 Then
-                        AddItem(IDBalik, SQLDataReader1("ID"))
-                    End If
-                End While
-
-                Database.Close(SQLDataReader1, SQLCommand)
+                Try
+                    While SQLDataReader1.Read
+                        ' Rows without a positive ID are not linked.
+                        If Val(SQLDataReader1("ID") & "") > 0 Then
+                            AddItem(IDBalik, SQLDataReader1("ID"))
+                        End If
+                    End While
+                Finally
+                    Database.Close(SQLDataReader1, SQLCommand)
+                End Try
 
                 ' Runs after every AddItem so the total and count include the documents just
                 ' linked. Castka_Uhrazeno is only set by UpdateValuePayed.
@@ -271,13 +275,15 @@ Namespace NETCore.PohledavkyBaliky
                 SQLCommand = New SqlClient.SqlCommand("SELECT ID from DOKLADY where ID_Pohledavka=" & ID, Database.Connection)
                 SQLDataReader1 = SQLCommand.ExecuteReader
 
-                While SQLDataReader1.Read
-                    ' Each document's amount comes from UniversalController.Castka, not from a
-                    ' column. Documents of 1200 and 800 give 2000, and an empty bundle gives 0.
-                    Castka += Core.NETCore.Doklady.UniversalController.Castka(SQLDataReader1("ID")).Castka
-                End While
-
-                Database.Close(SQLDataReader1, SQLCommand)
+                Try
+                    While SQLDataReader1.Read
+                        ' Each document's amount comes from UniversalController.Castka, not from a
+                        ' column. Documents of 1200 and 800 give 2000, and an empty bundle gives 0.
+                        Castka += Core.NETCore.Doklady.UniversalController.Castka(SQLDataReader1("ID")).Castka
+                    End While
+                Finally
+                    Database.Close(SQLDataReader1, SQLCommand)
+                End Try
                 SQLCommand = New SqlClient.SqlCommand("UPDATE    DOKLADY_Pohledavky_Baliky SET Castka_Celkova= " & Database.cSQLnum(Castka) & " WHERE ID=" & ID & "   ", Database.Connection)
                 SQLCommand.ExecuteNonQuery()
                 Database.Close(SQLCommand)
@@ -310,13 +316,15 @@ Namespace NETCore.PohledavkyBaliky
                 SQLCommand = New SqlClient.SqlCommand("SELECT ID from DOKLADY where ID_Pohledavka=" & ID, Database.Connection)
                 SQLDataReader1 = SQLCommand.ExecuteReader
 
-                While SQLDataReader1.Read
-                    ' Same per-document summing as UpdateValue but of Castka_Uhrazeno.
-                    ' Datum_Aktualizace is left unchanged.
-                    Castka += Core.NETCore.Doklady.UniversalController.Castka(SQLDataReader1("ID")).Castka_Uhrazeno
-                End While
-
-                Database.Close(SQLDataReader1, SQLCommand)
+                Try
+                    While SQLDataReader1.Read
+                        ' Same per-document summing as UpdateValue but of Castka_Uhrazeno.
+                        ' Datum_Aktualizace is left unchanged.
+                        Castka += Core.NETCore.Doklady.UniversalController.Castka(SQLDataReader1("ID")).Castka_Uhrazeno
+                    End While
+                Finally
+                    Database.Close(SQLDataReader1, SQLCommand)
+                End Try
 
                 SQLCommand = New SqlClient.SqlCommand("UPDATE    DOKLADY_Pohledavky_Baliky SET Castka_Uhrazeno= " & Database.cSQLnum(Castka) & " WHERE ID=" & ID & "   ", Database.Connection)
                 SQLCommand.ExecuteNonQuery()
