@@ -176,12 +176,13 @@ Public Class PokladniDoklad
             Else
                 If CastkaOK - Castka_Uhrazena < 0 Then
                     ' With CreateCashDocument False no voucher is written. The payment is booked
-                    ' as PlatebniKarta with -1 as the voucher ID. This path has no Return, so the
-                    ' function yields 0, which is neither a voucher ID nor -1.
+                    ' as PlatebniKarta with -1 as the voucher ID, and the function returns -1
+                    ' because no voucher exists.
                     Core.Uhrady.Uhrada.UHRADY_Add(IDDoklad, -1, Core.Uhrady.ZpusobyUhrady.PlatebniKarta, 1, inte_GetMena(IDDoklad), CastkaZbyva * -1, Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime, "")
                 ElseIf CastkaOK - Castka_Uhrazena > 0 Then
                     Core.Uhrady.Uhrada.UHRADY_Add(IDDoklad, -1, Core.Uhrady.ZpusobyUhrady.PlatebniKarta, 1, inte_GetMena(IDDoklad), CastkaZbyva, Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime, "")
                 End If
+                Return -1
             End If
         Catch ex As Exception
             ' Errors go to the private event list in the grid interface and to a message box
