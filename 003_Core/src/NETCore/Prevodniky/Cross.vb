@@ -81,15 +81,17 @@ Namespace NETCore.Prevodniky
 
 
         Public Shared Function DeleteConnection(ByVal IDConnection As Integer) As Boolean
+            Dim command As SqlCommand = Nothing
             Try
                 ' Deleting a single link needs permission 223. The link is chosen by its own ID,
                 ' not by the OEM.
                 If Not Core.Uzivatele.Opravneni.OveritOpravneni(223) Then Return False
-                Dim command As New SqlCommand("DELETE CROSS_Connection WHERE ID=" & IDConnection, Database.Connection)
+                command = New SqlCommand("DELETE CROSS_Connection WHERE ID=" & IDConnection, Database.Connection)
                 command.ExecuteNonQuery()
                 Database.Close(command)
                 Return True
             Catch exc As Exception
+                If command IsNot Nothing Then Database.Close(command)
                 If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
@@ -144,6 +146,7 @@ Namespace NETCore.Prevodniky
         End Function
 
         Public Shared Function Create(ByVal OECislo As String, ByVal OEVyrobce As String, ByVal OENazev As String, Optional ByVal IDImport As Integer = -1) As Integer
+            Dim command As SqlCommand = Nothing
             Try
                 If Trim(OECislo) = "" Then Return -1
                 ' A new row ID is reserved first and its columns are filled by the UPDATE. No
@@ -152,11 +155,12 @@ Namespace NETCore.Prevodniky
                 Dim ID As Integer = Database.NewID("CROSS_Oem")
                 ' A missing manufacturer is created here because Create is True. A blank
                 ' manufacturer stores ID_Vyrobce=-1.
-                Dim command As New SqlCommand("UPDATE     CROSS_Oem SET        OEM_Cislo='" & df.STRING_UnicodeFormat(OECislo, False) & "',            OEM_Cislo_EX1='" & Database.CorrectSQLString(OECislo, 30, True) & "',            ID_Vyrobce=" & GetID_Vyrobce(OEVyrobce, True) & ",            Nazev_2='" & Database.CorrectSQLString(OENazev, 150) & "',            ID_Import=" & IDImport & " WHERE      ID=" & ID, Database.Connection)
+                command = New SqlCommand("UPDATE     CROSS_Oem SET        OEM_Cislo='" & df.STRING_UnicodeFormat(OECislo, False) & "',            OEM_Cislo_EX1='" & Database.CorrectSQLString(OECislo, 30, True) & "',            ID_Vyrobce=" & GetID_Vyrobce(OEVyrobce, True) & ",            Nazev_2='" & Database.CorrectSQLString(OENazev, 150) & "',            ID_Import=" & IDImport & " WHERE      ID=" & ID, Database.Connection)
                 command.ExecuteNonQuery()
                 Database.Close(command)
                 Return ID
             Catch exc As Exception
+                If command IsNot Nothing Then Database.Close(command)
                 If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
@@ -167,11 +171,12 @@ Namespace NETCore.Prevodniky
         End Function
 
         Public Shared Function GetID_Vyrobce(ByVal Vyrobce As String, ByVal Create As Boolean) As Integer
+            Dim command As SqlCommand = Nothing
             Try
                 If Trim(Vyrobce) = "" Then Return (-1)
                 ' LIKE lets wildcard characters in the name match several manufacturers, and the
                 ' first one returned is used.
-                Dim command As New SqlCommand("SELECT ID from CROSS_Vyrobci with (nolock) where Nazev like @Nazev", Database.Connection)
+                command = New SqlCommand("SELECT ID from CROSS_Vyrobci with (nolock) where Nazev like @Nazev", Database.Connection)
                 command.Parameters.AddWithValue("@Nazev", Vyrobce)
                 GetID_Vyrobce = Val(command.ExecuteScalar & ""): Database.Close(command)
                 If GetID_Vyrobce = 0 Then
@@ -188,6 +193,7 @@ Namespace NETCore.Prevodniky
                     Return ID
                 End If
             Catch exc As Exception
+                If command IsNot Nothing Then Database.Close(command)
                 If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
@@ -198,12 +204,13 @@ Namespace NETCore.Prevodniky
         End Function
 
         Public Shared Function CreateConnection(ByVal IDOem As Integer, ByVal IDSkupina As Integer, Optional ByVal IDImport As Integer = -1) As Integer
+            Dim command As SqlCommand = Nothing
             Try
                 ' The link is idempotent. The same OEM and group pair returns the existing link ID
                 ' instead of adding a second row.
                 If IDOem = -1 Or IDSkupina = -1 Then Return -1
                 ' Either ID equal to -1 means the lookup failed upstream, so nothing is linked.
-                Dim command As New SqlCommand("SELECT ID FROM   CROSS_Connection with (nolock) where        ID_Produkt=" & IDSkupina & " AND        ID_Oem=" & IDOem, Database.Connection)
+                command = New SqlCommand("SELECT ID FROM   CROSS_Connection with (nolock) where        ID_Produkt=" & IDSkupina & " AND        ID_Oem=" & IDOem, Database.Connection)
                 CreateConnection = Val(command.ExecuteScalar & ""): Database.Close(command)
                 If CreateConnection = 0 Then
                     CreateConnection = -1
@@ -217,6 +224,7 @@ Namespace NETCore.Prevodniky
                     Return ID
                 End If
             Catch exc As Exception
+                If command IsNot Nothing Then Database.Close(command)
                 If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
@@ -306,7 +314,7 @@ Namespace NETCore.Prevodniky
 
         Public Shared Property IDVyrobce(ByVal ID As Integer) As Integer
             Get
-                Dim command As New SqlCommand("SELECT ID_Vyrobce from CROSS_Vyrobci with (nolock) where ID=" & ID, Database.Connection)
+                Dim command As New SqlCommand("SELECT ID_Vyrobce from CROSS_Oem with (nolock) where ID=" & ID, Database.Connection)
                 IDVyrobce = Val(command.ExecuteScalar & ""): Database.Close(command)
                 Return IDVyrobce
             End Get
