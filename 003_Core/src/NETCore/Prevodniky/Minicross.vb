@@ -440,7 +440,7 @@ Public Class Minicross
     End Function
 
     Public Shared Function GetExactionByNumber(ByVal Cislo As String, ByVal IDDodavatel As Integer) As MinicrossItem
-        Dim fm As New Frm_Upresnit_Minicross(Cislo, "", IDDodavatel)
+        Using fm As New Frm_Upresnit_Minicross(Cislo, "", IDDodavatel)
         If fm.ShowDialog = DialogResult.OK Then
             ' On OK the first selected grid row is taken. With no row selected, Rows(0) throws.
             Return GetItem(Val(fm.IxleZaGrid1.Selected.Rows(0).Cells("ID").Value & ""))
@@ -448,15 +448,17 @@ Public Class Minicross
             ' Cancelling the dialog returns an empty item, the same as "not found".
             Return New MinicrossItem
         End If
+        End Using
     End Function
 
     Public Shared Function GetExactionByGroupID(ByVal IDSkupina As Integer, ByVal IDDodavatel As Integer) As MinicrossItem
-        Dim fm As New Frm_Upresnit_Minicross(IDSkupina, IDDodavatel)
+        Using fm As New Frm_Upresnit_Minicross(IDSkupina, IDDodavatel)
         If fm.ShowDialog = DialogResult.OK Then
             Return GetItem(Val(fm.IxleZaGrid1.Selected.Rows(0).Cells("ID").Value & ""))
         Else
             Return New MinicrossItem
         End If
+        End Using
     End Function
 
     ''' <summary>
