@@ -102,16 +102,16 @@ Public Class Polozka_Produkt
         Set(ByVal Val As Integer)
             iIDSkupina = Val
             DoplnInformace(Val)
-            ' A chosen product disables Find, so Clear must come first. These states overwrite
-            ' whatever isReadOnly last set for Find and Clear.
+            ' A chosen product disables Find, so Clear must come first. While isReadOnly is set,
+            ' Find and Clear stay disabled.
             If iIDSkupina <> -1 Then
                 Me.txt_Nazev.ButtonsRight("Open").Enabled = True
-                Me.txt_Nazev.ButtonsRight("Clear").Enabled = True
+                Me.txt_Nazev.ButtonsRight("Clear").Enabled = Not Me.isReadOnly
                 Me.txt_Nazev.ButtonsRight("Find").Enabled = False
             Else
                 Me.txt_Nazev.ButtonsRight("Open").Enabled = False
                 Me.txt_Nazev.ButtonsRight("Clear").Enabled = False
-                Me.txt_Nazev.ButtonsRight("Find").Enabled = True
+                Me.txt_Nazev.ButtonsRight("Find").Enabled = Not Me.isReadOnly
             End If
         End Set
     End Property
@@ -160,6 +160,7 @@ Public Class Polozka_Produkt
             IDDod = Val(Rs("ID_Dodavatel").Value & "")
         Else
             IDDod = -1
+            Rs.Close()
             Return ""
         End If
         Rs.Close()
@@ -269,11 +270,12 @@ Public Class Polozka_Produkt
 
                     ' The dialog hands back its choice in Tag. An empty or non-numeric Tag gives
                     ' 0, which Hledat treats like a cancel.
-                    Return Val(Frm.Tag & "")
+                    ID = Val(Frm.Tag & "")
                 Else
-                    Return -1
+                    ID = -1
 
                 End If
+                Frm.Dispose()
             End If
         Else
             ' A product with no level-2 children gives -1, so Hledat leaves the current selection
@@ -293,7 +295,7 @@ Public Class Polozka_Produkt
         If Asc(e.KeyChar) = 13 Then
             Hledat()
         End If
-        If Asc(e.KeyChar) = 27 Then
+        If Asc(e.KeyChar) = 27 AndAlso Not Me.isReadOnly Then
             Delete()
         End If
     End Sub
@@ -342,7 +344,8 @@ Public Class Polozka_Produkt
                     Else
                         IDPodprodukt = NewIDPodprodukt
                     End If
-
+                Else
+                    Me.IDSkupina = NewIDSkupina
                 End If
 
             Else
