@@ -141,6 +141,7 @@ Public Class Polozka_Sluzba
                     If f.ShowDialog = Windows.Forms.DialogResult.OK Then
                         RaiseEvent event_OnCenaChange(f.i_Cena)
                     End If
+                    f.Dispose()
                 Case TypCeny.zHladiny
                     iTypVypoctuCeny = TypCeny.zHladiny
                     Dim NovaCena As RALMETEC.CatalogItemPrice
@@ -225,6 +226,7 @@ Public Class Polozka_Sluzba
                                 Get_Ceny(IDSluzba, TypCeny.zHladiny)
                         End Select
                     End If
+                    f.Dispose()
                 End If
             Else
                 MsgBox(Translator.LocalizedStringByKey("<LS:2748#>"), MsgBoxStyle.Information)
@@ -267,6 +269,7 @@ Public Class Polozka_Sluzba
     End Sub
     Private Sub Set_Tlacitka()
         If Not TxtKodZbozi.ReadOnly Then
+            Me.BtnAdd.Enabled = True
             If iIDSluzba <> -1 Then
                 BtnOpenAK.Enabled = True
                 BtnZrusit.Enabled = True
