@@ -59,9 +59,10 @@ Public Class Sluzba_Polozky_Ceniku
         MainForm.GetNew().SetCursor(Cursors.WaitCursor)
         System.Windows.Forms.Application.DoEvents()
 
+        Dim rs_professional As New ADODB.Recordset
+        Dim ADAPTER As System.Data.SqlClient.SqlDataAdapter = Nothing
         Try
             'Zjisteni ID dodavatele
-            Dim rs_professional As New ADODB.Recordset
             rs_professional.Open("SELECT * from SKLAD_Produkty where ID=" & i_ID_Produkt, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Appending "" turns a null ID_Dodavatel into text that Val reads as 0, so a product
             ' with no supplier loads supplier 0 instead of failing the cast.
@@ -89,12 +90,10 @@ Public Class Sluzba_Polozky_Ceniku
                         "                   Je_Sluzby=1"
 
             Dim DS As System.Data.DataSet = New System.Data.DataSet
-            Dim ADAPTER As System.Data.SqlClient.SqlDataAdapter = New System.Data.SqlClient.SqlDataAdapter(SQL, Database.Connection)
+            ADAPTER = New System.Data.SqlClient.SqlDataAdapter(SQL, Database.Connection)
 
             ADAPTER.Fill(DS, "dTables")
             Grd.SetDataBinding(DS, "dTables")
-
-            Database.Close(ADAPTER)
 
             ' Column 0 is ID only because ID is selected first; reordering the SELECT changes
             ' which column is hidden.
@@ -116,6 +115,9 @@ Public Class Sluzba_Polozky_Ceniku
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+        Finally
+            If rs_professional IsNot Nothing AndAlso rs_professional.State = ADODB.ObjectStateEnum.adStateOpen Then rs_professional.Close()
+            If ADAPTER IsNot Nothing Then Database.Close(ADAPTER)
         End Try
 
         ' This runs after the Try block, so the wait cursor is reset even when loading fails.
@@ -218,8 +220,8 @@ Public Class Sluzba_Polozky_Ceniku
     ''' Zavreni formulare
     ''' </summary>
     Private Sub Sluzba_Polozky_Ceniku_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' Closing is cancelled whenever no row is selected, whatever the DialogResult, so Storno
-        ' and the window close button also need a selection before the dialog can close.
+        ' Closing is cancelled when OK is pressed with no row selected; Storno and the window
+        ' close button can close the dialog without a selection.
         If (Grd.Selected.Rows.Count > 0) Then
             If (MyClass.DialogResult = DialogResult.OK) Then
                 ' pripravi instanci pro vraceni hodnot
@@ -252,7 +254,7 @@ Public Class Sluzba_Polozky_Ceniku
                     i_Cena = .ShallowCopy
                 End With
             End If
-        Else
+        ElseIf (MyClass.DialogResult = DialogResult.OK) Then
             MsgBox(Translator.LocalizedStringByKey("<LS:2757#>"), MsgBoxStyle.Information)
             e.Cancel = True
         End If
