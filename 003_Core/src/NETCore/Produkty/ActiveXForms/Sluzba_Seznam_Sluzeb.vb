@@ -17,9 +17,12 @@ Public Class Sluzba_Seznam_Sluzeb
             ' Nothing is sent as an empty prefix, so the list is then unfiltered.
             c.Parameters.AddWithValue("@hledat", If(hledat, ""))
             Dim dt As New DataTable
-            dt.Load(c.ExecuteReader)
-            Grd.DataSource = dt
-            Database.Close(c)
+            Try
+                dt.Load(c.ExecuteReader)
+                Grd.DataSource = dt
+            Finally
+                Database.Close(c)
+            End Try
 
             ' Hides by position, following the SELECT column order: ID,
             ' Cena_IndividualniNastaveni, Je_Sluzba; reordering the SELECT changes what is hidden.
