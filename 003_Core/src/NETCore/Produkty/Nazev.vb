@@ -66,7 +66,7 @@ Public Class Nazev
     End Function
 
     Public Shared Function GetList(ByVal HledanyText As String) As Integer
-        Dim frm As New Nazvy.Get_Nazev(HledanyText)
+        Using frm As New Nazvy.Get_Nazev(HledanyText)
         If frm.ShowDialog = DialogResult.OK Then
             ' Val gives 0 for an empty or non-numeric Tag, so OK can still return 0. Only a
             ' cancelled dialog gives -1.
@@ -74,6 +74,7 @@ Public Class Nazev
         Else
             Return -1
         End If
+        End Using
     End Function
 
     Public Shared Sub GetListGroups(ByVal cbo As Infragistics.Win.UltraWinEditors.UltraComboEditor)
@@ -96,11 +97,15 @@ Public Class Nazev
             ' Must follow the same condition as the WHERE clause above, or the parameter is
             ' missing or unused. The % makes this a prefix match.
             If SearchFromStart.Length > 0 Then cmd.Parameters.AddWithValue("@SearchFromStart", SearchFromStart & "%")
-            Dim dr As SqlDataReader = cmd.ExecuteReader()
-            While dr.Read
-                cbo.Items.Add(dr("Nazev"), CStr(dr("Nazev")))
-            End While
-            Database.Close(dr, cmd)
+            Dim dr As SqlDataReader = Nothing
+            Try
+                dr = cmd.ExecuteReader()
+                While dr.Read
+                    cbo.Items.Add(dr("Nazev"), CStr(dr("Nazev")))
+                End While
+            Finally
+                If dr Is Nothing Then Database.Close(cmd) Else Database.Close(dr, cmd)
+            End Try
         Catch ex As Exception
             ' In the service interface the error goes to the event log instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ServiceTeSys Then
