@@ -28,9 +28,9 @@ Public Class Get_Nazev
         Application.DoEvents()
         Try
 
-            ' TOP 1000 is applied inside, before any assortment, subgroup or group filter, so
-            ' those filters only narrow the first 1000 rows whose name matches.
-            Dim SqlText As String = "SELECT    TOP 1000    " &
+            ' TOP 1000 is applied outside, after any assortment, subgroup or group filter, so
+            ' those filters narrow all rows whose name matches.
+            Dim SqlText As String = "SELECT    " &
                                "SKLAD_CIS_Nazvy.ID, " &
                                "SKLAD_CIS_Nazvy.Nazev, " &
                                "isnull(SKLAD_CIS_Sortimenty.Nazev,'" & Translator.LocalizedStringByKey("<LS:2691#>") & "') as Sortiment , " &
@@ -58,6 +58,7 @@ Public Class Get_Nazev
             If txtFindSkupina.Text.Length > 0 Then
                 SqlText = "SELECT * FROM (" & SqlText & ") DTBL WHERE Skupina Like '%' + @Skupina + '%'"
             End If
+            SqlText = "SELECT TOP 1000 * FROM (" & SqlText & ") DTBL"
 
             Dim PCommand As New SqlClient.SqlCommand(SqlText, Database.Connection)
             ' All four parameters are always added, even when the query does not use them. An
@@ -161,6 +162,7 @@ Public Class Get_Nazev
                 Else
                     ' With nothing selected, no ID is put in Tag and the user is told.
                     Me.DialogResult = Windows.Forms.DialogResult.None
+                    e.Cancel = True
                     MsgBox(Translator.LocalizedStringByKey("<LS:2696#>"), MsgBoxStyle.Information)
                 End If
             Case Else
