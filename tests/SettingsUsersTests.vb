@@ -75,6 +75,21 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub DefaultStockLabelIsReadWhenItsOneLabelFlagIsNotStored()
+            Connect()
+            ' a default label layout stored, the one-label flag never stored
+            Execute("DELETE Z_SYSTEM_GLOBAL_SETTING WHERE SET_ID IN (19900121, 19900124)")
+            Execute("INSERT INTO Z_SYSTEM_GLOBAL_SETTING (SET_ID, SET_VALUE) VALUES (19900121, '7')")
+            Try
+                Dim Stitek As NETCore.Produkty.Print.NastaveniSkladovyStitek = NETCore.Produkty.Print.GetDefaultNastaveniSkladovyStitek
+                Assert.Equal(7, Stitek.IDLabel)
+                Assert.False(Stitek.Tisknout1ksStitku)
+            Finally
+                Execute("DELETE Z_SYSTEM_GLOBAL_SETTING WHERE SET_ID=19900121")
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub BlockedModulesWrittenForAnAccountAreReadBackAsAList()
             Connect()
             Dim IDSkupina, IDUzivatel As Integer

@@ -68,9 +68,9 @@ Public Class Print
                 RsTMP.Close()
                 Return ret
             Else
-                ' When the flag row is missing, the layout id read above is dropped and the caller
-                ' gets IDLabel 0 and False.
-                Return Nothing
+                ' When the flag row is missing, the caller gets the layout id read above and False.
+                RsTMP.Close()
+                Return ret
             End If
         End Get
         Set(ByVal value As NastaveniSkladovyStitek)
