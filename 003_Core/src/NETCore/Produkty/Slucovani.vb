@@ -207,7 +207,7 @@ Public Class Slucovani
 
 
             If ShowProgress Then UserInterface.UI.TaskChange(Translator.LocalizedStringByKey("<LS:2904#>"), Translator.LocalizedStringByKey("<LS:2907#>"), Translator.LocalizedStringByKey("<LS:2921#>"))
-            cm.CommandText = "UPDATE DOKLADY_Prejimka SET ID_Produkt=" & IDProdukt & " WHERE ID_Produkt=" & IDSkladovaKartaKeSlouceni & "  "
+            cm.CommandText = "UPDATE DOKLADY_Prejimka SET ID_Produkt=" & IDProdukt & " WHERE ID_Produkt=" & IDProduktKeSlouceni & "  "
             cm.CommandTimeout = 600000
             cm.ExecuteNonQuery()
 
@@ -368,6 +368,15 @@ Public Class Slucovani
 
             Call PrepocetFIFOPohybu(IDKarta)
 
+            If Preuctovat Then
+                Dim cmd As New SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE  ID_SkladKarta=" & IDKarta, Database.Connection)
+                cmd.CommandTimeout = 600000
+                Dim dr As SqlDataReader = cmd.ExecuteReader
+                Do While dr.Read
+                    Ucto.Uctovani.PreuctovatPolozku(dr("ID"))
+                Loop
+                Database.Close(dr, cmd)
+            End If
 
         Catch ex As Exception
             If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.ndev Then
