@@ -43,6 +43,19 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub GroupRemovedWithoutASubstituteTakesItsSubgroups()
+            Connect()
+            Dim t As String = Tag()
+            Dim n As Integer = Produkty.Struktura.Add("Výfuky " & t, "Tlumiče " & t, "Zadní " & t, "Tlumič " & t)
+            Dim pod As Integer = Produkty.Struktura.IDPodskupina(Produkty.Struktura.IDSortiment(n))
+            Dim sk As Integer = Produkty.Struktura.IDSkupina(pod)
+            Produkty.Struktura.OdstranitSkupinu(sk)
+            ' the group goes with its subgroup and the subgroup's assortment; no subgroup is left under it
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM SKLAD_CIS_Produktoveskupiny WHERE ID=" & sk & " OR ID_Parent=" & sk)))
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM SKLAD_CIS_Sortimenty WHERE ID_Skupina=" & pod)))
+        End Sub
+
+        <Fact>
         Public Sub ProductsGetNamesAndCrossNumbers()
             Connect()
             Dim t As String = Tag()

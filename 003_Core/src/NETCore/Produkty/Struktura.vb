@@ -535,8 +535,8 @@ Public Class Struktura
     End Sub
 
     ''' <summary>
-    ''' With a substitute ID &gt; 0, subgroups are moved under it. Otherwise assortments belonging
-    ''' to the group's subgroups are deleted.
+    ''' With a substitute ID &gt; 0, subgroups are moved under it. Otherwise the group's subgroups
+    ''' and the assortments belonging to them are deleted.
     ''' </summary>
     Public Shared Sub OdstranitSkupinu(ByVal ID As Integer, ByVal IDNahradniSkupina As Integer)
         Dim mCommand As New SqlClient.SqlCommand
@@ -548,8 +548,9 @@ Public Class Struktura
                 mCommand.CommandText = mCommand.CommandText & "UPDATE SKLAD_CIS_Produktoveskupiny  SET ID_Parent=" & IDNahradniSkupina & " WHERE ID_Parent=" & ID & " "
             Else
                 mCommand.CommandText = mCommand.CommandText & "DELETE SKLAD_CIS_Sortimenty FROM SKLAD_CIS_Sortimenty JOIN SKLAD_CIS_Produktoveskupiny ON SKLAD_CIS_Sortimenty.ID_Skupina=SKLAD_CIS_Produktoveskupiny.ID " & " WHERE SKLAD_CIS_Produktoveskupiny.ID_Parent=" & ID & " "
+                mCommand.CommandText = mCommand.CommandText & "DELETE SKLAD_CIS_Produktoveskupiny WHERE ID_Level=2 AND ID_Parent=" & ID & " "
             End If
-            ' Both statements are sent as one batch in a single ExecuteNonQuery, so the children
+            ' All statements are sent as one batch in a single ExecuteNonQuery, so the children
             ' are handled before the parent row is deleted.
             mCommand.CommandText = mCommand.CommandText & "DELETE " & "    SKLAD_CIS_Produktoveskupiny " & " WHERE ID=" & ID
             mCommand.ExecuteNonQuery()
@@ -645,12 +646,13 @@ Public Class Struktura
     ''' change.
     ''' </summary>
     Public Shared Function MergeStructure(ByVal IDToMerge As Integer, ByVal IDToReplace As Integer, ByVal Level As Enums.UrovenSkladu) As Boolean
-        Dim frm As New frmMergeStructureGroup(IDToMerge, IDToReplace, Level)
-        If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Return True
-        Else
-            Return False
-        End If
+        Using frm As New frmMergeStructureGroup(IDToMerge, IDToReplace, Level)
+            If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Return True
+            Else
+                Return False
+            End If
+        End Using
 
     End Function
 
@@ -675,7 +677,7 @@ Public Class Struktura
     ''' </summary>
     Public Shared Function ReplaceZarazeni(ByVal IDZarazeniPuvodni As Skupina.ZarazeniSkupiny) As ReplaceZarazeniSelection
         Dim Replace As New ReplaceZarazeniSelection
-        Dim frm As New GetZarazeni(IDZarazeniPuvodni)
+        Using frm As New GetZarazeni(IDZarazeniPuvodni)
 
         If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             ' Blank combo texts become localized default names. The result can be -1 even though
@@ -690,6 +692,7 @@ Public Class Struktura
             Replace.PrepocitatCeny = False
             Replace.Provest = False
         End If
+        End Using
 
         Return Replace
     End Function
