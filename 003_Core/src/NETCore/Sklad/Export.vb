@@ -22,7 +22,7 @@ Public Class Export
         Dim SC As SqlClient.SqlDataReader = Nothing
         Dim sw As System.IO.StreamWriter = Nothing
         Dim Export As Setting.SettingForExportStavuSkladu.Settings
-        Dim ftp As Communication.ftp.Ftpclient
+        Dim ftp As Communication.ftp.Ftpclient = Nothing
         Try
             AddEvent(_textinfo, "***********************************************************************")
             AddEvent(_textinfo, "Zahájen export stavů skladu ")
@@ -119,6 +119,7 @@ Public Class Export
                     End If
                 End If
                 ftp.CloseConnection()
+                ftp = Nothing
             End If
 
         Catch ex As Exception
@@ -126,6 +127,12 @@ Public Class Export
             AddEvent(_textinfo, "#ERR# Chyba při exportu stavu skladu : " & ex.Message.ToString)
         Finally
             Close(SC, SQL)
+            If sw IsNot Nothing Then
+                sw.Close()
+            End If
+            If ftp IsNot Nothing Then
+                ftp.CloseConnection()
+            End If
         End Try
         AddEvent(_textinfo, "***********************************************************************")
     End Sub
