@@ -50,13 +50,14 @@ Namespace NETCore.Sklad
             Set(ByVal value As Integer)
                 ' The trigger exception is registered before the UPDATE so that it is in place
                 ' when the row changes. It is cleared again only if the UPDATE throws, and that
-                ' exception is not passed on.
+                ' exception is then passed on to the caller.
                 Produkty.Slucovani.AddTriggerException(IDPolozka, Produkty.Slucovani.TriggerExceptions.DOKLADY_Polozky)
                 Dim cmd As New SqlClient.SqlCommand("UPDATE DOKLADY_Polozky SET ID_Prijemka=" & value & " WHERE ID=" & IDPolozka, Database.Connection)
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     Produkty.Slucovani.ClearTriggerException(Produkty.Slucovani.TriggerExceptions.DOKLADY_Polozky)
+                    Throw
                 Finally
                     Database.Close(cmd)
                 End Try
