@@ -78,8 +78,11 @@ Namespace NETCore.Sklad
                                   vbTab & "    ON DOKLADY_Prevody_Polozky.K_ID_Polozka=DOKLADY_Polozky.ID WHERE" & vbTab & "DOKLADY_Prevody_Polozky.ID=@IDPolozka " &
                                 " DELETE" & vbTab & "DOKLADY_Prevody_Polozky WHERE ID=@IDPolozka " &
                                   " COMMIT ", Database.Connection)
-                cmd.ExecuteNonQuery()
-                Database.Close(cmd)
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    Database.Close(cmd)
+                End Try
                 Return True
             Catch ex As Exception
                 If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Service Then
