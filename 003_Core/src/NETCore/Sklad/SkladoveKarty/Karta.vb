@@ -229,8 +229,9 @@ Namespace NETCore.Sklad.SkladoveKarty
         ''' otherwise -1. On OK at least one row has to be selected.
         ''' </summary>
         Public Shared Function GetPositionList(ByVal FreeOnly As Boolean) As Integer
-            Dim frm As New frmSkladVyberPozice(FreeOnly)
-            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then Return frm.grd.Selected.Rows(0).Cells("ID").Value
+            Using frm As New frmSkladVyberPozice(FreeOnly)
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then Return frm.grd.Selected.Rows(0).Cells("ID").Value
+            End Using
             Return -1
         End Function
 
@@ -394,6 +395,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                                               " WHERE      SKLAD_Karty_Pozice.ID is not null) DTBL", Database.Connection)
             DataReader = SQLcmd.ExecuteReader
             Dim Canceled As Boolean = False
+            Try
             Do While DataReader.Read() = True
                 ' Progress is raised before the card is processed, and Canceled is only checked
                 ' after it. The card being processed when the user cancels is still written.
@@ -405,7 +407,9 @@ Namespace NETCore.Sklad.SkladoveKarty
                 If Canceled = True Then Exit Do
                 cisloRadku += 1
             Loop
-            Close(DataReader, SQLcmd)
+            Finally
+                Close(DataReader, SQLcmd)
+            End Try
             ' RaiseProgress is called again without arguments once the loop ends, whether it ran
             ' to the end or was cancelled.
             MainForm.GetNew.RaiseProgress()
