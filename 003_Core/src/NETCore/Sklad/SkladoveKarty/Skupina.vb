@@ -74,11 +74,17 @@ Public Class Skupina
                 zustatek.MJSkladem = Database.cSysnum(cmd.ExecuteScalar & "")
                 Database.Close(cmd)
 
-                ' Reservations are always read for the session warehouse
-                ' (CurrentConnection.mdCurrent.IDSklad), not for the IDSklad argument, and
-                ' VsechnySklady does not widen them. With VsechnySklady = True, stock covers every
-                ' warehouse but reservations cover only the session one.
-                zustatek.MJRezervace = MJRezervace(IDSkupina)
+                ' Reservations are read for the same warehouse scope as stock: IDSklad only, or
+                ' every warehouse when VsechnySklady = True.
+                Dim rezervaceFilter As String = ""
+                If VsechnySklady = False Then rezervaceFilter = " WHERE ID_Sklad=" & IDSklad
+                cmd = New SqlClient.SqlCommand("SELECT         SUM(isnull(MJ_Rezervace,0)) as MJ_Rezervace" & _
+                                               " FROM           (SELECT ID,ID_Parent FROM SKLAD_Produkty with (nolock) WHERE ID_Parent=" & IDSkupina & ")SKLAD_Produkty" & _
+                                               "                LEFT JOIN" & _
+                                               "                (SELECT ID_Produkt,ID_Sklad,MJ_Rezervace FROM SKLAD_Karty with (nolock)" & rezervaceFilter & ") SKLAD_Karty" & _
+                                               "                 ON SKLAD_Karty.ID_Produkt=SKLAD_Produkty.ID  ", Database.Connection)
+                zustatek.MJRezervace = Database.cSysnum(cmd.ExecuteScalar & "")
+                Database.Close(cmd)
 
                 ' Available quantity is stock minus reservations. For example, 120 in stock and 30
                 ' reserved gives 90. It goes negative when reservations exceed stock. Pending
