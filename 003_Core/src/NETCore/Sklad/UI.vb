@@ -21,6 +21,7 @@ Namespace NETCore.Sklad
                 np.DruhPrijmu = -1
                 np.DatumPrijmu = Now
             End If
+            frm.Dispose()
             Return np
         End Function
         ''' <summary>
