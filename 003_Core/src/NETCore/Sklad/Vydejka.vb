@@ -127,7 +127,7 @@ Namespace NETCore.Sklad
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                     End If
                 End If
-                Return True
+                Return False
             Finally
                 If ConnectionDB IsNot Nothing Then ConnectionDB.Close()
             End Try
@@ -174,7 +174,7 @@ Namespace NETCore.Sklad
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                     End If
                 End If
-                Return True
+                Return False
             Finally
                 If ConnectionDB IsNot Nothing Then ConnectionDB.Close()
             End Try
@@ -230,7 +230,7 @@ Namespace NETCore.Sklad
                     CMD = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Prijemka=" & ID, Database.Connection)
                     ReaderCMD = CMD.ExecuteReader
                     While ReaderCMD.Read
-                        If DeleteItem(ReaderCMD.Item("ID")) = True Then
+                        If DeleteItem(ReaderCMD.Item("ID")) = False Then
                             ValidovatDoklad = False
                         End If
                     End While
@@ -256,7 +256,7 @@ Namespace NETCore.Sklad
                     CMDistorno.ExecuteNonQuery()
                     Transakce.Commit()
                 End If
-                Return True
+                Return ValidovatDoklad
 
             Catch ex As Exception
                 Try
@@ -1931,12 +1931,14 @@ Namespace NETCore.Sklad
                     "", Database.Connection)
                     DCommand.ExecuteNonQuery()
                     Database.Close(DCommand)
+                    Return True
                 Else
                     DeleteItem_DeletedList(ID)
                 End If
             Else
                 DeleteItem_DeletedList(ID)
             End If
+            Return False
         End Function
         ''' <summary>
         ''' Deletes one history row by its own ID.
@@ -2056,6 +2058,7 @@ Namespace NETCore.Sklad
                 IDPrijemce = Core.NETCore.Doklady.Vydane.Doklad.IDPrijemce(IDDoklad)
                 ' The invoice customer is used as both customer and recipient.
                 IDVydejka = Create(IDOdberatel, IDOdberatel, Core.Sklad.Enums.DruhVydeje.BeznyVydej, IDSklad, False, -1)
+                If IDVydejka < 1 Then Return False
                 '</BASIC CREATE>
 
                 '<ITEMS>
