@@ -18,6 +18,8 @@ Namespace NETCore.TecDoc
                 col.Add(result.Item("BrandNo"))
             Loop
 
+            result.Close()
+
             Database.Close(cmd)
 
             GetBrandsColForBrandsFilter = col
