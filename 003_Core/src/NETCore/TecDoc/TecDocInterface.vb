@@ -51,21 +51,23 @@ Namespace NETCore.TecDoc
         ''' Nahraje značku
         ''' </summary>
         Public Shared Function GetBrand(ByVal SelectedID As Integer) As TecDocBrand
-            Dim fGet As New frmGetTecDocBrand
-            fGet.Nacist(SelectedID)
-            ' The dialog is modal, so TecDocBrand is read only after the user closes the form.
-            fGet.ShowDialog()
-            Return fGet.TecDocBrand
+            Using fGet As New frmGetTecDocBrand
+                fGet.Nacist(SelectedID)
+                ' The dialog is modal, so TecDocBrand is read only after the user closes the form.
+                fGet.ShowDialog()
+                Return fGet.TecDocBrand
+            End Using
         End Function
 
         ''' <summary>
         ''' Nahraje značku
         ''' </summary>
         Public Shared Function GetBrand(ByVal FindBrandName As String, ByVal Metod As Enums.MetodaHledani) As TecDocBrand
-            Dim fGet As New frmGetTecDocBrand
-            fGet.Nacist(FindBrandName, Metod)
-            fGet.ShowDialog()
-            Return fGet.TecDocBrand
+            Using fGet As New frmGetTecDocBrand
+                fGet.Nacist(FindBrandName, Metod)
+                fGet.ShowDialog()
+                Return fGet.TecDocBrand
+            End Using
         End Function
 
         Public Shared Function GetBrandID(ByVal BrandName As String) As Integer
@@ -164,6 +166,7 @@ Namespace NETCore.TecDoc
             Dim cmd As New SqlClient.SqlCommand("UPDATE TecDoc_Brands SET TecDoc_ID=" & TecDocID & ", Name=@Name WHERE ID=" & ID, Database.Connection)
             cmd.Parameters.AddWithValue("@Name", Name & "")
             cmd.ExecuteNonQuery()
+            Database.Close(cmd)
         End Sub
 
         ''' <summary>
