@@ -91,6 +91,8 @@ Namespace NETCore.TecDoc
             Do While dr.Read = True
                 cbo.Items.Add(dr.Item("ManuID"), Trim(dr.Item("ManuName") & ""))
             Loop
+            dr.Close()
+            Database.Close(cmd)
 
             With cbo
                 If .Items.Count > 0 Then
@@ -123,6 +125,8 @@ Namespace NETCore.TecDoc
             Do While dr.Read = True
                 cbo.Items.Add(dr.Item("ManuID"), Trim(dr.Item("ManuName") & ""))
             Loop
+            dr.Close()
+            Database.Close(cmd)
 
             With cbo
                 If .Items.Count > 0 Then
