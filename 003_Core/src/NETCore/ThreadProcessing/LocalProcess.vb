@@ -122,7 +122,13 @@ DoAgain:
                 ' blocking writers. The database must allow snapshot isolation. The transaction is
                 ' never committed; it is disposed in Finally, which is harmless because the query
                 ' only reads.
-                Dim trn As SqlClient.SqlTransaction = Cn.BeginTransaction(IsolationLevel.Snapshot)
+                Dim trn As SqlClient.SqlTransaction
+                Try
+                    trn = Cn.BeginTransaction(IsolationLevel.Snapshot)
+                Catch
+                    Cn.Close()
+                    Throw
+                End Try
 
                 Dim Cmd As New SqlClient.SqlCommand
 
@@ -164,7 +170,11 @@ DoAgain:
                         If tryIndx <= 3 Then
                             tryIndx += 1
                             Thread.Sleep(300)
-                            GoTo DoAgain
+                            If Me.BGWorkerCancelPending Then
+                                e.Result = Nothing
+                            Else
+                                GoTo DoAgain
+                            End If
                         Else
                             Throw ex
                         End If
@@ -290,7 +300,8 @@ DoAgain:
             BGWorkerCancelPending = True
             BGWorker.CancelAsync()
 
-            If Not Me.BGWorkerCommand Is Nothing Then Me.BGWorkerCommand.Cancel()
+            Dim cmd As SqlClient.SqlCommand = Me.BGWorkerCommand
+            If Not cmd Is Nothing Then cmd.Cancel()
 
         Else : Throw New Exception("Možnost přerušení není aktivní.")
         End If
@@ -399,8 +410,11 @@ DoAgain:
                 Cmd.Parameters.AddWithValue("@ProcessDescription", If(iDescription, ""))
                 Cmd.Parameters.AddWithValue("@UserID", mdCurrent.User.ID)
                 Cmd.Parameters.AddWithValue("@StationName", If(mdCurrent.Computer.ComputerNameSystem, ""))
-                Cmd.ExecuteNonQuery()
-                Database.Close(Cmd)
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    Database.Close(Cmd)
+                End Try
 
                 THRRegistration = New Thread(AddressOf ReinitRegistration)
                 THRRegistration.Start()
@@ -422,9 +436,12 @@ DoAgain:
             While IsWorking
                 Dim cmd As New SqlClient.SqlCommand("UPDATE _Sysevents_Processes SET DateValid=DATEADD(second,30,GetDate()) WHERE GUID=@GUID               ", Database.Connection)
                 cmd.Parameters.AddWithValue("@GUID", iProcessGUID)
-                cmd.ExecuteNonQuery()
-                Thread.Sleep(1000)
-                Database.Close(cmd)
+                Try
+                    cmd.ExecuteNonQuery()
+                    Thread.Sleep(1000)
+                Finally
+                    Database.Close(cmd)
+                End Try
             End While
         Catch
         End Try
