@@ -62,17 +62,17 @@ Public Class LocalProcess : Implements IDisposable, ILocalProcess
         ' Must be True before RegisterProces starts the heartbeat thread, or its loop would exit
         ' at once.
         iIsWorking = True
-        ' A Start call while the worker is busy does not queue a new run, but the events and the
-        ' registration still happen.
+        ' A Start call while the worker is busy does not queue a new run; the events still
+        ' happen, but the process is registered only when a new run starts.
         If BGWorker.IsBusy Then
         Else
             BGWorkerCancelPending = False
             BGWorker.WorkerReportsProgress = True
             BGWorker.WorkerSupportsCancellation = True
             BGWorker.RunWorkerAsync(iQry)
-        End If
 
-        RegisterProces(RegisteredProcess)
+            RegisterProces(RegisteredProcess)
+        End If
     End Sub
     Public Sub Start(ByVal Argument As Object) Implements ILocalProcess.Start
         RaiseEvent AsyncOperationBegin()
@@ -88,9 +88,9 @@ Public Class LocalProcess : Implements IDisposable, ILocalProcess
             ' For the DataTable and DataSet types, DoWork reads the argument with CStr as the
             ' query text. For JustDoWork it goes to the DoWork handler unchanged.
             BGWorker.RunWorkerAsync(Argument)
-        End If
 
-        RegisterProces(RegisteredProcess)
+            RegisterProces(RegisteredProcess)
+        End If
     End Sub
 #End Region
 
@@ -454,8 +454,11 @@ DoAgain:
                 Dim Cmd As New SqlClient.SqlCommand(
                 "DELETE _Sysevents_Processes WHERE GUID=@GUID               ", Database.Connection)
                 Cmd.Parameters.AddWithValue("@GUID", iProcessGUID)
-                Cmd.ExecuteNonQuery()
-                Database.Close(Cmd)
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    Database.Close(Cmd)
+                End Try
 
                 Core.NETCore.EventsWatcher.UI.AddEvent(EventsWatcher.Enums.Events.RemoteProcessStateChanged)
             End If

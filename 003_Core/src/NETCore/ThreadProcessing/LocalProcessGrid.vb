@@ -59,9 +59,9 @@ Public Class LocalProcessGrid : Implements IDisposable
             BGWorker.WorkerReportsProgress = True
             BGWorker.WorkerSupportsCancellation = True
             BGWorker.RunWorkerAsync(iQry)
+            ' Runs only when a new run started.
+            RegisterProces(RegisteredProcess)
         End If
-        ' Runs even when the worker was already busy and no new run started.
-        RegisterProces(RegisteredProcess)
     End Sub
 #Region " Dodatecne napr. tabulkove argumenty sem "
     ''' <summary>
@@ -77,8 +77,8 @@ Public Class LocalProcessGrid : Implements IDisposable
             BGWorker.WorkerReportsProgress = True
             BGWorker.WorkerSupportsCancellation = True
             BGWorker.RunWorkerAsync(Argument)
+            RegisterProces(RegisteredProcess)
         End If
-        RegisterProces(RegisteredProcess)
     End Sub
 #End Region
 
@@ -103,6 +103,7 @@ Retry:
         ' Finally, which disposes the previous ones.
         Dim Con As SqlClient.SqlConnection = Database.Connection
         Dim Da As New SqlClient.SqlDataAdapter(Qry, Con)
+        BGWorkerCommand = Da.SelectCommand
         Try
             ' Drops earlier tables so a retry or a repeated run does not merge rows into an
             ' existing Tbl.
@@ -156,9 +157,12 @@ Retry:
             'e není Cancelled 
 
             If e.Cancelled = False Then
+                ' A load that failed on every attempt is reported in the Catch below, not taken
+                ' as a cancel.
+                If Not e.Error Is Nothing Then Throw e.Error
                 ' Tests the DataSet given to the constructor, which DoWork fills in place.
                 ' e.Result is not read.
-                If iDS Is Nothing = False Then
+                If iDS Is Nothing = False AndAlso BGWorkerCancelPending = False Then
                     'all ok + resulet is DataSet
                     RaiseEvent DataSetLoaded()
                     RaiseEvent AsyncOperationEnd()
@@ -209,7 +213,9 @@ Retry:
             ' cancel and not retried.
             BGWorkerCancelPending = True
             BGWorker.CancelAsync()
-            If BGWorkerCommand Is Nothing = False Then BGWorkerCommand.Cancel()
+            ' DoWork's Finally may clear the field at any time, so it is read once.
+            Dim Cmd As SqlClient.SqlCommand = BGWorkerCommand
+            If Cmd Is Nothing = False Then Cmd.Cancel()
         Else
             ' Cancel is refused while AllowCancel is False.
             Throw New Exception("Možnost přerušení není aktivní.")
@@ -310,8 +316,11 @@ Retry:
                 CMD.Parameters.AddWithValue("@ProcessDescription", If(iDescription, ""))
                 CMD.Parameters.AddWithValue("@UserID", CurrentConnection.mdCurrent.User.ID)
                 CMD.Parameters.AddWithValue("@StationName", If(CurrentConnection.mdCurrent.Computer.ComputerNameSystem, ""))
-                CMD.ExecuteNonQuery()
-                Database.Close(CMD)
+                Try
+                    CMD.ExecuteNonQuery()
+                Finally
+                    Database.Close(CMD)
+                End Try
 
 
                 ' This is a foreground thread. It stops only when IsWorking turns False or a
@@ -338,9 +347,12 @@ Retry:
                                                & "WHERE GUID=@GUID " _
                                                & "              ", Database.Connection)
                 CMD.Parameters.AddWithValue("@GUID", iProcessGUID)
-                CMD.ExecuteNonQuery()
+                Try
+                    CMD.ExecuteNonQuery()
+                Finally
+                    Database.Close(CMD)
+                End Try
                 System.Threading.Thread.Sleep(1000)
-                Database.Close(CMD)
             End While
         Catch
             'tady neblokujem pracovni tok programu
@@ -356,8 +368,11 @@ Retry:
                                                & "WHERE GUID=@GUID " _
                                                & "              ", Database.Connection)
                 CMD.Parameters.AddWithValue("@GUID", iProcessGUID)
-                CMD.ExecuteNonQuery()
-                Database.Close(CMD)
+                Try
+                    CMD.ExecuteNonQuery()
+                Finally
+                    Database.Close(CMD)
+                End Try
 
                 EventsWatcher.UI.AddEvent(EventsWatcher.Enums.Events.RemoteProcessStateChanged)
             End If
