@@ -141,8 +141,11 @@ Namespace NETCore.ThreadProcessing
                                                                         "       v_UZIVATELE_Jmeno as UserCancel with (nolock) ON UserCancel.ID=_Sysevents_Processes.CancelPendingByUserID " & _
                       "       ", Database.Connection)
 
-                Dim rd As SqlDataReader = cmdProcessRefreshList.ExecuteReader
+                Dim rd As SqlDataReader = Nothing
                 Dim R As RemoteProcess
+
+                Try
+                rd = cmdProcessRefreshList.ExecuteReader
 
                 While rd.Read
 
@@ -167,7 +170,13 @@ Namespace NETCore.ThreadProcessing
 
                 End While
 
-                Database.Close(rd, cmdProcessRefreshList)
+                Finally
+                    If rd IsNot Nothing Then
+                        Database.Close(rd, cmdProcessRefreshList)
+                    Else
+                        Database.Close(cmdProcessRefreshList)
+                    End If
+                End Try
 
                 RaiseEvent OnRemoteProcessStateChange()
 
