@@ -11,7 +11,7 @@ Public Class NoFocusRect
 
         If drawPhase = Infragistics.Win.DrawPhase.BeforeDrawFocus And TypeOf drawParams.Element Is Infragistics.Win.UltraWinGrid.RowSelectorUIElement Then
             Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
-            row = drawParams.Element.GetContext(System.Type.GetType("UltraGridRow"))
+            row = drawParams.Element.GetContext(GetType(Infragistics.Win.UltraWinGrid.UltraGridRow))
             If row.IsDataRow Then
                 Return True
             End If
