@@ -66,7 +66,7 @@ Namespace NETCore.UserInterface
 
 
 		Public Sub RaiseProgress(ByVal level As ProgressLevel) Implements IxlezaInterface_MainForm.RaiseProgress
-			iInterfaceClass.RaiseProgress()
+			iInterfaceClass.RaiseProgress(level)
 		End Sub
 
 		Public Sub CancelCurrentOperation() Implements IxlezaInterface_MainForm.CancelCurrentOperation
