@@ -97,7 +97,7 @@ Namespace NETCore.UserInterface
                     ' Places the form flush with the bottom-right of the primary screen's working
                     ' area, which excludes the taskbar. For a 1920x1040 area and a 400x200 form,
                     ' that is (1520, 840).
-                    pgf.Location = New Point(My.Computer.Screen.WorkingArea.Width - pgf.Width, My.Computer.Screen.WorkingArea.Height - pgf.Height)
+                    pgf.Location = New Point(My.Computer.Screen.WorkingArea.Right - pgf.Width, My.Computer.Screen.WorkingArea.Bottom - pgf.Height)
                 Case TaskFormPosition.RightMiddle
 
             End Select
@@ -189,9 +189,9 @@ Namespace NETCore.UserInterface
 
         Public Shared Sub RaiseErr(ByVal ErrText As String, ByVal Method As System.Reflection.MethodBase, Optional ByVal ShowDialog As Boolean = True)
 
-            ' Reporting an error must never throw itself, for example when Method is Nothing.
+            ' Reporting an error must never throw itself. Without a Method the text has no method name.
             Try
-                MsgBox("Chyba v : " & Method.Name.ToString & " : " & ErrText, MsgBoxStyle.Exclamation)
+                MsgBox("Chyba v : " & If(Method Is Nothing, "", Method.Name.ToString) & " : " & ErrText, MsgBoxStyle.Exclamation)
             Catch
 
             End Try
