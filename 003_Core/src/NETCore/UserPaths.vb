@@ -112,7 +112,7 @@ Public Class UI
         cBox.Items.Clear()
         ' The label names the group login, adding " + individuální" when INDIV_RIGHTS is non-zero;
         ' NULL counts as 0.
-        Dim cmd As New SqlClient.SqlCommand("SELECT      UZIVATELE_Ucty.ID,             UZIVATELE_Ucty.ID_Uzivatel,             UZIVATELE_Ucty.ID_Skupina,             'Oprávnění pro účet : ' + UZIVATELE_Ucty.Login + ' (' + CASE WHEN isnull(UZIVATELE_Ucty.INDIV_RIGHTS,0) = 0 THEN Skupiny.Login ELSE Skupiny.Login + ' + individuální' END + ')' as Login  FROM       UZIVATELE_Ucty Left outer JOIN            UZIVATELE_Ucty Skupiny ON UZIVATELE_Ucty.ID_Skupina =             Skupiny.ID WHERE      UZIVATELE_Ucty.ID_Uzivatel=" & IDUser & " ORDER BY   UZIVATELE_Ucty.Login ", Database.Connection)
+        Dim cmd As New SqlClient.SqlCommand("SELECT      UZIVATELE_Ucty.ID,             UZIVATELE_Ucty.ID_Uzivatel,             UZIVATELE_Ucty.ID_Skupina,             'Oprávnění pro účet : ' + UZIVATELE_Ucty.Login + ' (' + CASE WHEN isnull(UZIVATELE_Ucty.INDIV_RIGHTS,0) = 0 THEN isnull(Skupiny.Login,'') ELSE isnull(Skupiny.Login,'') + ' + individuální' END + ')' as Login  FROM       UZIVATELE_Ucty Left outer JOIN            UZIVATELE_Ucty Skupiny ON UZIVATELE_Ucty.ID_Skupina =             Skupiny.ID WHERE      UZIVATELE_Ucty.ID_Uzivatel=" & IDUser & " ORDER BY   UZIVATELE_Ucty.Login ", Database.Connection)
         Dim tmpReader As SqlClient.SqlDataReader = cmd.ExecuteReader
 
         ' The placeholder keeps the list non-empty, so selecting index 0 below never fails.

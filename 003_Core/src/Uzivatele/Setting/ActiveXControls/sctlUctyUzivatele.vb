@@ -31,7 +31,7 @@ Public Class sctlUctyUzivatele
                    "            UZIVATELE_Ucty.ID_Uzivatel, " & _
                    "            UZIVATELE_Ucty.ID_Skupina, " & _
                    "            'Uživatelské jméno : ' + UZIVATELE_Ucty.Login as Login ," & _
-                   "            CASE WHEN isnull(UZIVATELE_Ucty.INDIV_RIGHTS,0) = 0 THEN 'Skupina : ' + Skupiny.Login ELSE 'Skupina : ' + Skupiny.Login + ' + individuální' END as Skupina "
+                   "            CASE WHEN isnull(UZIVATELE_Ucty.INDIV_RIGHTS,0) = 0 THEN 'Skupina : ' + isnull(Skupiny.Login,'') ELSE 'Skupina : ' + isnull(Skupiny.Login,'') + ' + individuální' END as Skupina "
 
             ' Skupiny is UZIVATELE_Ucty joined to itself, so ID_Skupina points at another account
             ' row that acts as the group. The left join keeps accounts with no matching group row.
