@@ -100,6 +100,13 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub WeekOfTheRateListStartsOnItsFirstDay()
+            ' 1 January 2024 is a Monday, the first day of week 1; 1 January 2023, a Sunday, still lies in week 52 of 2022.
+            Assert.Equal(New Date(2024, 1, 1), WorldRegions.ExchangeRates.GetWOY_WeekToDate(1, 2024))
+            Assert.Equal(New Date(2023, 12, 25), WorldRegions.ExchangeRates.GetWOY_WeekToDate(52, 2023))
+        End Sub
+
+        <Fact>
         Public Sub ASundayWithoutARateListWritesNothing()
             Connect()
             EnsureCurrency(1902, "EUR")

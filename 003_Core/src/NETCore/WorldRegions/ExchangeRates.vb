@@ -433,14 +433,15 @@ Namespace NETCore.WorldRegions
             Return c.GetWeekOfYear(time, Globalization.CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday)
         End Function
         ''' <summary>
-        ''' Scans forward from 2 January and returns the first day whose week number equals Week. If
-        ''' nothing matches within the year, it returns 1 January.
+        ''' Scans forward from 1 January and returns the first day whose week number equals Week. 1 to
+        ''' 3 January may still lie in the last week (52 or 53) of the year before, so they are not
+        ''' taken for those weeks. If nothing matches within the year, it returns 1 January.
         ''' </summary>
         Public Shared Function GetWOY_WeekToDate(Week As Integer, Year As Integer) As Date
             Dim c As New Globalization.GregorianCalendar
             Dim pomDen As Integer = 1
-            For pomDen = 1 To 365
-                If c.GetWeekOfYear(DateSerial(Year, 1, 1).AddDays(pomDen), Globalization.CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday) = Week Then
+            For pomDen = 0 To 365
+                If c.GetWeekOfYear(DateSerial(Year, 1, 1).AddDays(pomDen), Globalization.CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday) = Week And Not (pomDen < 3 And Week >= 52) Then
                     Return DateSerial(Year, 1, 1).AddDays(pomDen)
                 End If
             Next
