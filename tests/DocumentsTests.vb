@@ -192,6 +192,22 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReturnedItemTakesTheRuleOfItsGroupsFirstTwoIdentifiers()
+            Connect()
+            Dim i1, i2 As Integer
+            InvoiceWithTwoItems(NewPartner(), i1, i2)
+            Dim IDSkupina As Integer = Produkty.Produkt.IDSkupina(Doklady.Vydane.Polozka.IDProdukt(i1))
+            Dim A As String = "ZL" & IDSkupina
+            Execute("UPDATE SKLAD_Produkty SET IdentifA='" & A & "', IdentifB='B', IdentifC='C' WHERE ID=" & IDSkupina)
+            ' The only stored rule is the pair level "A|B|", with no rule for all three identifiers.
+            Dim IDPravidlo As Integer = Database.NewID("VRACENKY_Pravidla")
+            Execute("UPDATE VRACENKY_Pravidla SET IDReseni=" & CInt(ZpetneListy.Enums.Solution.Purchase) & ", Pravidlo='" & A & "|B|', VratitDodavateli=1 WHERE ID=" & IDPravidlo)
+            Dim Res As ZpetneListy.ZpetnyList.AutoSolutionResponse = ZpetneListy.ZpetnyList.GetAutoSolution(i1)
+            Assert.Equal(ZpetneListy.Enums.Solution.Purchase, Res.Solution)
+            Assert.True(Res.VratitDodavateli)
+        End Sub
+
+        <Fact>
         Public Sub ReceivedDocumentPutIntoStockLinksItsLinesToOneReceipt()
             Connect()
             Dim r As New Robot()

@@ -313,7 +313,8 @@ Public Class ZpetnyList
             commandtext = "SELECT TOP 1 * FROM ( "
             commandtext = commandtext & "SELECT		Rules.SortIndex, "
             commandtext = commandtext & "				 VRACENKY_Pravidla.IDReseni, "
-            commandtext = commandtext & "				 VRACENKY_Pravidla.VratitDodavateli "
+            commandtext = commandtext & "				 VRACENKY_Pravidla.VratitDodavateli, "
+            commandtext = commandtext & "				 VRACENKY_Pravidla.Pravidlo AS PravidloShoda "
             commandtext = commandtext & "FROM ( "
             commandtext = commandtext & "SELECT 1 as SortIndex, @Rule1 as Pravidlo "
             commandtext = commandtext & "UNION "
@@ -333,9 +334,10 @@ Public Class ZpetnyList
             ' may hold wildcards. The LEFT JOIN keeps all seven pattern rows, so a row is always
             ' returned; when nothing matches, IDReseni and VratitDodavateli are NULL.
             commandtext = commandtext & " LEFT JOIN  VRACENKY_Pravidla ON Rules.Pravidlo Like VRACENKY_Pravidla.Pravidlo "
-            ' TOP 1 with ORDER BY SortIndex takes the most specific level. If several stored rules
-            ' match the same level, the query does not fix which one is taken.
-            commandtext = commandtext & " ) DTBL ORDER BY SortIndex "
+            ' TOP 1 puts matched rows before unmatched ones, then orders by SortIndex, so it takes
+            ' the most specific matched level. If several stored rules match the same level, the
+            ' query does not fix which one is taken.
+            commandtext = commandtext & " ) DTBL ORDER BY CASE WHEN PravidloShoda IS NULL THEN 1 ELSE 0 END, SortIndex "
 
             Cmd.CommandText = commandtext
             ' Appending "" sends a Nothing identifier as an empty string, so AddWithValue never
