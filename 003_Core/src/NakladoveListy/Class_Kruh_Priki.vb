@@ -17,7 +17,7 @@ Namespace NakladoveListy
         End Function
 
         Shared Function List(ByVal IDKontakt As Integer) As Integer
-            Return Service.cl.Delete(IDKontakt)
+            Return Service.cl.List(IDKontakt)
         End Function
 
     End Class
