@@ -65,6 +65,9 @@ Namespace NakladoveListy
         ''' through input boxes.
         ''' </summary>
         Public Function AddNew(ByVal IDDoprava As Integer, ByVal IDKontakt As Integer, ByVal IDOdesilatel As Integer, ByVal IDDoklad As Integer, Optional ByVal Castka As Double = 0.0, Optional ByVal CastkaSlozenka As Double = 0.0, Optional ByVal CisloDokladu As String = "", Optional ByVal Poznamka As String = "", Optional ByVal VarSymbol As String = "", Optional ByVal SpecSymbol As String = "", Optional ByVal PocetBaliku As Integer = 1, Optional ByVal CisloBaliku As Integer = 1) As Long
+            Dim rs As New ADODB.Recordset
+            Dim rsK As New ADODB.Recordset
+            Dim rsD As New ADODB.Recordset
             Try
                 Dim IDNakladovyList As Integer = -1
                 ' The lookup uses CustomInstance(ADO) so it runs on this instance's connection.
@@ -75,9 +78,6 @@ Namespace NakladoveListy
                     IDNakladovyList = NETCore.Database.NewID("DOPRAVA_NakladoveListy")
                 End If
 
-                Dim rs As New ADODB.Recordset
-                Dim rsK As New ADODB.Recordset
-                Dim rsD As New ADODB.Recordset
                 rs.Open("SELECT * from DOPRAVA_NakladoveListy where ID=" & IDNakladovyList, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Only an existing row is filled. If no row has this ID, nothing is written and
                 ' the ID is still returned.
@@ -126,18 +126,18 @@ Namespace NakladoveListy
                                 ElseIf CustomInstance(ADO).Test_CisRada(IDDoprava) = 0 Then
                                     If IDDoprava = 1 Then
                                         MsgBox("Číselná řada pro PPL s dobírkou vypršela...", MsgBoxStyle.Exclamation)
-                                        ' Cancel drops every pending edit on the row, so a reused
+                                        ' CancelUpdate drops every pending edit on the row, so a reused
                                         ' label keeps its saved values. The caller gets -1 here,
                                         ' which is distinct from the 0 returned after an error.
-                                        rs.Cancel()
+                                        rs.CancelUpdate()
                                         Return -1
                                     ElseIf IDDoprava = 2 Then
                                         MsgBox("Číselná řada pro PPL bez dobírky vypršela...", MsgBoxStyle.Exclamation)
-                                        rs.Cancel()
+                                        rs.CancelUpdate()
                                         Return -1
                                     Else
                                         MsgBox("Upozornění...!!!" & vbNewLine & "Do vypršení číselné řady pro '" & IDDoprava & "' vypršela. ", MsgBoxStyle.Exclamation)
-                                        rs.Cancel()
+                                        rs.CancelUpdate()
                                         Return -1
                                     End If
                                 End If
@@ -247,17 +247,17 @@ Namespace NakladoveListy
                         rs.Fields("Dobirka_Castka").Value = Format(NETCore.Database.cSysnum(CStr(CastkaSlozenka)), "###0.00")
                         rs.Fields("Slozenka_Castka").Value = Format(NETCore.Database.cSysnum(CStr(CastkaSlozenka)), "###0.00")
                     Else
-                        ' In this fallback Dobirka_Castka is requested twice. A configured field
-                        ' therefore prompts twice, and the two fields can differ.
+                        ' In this fallback Dobirka_Castka is requested once and stored in both
+                        ' fields.
                         rs.Fields("Dobirka_Castka_Hodnota").Value = Format(NETCore.Database.cSysnum(CustomInstance(ADO).zl_Get_Udaj_Dynamicky(IDDoprava, "Dobirka_Castka", IDKontakt)), "###0.00")
-                        rs.Fields("Dobirka_Castka").Value = Format(NETCore.Database.cSysnum(CustomInstance(ADO).zl_Get_Udaj_Dynamicky(IDDoprava, "Dobirka_Castka", IDKontakt)), "###0.00")
+                        rs.Fields("Dobirka_Castka").Value = rs.Fields("Dobirka_Castka_Hodnota").Value
                         rs.Fields("Slozenka_Castka").Value = Format(NETCore.Database.cSysnum(CustomInstance(ADO).zl_Get_Udaj_Dynamicky(IDDoprava, "Slozenka_Castka", IDKontakt)), "###0.00")
                     End If
 
                     Try
-                        ' Takes two characters starting three from the end of Slozenka_Castka. Any
+                        ' Takes the last two characters of Slozenka_Castka. Any
                         ' failure stores "0".
-                        rs.Fields("Dobirka_Castka_Hal").Value = Mid(rs.Fields("Slozenka_Castka").Value, Len(rs.Fields("Slozenka_Castka").Value) - 2, 2)
+                        rs.Fields("Dobirka_Castka_Hal").Value = Mid(rs.Fields("Slozenka_Castka").Value, Len(rs.Fields("Slozenka_Castka").Value) - 1, 2)
                     Catch
                         rs.Fields("Dobirka_Castka_Hal").Value = "0"
                     End Try
@@ -287,7 +287,7 @@ Namespace NakladoveListy
                     rs.Fields("Balik_Pocet").Value = PocetBaliku
 
                     'Platné jen u poukaznčeské služby
-                    rs.Fields("Dobirka_Slovy").Value = Tools.StringFunctions.NumberToWord(CStr(Val(CastkaSlozenka)))
+                    rs.Fields("Dobirka_Slovy").Value = Tools.StringFunctions.NumberToWord(CStr(NETCore.Database.cSysnum(rs.Fields("Slozenka_Castka").Value & "")))
 
                     ' Saves what is set so far. The fields set after this are saved by the later
                     ' Update calls.
@@ -338,8 +338,19 @@ Namespace NakladoveListy
             Catch
                 ' Reports the error and falls out without a return, so the caller gets 0.
                 NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+            Finally
+                ZavritRecordset(rs)
+                ZavritRecordset(rsD)
+                ZavritRecordset(rsK)
             End Try
         End Function
+
+        Private Sub ZavritRecordset(ByVal r As ADODB.Recordset)
+            If r IsNot Nothing AndAlso r.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If Not r.EOF AndAlso r.EditMode <> ADODB.EditModeEnum.adEditNone Then r.CancelUpdate()
+                r.Close()
+            End If
+        End Sub
 
         ''' <summary>
         ''' Returns the carrier stored on the label, or -1 when the label does not exist.
@@ -565,6 +576,7 @@ Namespace NakladoveListy
                     StartPoint = Val(Trim(rs.Fields("s_CarKod_Vyuzito").Value & ""))
                     EndPoint = Val(Trim(rs.Fields("s_CarKod_Konec").Value & ""))
                     Notice = Val(Trim(rs.Fields("s_CarKod_Upozornit").Value & ""))
+                    rs.Close()
 
                     If EndPoint > 0 Then
                         If EndPoint - StartPoint <= 100 Then
