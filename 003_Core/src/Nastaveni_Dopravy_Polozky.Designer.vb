@@ -112,7 +112,7 @@ Partial Class Nastaveni_Dopravy_Polozky
         tl_Delete.SharedPropsInternal.AppearancesSmall.Appearance = Appearance14
         tl_Delete.SharedPropsInternal.Caption = "Odstranit"
         tl_Delete.SharedPropsInternal.Shortcut = System.Windows.Forms.Shortcut.F8
-        tl_Delete.SharedPropsInternal.Tag = "<LS;1425#>"
+        tl_Delete.SharedPropsInternal.Tag = "<LS:1425#>"
         mnPopUp2.SharedPropsInternal.Caption = "mnPopUp"
         mnPopUp2.SharedPropsInternal.Visible = False
         Add_Radek.InstanceProps.IsFirstInGroup = True
