@@ -181,7 +181,7 @@ Public Class Nastaveni_Dopravy_Polozky
                     Nacist()
             End Select
         Catch
-
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
 
