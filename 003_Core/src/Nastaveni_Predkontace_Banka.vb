@@ -129,8 +129,9 @@ Public Class Nastaveni_Predkontace_Banka
 
         ' Needs a selected row. The first argument is the setting ID and the second is the bank
         ' account ID from column "ID".
-        Dim PredkontacePolTuz As New Add_Predkontace_Banka(ID_edit, CInt(Grd_Ukoly.Selected.Rows(0).Cells("ID").Value))
-        If PredkontacePolTuz.ShowDialog() = Windows.Forms.DialogResult.OK Then Nacist()
+        Using PredkontacePolTuz As New Add_Predkontace_Banka(ID_edit, CInt(Grd_Ukoly.Selected.Rows(0).Cells("ID").Value))
+            If PredkontacePolTuz.ShowDialog() = Windows.Forms.DialogResult.OK Then Nacist()
+        End Using
     End Sub
 
     Private Sub Delete()
