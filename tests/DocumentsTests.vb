@@ -94,6 +94,14 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub RoundingUpTakesANegativeAmountToTheNextStep()
+            ' A credit note's total rounded up to hundredths: -1.231 becomes -1.24, like 1.231 becomes 1.24.
+            Dim z = Core.NumericFunctions.Zaokrouhlovani.Zaokrouhlit(-1.231, Core.NumericFunctions.Enums.RoundStyle.Na_001, Core.NumericFunctions.Enums.RoundType.Up)
+            Assert.Equal(-1.24, z.Cislo_Zaokrouhlene, 4)
+            Assert.Equal(-0.009, z.Cislo_Rozdil, 4)
+        End Sub
+
+        <Fact>
         Public Sub ReceiptPreviewFindsTheInvoicesVatRowByItsRate()
             Connect()
             Dim Text As String = Nothing

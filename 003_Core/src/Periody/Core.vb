@@ -350,9 +350,9 @@ Namespace NumericFunctions
                         Digits = Digits - 1
                     Loop
 
-                    ' Only a positive fractional part is lifted to the next step. 1.231 gives
+                    ' A fractional part is lifted to the next step away from zero. 1.231 gives
                     ' 123.1, plus 0.9, so 1.24. Whole multiples stay as they are.
-                    www = IIf(n / qqq - Math.Truncate(n / qqq) > 0, 1 - (n / qqq - Math.Truncate(n / qqq)), 0)
+                    www = IIf(n / qqq - Math.Truncate(n / qqq) <> 0, Math.Sign(n / qqq - Math.Truncate(n / qqq)) - (n / qqq - Math.Truncate(n / qqq)), 0)
                     ret.Cislo_Zaokrouhlene = Math.Round((n / qqq) + www, DIG, MidpointRounding.AwayFromZero) * qqq
                     ret.Cislo_Rozdil = Math.Round(ret.Cislo_Zaokrouhlene - ret.Cislo_Puvodni, 4)
             End Select
@@ -380,6 +380,7 @@ Namespace ObchodniPripady
                     Else
                         ' Without the setting row, and after an error, the value falls back to
                         ' iAutoGenerate.
+                        rsSETTINGS_AutoGenerate.Close()
                         Return iAutoGenerate
                     End If
                     rsSETTINGS_AutoGenerate.Close()
