@@ -251,7 +251,9 @@ Public Class UI
                 Return 0
             End If
         Catch
-            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, False)
+            ' Rethrown, so that AddPhoneLog_UserStateChange reports the error and logs no false
+            ' count.
+            Throw
         Finally
             NETCore.Database.Close(Dr, cmd)
         End Try
@@ -273,7 +275,9 @@ Public Class UI
                 Return 0
             End If
         Catch
-
+            ' Rethrown, so that AddPhoneLog_UserStateChange reports the error and logs no false
+            ' count.
+            Throw
         Finally
             NETCore.Database.Close(Dr, cmd)
         End Try
@@ -294,7 +298,9 @@ Public Class UI
                 Return 0
             End If
         Catch
-
+            ' Rethrown, so that AddPhoneLog_UserStateChange reports the error and logs no false
+            ' count.
+            Throw
         Finally
             NETCore.Database.Close(Dr, cmd)
         End Try
