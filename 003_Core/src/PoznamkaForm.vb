@@ -8,6 +8,7 @@ Public Class Add_Poznámka
     Private iTyp As IO.Files.Enums.AttachDocType = IO.Files.Enums.AttachDocType.vsechny_
     Public iMaxPocetZnaku As Integer = -1
     Public iAddNewMode As Boolean = False
+    Private bUlozeno As Boolean = False
 
     Sub New(ByVal ID As Integer, ByVal IDDoklad As Integer, ByVal Typ As IO.Files.Enums.AttachDocType, ByVal AddNewMode As Boolean)
         ' Toto volání je vyžadováno návrhářem.
@@ -53,6 +54,7 @@ Public Class Add_Poznámka
 
     Private Sub Ulozit()
         Dim SQLCommand As New SqlClient.SqlCommand
+        Me.bUlozeno = False
         Try
             ' Datum takes the database server's time, not the client's.
             SQLCommand.CommandText = "UPDATE     POZNAMKY SET" & _
@@ -64,6 +66,7 @@ Public Class Add_Poznámka
 
             SQLCommand.Connection = Database.Connection
             SQLCommand.ExecuteNonQuery()
+            Me.bUlozeno = True
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Developer Then
@@ -112,11 +115,13 @@ Public Class Add_Poznámka
 
     Private Sub BtnStorno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStorno.Click
         ' In add-new mode the row already exists before the dialog opens, so cancelling deletes
-        ' it. Esc reaches this handler through CancelButton, but closing with the title-bar button
-        ' does not.
-        If Me.iAddNewMode = True Then Me.DeleteOnCancelNew()
+        ' it. The delete runs in FormClosing, which Storno, Esc and the title-bar button all reach.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
+    End Sub
+
+    Private Sub Add_Poznámka_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.iAddNewMode = True AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then Me.DeleteOnCancelNew()
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
@@ -131,9 +136,10 @@ Public Class Add_Poznámka
                     MsgBox(Translator.LocalizedStringByKey("<LS:3026#>"), MsgBoxStyle.Information)
                     Exit Sub
                 Else
-                    ' Ulozit reports its own errors and does not rethrow, so the dialog still
-                    ' closes with OK.
+                    ' Ulozit reports its own errors and does not rethrow; on failure the dialog
+                    ' stays open.
                     Ulozit()
+                    If Not Me.bUlozeno Then Exit Sub
                 End If
             End If
             Me.DialogResult = Windows.Forms.DialogResult.OK
