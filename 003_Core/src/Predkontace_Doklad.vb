@@ -55,8 +55,8 @@ Public Class Predkontace_Doklad
     End Sub
 
     Private Sub Ulozit()
+        Dim RS As New ADODB.Recordset
         Try
-            Dim RS As New ADODB.Recordset
 
             RS.Open("SELECT * from DOKLADY where ID=" + CStr(iID), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -82,6 +82,11 @@ Public Class Predkontace_Doklad
 
         Catch
             NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
+        Finally
+            If RS IsNot Nothing AndAlso RS.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If RS.EditMode <> ADODB.EditModeEnum.adEditNone Then RS.CancelUpdate()
+                RS.Close()
+            End If
         End Try
 
 
