@@ -50,8 +50,8 @@ Public Class Predkontace_PolozkaDokladu
     End Sub
 
     Private Sub Ulozit()
+        Dim RS As New ADODB.Recordset
         Try
-            Dim RS As New ADODB.Recordset
             RS.Open("SELECT * from DOKLADY_Polozky where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' With no row, nothing is written and no error is raised.
             If Not RS.EOF Then
@@ -71,6 +71,11 @@ Public Class Predkontace_PolozkaDokladu
             RS = Nothing
         Catch ex As Exception
             NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+        Finally
+            If RS IsNot Nothing AndAlso RS.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If RS.EditMode <> ADODB.EditModeEnum.adEditNone Then RS.CancelUpdate()
+                RS.Close()
+            End If
         End Try
     End Sub
 
