@@ -3,6 +3,8 @@ Public Class Predkontace_PolozkaPrijemky
     ''' Holds the DOKLADY_Polozky row ID; it is -1 only until the constructor sets it.
     ''' </summary>
     Dim iID As Integer = -1
+    ' Set by Ulozit; True only when the save finished without an error.
+    Dim bUlozeno As Boolean = False
     Sub New(ByVal IDPolozka As Integer)
         ' Initialize the form.
         MyBase.New()
@@ -43,8 +45,9 @@ Public Class Predkontace_PolozkaPrijemky
 
     End Sub
     Private Sub Ulozit()
+        Me.bUlozeno = False
+        Dim rsDoklady As New ADODB.Recordset
         Try
-            Dim rsDoklady As New ADODB.Recordset
             rsDoklady.Open("SELECT * from DOKLADY_Polozky where ID=" & CStr(Me.iID), Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsDoklady.EOF = False Then
                 rsDoklady.Fields("UCT_Ucet_PV_MD").Value = Me.Ucet_Zaklad_MD.Ucet.Ucet
@@ -62,8 +65,15 @@ Public Class Predkontace_PolozkaPrijemky
             End If
             rsDoklady.Close()
             rsDoklady = Nothing
+            Me.bUlozeno = True
         Catch
-            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+            Dim sChyba As String = Err.Description
+            If rsDoklady.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                If rsDoklady.EditMode <> ADODB.EditModeEnum.adEditNone Then rsDoklady.CancelUpdate()
+                rsDoklady.Close()
+            End If
+            rsDoklady = Nothing
+            NETCore.UserInterface.UI.RaiseErr(sChyba, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
     ' Validates the form.
@@ -92,6 +102,7 @@ Public Class Predkontace_PolozkaPrijemky
                 ' Saving runs here, when the form closes with OK, rather than in the button
                 ' handler, so any path that closes with OK stores the accounts.
                 Me.Ulozit()
+                If Not Me.bUlozeno Then e.Cancel = True
             Else
                 ' If invalid, stop the close operation.
                 e.Cancel = True
@@ -102,6 +113,7 @@ Public Class Predkontace_PolozkaPrijemky
         If Me.DialogResult = Windows.Forms.DialogResult.Retry Then
             If Me.ValidateForm() Then
                 Me.Ulozit()
+                If Not Me.bUlozeno Then e.Cancel = True
             Else
                 ' If invalid, stop the close operation.
                 e.Cancel = True
