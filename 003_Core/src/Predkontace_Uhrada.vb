@@ -3,6 +3,7 @@ Imports System.ComponentModel
 Public Class Predkontace_Uhrada
     'ID POLOZKY
     Private iID As Integer = -1
+    Private bChybaUlozeni As Boolean = False
 
     Public Sub New(ByVal IDPolozka As Integer)
 
@@ -56,9 +57,10 @@ Public Class Predkontace_Uhrada
     End Sub
 
     Private Sub Ulozit()
+        Dim rs1 As New ADODB.Recordset
+        bChybaUlozeni = False
         Try
 
-            Dim rs1 As New ADODB.Recordset
             rs1.Open("SELECT * from DOKLADY_Uhrady where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' With no matching row nothing is written and no error is raised.
@@ -80,7 +82,12 @@ Public Class Predkontace_Uhrada
             rs1 = Nothing
 
         Catch
+            bChybaUlozeni = True
             Core.NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+            If rs1 IsNot Nothing AndAlso rs1.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If rs1.EditMode <> ADODB.EditModeEnum.adEditNone Then rs1.CancelUpdate()
+                rs1.Close()
+            End If
         End Try
     End Sub
 
@@ -115,6 +122,7 @@ Public Class Predkontace_Uhrada
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             If Me.ValidateForm = True Then
                 Ulozit()
+                If bChybaUlozeni Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -123,6 +131,7 @@ Public Class Predkontace_Uhrada
         If Me.DialogResult = Windows.Forms.DialogResult.Retry Then
             If Me.ValidateForm = True Then
                 Ulozit()
+                If bChybaUlozeni Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
