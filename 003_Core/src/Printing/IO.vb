@@ -11,8 +11,7 @@ Namespace Printing
 
         ''' <summary>
         ''' Returns Nothing when no row has this ID. It also returns Nothing when Report is NULL, as
-        ''' after DeleteReport, because the cast to Byte() then fails and the Catch only shows a
-        ''' message.
+        ''' after DeleteReport, because such a row is skipped.
         ''' </summary>
         Public Shared Function GetReport(ByVal ID_Report As Integer) As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Try
@@ -21,7 +20,7 @@ Namespace Printing
 
                 Dim readerSestava As SqlClient.SqlDataReader = cmdSestava.ExecuteReader
 
-                If readerSestava.Read Then
+                If readerSestava.Read AndAlso Not readerSestava.IsDBNull(0) Then
                     Dim SestBuffer As Byte()
                     Dim outfile As System.IO.FileStream
                     ' The template goes through a temp file with a GUID-based name, so parallel
@@ -80,12 +79,12 @@ Namespace Printing
 
                 Dim readerSestava As SqlClient.SqlDataReader = cmdSestava.ExecuteReader
 
-                If readerSestava.Read Then
+                If readerSestava.Read AndAlso Not readerSestava.IsDBNull(0) Then
                     Dim SestBuffer As Byte()
                     SestBuffer = readerSestava.Item("Report")
-                    ' ".rpt" is always appended, so picking "a.rpt" writes "a.rpt.rpt". A NULL
-                    ' Report fails the Byte() cast and ends in the Catch.
-                    Dim outfile As New System.IO.FileStream(strFile & ".rpt", System.IO.FileMode.Create)
+                    ' ".rpt" is appended unless the chosen name already ends with it. A NULL
+                    ' Report writes no file.
+                    Dim outfile As New System.IO.FileStream(If(strFile.EndsWith(".rpt", System.StringComparison.OrdinalIgnoreCase), strFile, strFile & ".rpt"), System.IO.FileMode.Create)
                     outfile.Write(SestBuffer, 0, SestBuffer.Length)
                     outfile.Close()
                 End If
@@ -128,6 +127,7 @@ Namespace Printing
                 command.ExecuteNonQuery()
 
                 NETCore.Database.Close(command)
+                SaveReport = True
             Catch ex As Exception
                 FileClose(1)
                 If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.PDA Then
