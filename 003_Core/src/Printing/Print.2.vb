@@ -207,11 +207,15 @@ Partial Public Class Print
             If System.Windows.Forms.Form.ActiveForm IsNot Nothing Then
                 If System.Windows.Forms.Form.ActiveForm.Modal Then
                     l_Preview.ShowDialog(System.Windows.Forms.Form.ActiveForm)
+                    l_Preview.Dispose()
+                    Report.Close()
                 Else
                     l_Preview.Show(System.Windows.Forms.Form.ActiveForm)
                 End If
             Else
                 l_Preview.ShowDialog()
+                l_Preview.Dispose()
+                Report.Close()
             End If
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
@@ -240,8 +244,8 @@ Partial Public Class Print
         ' SavePrintLogEnd.
         Dim l_id As Integer = Logging.SavePrintLog(ID_Report, cPrinter, "", cDocName)
 
+        Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
-            Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Report = IO.GetReport(ID_Report)
             Dim KodCizi, Jednotky, TextKod, Nazev, KodNovy, KodStary, ZkratkaDod, Gener As TextObject
             MainForm.GetNew.RaiseProgress(5, 3, Translator.LocalizedStringByKey("<LS:991#>"))
@@ -305,6 +309,7 @@ Partial Public Class Print
             Report = Nothing
             MainForm.GetNew.RaiseProgress(5, 5, Translator.LocalizedStringByKey("<LS:992#>"))
         Catch ex As Exception
+            If Report IsNot Nothing Then Report.Close()
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
@@ -330,9 +335,9 @@ Partial Public Class Print
     Public Shared Function PrintStitekNaPoliciOnLocal(ByVal ID_Report As Integer, ByVal cPrinter As String, ByVal cPrinterCopies As String, ByVal cDocName As String, ByVal ObsahPolice As StitekPolice, ByVal SavePDFCopy As Boolean) As Boolean
         Dim l_id As Integer = Logging.SavePrintLog(ID_Report, cPrinter, "", cDocName)
 
+        Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
             MainForm.GetNew.RaiseProgress(5, 1, Translator.LocalizedStringByKey("<LS:991#>"))
-            Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim TxtRegal, TxtPolice As TextObject
 
 
@@ -351,6 +356,7 @@ Partial Public Class Print
             Report = Nothing
             MainForm.GetNew.RaiseProgress(5, 5, Translator.LocalizedStringByKey("<LS:992#>"))
         Catch ex As Exception
+            If Report IsNot Nothing Then Report.Close()
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
@@ -377,9 +383,9 @@ Partial Public Class Print
     ''' </summary>
     Public Shared Function PrintStitekMeziStenaOnLocal(ByVal ID_Report As Integer, ByVal cPrinter As String, ByVal cPrinterCopies As String, ByVal cDocName As String, ByVal Stitek As StitekMeziStena, ByVal SavePDFCopy As Boolean) As Boolean
         Dim l_id As Integer = Logging.SavePrintLog(ID_Report, cPrinter, "", cDocName)
+        Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
             MainForm.GetNew.RaiseProgress(5, 1, Translator.LocalizedStringByKey("<LS:991#>"))
-            Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim TxtKod, TxtNazev As TextObject
             Report = IO.GetReport(ID_Report)
             TxtKod = CType(Report.ReportDefinition.ReportObjects("Kod_Novy"), TextObject)
@@ -398,6 +404,7 @@ Partial Public Class Print
             Report = Nothing
             MainForm.GetNew.RaiseProgress(5, 5, Translator.LocalizedStringByKey("<LS:992#>"))
         Catch ex As Exception
+            If Report IsNot Nothing Then Report.Close()
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
@@ -423,8 +430,8 @@ Partial Public Class Print
     Public Shared Function PrintPozicniStitekOnLocal(ByVal ID_Report As Integer, ByVal cPrinter As String, ByVal cPrinterCopies As String, ByVal cDocName As String, ByVal ObsahStitku As PozicniStitek, ByVal SavePDFCopy As Boolean) As Boolean
         MainForm.GetNew.RaiseProgress(5, 1, Translator.LocalizedStringByKey("<LS:991#>"))
         Dim l_id As Integer = Logging.SavePrintLog(ID_Report, cPrinter, "", cDocName)
+        Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
-            Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim Part1, Part2, Part3, Police As TextObject
             Report = IO.GetReport(ID_Report)
             MainForm.GetNew.RaiseProgress(5, 3, Translator.LocalizedStringByKey("<LS:991#>"))
@@ -451,6 +458,7 @@ Partial Public Class Print
             Report = Nothing
             MainForm.GetNew.RaiseProgress(5, 5, Translator.LocalizedStringByKey("<LS:992#>"))
         Catch ex As Exception
+            If Report IsNot Nothing Then Report.Close()
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
