@@ -91,6 +91,7 @@ Namespace Printing
                 ' overwrites the previous product.
                 CrSQL = New SqlClient.SqlCommand("SELECT * FROM SKLAD_Produkty_PrintPriceLabel with (nolock) where ID=1 ", Core.NETCore.Database.Connection)
                 CrRead = CrSQL.ExecuteReader
+                Try
 
                 If CrRead.Read Then
                     CamSql = New SqlClient.SqlCommand _
@@ -143,7 +144,9 @@ Namespace Printing
                     CamSql.ExecuteNonQuery()
                     Call Core.NETCore.Database.Close(CamSql)
                 End If
+                Finally
                 Call Core.NETCore.Database.Close(CrRead, CrSQL)
+                End Try
 
             Catch ex As Exception
                 ' Any failure here ends in a message box only. Nothing is rethrown and nothing is
@@ -242,6 +245,7 @@ Namespace Printing
                                                        ByVal cQryType As Enums.QryType)
             Dim crSQL As SqlClient.SqlCommand = New SqlClient.SqlCommand("SELECT Report_Name,ID from PRINT_Report_Subreports with (nolock) WHERE  ID_Report=" & ID_Report, Core.NETCore.Database.Connection)
             Dim crRead As SqlClient.SqlDataReader = crSQL.ExecuteReader
+            Try
 
             ' Each row of PRINT_Report_Subreports names one subreport. Report_Name is trimmed and
             ' must match the subreport name inside the report, and the row ID selects that
@@ -266,7 +270,9 @@ Namespace Printing
                 Next
             End While
 
+            Finally
             Call Core.NETCore.Database.Close(crRead, crSQL)
+            End Try
         End Sub
 
         ''' <summary>
