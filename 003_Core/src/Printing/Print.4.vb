@@ -71,7 +71,7 @@ Partial Public Class Print
                     ParagonInfo.CelkovaCastkabezDPH = Math.Round(rd2("Castka_Zaklad"), 2) * -1
                     ParagonInfo.CelkovaCastkasDPH = Math.Round(rd2("Castka"), 2) * -1
 
-                    ParagonInfo.DPH = rd2("Castka_DPH") * -1
+                    ParagonInfo.DPH = Math.Round(rd2("Castka_DPH"), 2) * -1
                 ElseIf IsStornoDoklad = True Then
                     ParagonInfo.CelkovaCastkabezDPH = Math.Round(rd2("Castka_Zaklad"), 2)
                     ParagonInfo.CelkovaCastkasDPH = Math.Round(rd2("Castka"), 2)
@@ -277,7 +277,7 @@ Partial Public Class Print
 
             ' Rows that are not rounding go here. Both branches add the line the same way; only
             ' rounding rows also set Zaokrouhleni.
-            If rd2("Je_Zaokrouhleni") = 0 Then
+            If IsDBNull(rd2("Je_Zaokrouhleni")) OrElse rd2("Je_Zaokrouhleni") = 0 Then
 
                 If IsStorno = False Then
                     ' Gross prices are net after discount plus the stored VAT. For example, unit
@@ -345,9 +345,9 @@ Partial Public Class Print
                                             ((Core.NETCore.Database.cSysnum(rd2("Cena_Celkem_PoSleve") & "")) + Core.NETCore.Database.cSysnum(rd2("Cena_Celkem_DPH") & "")) * -1,
                                            Core.NETCore.Database.cSysnum(rd2("Mnozstvi_Vydej") & "") * -1,
                                            Core.NETCore.Database.cSysnum(rd2("DPHSazba") & ""))
-                        ' Zaokrouhleni is assigned from Cena_Celkem without negation, even though
-                        ' the line itself is negated in this branch.
-                        ParagonInfo.Zaokrouhleni = Core.NETCore.Database.cSysnum(rd2("Cena_Celkem") & "")
+                        ' Zaokrouhleni is assigned from Cena_Celkem and negated, like the
+                        ' line itself in this branch.
+                        ParagonInfo.Zaokrouhleni = Core.NETCore.Database.cSysnum(rd2("Cena_Celkem") & "") * -1
                     ElseIf IsStornoDoklad = True Then
                         ObsahDoklady.Add(Trim(rd2("Kod_Zbozi2") & "") & " " & _Nazev,
                                        Core.NETCore.Database.cSysnum(rd2("Cena_MJ_PoSleve") & ""),
