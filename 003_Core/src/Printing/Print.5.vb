@@ -79,7 +79,7 @@ Partial Public Class Print
                     ' -12.34.
                     ParagonInfo.CelkovaCastkabezDPH = Math.Round(dr.Item("Castka_Zaklad"), 2) * -1
                     ParagonInfo.CelkovaCastkasDPH = Math.Round(dr.Item("Castka"), 2) * -1
-                    ParagonInfo.DPH = dr.Item("Castka_DPH") * -1
+                    ParagonInfo.DPH = Math.Round(dr.Item("Castka_DPH"), 2) * -1
                 ElseIf IsStornoDoklad = True Then
                     ParagonInfo.CelkovaCastkabezDPH = Math.Round(dr.Item("Castka_Zaklad"), 2)
                     ParagonInfo.CelkovaCastkasDPH = Math.Round(dr.Item("Castka"), 2)
@@ -255,6 +255,7 @@ Partial Public Class Print
         query = "SELECT * FROM (" & query & ") DTBL WHERE ID_Doklad=" & IDDoklad
         cmd = New SqlClient.SqlCommand(query, Connection)
         dr = cmd.ExecuteReader
+        Try
 
         Dim NazevPolozky As String = ""
         ' There is no ORDER BY, so the item order on the receipt is whatever order SQL Server
@@ -288,7 +289,7 @@ Partial Public Class Print
 
             ' Rounding lines are also added as items. Their description is 'Zaokrouhleni' from the
             ' SQL CASE, and they additionally set the rounding amount.
-            If dr.Item("Je_Zaokrouhleni") = 0 Then
+            If IsDBNull(dr.Item("Je_Zaokrouhleni")) OrElse dr.Item("Je_Zaokrouhleni") = 0 Then
                 If IsStorno = False Then
                     ' The arguments in order are the description, the unit price without VAT, the
                     ' unit price with VAT, the unit, the line total without VAT, the line total
@@ -333,17 +334,17 @@ Partial Public Class Print
             Else
                 If IsStorno = False Then
                     DoklObsah.Add(Trim(dr.Item("Kod_Zbozi2") & "") & " " & NazevPolozky, cSysnum(dr.Item("Cena_MJ_PoSleve") & ""), cSysnum(dr.Item("Cena_MJ_PoSleve") & "") + cSysnum(dr.Item("Cena_MJ_DPH") & ""), Trim(dr.Item("MJ_Zkratka") & ""), cSysnum(dr.Item("Cena_Celkem_PoSleve") & ""), cSysnum(dr.Item("Cena_Celkem_PoSleve") & "") + cSysnum(dr.Item("Cena_Celkem_DPH") & ""), cSysnum(dr.Item("Mnozstvi_Vydej") & ""), CInt(cSysnum(dr.Item("DPHSazba") & "")), dr.Item("ID_Typ"))
-                    ' Zaokrouhleni comes from Cena_Celkem, not Cena_Celkem_PoSleve, and keeps its
-                    ' stored sign in every branch; only the item line is negated. If several
-                    ' rounding lines exist, the last one read wins.
+                    ' Zaokrouhleni comes from Cena_Celkem, not Cena_Celkem_PoSleve, and is negated
+                    ' together with the item line only in the storno branch without IsStornoDoklad.
+                    ' If several rounding lines exist, the last one read wins.
                     ParagonInfo.Zaokrouhleni = cSysnum(dr.Item("Cena_Celkem") & "")
 
                 ElseIf IsStorno = True Then
                     If IsStornoDoklad = False Then
-                        ' The rounding line is negated like any other item, but Zaokrouhleni on
-                        ' the next line is not.
+                        ' The rounding line is negated like any other item, and so is
+                        ' Zaokrouhleni on the next line.
                         DoklObsah.Add(Trim(dr.Item("Kod_Zbozi2") & "") & " " & NazevPolozky, cSysnum(dr.Item("Cena_MJ_PoSleve") & "") * -1, (cSysnum(dr.Item("Cena_MJ_PoSleve") & "") + cSysnum(dr.Item("Cena_MJ_DPH") & "")) * -1, Trim(dr.Item("MJ_Zkratka") & ""), cSysnum(dr.Item("Cena_Celkem_PoSleve") & "") * -1, (cSysnum(dr.Item("Cena_Celkem_PoSleve") & "") + cSysnum(dr.Item("Cena_Celkem_DPH") & "")) * -1, cSysnum(dr.Item("Mnozstvi_Vydej") & "") * -1, CInt(cSysnum(dr.Item("DPHSazba") & "")), dr.Item("ID_Typ"))
-                        ParagonInfo.Zaokrouhleni = cSysnum(dr.Item("Cena_Celkem") & "")
+                        ParagonInfo.Zaokrouhleni = cSysnum(dr.Item("Cena_Celkem") & "") * -1
 
                     ElseIf IsStornoDoklad = True Then
                         DoklObsah.Add(Trim(dr.Item("Kod_Zbozi2") & "") & " " & NazevPolozky, cSysnum(dr.Item("Cena_MJ_PoSleve") & ""), cSysnum(dr.Item("Cena_MJ_PoSleve") & "") + cSysnum(dr.Item("Cena_MJ_DPH") & ""), Trim(dr.Item("MJ_Zkratka") & ""), cSysnum(dr.Item("Cena_Celkem_PoSleve") & ""), cSysnum(dr.Item("Cena_Celkem_PoSleve") & "") + cSysnum(dr.Item("Cena_Celkem_DPH") & ""), cSysnum(dr.Item("Mnozstvi_Vydej") & ""), CInt(cSysnum(dr.Item("DPHSazba") & "")), dr.Item("ID_Typ"))
@@ -355,7 +356,9 @@ Partial Public Class Print
             End If
 
         End While
-        Close(dr, cmd)
+        Finally
+            Close(dr, cmd)
+        End Try
 
         ' Assigned again after the item loop so the returned content carries the Zaokrouhleni set
         ' from the rounding line. The constructor at the object creation only received ParagonInfo
