@@ -157,32 +157,41 @@ Namespace Printing
                 Case Core.hardware.FT4000Control.TypDatovehoStreamu.KopieBlocek
                     Dim cmd As SqlCommand = New SqlCommand("SELECT FiskalPrintDate ,FiskalPrintOrder FROM DOKLADY WHERE ID=" & IDDoklad, Core.NETCore.Database.Connection)
                     Dim dr As SqlDataReader = cmd.ExecuteReader
-                    If dr.Read Then
-                        ' FiskalPrintDate must be set on the row, because CDate of a database NULL
-                        ' throws InvalidCastException. FiskalPrintOrder goes through Val instead,
-                        ' so a NULL order becomes 0.
-                        TransactionDate = CDate(dr.Item("FiskalPrintDate"))
-                        TransactionIndex = CInt(Val(dr.Item("FiskalPrintOrder") & ""))
-                    End If
-                    Core.NETCore.Database.Close(dr, cmd)
+                    Try
+                        If dr.Read Then
+                            ' FiskalPrintDate must be set on the row, because CDate of a database NULL
+                            ' throws InvalidCastException. FiskalPrintOrder goes through Val instead,
+                            ' so a NULL order becomes 0.
+                            TransactionDate = CDate(dr.Item("FiskalPrintDate"))
+                            TransactionIndex = CInt(Val(dr.Item("FiskalPrintOrder") & ""))
+                        End If
+                    Finally
+                        Core.NETCore.Database.Close(dr, cmd)
+                    End Try
                 Case Core.hardware.FT4000Control.TypDatovehoStreamu.KopieVkladVyber
                     ' Deposit, withdrawal and payment copies all read their print date and order
                     ' from DOKLADY_PrijmoveDoklady. Only receipt copies read DOKLADY.
                     Dim cmd2 As SqlCommand = New SqlCommand("SELECT FiskalPrintDate ,FiskalPrintOrder FROM DOKLADY_PrijmoveDoklady WHERE ID=" & IDDoklad, Core.NETCore.Database.Connection)
                     Dim dr2 As SqlDataReader = cmd2.ExecuteReader
-                    If dr2.Read Then
-                        TransactionDate = CDate(dr2.Item("FiskalPrintDate"))
-                        TransactionIndex = CInt(Val(dr2.Item("FiskalPrintOrder") & ""))
-                    End If
-                    Core.NETCore.Database.Close(dr2, cmd2)
+                    Try
+                        If dr2.Read Then
+                            TransactionDate = CDate(dr2.Item("FiskalPrintDate"))
+                            TransactionIndex = CInt(Val(dr2.Item("FiskalPrintOrder") & ""))
+                        End If
+                    Finally
+                        Core.NETCore.Database.Close(dr2, cmd2)
+                    End Try
                 Case Core.hardware.FT4000Control.TypDatovehoStreamu.KopieUhrada
                     Dim cmd3 As SqlCommand = New SqlCommand("SELECT FiskalPrintDate ,FiskalPrintOrder FROM DOKLADY_PrijmoveDoklady WHERE ID=" & IDDoklad, Core.NETCore.Database.Connection)
                     Dim dr3 As SqlDataReader = cmd3.ExecuteReader
-                    If dr3.Read Then
-                        TransactionDate = CDate(dr3.Item("FiskalPrintDate"))
-                        TransactionIndex = CInt(Val(dr3.Item("FiskalPrintOrder") & ""))
-                    End If
-                    Core.NETCore.Database.Close(dr3, cmd3)
+                    Try
+                        If dr3.Read Then
+                            TransactionDate = CDate(dr3.Item("FiskalPrintDate"))
+                            TransactionIndex = CInt(Val(dr3.Item("FiskalPrintOrder") & ""))
+                        End If
+                    Finally
+                        Core.NETCore.Database.Close(dr3, cmd3)
+                    End Try
             End Select
             ' TransactionDate and TransactionIndex identify the earlier fiscal print that is
             ' reproduced.
