@@ -12,8 +12,9 @@ Namespace Printing
             ' The progress here has two steps: 1 at the start, 2 once logon is applied.
             UserInterface.MainForm.GetNew.RaiseProgress(2, 1, Translator.LocalizedStringByKey("<LS:990#>"))
 
+            Dim se As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
             Try
-                Dim se As CrystalDecisions.CrystalReports.Engine.ReportDocument = IO.GetReport(ID_Report)
+                se = IO.GetReport(ID_Report)
 
 
                 Dim tableLogOnInfo As CrystalDecisions.Shared.TableLogOnInfo
@@ -40,9 +41,12 @@ Namespace Printing
                 ' unfiltered data.
                 Dim iPages As Integer = se.FormatEngine.GetLastPageNumber(New CrystalDecisions.Shared.ReportPageRequestContext)
 
+                se.Close()
+                UserInterface.MainForm.GetNew.RaiseProgress()
                 Return iPages
 
             Catch ex As Exception
+                If se IsNot Nothing Then se.Close()
                 ' BlackBox users get no message box. The error is recorded as a private event, so
                 ' nothing waits on user input.
                 If (Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.BlackBox) Then
@@ -176,9 +180,10 @@ Namespace Printing
             ' The print log row is opened before the Try. Both the failure path and the success
             ' path close it with SavePrintLogEnd, so any new early return must close it as well.
             Dim IDLogPrint As Integer = Logging.SavePrintLog(ID_Report, cPrinter, cQry, cDocName)
+            Dim se As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
 
             Try
-                Dim se As CrystalDecisions.CrystalReports.Engine.ReportDocument = IO.GetReport(ID_Report)
+                se = IO.GetReport(ID_Report)
 
 
                 Dim tableLogOnInfo As CrystalDecisions.Shared.TableLogOnInfo
@@ -214,9 +219,9 @@ Namespace Printing
 
                 If Setting.SettingForPrint.UkladatKopieTisku Then
                     ' For example, report 12, document FV001 and user 7 give
-                    ' 12_FV001_7_<ddMMyyyyhhmmss>.pdf in AdresarArchivuDokumentu. cDocName is used
-                    ' as it stands.
-                    Dim cPDF As String = ID_Report & "_" & cDocName & "_" & CurrentConnection.mdCurrent.User.ID & "_" & Format(Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime(), "ddMMyyyyhhmmss")
+                    ' 12_FV001_7_<ddMMyyyyHHmmss>.pdf in AdresarArchivuDokumentu. Slashes,
+                    ' backslashes and colons in cDocName become underscores.
+                    Dim cPDF As String = ID_Report & "_" & Replace(Replace(Replace(cDocName & "", "\", "_"), "/", "_"), ":", "_") & "_" & CurrentConnection.mdCurrent.User.ID & "_" & Format(Core.DateTime.mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime(), "ddMMyyyyHHmmss")
                     cPDF = Setting.SettingForPrint.AdresarArchivuDokumentu & "\" & cPDF & ".pdf"
 
 
@@ -241,6 +246,7 @@ Namespace Printing
                 End If
 
             Catch ex As Exception
+                If se IsNot Nothing Then se.Close()
                 Logging.SavePrintLogEnd(IDLogPrint)
                 If ShowProgress Then
                     UserInterface.MainForm.GetNew.RaiseProgress()
@@ -262,6 +268,7 @@ Namespace Printing
         ''' </summary>
         Public Shared Function CreatePDF(ByVal IDReport As Integer, ByVal cQry As String, ByVal cQry2 As String, ByVal cQry3 As String, ByVal cQry4 As String, ByVal cQry5 As String, ByVal cQryType As Enums.QryType, ByVal DocName As String, ByVal ShowProgress As Boolean) As String
 
+            Dim mhmReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
             Try
                 If ShowProgress Then
                     UserInterface.MainForm.GetNew().RaiseProgress(1, 1, "Generování Adobe PDF")
@@ -282,7 +289,7 @@ Namespace Printing
                 cFileName = Replace(cFileName, " ", "_")
                 cFileName = cFileName & ".pdf"
 
-                Dim mhmReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = IO.GetReport(IDReport)
+                mhmReport = IO.GetReport(IDReport)
 
                 Dim tableLogOnInfo As CrystalDecisions.Shared.TableLogOnInfo
                 Dim t As Integer
@@ -304,6 +311,7 @@ Namespace Printing
 
                 Return My.Computer.FileSystem.SpecialDirectories.Temp & "\" & cFileName
             Catch ex As Exception
+                If mhmReport IsNot Nothing Then mhmReport.Close()
                 Return ""
             Finally
                 ' The Finally also runs after both Returns, so the progress bar is reset on
@@ -381,7 +389,7 @@ Namespace Printing
                 End Select
 
 
-                Dim ug As New Infragistics.Win.UltraWinGrid.UltraGrid
+                Dim ug As Infragistics.Win.UltraWinGrid.UltraGrid = ugrid
 
                 ' A grid that is not on a form has no BindingContext, and binding DataSource needs
                 ' one.
