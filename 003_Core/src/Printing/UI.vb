@@ -42,10 +42,7 @@ Namespace Printing
                 ' Reset before each run so a second call waits for its own form to close instead
                 ' of returning the previous result.
                 PrintDialogResponse = 0
-                bg.RunWorkerAsync()
-
-                While PrintDialogResponse = 0
-                End While
+                f.ShowDialog()
 
                 ' 1 is set only when the form closed with OK and 2 for any other close. Both 0 and
                 ' 2 return False, so the caller sees only OK versus not OK.
@@ -297,12 +294,15 @@ Namespace Printing
 
             Dim cmd As New SqlClient.SqlCommand("SELECT Printer FROM _Sysevents_Printers with (nolock) ", Core.NETCore.Database.Connection)
             Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
-            Do While reader.Read()
-                ' Each printer name is used as a Collection key, so a name appearing twice in
-                ' _Sysevents_Printers makes Add throw.
-                cl.Add(reader("Printer"), reader("Printer"))
-            Loop
-            Database.Close(reader, cmd)
+            Try
+                Do While reader.Read()
+                    ' Each printer name is used as a Collection key, so a name appearing twice in
+                    ' _Sysevents_Printers makes Add throw.
+                    cl.Add(reader("Printer"), reader("Printer"))
+                Loop
+            Finally
+                Database.Close(reader, cmd)
+            End Try
         End Sub
         '------------------------------------------------------------------------------------------------------------------------
         '	Sub		:		GetList_Printers
