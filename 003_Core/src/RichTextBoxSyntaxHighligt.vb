@@ -107,6 +107,8 @@ Public Class RichTextBoxSyntaxHighligt
         'Restore paint settings.
         m_bPaint = True
 
+        MyBase.OnTextChanged(e)
+
     End Sub
 
 
@@ -198,6 +200,7 @@ Public Class RichTextBoxSyntaxHighligt
 
             m_nLineStart = nPos
             m_nLineEnd = m_nLineStart + m_strLine.Length
+            m_nLineLength = m_strLine.Length
 
             ProcessLine()
             'Process that line.
