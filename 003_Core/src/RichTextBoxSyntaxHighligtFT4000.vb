@@ -114,6 +114,8 @@ Public Class RichTextBoxSyntaxHighligtFT4000
         'Restore paint settings.
         m_bPaint = True
 
+        MyBase.OnTextChanged(e)
+
     End Sub
 
     Private Sub ProcessLine()
@@ -206,6 +208,7 @@ Public Class RichTextBoxSyntaxHighligtFT4000
 
             m_nLineStart = nPos
             m_nLineEnd = m_nLineStart + m_strLine.Length
+            m_nLineLength = m_strLine.Length
 
             ProcessLine()                   'Process that line.
 
