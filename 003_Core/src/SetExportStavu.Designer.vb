@@ -222,7 +222,7 @@ Partial Class SetExportStavu
         Me.UltraLabel1.Name = "UltraLabel1"
         Me.UltraLabel1.Size = New System.Drawing.Size(118, 14)
         Me.UltraLabel1.TabIndex = 140
-        Me.UltraLabel1.Tag = "<LS:1570#>"
+        Me.UltraLabel1.Tag = ""
         Me.UltraLabel1.Text = "Cílový název souboru :"
         '
         'chkFTPUpload
