@@ -74,7 +74,7 @@ Public Class SetExportStavu
                 Else
                     Me.chkFTPActive.Checked = False
                 End If
-                Me.nmPrirazka.Value = Val(Dr("Prirazka") & "")
+                Me.nmPrirazka.Value = Val(Convert.ToString(Dr("Prirazka"), Globalization.CultureInfo.InvariantCulture))
                 Me.txtPoznamka.Text = Trim(Dr("Poznamka") & "")
 
                 If Val(Dr("ZahrnoutNuloveStavy") & "") = 1 Then
@@ -87,7 +87,8 @@ Public Class SetExportStavu
             iLoaded = True
             SetTlacitka()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.BtnOk.Enabled = False
         Finally
             Database.Close(Dr, cmd)
         End Try
@@ -96,7 +97,7 @@ Public Class SetExportStavu
     End Sub
     ''' <summary>
     ''' The text fields go through parameters, while the format, warehouse, flag and markup values
-    ''' are built into the SQL. Errors are swallowed here, so BtnOk still closes with OK.
+    ''' are built into the SQL. Errors are passed on to BtnOk, which then keeps the form open.
     ''' </summary>
     Private Sub Ulozit()
         Dim cmd As New SqlCommand
@@ -128,7 +129,7 @@ Public Class SetExportStavu
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-
+            Throw
         Finally
             Database.Close(cmd)
         End Try
@@ -175,7 +176,14 @@ Public Class SetExportStavu
     End Sub
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
 
-        Ulozit()
+        Try
+            Ulozit()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            ' BtnOk's own DialogResult (OK) would still close the dialog as saved.
+            Me.DialogResult = Windows.Forms.DialogResult.None
+            Exit Sub
+        End Try
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Me.Close()
