@@ -12,9 +12,9 @@ Public Class Add_CiselnaRada
     Public AddNewMode As Boolean = False
 
     Public Sub Nacist()
+        Dim rs As Recordset = Nothing
         Try
 
-            Dim rs As Recordset
             rs = New Recordset
             ' Tag holds the record ID; a non-numeric Tag gives Val 0.
             rs.Open("SELECT * from GLOBAL_CiselneRady where ID=" & Val(Me.Tag), CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -39,12 +39,14 @@ Public Class Add_CiselnaRada
             rs = Nothing
         Catch
             NETCore.UserInterface.UI.RaiseErr("Chyba : " & Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+        Finally
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
         End Try
     End Sub
     Public Sub Ulozit()
+        Dim rs As Recordset = Nothing
         Try
 
-            Dim rs As Recordset
             rs = New Recordset
             rs.Open("SELECT * from GLOBAL_CiselneRady where ID=" & Val(Me.Tag), CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
@@ -69,7 +71,13 @@ Public Class Add_CiselnaRada
             rs.Close()
             rs = Nothing
         Catch
+            Me.DialogResult = Windows.Forms.DialogResult.None
             NETCore.UserInterface.UI.RaiseErr("Chyba : " & Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+        Finally
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then
+                If rs.EditMode <> EditModeEnum.adEditNone Then rs.CancelUpdate()
+                rs.Close()
+            End If
         End Try
     End Sub
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
@@ -78,7 +86,8 @@ Public Class Add_CiselnaRada
             ' the Close below both pass the Closing check.
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Ulozit()
-            Me.Close()
+            ' A failed save has set DialogResult back to None; the dialog then stays open.
+            If Me.DialogResult = Windows.Forms.DialogResult.OK Then Me.Close()
         End If
     End Sub
     Private Sub BtnStorno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStorno.Click
