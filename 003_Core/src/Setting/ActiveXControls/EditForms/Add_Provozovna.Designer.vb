@@ -383,7 +383,7 @@ Partial Class Add_Provozovna
         Me.Label10.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label10.Size = New System.Drawing.Size(96, 18)
         Me.Label10.TabIndex = 424
-        Me.Label10.Tag = "<LS;1650#>"
+        Me.Label10.Tag = "<LS:1650#>"
         Me.Label10.Text = "Okres :"
         '
         'Label12
