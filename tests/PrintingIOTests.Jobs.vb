@@ -111,6 +111,19 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReportTemplate_NewOneIsSavedWithoutAGroupPicked()
+            Connect()
+            ' a new template as the template list opens it: named, no group picked, OK
+            Dim ID As Integer = Database.NewID("PRINT_Report")
+            Using f As New Setting.ActiveXControls.EditForms.Add_Report(ID, True)
+                f.Show()
+                f.TxtNazev.Text = "Šablona bez skupiny C17"
+                f.BtnOk.PerformClick()
+            End Using
+            Assert.Equal("Šablona bez skupiny C17", CStr(Scalar("SELECT Nazev FROM PRINT_Report WHERE ID=@p0", ID)))
+        End Sub
+
+        <Fact>
         Public Sub StockLabel_IsPrintedWithItsTexts()
             Connect()
             Dim Rpt As Byte() = System.Text.Encoding.UTF8.GetBytes("CRYSTAL-STANDIN-REPORT" & vbLf & "Name=Štítek C17" & vbLf &

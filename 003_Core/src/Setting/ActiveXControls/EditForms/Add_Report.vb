@@ -102,7 +102,9 @@ Public Class Add_Report
         Rst.Open("SELECT * from PRINT_Report Where ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not Rst.EOF Then
-            Rst.Fields("ID_Skupina").Value = CboSkupina.SelectedItem.DataValue
+            If CboSkupina.SelectedItem IsNot Nothing Then
+                Rst.Fields("ID_Skupina").Value = CboSkupina.SelectedItem.DataValue
+            End If
             Rst.Fields("Nazev").Value = TxtNazev.Text
 
             ' The printer is stored by its display text, while paper source and quality store the
@@ -317,6 +319,7 @@ Public Class Add_Report
         End Try
     End Sub
     Public Sub Delete_Subreport()
+        If Grd.Selected.Rows.Count = 0 Then Return
 
         If MsgBox(Translator.LocalizedStringByKey("<LS:1848#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Core.Database.RecordControl.DefaultInstance.DeleteRecord("PRINT_Report_Subreports", Grd.Selected.Rows(0).Cells("ID").Value, False, "Opravdu odstranit vybraný záznam?")
