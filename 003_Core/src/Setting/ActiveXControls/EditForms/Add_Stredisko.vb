@@ -215,19 +215,20 @@ Public Class Add_Stredisko
             cmd.Connection = NETCore.Database.Connection
             cmd.ExecuteNonQuery()
 
+            ' The warehouse links are saved only after the main update succeeds.
+            UlozitSklady()
+
         Catch ex As Exception
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Private Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            ' Keeps the dialog open so the record is not left unsaved.
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
         Finally
             NETCore.Database.Close(cmd)
         End Try
-
-        ' This runs outside the Try, so the warehouse links are saved even when the main update
-        ' throws.
-        UlozitSklady()
     End Sub
 
     Private Sub NacistSklady()
@@ -345,6 +346,7 @@ Public Class Add_Stredisko
             Case System.Windows.Forms.DialogResult.OK
                 If ValidateForm() Then
                     Ulozit()
+                    If Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then e.Cancel = True
                 Else
                     ' Resetting to None matters as well as cancelling. A modal dialog left with OK
                     ' would try to close again straight away.
