@@ -12,6 +12,7 @@ Partial Public Class addMzdaPolozka
         ' Dynamic cursor with optimistic locking: the row is locked only while Update runs. A
         ' change made by another user between this read and Update can make Update fail.
         adoEdit.Open("SELECT * from MZDY_CIS_Skupiny_Polozky WHERE ID=" & iID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
 
         ' Only an existing row is updated. When no row has this ID, nothing is written and no
         ' error is raised. New rows are not added here.
@@ -119,8 +120,11 @@ Partial Public Class addMzdaPolozka
             adoEdit.Update()
         End If
 
+        Finally
+        If adoEdit.EditMode <> ADODB.EditModeEnum.adEditNone Then adoEdit.CancelUpdate()
         adoEdit.Close()
         adoEdit = Nothing
+        End Try
     End Sub
 
     ''' <summary>
