@@ -249,6 +249,7 @@ Partial Public Class addMzdaPolozka
     ''' </summary>
     Private Sub UltraButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton1.Click
         With Mzdy.Vyplata.DefaultInstance
+            If cboPodminkaNarustObratuObdobi.SelectedItem Is Nothing OrElse cboSmerObrat.SelectedItem Is Nothing Then Exit Sub
             Dim iTypNare As Integer = CInt(cboPodminkaNarustObratuObdobi.SelectedItem.DataValue)
             Dim iSmerObrat As Integer = CInt(cboSmerObrat.SelectedItem.DataValue)
 
@@ -262,6 +263,7 @@ Partial Public Class addMzdaPolozka
     ''' </summary>
     Private Sub UltraButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton2.Click
         With Mzdy.Vyplata.DefaultInstance
+            If cboPodminkaNarustZiskuObdobi.SelectedItem Is Nothing OrElse cboSmerZisk.SelectedItem Is Nothing Then Exit Sub
             Dim iTypNare As Integer = CInt(cboPodminkaNarustZiskuObdobi.SelectedItem.DataValue)
             Dim iSmerObrat As Integer = CInt(cboSmerZisk.SelectedItem.DataValue)
 
