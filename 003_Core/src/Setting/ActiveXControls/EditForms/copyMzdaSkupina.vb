@@ -6,6 +6,7 @@ Public Class copyMzdaSkupina
     Private iIDSkupina_Destination As Integer = -1
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
+        If Not ValidateForm() Then Exit Sub
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
