@@ -252,6 +252,7 @@ Public Class sctlCiselneRady
                 LoadSetting()
             End If
         Catch
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
         End Try
 
     End Sub
