@@ -33,6 +33,7 @@ Public Class sctlEmail
         ' The port box accepts 0 to 65000, so a stored port outside that range throws here.
         nmSMTPPort.Value = CDec(Core.Settings.System.Email.SMTPServerPort)
         chkUseSSL.Checked = Core.Settings.System.Email.UseSMTPSSL
+        iSettingChange = False
     End Sub
 
     Sub SaveSetting()
@@ -45,6 +46,10 @@ Public Class sctlEmail
     End Sub
 
     Private Sub SetTlacitka()
+    End Sub
+
+    Private Sub sctlEmail_SettingChange() Handles Me.SettingChange
+        iSettingChange = True
     End Sub
 
     Private Sub txtMailFrom_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMailFrom.ValueChanged
