@@ -133,8 +133,9 @@ Public Class sctlExportyStavuSkladu
                 NETCore.Sklad.Export.ExportStavySkladu(CStr(Val(Grd.Selected.Rows(0).Cells("ID").Value & "")))
             End If
         Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            ' This runs on every path, including the No answer and swallowed exceptions.
+            ' This runs on every path, including the No answer and reported exceptions.
             NETCore.UserInterface.MainForm.GetNew.RaiseProgress()
         End Try
     End Sub
