@@ -38,8 +38,9 @@ Public Class sctlNastaveniImportuStavuSkladu
     End Enum
     Private Sub btnSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSettings.Click
 
-        ' LoadSetting must run first, because without a selected item SelectedItem is Nothing and
-        ' this line throws.
+        ' Without a selected item (for example free text typed into the combo) SelectedItem is
+        ' Nothing and there is nothing to dispatch on.
+        If cboDodavatel.SelectedItem Is Nothing Then Exit Sub
         Select Case CType(cboDodavatel.SelectedItem.DataValue, Integer)
             Case Dodavatele.Autopartner
                 Dim start = New Forms.SetAutoPartner
