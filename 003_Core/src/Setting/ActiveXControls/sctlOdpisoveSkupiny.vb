@@ -104,6 +104,7 @@ Public Class sctlOdpisoveSkupiny
         If OdpisoveSkupiny.DialogResult = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
+        OdpisoveSkupiny.Dispose()
     End Sub
 
     Private Sub Edit()
@@ -116,6 +117,7 @@ Public Class sctlOdpisoveSkupiny
             If OdpisoveSkupiny.DialogResult = Windows.Forms.DialogResult.OK Then
                 Nacist()
             End If
+            OdpisoveSkupiny.Dispose()
         End If
     End Sub
 
