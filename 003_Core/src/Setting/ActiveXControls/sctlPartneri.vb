@@ -15,6 +15,7 @@ Public Class sctlPartneri
         Me.lblMena.Text = Core.NETCore.WorldRegions.Currency.Currency(Core.Setting.SettingForMenaKurz.HlavniObchodniMena).Zkratka
         Me.nmKreditPred.Value = SettingForPartneri.KreditZakaznika
         Me.nmKreditPo.Value = SettingForPartneri.KreditZakaznikaPoSplatnosti
+        iSettingChanged = False
     End Sub
     Public Sub SaveSetting() Implements ISettingControl.SaveSetting
         ' Both editors hold Doubles of at least 0, with up to eight integer and two decimal
