@@ -24,7 +24,7 @@ Public Class sctlProvozovny
             ' Cislo "12" and Nazev "Sklad" give "(12) - Sklad".
             iSql = "SELECT      ID," & _
                     "            '(' + PROVOZOVNY.Cislo + ') - ' + PROVOZOVNY.Nazev as Provozovna, " & _
-                    "            ADR_Ulice + ', ' + ADR_Mesto + ', ' + ADR_Stat as Adresa " & _
+                    "            ISNULL(ADR_Ulice, '') + ', ' + ISNULL(ADR_Mesto, '') + ', ' + ISNULL(ADR_Stat, '') as Adresa " & _
                     "FROM       PROVOZOVNY   "
 
 
@@ -54,7 +54,7 @@ Public Class sctlProvozovny
 
     Private Sub Grd_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grd.InitializeLayout
         Try
-            e.Layout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+            e.Layout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
 
             ' These override the designer's band settings, which turn filtering off and make
             ' header clicks select.
@@ -138,7 +138,7 @@ Public Class sctlProvozovny
         Dim iRec As New ADODB.Recordset
         Dim i As Integer
         ' Each selected row gets its own DELETE. If one fails, the remaining rows are skipped, the
-        ' list is not reloaded, and ToolClick swallows the exception.
+        ' list is not reloaded, and ToolClick reports the exception.
         For i = 0 To Me.Grd.Selected.Rows.Count - 1
             iRec.Open("DELETE PROVOZOVNY WHERE ID=" & CInt(Me.Grd.Selected.Rows(i).Cells("ID").Value), Core.CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Next ' For
@@ -168,6 +168,7 @@ Public Class sctlProvozovny
 
             End Select
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 
