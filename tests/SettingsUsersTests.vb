@@ -90,6 +90,27 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub NumberSeriesEditedInItsDialogKeepsItsDocumentKind()
+            Connect()
+            ' the seeded series of issued credit notes, opened from the number-series list and saved with a new prefix
+            Dim ID As Integer = CInt(Scalar("SELECT ID FROM GLOBAL_CiselneRady WHERE ID_Typ=3005 AND ID_Stredisko=-1"))
+            Try
+                Using f As New Setting.ActiveXControls.EditForms.Add_CiselnaRada
+                    f.Tag = ID
+                    f.Nacist()
+                    f.Show()
+                    f.TxtPrefix.Text = "DV26"
+                    f.BtnOK.PerformClick()
+                End Using
+                Assert.Equal("DV26", CStr(Scalar("SELECT Prefix FROM GLOBAL_CiselneRady WHERE ID=" & ID)))
+                Assert.Equal(3005, CInt(Scalar("SELECT ID_Typ FROM GLOBAL_CiselneRady WHERE ID=" & ID)))
+                Assert.Equal(-1, CInt(Scalar("SELECT ID_Stredisko FROM GLOBAL_CiselneRady WHERE ID=" & ID)))
+            Finally
+                Execute("UPDATE GLOBAL_CiselneRady SET Prefix='DV', ID_Typ=3005, ID_Stredisko=-1 WHERE ID=@p0", ID)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub BlockedModulesWrittenForAnAccountAreReadBackAsAList()
             Connect()
             Dim IDSkupina, IDUzivatel As Integer

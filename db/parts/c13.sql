@@ -458,14 +458,14 @@ IF NOT EXISTS (SELECT * FROM PROVOZOVNY_CIS_Strediska WHERE ID = 1)
     INSERT INTO PROVOZOVNY_CIS_Strediska (ID, ID_Provozovna, Number, Nazev, Archivace) VALUES (1, 1, '001', N'Hlavní středisko', 0)
 GO
 IF NOT EXISTS (SELECT * FROM GLOBAL_CiselneRady_Typy WHERE ID = 1)
-    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (1, N'Faktury vydané')
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (1, N'Příjemky')
 GO
 IF NOT EXISTS (SELECT * FROM GLOBAL_CiselneRady_Typy WHERE ID = 2)
-    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (2, N'Faktury přijaté')
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (2, N'Doklady přijaté')
 GO
 IF NOT EXISTS (SELECT * FROM GLOBAL_CiselneRady WHERE ID = 1)
     INSERT INTO GLOBAL_CiselneRady (ID, ID_Typ, ID_Stredisko, Nazev, Prefix, Sufix, NCount, ID_Aktual, Nahled)
-    VALUES (1, 1, 1, N'Faktury vydané', 'FV', '', 6, 0, 'FV000001')
+    VALUES (1, 3002, 1, N'Faktury vydané', 'FV', '', 6, 0, 'FV000001')
 GO
 -- report groups (Printing.TypTiskopisu)
 IF NOT EXISTS (SELECT * FROM PRINT_Report_Skupiny WHERE ID = 1)

@@ -807,6 +807,45 @@ GO
 -- column the document lines read.
 UPDATE GLOBAL_DPH_Sazby SET Sazba = Hodnota WHERE isnull(Sazba, 0) = 0 AND isnull(Hodnota, 0) <> 0;
 GO
+-- The document kinds (GLOBAL_CiselneRady_Typy, by enums_DokladyDruhy) of the number series below: the series
+-- dialog picks a series' kind from this list and writes the picked one back.
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=3002)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (3002, N'Faktury vydané');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=30021)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (30021, N'Faktury vydané do zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=3003)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (3003, N'Zálohové faktury vydané');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=30031)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (30031, N'Zálohové faktury do zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=3004)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (3004, N'Paragony vydané');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=30041)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (30041, N'Paragony do zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=3005)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (3005, N'Dobropisy vydané');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=30051)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (30051, N'Dobropisy do zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=700071)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (700071, N'Faktury přijaté');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=700072)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (700072, N'Paragony přijaté');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=700073)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (700073, N'Dobropisy přijaté');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=700081)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (700081, N'Faktury přijaté ze zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=700082)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (700082, N'Paragony přijaté ze zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=700083)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (700083, N'Dobropisy přijaté ze zahraničí');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=3000)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (3000, N'Výdejky');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=6)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (6, N'Objednávky odběratelů');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=3007)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (3007, N'Objednávky u dodavatelů');
+IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady_Typy WHERE ID=110003)
+    INSERT INTO GLOBAL_CiselneRady_Typy (ID, Nazev) VALUES (110003, N'Nabídky odběratelům');
+GO
 -- Number series (GLOBAL_CiselneRady, every centre, 2000-2099) of the documents, receipts, orders and offers
 -- that Create takes its number from (CoreOld.CislenaRada_Konecna by enums_DokladyDruhy).
 IF NOT EXISTS (SELECT 1 FROM GLOBAL_CiselneRady WHERE ID_Typ=3002 AND ID_Stredisko=-1)
