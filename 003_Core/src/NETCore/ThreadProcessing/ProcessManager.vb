@@ -171,11 +171,7 @@ Namespace NETCore.ThreadProcessing
                 End While
 
                 Finally
-                    If rd IsNot Nothing Then
-                        Database.Close(rd, cmdProcessRefreshList)
-                    Else
-                        Database.Close(cmdProcessRefreshList)
-                    End If
+                    Database.Close(rd, cmdProcessRefreshList)
                 End Try
 
                 RaiseEvent OnRemoteProcessStateChange()
