@@ -158,16 +158,18 @@ Public Class sctlSetAkceTerminaly
 
         ' A new ID is generated before the dialog opens. The second argument is True here and
         ' False in Edit.
-        Dim frm As New AddAkce(NETCore.Database.NewID("DOCHAZKA_Terminal_Akce"), True)
-        ' The grid reloads only when the dialog returns OK.
-        If frm.ShowDialog() = DialogResult.OK Then nacist()
+        Using frm As New AddAkce(NETCore.Database.NewID("DOCHAZKA_Terminal_Akce"), True)
+            ' The grid reloads only when the dialog returns OK.
+            If frm.ShowDialog() = DialogResult.OK Then nacist()
+        End Using
     End Sub
 
     Private Sub Edit()
         If grd.Selected.Rows.Count = 0 Then Exit Sub
         ' Only the first selected row is edited.
-        Dim frm As New AddAkce(CInt(grd.Selected.Rows(0).Cells("ID").Value), False)
-        If frm.ShowDialog() = DialogResult.OK Then nacist()
+        Using frm As New AddAkce(CInt(grd.Selected.Rows(0).Cells("ID").Value), False)
+            If frm.ShowDialog() = DialogResult.OK Then nacist()
+        End Using
 
     End Sub
 
