@@ -51,13 +51,14 @@ Public Class sctlSetBanka
     End Sub
 
     Private Sub BtnBrowse_Click(sender As Object, e As EventArgs) Handles BtnBrowse.Click
-        Dim fbd As New System.Windows.Forms.FolderBrowserDialog
+        Using fbd As New System.Windows.Forms.FolderBrowserDialog
         fbd.Description = Translator.LocalizedStringByKey("<LS:1047#>")
         ' A cancelled dialog leaves the current text untouched.
         If fbd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Only the box changes; the folder is stored when SaveSetting runs.
             TxtAdrVypisy.Text = fbd.SelectedPath
         End If
+        End Using
     End Sub
 End Class
 End Namespace
