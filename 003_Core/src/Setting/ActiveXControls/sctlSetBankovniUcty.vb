@@ -242,12 +242,18 @@ Public Class sctlSetBankovniUcty
 
     Public Sub Edit_BankUcet()
         Dim f As New EditForms.Add_BankUcet(CInt(Val(Grd.Selected.Rows(0).Cells.Item("ID").Value)), iIDProvozovna, iIDStredisko, False)
-        ' The position is kept rather than the ID. After reloading, the row now at that index is
-        ' selected, and the list is sorted by CisloUctu.
-        Dim Selindex As Integer = CInt(Val(Grd.Selected.Rows(0).Index))
+        ' The ID is kept rather than the position. After reloading, the row with that ID is
+        ' selected if it is still listed, and the list is sorted by CisloUctu.
+        Dim SelID As Integer = CInt(Val(Grd.Selected.Rows(0).Cells.Item("ID").Value))
         If f.ShowDialog() = DialogResult.OK Then
             Me.Nacist()
-            Grd.Rows(Selindex).Selected = True
+            For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In Grd.Rows
+                If CInt(Val(r.Cells.Item("ID").Value)) = SelID Then
+                    r.Selected = True
+                    Exit For
+                End If
+            Next
+            Set_Tlacitka()
         End If
     End Sub
 
