@@ -35,7 +35,11 @@ Public Class sctlSetCallRecorder
         ' Only MatrixRec opens a dialog; other nonzero types make the click do nothing.
         If CallRecorder = hardware.CallRecorder.CallRecorderType.CanistecMatrixRec Then
             frmCallRecorder = New Forms.set_MatrixRec
-            frmCallRecorder.ShowDialog()
+            Try
+                frmCallRecorder.ShowDialog()
+            Finally
+                frmCallRecorder.Dispose()
+            End Try
         End If
     End Sub
 End Class
