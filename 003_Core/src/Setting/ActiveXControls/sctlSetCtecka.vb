@@ -112,8 +112,13 @@ Public Class sctlSetCtecka
     End Sub
 
     Private Sub sp_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles sp.DataReceived
+        Dim data As String = sp.ReadExisting()
+        Me.BeginInvoke(New Action(Of String)(AddressOf ZobrazitPrijata), data)
+    End Sub
+
+    Private Sub ZobrazitPrijata(ByVal data As String)
         rtbDisplay.SelectionColor = Color.Blue
-        rtbDisplay.AppendText(sp.ReadExisting())
+        rtbDisplay.AppendText(data)
         rtbDisplay.ScrollToCaret()
     End Sub
 
@@ -128,7 +133,11 @@ Public Class sctlSetCtecka
 
     Private Sub cboPort_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPort.ValueChanged
         If FrmLoaded Then
-            serport.Port = cboPort.SelectedItem.DataValue
+            If cboPort.SelectedItem Is Nothing Then
+                serport.Port = cboPort.Text
+            Else
+                serport.Port = cboPort.SelectedItem.DataValue
+            End If
         End If
     End Sub
 
