@@ -357,6 +357,23 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub DpdRouteImportCancelledAtTheFileKeepsTheRoutes()
+            Connect()
+            Dim ID As Integer = Database.NewID("DOPRAVA_Routen_Trasy")
+            Execute("UPDATE DOPRAVA_Routen_Trasy SET ID_Doprava=1, Kod_Zeme='CZ', PSC_OD='10000', PSC_DO='19999', Depo='0101', Trasa='A1' WHERE ID=" & ID)
+            ' settings > delivery methods > DPD import: the question answered Yes, the file dialog cancelled
+            Using Host As New Form, p As New Setting.ActiveXControls.sctlSetDopravy
+                Host.Controls.Add(p)
+                Host.Show()
+                ProjectTests.WithDialogsAnswered(Host, Sub(f)
+                                                           Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
+                                                           If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
+                                                       End Sub, Sub() p.UltraToolbarsManager1.Tools("ImportDPD").PerformClick())
+            End Using
+            Assert.Equal("A1", CStr(Scalar("SELECT Trasa FROM DOPRAVA_Routen_Trasy WHERE ID=" & ID)))
+        End Sub
+
+        <Fact>
         Public Sub DeliveryGroupSavedByItsDialogIsOfferedForCash()
             Connect()
             Dim t As String = Tag()

@@ -183,7 +183,7 @@ Public Class sctlSetDopravy
             End Select
 
         Catch
-
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
         End Try
     End Sub
     Private Sub Grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd.DoubleClick
@@ -222,24 +222,26 @@ Public Class sctlSetDopravy
     End Sub
 
     ''' <summary>
-    ''' Existing routes are truncated before the file is chosen, so the old table is gone whatever
-    ''' the dialog or the read returns.
+    ''' Existing routes are truncated only after a file has been chosen and read, so the old table
+    ''' stays when the dialog is cancelled.
     ''' </summary>
     Public Sub DPDImport()
         If MsgBox(Translator.LocalizedStringByKey("<LS:1463#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-
-        'smazana soucasna data
-        DeleteCurrentData()
 
         ' Open the file to read from.
         Dim fdlgDialog As OpenFileDialog = New OpenFileDialog
         fdlgDialog.Title = Translator.LocalizedStringByKey("<LS:1464#>")
 
-        fdlgDialog.ShowDialog()
+        If fdlgDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' Encoding.Default is the system ANSI code page, so the file is expected in that encoding,
         ' not UTF-8.
-        Dim strmReader As StreamReader = New StreamReader(fdlgDialog.FileName, System.Text.Encoding.Default)
-        Dim s As String = strmReader.ReadToEnd()
+        Dim s As String
+        Using strmReader As StreamReader = New StreamReader(fdlgDialog.FileName, System.Text.Encoding.Default)
+            s = strmReader.ReadToEnd()
+        End Using
+
+        'smazana soucasna data
+        DeleteCurrentData()
 
         Dim radky As String = s
         Dim radecek() As String = Split(radky, vbNewLine)
