@@ -150,12 +150,13 @@ Public Class sctlSetEmailing
         ' This needs at least one selected row, or it throws. The toolbar button is disabled
         ' through Set_Tlacitka when nothing is selected, and the double-click path catches the
         ' error.
-        Dim f As New SetEmailing(Val(Grd.Selected.Rows(0).Cells("ID").Value))
+        Using f As New SetEmailing(Val(Grd.Selected.Rows(0).Cells("ID").Value))
         ' The list reloads only when the dialog returns OK, so a cancelled edit keeps the current
         ' rows.
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
+        End Using
     End Sub
 
     Private Sub Grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd.DoubleClick
