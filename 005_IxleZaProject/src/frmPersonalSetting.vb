@@ -22,7 +22,7 @@ Public Class frmPersonalSetting
             txtSMTPLogin.Text = .SMTPServerLogin(ProjectUsers.IDUser)
             txtSMTPPass.Text = .SMTPServerPass(ProjectUsers.IDUser)
             txtMailFrom.Text = .SMTPServerMailFrom(ProjectUsers.IDUser)
-            ' NumericUpDown accepts only values from 0 to 65000. A stored port outside that range
+            ' NumericUpDown accepts only values from 0 to 65535. A stored port outside that range
             ' throws here, so the constructor fails.
             nmSMTPPort.Value = .SMTPServerPort(ProjectUsers.IDUser)
             chkUseSSL.Checked = .UseSMTPSSL(ProjectUsers.IDUser)

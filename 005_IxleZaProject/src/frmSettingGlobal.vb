@@ -22,7 +22,7 @@ Public Class frmSettingGlobal
         txtSMTPLogin.Text = ProjectSetting.System.Email.SMTPServerLogin
         txtSMTPPass.Text = ProjectSetting.System.Email.SMTPServerPass
         txtMailFrom.Text = ProjectSetting.System.Email.SMTPServerMailFrom
-        ' NumericUpDown throws if the stored port lies outside its 0 to 65000 range.
+        ' NumericUpDown throws if the stored port lies outside its 0 to 65535 range.
         nmSMTPPort.Value = ProjectSetting.System.Email.SMTPServerPort
         chkUseSSL.Checked = ProjectSetting.System.Email.UseSMTPSSL
     End Sub

@@ -141,7 +141,7 @@ Partial Class sctlEmail
         'nmSMTPPort
         '
         Me.nmSMTPPort.Location = New System.Drawing.Point(508, 41)
-        Me.nmSMTPPort.Maximum = New Decimal(New Integer() {65000, 0, 0, 0})
+        Me.nmSMTPPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nmSMTPPort.Name = "nmSMTPPort"
         Me.nmSMTPPort.Size = New System.Drawing.Size(50, 20)
         Me.nmSMTPPort.TabIndex = 424

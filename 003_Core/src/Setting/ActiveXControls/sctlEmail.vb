@@ -30,7 +30,7 @@ Public Class sctlEmail
         txtSMTPLogin.Text = Core.Settings.System.Email.SMTPServerLogin()
         txtSMTPPass.Text = Core.Settings.System.Email.SMTPServerPass()
         txtMailFrom.Text = Core.Settings.System.Email.SMTPServerMailFrom()
-        ' The port box accepts 0 to 65000, so a stored port outside that range throws here.
+        ' The port box accepts 0 to 65535, so a stored port outside that range throws here.
         nmSMTPPort.Value = CDec(Core.Settings.System.Email.SMTPServerPort)
         chkUseSSL.Checked = Core.Settings.System.Email.UseSMTPSSL
         iSettingChange = False

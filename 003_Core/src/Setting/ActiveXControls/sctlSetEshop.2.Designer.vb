@@ -1409,7 +1409,7 @@ Namespace Setting.ActiveXControls
             'nmSMTPPort
             '
             Me.nmSMTPPort.Location = New System.Drawing.Point(576, 33)
-            Me.nmSMTPPort.Maximum = New Decimal(New Integer() {65000, 0, 0, 0})
+            Me.nmSMTPPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
             Me.nmSMTPPort.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
             Me.nmSMTPPort.Name = "nmSMTPPort"
             Me.nmSMTPPort.Size = New System.Drawing.Size(50, 20)

@@ -149,7 +149,7 @@ Public Class frmNastaveni
         txtSMTPLogin.Text = User.Email.SMTPServerLogin(iIDUzivatel)
         txtSMTPPass.Text = User.Email.SMTPServerPass(iIDUzivatel)
         txtMailFrom.Text = User.Email.SMTPServerMailFrom(iIDUzivatel)
-        ' NumericUpDown throws when Value is outside Minimum..Maximum (0 to 65000 here). A stored
+        ' NumericUpDown throws when Value is outside Minimum..Maximum (0 to 65535 here). A stored
         ' port above that stops loading.
         nmSMTPPort.Value = User.Email.SMTPServerPort(iIDUzivatel)
         chkUseSSL.Checked = User.Email.UseSMTPSSL(iIDUzivatel)

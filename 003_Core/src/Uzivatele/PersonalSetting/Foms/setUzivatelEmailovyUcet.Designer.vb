@@ -182,7 +182,7 @@ Partial Class setUzivatelEmailovyUcet
         'nmSMTPPort
         '
         Me.nmSMTPPort.Location = New System.Drawing.Point(435, 54)
-        Me.nmSMTPPort.Maximum = New Decimal(New Integer() {65000, 0, 0, 0})
+        Me.nmSMTPPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nmSMTPPort.Name = "nmSMTPPort"
         Me.nmSMTPPort.Size = New System.Drawing.Size(50, 20)
         Me.nmSMTPPort.TabIndex = 3
