@@ -165,7 +165,6 @@ Partial Public Class sctlSetEshop
         Try
 
             'vlastni kod
-            SettingForIxlezaWeb.KatalogItemSupplierAlternateTextLong = Me.txtZkratkaStavuSkladuDodavatele.Text
             ' If no item is selected, SelectedItem is Nothing and this line throws. The Catch
             ' below then stops the save, with the lines above it already written.
             SettingForIxlezaWeb.ConnectIDStredisko = Me.cboStredisko.SelectedItem.DataValue
