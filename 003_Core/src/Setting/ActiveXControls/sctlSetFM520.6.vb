@@ -390,6 +390,10 @@ Partial Public Class sctlSetFM520
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         ' The test line is built from the current editor values, not from serport or the saved
         ' file. Changes can therefore be tried before SaveSetting is called.
+        If cboPort.SelectedItem Is Nothing Then
+            MsgBox("Nepodařilo se otevřít seriový port")
+            Exit Sub
+        End If
         sp = New FM520Control(cboPort.SelectedItem.DisplayText, cboBaud.SelectedItem.DataValue, _
                               cboData.SelectedItem.DataValue, cboStop.SelectedItem.DataValue, _
                               cboParity.SelectedItem.DataValue, _
@@ -419,7 +423,7 @@ Partial Public Class sctlSetFM520
         Dim pcname As String
         ' The dialog asks for the name of the workstation that should receive a copy of this
         ' panel's settings.
-        Dim openform As New Core.Setting.Forms.FiskalniModul.InputCompName()
+        Using openform As New Core.Setting.Forms.FiskalniModul.InputCompName()
         openform.ShowDialog()
         pcname = openform.ComputerName
         ' Nothing is written when the dialog is cancelled. An empty name stops the copy and shows
@@ -438,6 +442,7 @@ Partial Public Class sctlSetFM520
                 MsgBox("Nezadali jste jméno pracovní stanice.")
             End If
         End If
+        End Using
 
     End Sub
 
