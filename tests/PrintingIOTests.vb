@@ -160,6 +160,24 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub FiscalReceiptTemplate_FT4000PiecesAlignmentSurvivesTheEditor()
+            Connect()
+            Dim Navrh = hardware.FT4000_ParagonNavrh.LoadParagonDesign()
+            Navrh.ZarovnavatKusyNaPocetZnaku = 7
+            hardware.FT4000_ParagonNavrh.SaveParagonDesign(Navrh)
+            Dim Storno = hardware.FT4000_ParagonStornoNavrh.LoadParagonDesign()
+            Storno.ZarovnavatKusyNaPocetZnaku = 8
+            hardware.FT4000_ParagonStornoNavrh.SaveParagonDesign(Storno)
+            ' opened and saved without touching the pieces alignment
+            Using Frm As New Setting.Forms.FrmSetFT4000
+                Frm.Show()
+                Frm.btnUlozit.PerformClick()
+            End Using
+            Assert.Equal(7, hardware.FT4000_ParagonNavrh.LoadParagonDesign().ZarovnavatKusyNaPocetZnaku)
+            Assert.Equal(8, hardware.FT4000_ParagonStornoNavrh.LoadParagonDesign().ZarovnavatKusyNaPocetZnaku)
+        End Sub
+
+        <Fact>
         Public Sub FolderDeletedForGood_TakesItsWholeSubtreeWithTheFiles()
             Connect()
             Dim Archiv As Integer = IO.Folders.Folder.AddNew("Archiv C17", 1)

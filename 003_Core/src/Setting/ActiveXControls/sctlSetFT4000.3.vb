@@ -96,6 +96,7 @@ Partial Public Class sctlSetFT4000
         richZapati.Rtf = P.Zapati_RTF
         nmZarovnavatCastky.Value = P.ZarovnavatCastkyNaPocetZnaku
         nmDelkaPolozky.Value = P.DelkaNazvuPolozky
+        mnZarovnatKusy.Value = P.ZarovnavatKusyNaPocetZnaku
 
         'Navrh storno paragonu
         Dim Ps As FT4000_ParagonStornoNavrh.ParagonStorno = FT4000_ParagonStornoNavrh.LoadParagonDesign
@@ -104,6 +105,7 @@ Partial Public Class sctlSetFT4000
         richZapatiStorno.Rtf = Ps.Zapati_RTF
         nmZarovnavatCastkyStorno.Value = Ps.ZarovnavatCastkyNaPocetZnaku
         nmDelkaPolozkyStorno.Value = Ps.DelkaNazvuPolozky
+        nmZarovnatKusyStorno.Value = Ps.ZarovnavatKusyNaPocetZnaku
 
         'Vklad do pokladny
         Dim V As FT4000_VkladDoPokladnyNavrh.VkladDoPokladny = FT4000_VkladDoPokladnyNavrh.LoadVkladDesign
@@ -410,6 +412,7 @@ Partial Public Class sctlSetFT4000
                 MsgBox("Nezadali jste jméno pracovní stanice.")
             End If
         End If
+        ip.Dispose()
 
 
     End Sub
