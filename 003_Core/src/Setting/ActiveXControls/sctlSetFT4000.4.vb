@@ -50,13 +50,15 @@ Partial Public Class sctlSetFT4000
 
   Private Sub EditFormaUhrady()
 
-    ' Requires a selected row. Single-row selection makes Rows(0) the chosen mapping. Appending ""
+    ' Does nothing without a selected row. Single-row selection makes Rows(0) the chosen mapping. Appending ""
     ' and using Val turn an empty ID into 0.
-    Dim frm As New FT4000EditFormaUhrady(CInt(Val(grdFormaUhrady.Selected.Rows(0).Cells("ID").Value & "")))
+    If grdFormaUhrady.Selected.Rows.Count = 0 Then Exit Sub
+    Using frm As New FT4000EditFormaUhrady(CInt(Val(grdFormaUhrady.Selected.Rows(0).Cells("ID").Value & "")))
     ' Reloads only on OK, so a cancelled edit leaves the grid unchanged.
     If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
       NacistFormyUhrad()
     End If
+    End Using
 
   End Sub
 
