@@ -10,6 +10,7 @@ Public Class sctlSetFiskalniModul
 
 #Region "Declarations"
     Private iSettingChange As Boolean = False
+    Private iLoading As Boolean = False
 
 #End Region
 
@@ -35,8 +36,13 @@ Public Class sctlSetFiskalniModul
 
         ' Fill the combo before setting Checked. Checking the box raises CheckedChanged, and
         ' SetTlacitka then reads SelectedItem.DataValue.
-        FillFiskalTypeCombo(Me.cboModulType, iFisk.FiskalType)
-        Me.chkUseFiskal.Checked = iFisk.PouzivatFiskalniModul
+        iLoading = True
+        Try
+            FillFiskalTypeCombo(Me.cboModulType, iFisk.FiskalType)
+            Me.chkUseFiskal.Checked = iFisk.PouzivatFiskalniModul
+        Finally
+            iLoading = False
+        End Try
         SetTlacitka()
 
     End Sub
@@ -71,12 +77,20 @@ Public Class sctlSetFiskalniModul
     End Sub
 
 
+    Private Sub MarkChanged()
+        If iLoading Then Return
+        iSettingChange = True
+        RaiseEvent SettingChange()
+    End Sub
+
     Private Sub chkUseFiskal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseFiskal.CheckedChanged
         SetTlacitka()
+        MarkChanged()
     End Sub
 
     Private Sub cboModulType_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboModulType.ValueChanged
         SetTlacitka()
+        MarkChanged()
     End Sub
 
     Private Sub btnSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettings.Click
@@ -85,13 +99,15 @@ Public Class sctlSetFiskalniModul
         Select Case CType(Me.cboModulType.SelectedItem.DataValue, FiskalType)
             Case FiskalType.FT_FM520
 
-                Dim iFrmSetFM520 As New Forms.FrmSetFM520
-                iFrmSetFM520.ShowDialog()
+                Using iFrmSetFM520 As New Forms.FrmSetFM520
+                    iFrmSetFM520.ShowDialog()
+                End Using
 
             Case FiskalType.FT_FT4000
 
-                Dim iFrmSetFT4000 As New Forms.FrmSetFT4000
-                iFrmSetFT4000.ShowDialog()
+                Using iFrmSetFT4000 As New Forms.FrmSetFT4000
+                    iFrmSetFT4000.ShowDialog()
+                End Using
         End Select
 
 
