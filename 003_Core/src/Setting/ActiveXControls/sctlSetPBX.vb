@@ -40,8 +40,12 @@ Public Class sctlSetPBX
     End Sub
 
     Private Sub SetTlacitka()
-        ' Needs a selected item. Only NONE disables the button; every other interface type enables
+        ' No selected item and NONE disable the button; every other interface type enables
         ' it.
+        If Me.cboPBXInterfaceType.SelectedItem Is Nothing Then
+            Me.btnSettings.Enabled = False
+            Exit Sub
+        End If
         Select Case CInt(Me.cboPBXInterfaceType.SelectedItem.DataValue)
             Case Core.hardware.PBX.PBXInterfaceType.NONE
                 Me.btnSettings.Enabled = False
@@ -60,12 +64,15 @@ Public Class sctlSetPBX
             Case Core.hardware.PBX.PBXInterfaceType.NEXSPAN
                 Dim obj As New Core.Setting.Forms.set_NexSpan
                 obj.ShowDialog()
+                obj.Dispose()
             Case Core.hardware.PBX.PBXInterfaceType.OmegaXapi
                 Dim obj As New Core.Setting.Forms.set_Omega
                 obj.ShowDialog()
+                obj.Dispose()
             Case Core.hardware.PBX.PBXInterfaceType.ThreeCX
                 Dim obj As New Core.Setting.Forms.set_3CX
                 obj.ShowDialog()
+                obj.Dispose()
         End Select
     End Sub
 End Class
