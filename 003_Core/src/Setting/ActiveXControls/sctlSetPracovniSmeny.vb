@@ -179,6 +179,7 @@ Public Class sctlSetPracovniSmeny
         If DialogAdd.DialogResult = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
+        DialogAdd.Dispose()
     End Sub
 
     Private Sub Edit()
@@ -190,6 +191,7 @@ Public Class sctlSetPracovniSmeny
         If DialogAdd.DialogResult = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
+        DialogAdd.Dispose()
     End Sub
 
     Private Sub Delete()
