@@ -151,7 +151,7 @@ Partial Class sctlSetSidlo
         Me.TxtZnacka4.ButtonStyle = Infragistics.Win.UIElementButtonStyle.WindowsXPCommandButton
         Me.TxtZnacka4.DateTime = New Date(1753, 1, 1, 0, 0, 0, 0)
         Me.TxtZnacka4.DropDownCalendarAlignment = Infragistics.Win.DropDownListAlignment.Right
-        Me.TxtZnacka4.FormatString = "dd.mm.yyyy"
+        Me.TxtZnacka4.FormatString = "dd.MM.yyyy"
         Me.TxtZnacka4.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.TxtZnacka4.Location = New System.Drawing.Point(355, 385)
         Me.TxtZnacka4.MaskClipMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.Raw
