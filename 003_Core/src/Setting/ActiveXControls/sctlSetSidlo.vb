@@ -54,6 +54,7 @@ Public Class sctlSetSidlo
         rsData = New ADODB.Recordset
         rsData.Open("SELECT * from GLOBAL_SidloFirmy WHERE ID=1", Core.CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
+        Try
         ' If row ID=1 does not exist, nothing is written and no row is created.
         If Not rsData.EOF Then
             rsData.Fields("ADR_Nazev").Value = txtNazev.Text
@@ -88,8 +89,11 @@ Public Class sctlSetSidlo
 
             rsData.Update()
         End If
+        Finally
+        If rsData.EditMode <> EditModeEnum.adEditNone Then rsData.CancelUpdate()
         rsData.Close()
         rsData = Nothing
+        End Try
     End Sub
 
     Public Sub New()
