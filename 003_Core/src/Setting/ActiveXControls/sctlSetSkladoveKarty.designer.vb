@@ -159,7 +159,7 @@ Partial Class sctlSetSkladoveKarty
         Me.optPrioritaMinMaxBez.Size = New System.Drawing.Size(240, 23)
         Me.optPrioritaMinMaxBez.TabIndex = 366
         Me.optPrioritaMinMaxBez.TabStop = True
-        Me.optPrioritaMinMaxBez.Tag = "<LS:1785#>"
+        Me.optPrioritaMinMaxBez.Tag = Nothing
         Me.optPrioritaMinMaxBez.Text = "Bez priority"
         Me.optPrioritaMinMaxBez.UseVisualStyleBackColor = True
         '
@@ -170,7 +170,7 @@ Partial Class sctlSetSkladoveKarty
         Me.optPrioritaMinMaxKarta.Size = New System.Drawing.Size(240, 23)
         Me.optPrioritaMinMaxKarta.TabIndex = 365
         Me.optPrioritaMinMaxKarta.TabStop = True
-        Me.optPrioritaMinMaxKarta.Tag = "<LS:1785#>"
+        Me.optPrioritaMinMaxKarta.Tag = Nothing
         Me.optPrioritaMinMaxKarta.Text = "Prioritu má skladová karta"
         Me.optPrioritaMinMaxKarta.UseVisualStyleBackColor = True
         '
@@ -181,7 +181,7 @@ Partial Class sctlSetSkladoveKarty
         Me.optPrioritaMinMaxSkupina.Size = New System.Drawing.Size(240, 23)
         Me.optPrioritaMinMaxSkupina.TabIndex = 364
         Me.optPrioritaMinMaxSkupina.TabStop = True
-        Me.optPrioritaMinMaxSkupina.Tag = "<LS:1785#>"
+        Me.optPrioritaMinMaxSkupina.Tag = Nothing
         Me.optPrioritaMinMaxSkupina.Text = "Prioritu má skupinová karta "
         Me.optPrioritaMinMaxSkupina.UseVisualStyleBackColor = True
         '
