@@ -172,6 +172,7 @@ Public Class sctlSetTecDoc
                 ' The dialog is modal. The list is reloaded after it closes, whatever the user
                 ' chose.
                 oFrm.ShowDialog()
+                oFrm.Dispose()
                 NacistSeznamVyrobcu()
             Case "Delete"
                 Delete()
