@@ -236,7 +236,8 @@ Public Class sctlSetVazbaDopravaUhrada
             End Select
 
         Catch
-
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+            Nacist()
 
         End Try
 
