@@ -34,7 +34,8 @@ Public Class sctlSetVydej
     End Sub
 
     Public Sub SaveSetting()
-        ' Needs a selected item; SelectedItem is Nothing if LoadSetting matched no stored method.
+        ' SelectedItem is Nothing if LoadSetting matched no stored method; the stored method is then kept.
+        If CboNakCenaPriProdeji.SelectedItem Is Nothing Then Return
         SettingForSkladProdukty.VypocetVydejniCeny = CType(CboNakCenaPriProdeji.SelectedItem.DataValue, SettingForSkladProdukty.MetodyVypoctuVydejniCeny)
     End Sub
 End Class
