@@ -36,7 +36,7 @@ Public Class sctlStrediska
                 "           PROVOZOVNY_CIS_Strediska.Number,  " & _
                 "            PROVOZOVNY_CIS_Strediska.Nazev , " & _
                 "           '(' + PROVOZOVNY.Cislo + ') - ' + PROVOZOVNY.Nazev as Provozovna , " & _
-                "           isnull( LTRIM(isnull(Titul_Pred,'') + ' ' + isnull(Jmeno,'') + ' ' + isnull(Prijmeni,'') + ' ' + isnull(Titul_Za,'')) ,'<není>') as Vedouci, " & _
+                "           isnull( NULLIF(LTRIM(isnull(Titul_Pred,'') + ' ' + isnull(Jmeno,'') + ' ' + isnull(Prijmeni,'') + ' ' + isnull(Titul_Za,'')),'') ,'<není>') as Vedouci, " & _
                 "           CASE WHEN ISNULL(PrintOrder,0)=1 THEN 'Ano' ELSE 'Ne' END as TiskVydejky " & _
                 "FROM " & _
                 "      PROVOZOVNY_CIS_Strediska   " & _
@@ -145,12 +145,13 @@ Public Class sctlStrediska
         If iReadOnly Then
             MsgBox(Translator.LocalizedStringByKey("<LS:1681#>"), MsgBoxStyle.Information)
         Else
-            Dim oStredisko As New Core.Setting.ActiveXControls.EditForms.Add_Stredisko(Core.NETCore.Database.NewID("PROVOZOVNY_CIS_Strediska"), iIDProvozovna, True)
+            Using oStredisko As New Core.Setting.ActiveXControls.EditForms.Add_Stredisko(Core.NETCore.Database.NewID("PROVOZOVNY_CIS_Strediska"), iIDProvozovna, True)
             ' The list reloads and other screens are notified only when the dialog returns OK.
             If oStredisko.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Nacist()
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent.SetChange_Strediska)
             End If
+            End Using
         End If
     End Sub
 
@@ -162,11 +163,12 @@ Public Class sctlStrediska
 
             ' This reads the first selected row. Edit is enabled only when exactly one row is
             ' selected.
-            Dim oStredisko As New Core.Setting.ActiveXControls.EditForms.Add_Stredisko(CInt(Me.Grd.Selected.Rows(0).Cells("ID").Value), Me.iIDProvozovna, False)
+            Using oStredisko As New Core.Setting.ActiveXControls.EditForms.Add_Stredisko(CInt(Me.Grd.Selected.Rows(0).Cells("ID").Value), Me.iIDProvozovna, False)
             If oStredisko.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Nacist()
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent.SetChange_Strediska)
             End If
+            End Using
         End If
     End Sub
 
@@ -175,7 +177,7 @@ Public Class sctlStrediska
             MsgBox(Translator.LocalizedStringByKey("<LS:1681#>"), MsgBoxStyle.Information)
         Else
             ' Rows are deleted one at a time, with no transaction. If one delete fails, the
-            ' earlier deletions stay and the reload and change event below are skipped.
+            ' earlier deletions stay, the error is shown and the list is still reloaded.
             If MsgBox(Translator.LocalizedStringByKey("<LS:1682#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
             Dim xCmd As New ADODB.Command
             xCmd.ActiveConnection = Core.CurrentConnection.mdCurrent.ADO
@@ -185,10 +187,14 @@ Public Class sctlStrediska
             Dim xParam As ADODB.Parameter = xCmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, 0)
             xCmd.Parameters.Append(xParam)
             Dim xAffected As Object = Nothing
+            Try
             For i As Integer = 0 To Me.Grd.Selected.Rows.Count - 1
                 xParam.Value = CInt(Me.Grd.Selected.Rows(i).Cells("ID").Value)
                 xCmd.Execute(xAffected)
             Next
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            End Try
             Nacist()
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent.SetChange_Strediska)
         End If
