@@ -221,9 +221,16 @@ Public Class sctlTiskopisy
                 Return
             End If
         End If
+        Grd.Selected.Rows.Clear()
+        el.Row.Selected = True
         Try
             Edit()
-        Catch
+        Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Assistant Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
     End Sub
 
