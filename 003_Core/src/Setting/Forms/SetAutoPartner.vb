@@ -144,12 +144,13 @@ Public Class SetAutoPartner
     End Sub
 
     Private Sub btnVyberSoubor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVyberSoubor.Click
-        Dim ofd As New OpenFileDialog
+        Using ofd As New OpenFileDialog
         ofd.Filter = LocalizedStringByKey("<LS:1799#>") & "(*.*)|*.*"
         ' If the dialog is cancelled, the current path stays unchanged.
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.txtFileJmenoSouboruProImport.Text = ofd.FileName
         End If
+        End Using
     End Sub
 
     Private Sub chkDownloadFromFTP_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkDownloadFromFTP.CheckedChanged
