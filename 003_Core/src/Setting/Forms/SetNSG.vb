@@ -92,8 +92,8 @@ Public Class SetNSG
         NSG.ChkUnzipFile = chkUnzip.Checked
         NSG.CiloveJmenoSouboruProImport = txtDestinationFile.Text
         NSG.ConvertCodePage = chkChangeCodePage.Checked
-        NSG.SourceCodePage = cboSourceCodePage.SelectedItem.DataValue
-        NSG.DestinationCodePage = cboTargetCodePage.SelectedItem.DataValue
+        If cboSourceCodePage.SelectedItem IsNot Nothing Then NSG.SourceCodePage = cboSourceCodePage.SelectedItem.DataValue
+        If cboTargetCodePage.SelectedItem IsNot Nothing Then NSG.DestinationCodePage = cboTargetCodePage.SelectedItem.DataValue
     End Sub
 
     ''' <summary>
