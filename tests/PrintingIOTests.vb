@@ -105,6 +105,27 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub PbxPasswordWithSpacesIsKeptByThe3CXDialog()
+            Connect()
+            Dim Puvodni As String = Setting.SettingForPBX.ThreeCX_ConfPassword
+            Try
+                ' typed with a leading and a trailing space, OK
+                Using f As New Setting.Forms.set_3CX
+                    f.txtConfPassword.Text = " tajne heslo "
+                    f.Ulozit()
+                End Using
+                Assert.Equal(" tajne heslo ", Setting.SettingForPBX.ThreeCX_ConfPassword)
+                ' opened again and confirmed unchanged, it stays as typed
+                Using f As New Setting.Forms.set_3CX
+                    f.Ulozit()
+                End Using
+                Assert.Equal(" tajne heslo ", CStr(Scalar("SELECT SET_VALUE FROM Z_SYSTEM_GLOBAL_SETTING WHERE SET_ID=30000022")))
+            Finally
+                Setting.SettingForPBX.ThreeCX_ConfPassword = Puvodni
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub SendMail_WithAttachment_MessageInOutbox()
             Connect()
             Dim Pdf As String = Path.Combine(Work, "doklad-9106.pdf")

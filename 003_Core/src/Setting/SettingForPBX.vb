@@ -327,7 +327,7 @@ Public class SettingForPBX
       Get
          Dim command As SqlClient.SqlCommand
          command = New SqlClient.SqlCommand("SELECT SET_VALUE from Z_SYSTEM_GLOBAL_SETTING with (nolock) where SET_ID=30000022", NETCore.Database.Connection)
-         Dim Iret As String = Trim(command.ExecuteScalar() & "")
+         Dim Iret As String = command.ExecuteScalar() & ""
          Call NETCore.Database.Close(command)
          Return Iret
       End Get
@@ -381,7 +381,7 @@ Public class SettingForPBX
       Get
          Dim command As SqlClient.SqlCommand
          command = New SqlClient.SqlCommand("SELECT SET_VALUE from Z_SYSTEM_GLOBAL_SETTING with (nolock) where SET_ID=30000025", NETCore.Database.Connection)
-         Dim Iret As String = Trim(command.ExecuteScalar() & "")
+         Dim Iret As String = command.ExecuteScalar() & ""
          Call NETCore.Database.Close(command)
          Return Iret
       End Get
@@ -436,7 +436,7 @@ Public class SettingForPBX
       Get
          Dim command As SqlClient.SqlCommand
          command = New SqlClient.SqlCommand("SELECT SET_VALUE from Z_SYSTEM_GLOBAL_SETTING with (nolock) where SET_ID=30000028", NETCore.Database.Connection)
-         Dim Iret As String = Trim(command.ExecuteScalar() & "")
+         Dim Iret As String = command.ExecuteScalar() & ""
          Call NETCore.Database.Close(command)
          Return Iret
       End Get

@@ -50,15 +50,15 @@ Public Class set_3CX
         ' Logins and prefixes are stored trimmed, so surrounding spaces typed by the user are
         ' dropped.
         SettingForPBX.ThreeCX_ConfUser = Trim(txtConfUser.Text & "")
-        SettingForPBX.ThreeCX_ConfPassword = Trim(txtConfPassword.Text & "")
+        SettingForPBX.ThreeCX_ConfPassword = txtConfPassword.Text & ""
 
         SettingForPBX.ThreeCX_SLTCPPort = Val(txtSLTCPPort.Text & "")
         SettingForPBX.ThreeCX_SLUser = Trim(txtSLUser.Text & "")
-        SettingForPBX.ThreeCX_SLPassword = Trim(txtSLPassword.Text & "")
+        SettingForPBX.ThreeCX_SLPassword = txtSLPassword.Text & ""
 
         SettingForPBX.ThreeCX_DBTCPPort = Val(txtDBTCPPort.Text & "")
         SettingForPBX.ThreeCX_DBUser = Trim(txtDBUser.Text & "")
-        SettingForPBX.ThreeCX_DBPassword = Trim(txtDBPassword.Text & "")
+        SettingForPBX.ThreeCX_DBPassword = txtDBPassword.Text & ""
 
         SettingForPBX.ThreeCX_LocalPrefix = Trim(txtLocalPrefix.Text & "")
         SettingForPBX.ThreeCX_InternationalPrefix = Trim(txtInternationalPrefix.Text & "")
