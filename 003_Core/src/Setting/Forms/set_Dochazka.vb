@@ -78,10 +78,10 @@ Public Class set_Dochazka
     ''' </summary>
     Private Sub Ulozit()
 
+        Dim rs As New ADODB.Recordset
         Try
 
 
-            Dim rs As New ADODB.Recordset
             ' The optimistic lock lets the greeting field be updated in place.
             rs.Open("SELECT * from UZIVATELE where ID=" & iIDUzivatel, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
@@ -91,6 +91,11 @@ Public Class set_Dochazka
             rs.Close()
 
         Catch
+            Core.NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod(), True)
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+                rs.Close()
+            End If
         End Try
     End Sub
 
@@ -212,9 +217,9 @@ Public Class set_Dochazka
                     rs.Fields("ID_Smena").Value = Me.grdDostupne.Selected.Rows(i).Cells("ID").Value
                     rs.Fields("ID_Stredisko").Value = Me.cboStredisko.SelectedItem.DataValue
                     rs.Update()
-                    rs.Close()
-                    rs = Nothing
                 End If
+                rs.Close()
+                rs = Nothing
             End If
         Next i
 
@@ -243,9 +248,9 @@ Public Class set_Dochazka
                     rs.Fields("ID_Uzivatel").Value = iIDUzivatel
                     rs.Fields("ID_Akce").Value = Me.grdDostupneAkce.Selected.Rows(i).Cells("ID").Value
                     rs.Update()
-                    rs.Close()
-                    rs = Nothing
                 End If
+                rs.Close()
+                rs = Nothing
             End If
         Next i
 
