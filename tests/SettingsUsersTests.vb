@@ -75,6 +75,18 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReceivableAmountToleranceIsReadBackWithItsFraction()
+            Connect()
+            Dim Puvodni As Double = Setting.SettingForDokladyFakturace.PohledavkyToleranceCastka
+            Try
+                Setting.SettingForDokladyFakturace.PohledavkyToleranceCastka = 12.5
+                Assert.Equal(12.5, Setting.SettingForDokladyFakturace.PohledavkyToleranceCastka, 3)
+            Finally
+                Setting.SettingForDokladyFakturace.PohledavkyToleranceCastka = Puvodni
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub DefaultStockLabelIsReadWhenItsOneLabelFlagIsNotStored()
             Connect()
             ' a default label layout stored, the one-label flag never stored

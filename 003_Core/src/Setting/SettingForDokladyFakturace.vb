@@ -631,7 +631,7 @@ Namespace Setting
             End Get
             Set(ByVal Value As Double)
                 Service.VerifySetID(133301, "0")
-                Dim cmd As New System.Data.SqlClient.SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Trim(Value) & "' where SET_ID=133301", Core.NETCore.Database.Connection)
+                Dim cmd As New System.Data.SqlClient.SqlCommand("UPDATE Z_SYSTEM_GLOBAL_SETTING SET SET_VALUE='" & Trim(Str(Value)) & "' where SET_ID=133301", Core.NETCore.Database.Connection)
                 cmd.ExecuteNonQuery()
                 NETCore.Database.Close(cmd)
             End Set
