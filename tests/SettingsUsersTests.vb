@@ -87,6 +87,22 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub BranchWithoutItsSameAddressFlagGivesTheHeadOfficeAddress()
+            Connect()
+            Dim ID As Integer = NETCore.Database.NewID("PROVOZOVNY")
+            Try
+                Execute("UPDATE PROVOZOVNY SET Nazev=@p0, ADR_JakoSidlo=NULL WHERE ID=@p1", "Pobočka", ID)
+                Assert.True(Setting.SettingForProvozovnyStrediskaSklady.AdresaProvozovnyStejnaJakoSidlo(ID))
+                ' the branch keeps no address of its own: it has the head office's
+                Dim Mesto As String = Setting.SettingForProvozovnyStrediskaSklady.AdresaSidla.AdrMesto
+                Assert.NotEqual("", Mesto)
+                Assert.Equal(Mesto, Setting.SettingForProvozovnyStrediskaSklady.AdresaProvozovny(ID).AdrMesto)
+            Finally
+                Execute("DELETE PROVOZOVNY WHERE ID=@p0", ID)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub DefaultStockLabelIsReadWhenItsOneLabelFlagIsNotStored()
             Connect()
             ' a default label layout stored, the one-label flag never stored

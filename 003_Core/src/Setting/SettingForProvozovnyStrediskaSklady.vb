@@ -191,9 +191,9 @@ Namespace Setting
                         Dim srdr As SqlDataReader = cmd.ExecuteReader()
                         If srdr.Read() Then 'Provozni adresa
                             ' The branch's own address is used only when ADR_JakoSidlo reads as 0.
-                            ' Through Val, a null here also gives 0.
-                            ' AdresaProvozovnyStejnaJakoSidlo instead treats a null as 1.
-                            If Val(srdr("ADR_JakoSidlo") & "") = 0 Then
+                            ' A null here counts as same as head office, as in
+                            ' AdresaProvozovnyStejnaJakoSidlo.
+                            If Not IsDBNull(srdr("ADR_JakoSidlo")) AndAlso Val(srdr("ADR_JakoSidlo") & "") = 0 Then
                                 AdresaProvozovny.AdrUlice = Trim(srdr("ADR_Ulice") & "")
                                 AdresaProvozovny.AdrMesto = Trim(srdr("ADR_Mesto") & "")
                                 AdresaProvozovny.AdrPSC = Trim(srdr("ADR_PSC") & "")

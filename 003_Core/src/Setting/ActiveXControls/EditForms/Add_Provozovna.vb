@@ -51,7 +51,7 @@ Public Class Add_Provozovna
             ' Setting Checked fires ChkStejnaAdresa_CheckedChanged, which overwrites the address
             ' fields with the headquarters address. The Tags must already hold the loaded values
             ' so that unchecking can restore them.
-            If Val((rst.Fields("ADR_JakoSidlo").Value & "")) = 1 Then
+            If IsDBNull(rst.Fields("ADR_JakoSidlo").Value) OrElse Val((rst.Fields("ADR_JakoSidlo").Value & "")) = 1 Then
                 Me.ChkStejnaAdresa.Checked = True
             Else
                 Me.ChkStejnaAdresa.Checked = False
@@ -86,7 +86,7 @@ Public Class Add_Provozovna
             rst.Fields("ADR_Email").Value = txtEmail.Text
             rst.Fields("ADR_Www").Value = txtWww.Text
             If Me.ChkStejnaAdresa.Checked Then
-                ' Stored as 1 or 0. Nacist treats only the value 1 as checked.
+                ' Stored as 1 or 0. Nacist treats 1, and a null as elsewhere, as checked.
                 rst.Fields("ADR_JakoSidlo").Value = 1
             Else
                 rst.Fields("ADR_JakoSidlo").Value = 0
