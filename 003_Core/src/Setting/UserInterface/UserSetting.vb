@@ -13,7 +13,7 @@ Public Class UserSetting
             ' has no row.
             ado.Open("SELECT * FROM UZIVATELE WHERE ID=" & CurrentConnection.mdCurrent.User.ID, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
 
-            If ado.EOF = False Then
+            If ado.EOF = False AndAlso Not IsDBNull(ado.Fields("STInterfacePanels").Value) Then
                 Dim b As Byte() = ado.Fields("STInterfacePanels").Value
 
                 ' The stream wraps the stored bytes with its position at 0, so a caller can load
