@@ -44,6 +44,7 @@ Public Class frmNastaveni
         ' the UI thread. It also dispatches any input already queued, so another tree click can be
         ' handled before this one finishes.
         Application.DoEvents()
+        Try
         ' Category nodes set no Key in the designer, so they match no Case. The panel already
         ' shown stays in place, and only the save-button visibility below is re-evaluated against
         ' it.
@@ -951,10 +952,21 @@ Public Class frmNastaveni
 
         End Try
 
-        ' Reached only when no permission check exited early. The second DoEvents repaints the
+        Finally
+        ' Runs also when a permission check exits early. The second DoEvents repaints the
         ' default cursor before control returns to the message loop.
         Me.Cursor = Cursors.Default
         Application.DoEvents()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Releases a settings panel once it has been taken out of pnCurrentSetting.
+    ''' </summary>
+    Private Sub pnCurrentSetting_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles pnCurrentSetting.ControlRemoved
+        If Not e.Control.Disposing Then
+            e.Control.Dispose()
+        End If
     End Sub
 
 #End Region
