@@ -102,6 +102,31 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub DocumentListFilteredByPaymentStateListsOnlyThatState()
+            Connect()
+            Dim i1, i2 As Integer
+            Dim IDPartner As Integer = NewPartner()
+            Dim Doc As Integer = InvoiceWithTwoItems(IDPartner, i1, i2)
+            ' the partner's one invoice, nothing paid, is listed under exactly one of the three states
+            Dim Vypsano As Integer = 0
+            For Each Stav In {Core.Doklady.Enums.StavUhrady.Uhrazeno, Core.Doklady.Enums.StavUhrady.Pohledavka, Core.Doklady.Enums.StavUhrady.Zavazek}
+                Using f As New Form
+                    Dim s As New Seznam_Doklady
+                    f.Controls.Add(s)
+                    s.IDKontakt = IDPartner
+                    s.ViewStavUhrady = Stav
+                    s.Nacist()
+                    For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In s.Grd.Rows
+                        Assert.Equal(Doc, CInt(r.Cells("ID").Value))
+                        Assert.Equal(CInt(Stav), CInt(r.Cells("IDStavUhrady").Value))
+                        Vypsano += 1
+                    Next
+                End Using
+            Next
+            Assert.Equal(1, Vypsano)
+        End Sub
+
+        <Fact>
         Public Sub ReceiptPreviewFindsTheInvoicesVatRowByItsRate()
             Connect()
             Dim Text As String = Nothing

@@ -332,7 +332,7 @@ Public Class Seznam_Doklady
             If Me.iViewFactoring = False Then swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE ID_DruhDokladu != " & 15559
             If Me.iViewZapocty = False Then swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE ID_DruhDokladu != " & 15551
             If Me.iViewInterniDoklady = False Then swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE ID_DruhDokladu != " & 19901
-            If Me.iViewStavUhrady <> Doklady.Enums.StavUhrady._NA Then swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE IDStavUhrady != " & CInt(iViewStavUhrady)
+            If Me.iViewStavUhrady <> Doklady.Enums.StavUhrady._NA Then swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE IDStavUhrady = " & CInt(iViewStavUhrady)
             ' IIf in the base query evaluates both branches, so
             ' CurrentConnection.mdCurrent.IDStredisko is read even when the user may see all
             ' centres.
@@ -346,7 +346,7 @@ Public Class Seznam_Doklady
                     swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE ID_DruhDokladu != " & 15
 
                 Case GrmGetDoklady.ZobrazeniDodacichListu.NezobrazovatDodaciListyNesparovane
-                    swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE ID_DruhDokladu=" & 15 & " AND VyuctovaniDL=1 "
+                    swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE NOT (ID_DruhDokladu=" & 15 & " AND VyuctovaniDL=0) "
 
                 Case GrmGetDoklady.ZobrazeniDodacichListu.ZobrazitJenDodaciListy
                     swhere = "SELECT * FROM (" & swhere & ") DTBL WHERE ID_DruhDokladu=" & 15
@@ -481,7 +481,7 @@ Public Class Seznam_Doklady
             Grd.DisplayLayout.Bands(0).Columns("UCT_Mesic").Header.Caption = Translator.LocalizedStringByKey("<LS:2226#>")
             Grd.DisplayLayout.Bands(0).Columns("UCT_Rok").Header.Caption = Translator.LocalizedStringByKey("<LS:2227#>")
             Grd.DisplayLayout.Bands(0).Columns("Datum_Vytvoreni").Header.Caption = Translator.LocalizedStringByKey("<LS:2228#>")
-            Grd.DisplayLayout.Bands(0).Columns("Datum").Header.Caption = Translator.LocalizedStringByKey("<LS:22229#>")
+            Grd.DisplayLayout.Bands(0).Columns("Datum").Header.Caption = Translator.LocalizedStringByKey("<LS:2229#>")
             Grd.DisplayLayout.Bands(0).Columns("Datum_ZdanPlneni").Header.Caption = Translator.LocalizedStringByKey("<LS:2230#>")
             Grd.DisplayLayout.Bands(0).Columns("Datum_Splatnost").Header.Caption = Translator.LocalizedStringByKey("<LS:2231#>")
             Grd.DisplayLayout.Bands(0).Columns("Datum_Prijeti").Header.Caption = Translator.LocalizedStringByKey("<LS:2232#>")
