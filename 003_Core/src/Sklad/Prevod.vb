@@ -81,9 +81,10 @@ Public Class Prevod
 
     Public Shared Function CreateWithItem(ByVal IDSkladKartaZdroj As Integer, ByVal IDSkladKartaCil As Integer, ByVal Mnozstvi As Double, Optional ByVal Poznamka As String = "") As Integer
 
-        ' Warehouses are taken from the two stock cards. If Create fails, its -1 is passed on to
-        ' CreateItem as is.
+        ' Warehouses are taken from the two stock cards. If Create fails, -1 is returned and no
+        ' line is written.
         Dim IDPrevod As Integer = Create(NETCore.Sklad.SkladoveKarty.Karta.IDSklad(IDSkladKartaZdroj), NETCore.Sklad.SkladoveKarty.Karta.IDSklad(IDSkladKartaCil), Poznamka)
+        If IDPrevod = -1 Then Return -1
 
         ' With these five arguments the card-to-card overload is chosen. The warehouse-based
         ' overload takes one more Integer before the quantity.
@@ -142,13 +143,14 @@ Public Class Prevod
             ' Posts every line of this transfer that has neither a receipt nor an issue yet, not
             ' only the line just written. It then marks the whole transfer closed. The 12 and 203
             ' must match the kinds that Create writes to the header.
-            OnePhaseMove(IDPrevod, 12, 203, NETCore.Sklad.SkladoveKarty.Karta.IDSklad(IDSkladKartaZdroj), NETCore.Sklad.SkladoveKarty.Karta.IDSklad(IDSkladKartaCil))
+            Dim Presunuto As Boolean = OnePhaseMove(IDPrevod, 12, 203, NETCore.Sklad.SkladoveKarty.Karta.IDSklad(IDSkladKartaZdroj), NETCore.Sklad.SkladoveKarty.Karta.IDSklad(IDSkladKartaCil))
 
             '----update castka-------
             SQLCmd = New SqlClient.SqlCommand("UPDATE DOKLADY_Prevody SET Castka=isnull((SELECT SUM(Cena_celkem) as Castka FROM DOKLADY_Prevody_Polozky WHERE ID_Prevod=" & IDPrevod & "),0) WHERE ID=" & IDPrevod, NETCore.Database.Connection)
             SQLCmd.ExecuteNonQuery()
             NETCore.Database.Close(SQLCmd)
 
+            If Not Presunuto Then Return -1
 
             Return ID_PrevodPolozka
 
@@ -244,12 +246,13 @@ Public Class Prevod
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function OnePhaseMove(ByVal IDPrevod As Integer, ByVal IDDruhPrijmu As Integer, ByVal IDDruhVydeje As Integer, ByVal IDSkladZdroj As Integer, ByVal IDSkladCil As Integer) As Boolean
+        Dim cmd As SqlClient.SqlCommand = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
         Try
-            Dim cmd As SqlClient.SqlCommand = Nothing
             ' Only lines with neither ID_Prijemka nor ID_Vydejka are taken, so running this again
             ' skips lines that were already posted.
             cmd = New SqlClient.SqlCommand("SELECT * FROM DOKLADY_Prevody_Polozky with (nolock) WHERE isnull(ID_Prijemka,-1)=-1 AND isnull(ID_Vydejka,-1)=-1 AND ID_Prevod=" & IDPrevod, NETCore.Database.Connection)
-            Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
+            dr = cmd.ExecuteReader
             If dr.HasRows = True Then
 
                 ' vytvor prijemku
@@ -285,6 +288,7 @@ Public Class Prevod
                         If IDPrijemkaPolozka = -1 Then
                             ' smaz Polozku vydejka
                             DeletePolozka(IDVydejkaPolozka)
+                            IDVydejkaPolozka = -1
                         End If
                     End If
 
@@ -334,6 +338,7 @@ Public Class Prevod
             ' The transfer is closed even when there were no unposted lines or some lines failed.
             ' Per the summary, it cannot be changed afterwards.
             UpdatePrevodFinishd(IDPrevod)
+            Return True
 
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Winer Then
@@ -341,6 +346,10 @@ Public Class Prevod
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            Return False
+        Finally
+            ' Closes the reader and the command's own connection also when a line throws.
+            If cmd IsNot Nothing Then NETCore.Database.Close(dr, cmd)
         End Try
 
     End Function
