@@ -159,6 +159,7 @@ Public Class Prijem
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            Throw
         End Try
 
     End Sub
@@ -184,6 +185,7 @@ Public Class Prijem
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             End If
+            Throw
         End Try
     End Sub
 
