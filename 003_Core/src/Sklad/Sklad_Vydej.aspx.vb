@@ -89,13 +89,16 @@ Public Class Vydej
         Get
             Dim Rs As New ADODB.Recordset
             Rs.Open("SELECT * FROM DOKLADY_Prijemky WHERE ID=" & IDVydejka, ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
-            If Not Rs.EOF = True Then
-                DatumVydejky = Rs("Datum").Value
-            Else
-                ' No row gives the Date default, midnight of the first day of year 1.
-                DatumVydejky = #12:00:00 AM#
-            End If
-            Rs.Close()
+            Try
+                If Not Rs.EOF = True Then
+                    DatumVydejky = Rs("Datum").Value
+                Else
+                    ' No row gives the Date default, midnight of the first day of year 1.
+                    DatumVydejky = #12:00:00 AM#
+                End If
+            Finally
+                Rs.Close()
+            End Try
             Rs = Nothing
         End Get
     End Property
