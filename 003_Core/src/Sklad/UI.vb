@@ -381,13 +381,14 @@ Public Class UI
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Function GelList_Sklady(ByVal IDSelected As Integer, ByVal IDIgnored As Integer, ByVal JenAktualniStredisko As Boolean, ByVal Caption As String, ByVal Desc As String) As Object
-        Dim frm As New frmGetSklad(IDSelected, IDIgnored, JenAktualniStredisko, Caption, Desc)
-        If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            ' Relies on cboSklad having a selected item whenever the dialog returns OK.
-            Return CType(frm.cboSklad.SelectedItem.DataValue, Object)
-        Else
-            Return CType(-1, Object)
-        End If
+        Using frm As New frmGetSklad(IDSelected, IDIgnored, JenAktualniStredisko, Caption, Desc)
+            If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                ' Relies on cboSklad having a selected item whenever the dialog returns OK.
+                Return CType(frm.cboSklad.SelectedItem.DataValue, Object)
+            Else
+                Return CType(-1, Object)
+            End If
+        End Using
     End Function
 
     ''' <summary>
