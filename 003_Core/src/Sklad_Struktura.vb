@@ -280,6 +280,7 @@ Public Class Sklad_Struktura
     Private Sub Cut()
         If Me.Tree1.SelectedNodes.Count = 0 Then Exit Sub
         ' A new cut replaces any earlier one.
+        ResetCutLook()
         Me.CuttedNodes = New Collection
 
 
@@ -320,6 +321,7 @@ Public Class Sklad_Struktura
                     CType(Me.CuttedNodes(i), Infragistics.Win.UltraWinTree.UltraTreeNode).Override.NodeAppearance.FontData.Italic = Infragistics.Win.DefaultableBoolean.False
                 Else
                     MsgBox(Translator.LocalizedStringByKey("<LS:2811#>"), vbInformation)
+                    PasteSave()
                     Exit Sub
                 End If
             Next i
@@ -395,9 +397,7 @@ Public Class Sklad_Struktura
             End If
         Next
 
-        ' Every key is looked up in the first selected node's parent, so all selected nodes must
-        ' be siblings.
-        Dim parent As Infragistics.Win.UltraWinTree.UltraTreeNode = Me.Tree1.SelectedNodes(0).Parent
+        ' Every key is looked up in the whole tree, so selected nodes may have different parents.
         ' Keys are collected first and removed afterwards, so SelectedNodes is not changed while
         ' it is being enumerated.
         Me.KeysForDelete = New Collection
@@ -408,13 +408,24 @@ Public Class Sklad_Struktura
         For i = 1 To Me.KeysForDelete.Count
             ' Removing a node also removes its detached children from the view until the next
             ' reload.
-            parent.Nodes(Me.KeysForDelete(i).ToString).Remove()
+            nd = Me.Tree1.GetNodeByKey(Me.KeysForDelete(i).ToString)
+            If Not nd Is Nothing Then nd.Remove()
         Next
         Me.KeysForDelete = Nothing
+        ResetCutLook()
+        Me.CuttedNodes = Nothing
     End Sub
 
     Private Sub Edit()
 
+    End Sub
+
+    Private Sub ResetCutLook()
+        If Me.CuttedNodes Is Nothing Then Exit Sub
+        For Each prev As Infragistics.Win.UltraWinTree.UltraTreeNode In Me.CuttedNodes
+            prev.Override.NodeAppearance.ForeColor = System.Drawing.Color.Black
+            prev.Override.NodeAppearance.FontData.Italic = Infragistics.Win.DefaultableBoolean.False
+        Next
     End Sub
 #End Region
 
