@@ -214,6 +214,7 @@ Public Class Struktura_Editor
 
             Grd.ResumeLayout()
         Catch ex As Exception
+            Grd.ResumeLayout()
 
             ' In the Services interface type the error is only logged, so no modal box is shown.
             If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Services) Then
@@ -580,7 +581,7 @@ Public Class Struktura_Editor
     End Property
 
     ''' <summary>
-    ''' Edit and Delete are enabled only for bands 0 to 2. The Add menu entries that fit the
+    ''' Edit and Delete are enabled only for bands 0 to 3. The Add menu entries that fit the
     ''' selected level are shown bold and crimson.
     ''' </summary>
     Private Sub Set_Tlacitka()
@@ -588,7 +589,7 @@ Public Class Struktura_Editor
 
             If Grd.Selected.Rows.Count > 0 Then
 
-                If Grd.Selected.Rows(0).Band.Index <= 2 Then
+                If Grd.Selected.Rows(0).Band.Index <= 3 Then
                     UltraToolbarsManager1.Tools("Edit").SharedProps.Enabled = True
                     UltraToolbarsManager1.Tools("Delete").SharedProps.Enabled = True
                 Else
@@ -845,10 +846,10 @@ Public Class Struktura_Editor
 
                 Case 1
                     For i = 0 To Grd.Selected.Rows.Count - 1
-                        ' After the group, subgroups that pointed to it are moved to the fixed
-                        ' parent ID in this statement.
+                        ' After the group is deleted, subgroups that pointed to it are moved to the
+                        ' fixed parent ID in this statement.
                         R.Open("DELETE SKLAD_CIS_Produktoveskupiny WHERE isnull(Locked,0)=0 AND ID=" & Grd.Selected.Rows(i).Cells("ID").Value, CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
-                        R.Open("UPDATE SKLAD_CIS_Produktoveskupiny SET ID_Parent=23 WHERE ID_Level=2 AND ID_Parent=" & Grd.Selected.Rows(i).Cells("ID").Value, CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+                        R.Open("UPDATE SKLAD_CIS_Produktoveskupiny SET ID_Parent=23 WHERE ID_Level=2 AND ID_Parent=" & Grd.Selected.Rows(i).Cells("ID").Value & " AND NOT EXISTS (SELECT ID FROM SKLAD_CIS_Produktoveskupiny WHERE ID=" & Grd.Selected.Rows(i).Cells("ID").Value & ")", CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
                     Next
 
                 Case 2
@@ -856,7 +857,7 @@ Public Class Struktura_Editor
                         R.Open("DELETE SKLAD_CIS_Produktoveskupiny WHERE isnull(Locked,0)=0 AND ID=" & Grd.Selected.Rows(i).Cells("ID").Value, CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
                         ' Assortments of the deleted subgroup are moved to the fixed ID_Skupina in
                         ' this statement.
-                        R.Open("UPDATE SKLAD_CIS_Sortimenty SET ID_Skupina=24 WHERE ID_Skupina=" & Grd.Selected.Rows(i).Cells("ID").Value, CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+                        R.Open("UPDATE SKLAD_CIS_Sortimenty SET ID_Skupina=24 WHERE ID_Skupina=" & Grd.Selected.Rows(i).Cells("ID").Value & " AND NOT EXISTS (SELECT ID FROM SKLAD_CIS_Produktoveskupiny WHERE ID=" & Grd.Selected.Rows(i).Cells("ID").Value & ")", CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
                     Next
 
                 Case 3
@@ -864,7 +865,7 @@ Public Class Struktura_Editor
                         R.Open("DELETE SKLAD_CIS_Sortimenty WHERE isnull(Locked,0)=0 AND ID=" & Grd.Selected.Rows(i).Cells("ID").Value, CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
                         ' Names of the deleted assortment are moved to the fixed ID_Sortiment in
                         ' this statement.
-                        R.Open("UPDATE SKLAD_CIS_Nazvy SET ID_Sortiment=22 WHERE ID_Sortiment=" & Grd.Selected.Rows(i).Cells("ID").Value, CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+                        R.Open("UPDATE SKLAD_CIS_Nazvy SET ID_Sortiment=22 WHERE ID_Sortiment=" & Grd.Selected.Rows(i).Cells("ID").Value & " AND NOT EXISTS (SELECT ID FROM SKLAD_CIS_Sortimenty WHERE ID=" & Grd.Selected.Rows(i).Cells("ID").Value & ")", CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
                     Next
 
                 Case 4
