@@ -59,8 +59,8 @@ Public Class Synaptic
 
     Private Sub Grd_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles grd.InitializeLayout
         e.Layout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
-        e.Layout.Bands(0).Columns(0).Hidden = True
-        e.Layout.Bands(0).Columns(1).Hidden = True
+        e.Layout.Bands(0).Columns(0).Hidden = False
+        e.Layout.Bands(0).Columns(1).Hidden = False
         ' These columns are found by the query's column names, so renaming a column in the SQL
         ' breaks these lookups.
         e.Layout.Bands(0).Columns("CallerID").Header.Caption = Translator.LocalizedStringByKey("<LS:315#>")
