@@ -127,6 +127,20 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub DocumentListOpensWithDatesFromTheStartOfTheYear()
+            Connect()
+            Using f As New Form
+                Dim s As New Synaptic_Doklady_Seznam_2
+                f.Controls.Add(s)
+                f.Show()
+                Application.DoEvents()
+                Dim Ted As Date = Core.DateTime.ServerDateTime.DefaultInstance.GetServerDateTime
+                Assert.Equal(DateSerial(Ted.Year, 1, 1), s.AxFindBar1.FilterDateFrom.Date)
+                Assert.Equal(Ted.Date, s.AxFindBar1.FilterDateTo.Date)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub ReceiptPreviewFindsTheInvoicesVatRowByItsRate()
             Connect()
             Dim Text As String = Nothing

@@ -421,9 +421,9 @@ Public Class Synaptic_Doklady_Seznam_2
     End Sub
 
     Private Sub Doklady_Vydane_Seznam_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Both date bounds are set to the current server time here, which replaces the
-        ' start-of-year value set in the constructor.
-        AxFindBar1.FilterDateFrom = ServerDateTime.DefaultInstance.GetServerDateTime
+        ' The date range runs from 1 January of the server's current year to the current
+        ' server time, matching the constructor.
+        AxFindBar1.FilterDateFrom = DateSerial(ServerDateTime.DefaultInstance.GetServerDateTime.Year, 1, 1)
         AxFindBar1.FilterDateTo = ServerDateTime.DefaultInstance.GetServerDateTime
         Set_Tlacitka()
     End Sub
