@@ -370,6 +370,7 @@ Public Class Synaptic_Doklady_Uhrady
 
             ' The grid reloads only when the editor returns OK.
             If Editor.ShowDialog = Windows.Forms.DialogResult.OK Then Nacist()
+            Editor.Dispose()
 
             ' Related payments are rebalanced in the document view whether or not the editor was
             ' confirmed.
@@ -392,6 +393,7 @@ Public Class Synaptic_Doklady_Uhrady
         ' Edit requires a selected row. The toolbar disables Edit and Delete when nothing is
         ' selected.
         If Editor.ShowDialog = Windows.Forms.DialogResult.OK Then Nacist()
+        Editor.Dispose()
         If iTypZobrazeni = TypZobrazeni.ZeStranyDokladu Then Uhrada.DorovnatSouvisejici(iIDDoklad)
     End Sub
 
@@ -417,7 +419,7 @@ Public Class Synaptic_Doklady_Uhrady
             Case "OpenDoklad"
                 ' Visible only in the payment view. It opens the document linked to the first
                 ' selected row.
-                Core.NETCore.Doklady.UniversalController.Open(CInt(Grd_Ukoly.Selected.Rows(0).Cells("ID_Doklad").Value))
+                If Grd_Ukoly.Selected.Rows.Count > 0 Then Core.NETCore.Doklady.UniversalController.Open(CInt(Grd_Ukoly.Selected.Rows(0).Cells("ID_Doklad").Value))
         End Select
 
     End Sub
