@@ -175,6 +175,7 @@ Public Class Synaptic_Kurzy
             End If
 
         Catch
+            Call UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
         End Try
     End Sub
 
