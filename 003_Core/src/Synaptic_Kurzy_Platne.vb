@@ -125,7 +125,7 @@ Public Class Synaptic_Kurzy_Platne
       .Bands(0).Override.RowSelectors = Infragistics.Win.DefaultableBoolean.False
       .Bands(0).ColHeadersVisible = True
       .Bands(0).ColHeaderLines = 1
-      ' Columns are hidden by position, so indexes 0 to 8 depend on the order of the SELECT list
+      ' Columns are hidden by position, so indexes 0 to 9 depend on the order of the SELECT list
       ' in Nacist. Changing that list shifts which columns disappear.
       Grd.DisplayLayout.Bands(0).Columns(0).Hidden = True
       Grd.DisplayLayout.Bands(0).Columns(1).Hidden = True
@@ -136,6 +136,7 @@ Public Class Synaptic_Kurzy_Platne
       Grd.DisplayLayout.Bands(0).Columns(6).Hidden = True
       Grd.DisplayLayout.Bands(0).Columns(7).Hidden = True
       Grd.DisplayLayout.Bands(0).Columns(8).Hidden = True
+      Grd.DisplayLayout.Bands(0).Columns(9).Hidden = True
       .Bands(0).Columns("Mena_Nazev").Header.Caption = Translator.LocalizedStringByKey("<LS:663#>")
       .Bands(0).Columns("Vznik").Header.Caption = Translator.LocalizedStringByKey("<LS:664#>")
       .Bands(0).Columns("Kurz").Header.Caption = "Kurz"
