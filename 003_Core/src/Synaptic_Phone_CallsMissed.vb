@@ -268,11 +268,12 @@ Public Class Synaptic_Phone_CallsMissed
 
     Private Sub EditItem(ByVal ID As Integer)
         Try
-            Dim EditForm As New frmAddMissedCallRemark(ID)
-            ' Reloads only when the remark dialog returns OK.
-            If EditForm.ShowDialog() = DialogResult.OK Then
-                PopulateLines()
-            End If
+            Using EditForm As New frmAddMissedCallRemark(ID)
+                ' Reloads only when the remark dialog returns OK.
+                If EditForm.ShowDialog() = DialogResult.OK Then
+                    PopulateLines()
+                End If
+            End Using
         Catch
         End Try
 
