@@ -122,6 +122,7 @@ Public Class Synaptic_Phone_LineDetail
 
                 ' These are the ADODB cursor and lock values: 2 is a dynamic cursor, 1 is
                 ' read-only.
+                Try
                 RSL.Open(sSQL, CurrentConnection.mdCurrent.ADO, 2, 1)
 
                 If Not RSL.EOF Then
@@ -180,6 +181,9 @@ Public Class Synaptic_Phone_LineDetail
                     Me.iIDProvozovna = -1
                     Me.iIDOsoba = -1
                 End If
+                Finally
+                    If RSL.State <> 0 Then RSL.Close()
+                End Try
 
             End If
         Catch
