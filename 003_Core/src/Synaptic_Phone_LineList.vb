@@ -65,7 +65,11 @@ Public Class Synaptic_Phone_LineList
 
     ' Dispose Event Handler
 
-    Private Sub ThisDisposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ThisDisposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If tmrCall IsNot Nothing Then
+            tmrCall.Stop()
+            tmrCall.Dispose()
+        End If
         SystemEvents.Dispose()
     End Sub
 
@@ -123,6 +127,10 @@ Public Class Synaptic_Phone_LineList
 
         ' Durations tick twice a second. Between data reloads only the Cas cells and their images
         ' change.
+        If tmrCall IsNot Nothing Then
+            tmrCall.Stop()
+            tmrCall.Dispose()
+        End If
         tmrCall = New System.Timers.Timer(500)
         tmrCall.Start()
 
@@ -156,9 +164,12 @@ Public Class Synaptic_Phone_LineList
                     Loop
 
                     ' Trim drops the last space and Mid drops the last "|", so the example becomes
-                    ' "A : 3 | B : 0 ". With no queue rows the length passed to Mid is -1, which
-                    ' throws. The empty Catch then leaves the label as it was.
-                    WaitingCalls = Mid(Trim(WaitingCalls), 1, Trim(WaitingCalls).Length - 1)
+                    ' "A : 3 | B : 0 ". With no queue rows the label shows "0".
+                    If Trim(WaitingCalls).Length > 0 Then
+                        WaitingCalls = Mid(Trim(WaitingCalls), 1, Trim(WaitingCalls).Length - 1)
+                    Else
+                        WaitingCalls = "0"
+                    End If
 
 
                     lblQueueCount.Text = WaitingCalls
@@ -463,7 +474,9 @@ Public Class Synaptic_Phone_LineList
         e.Layout.Bands(0).Columns("ID_Provozovna").Hidden = True
         e.Layout.Bands(0).Columns("ID_Osoba").Hidden = True
         e.Layout.Bands(0).Columns("Typ").Hidden = True
-        e.Layout.Bands(0).Columns("StavPrihlaseni").Hidden = True
+        If e.Layout.Bands(0).Columns.Exists("StavPrihlaseni") Then
+            e.Layout.Bands(0).Columns("StavPrihlaseni").Hidden = True
+        End If
         e.Layout.Bands(0).Columns("Line_Num").Hidden = True
         e.Layout.Bands(0).Columns("SortIndicator").Hidden = True
 
@@ -582,7 +595,7 @@ Public Class Synaptic_Phone_LineList
                     End If
                 Case Else
                     Dim LineStateConferenceGroupLogin As Double
-                    LineStateConferenceGroupLogin = Val(e.Row.Cells("StavPrihlaseni").Value & "")
+                    If e.Row.Band.Columns.Exists("StavPrihlaseni") Then LineStateConferenceGroupLogin = Val(e.Row.Cells("StavPrihlaseni").Value & "")
                     If LineStateConferenceGroupLogin = 1 Then
                         Dim LineState As Double
                         LineState = Val(e.Row.Cells("ID_Stav").Value & "")
@@ -686,10 +699,14 @@ Public Class Synaptic_Phone_LineList
 
             Case "AgentLogin"
                 ' Acts on the ID of the first selected row.
-                Phone.UI.PBXExtensionAgentStatusChange(Grd.Selected.Rows(0).Cells("ID").Value, Phone.UI.AgentStatus.Login)
+                If Grd.Selected.Rows.Count > 0 Then
+                    Phone.UI.PBXExtensionAgentStatusChange(Grd.Selected.Rows(0).Cells("ID").Value, Phone.UI.AgentStatus.Login)
+                End If
 
             Case "AgentLogout"
-                Phone.UI.PBXExtensionAgentStatusChange(Grd.Selected.Rows(0).Cells("ID").Value, Phone.UI.AgentStatus.Logout)
+                If Grd.Selected.Rows.Count > 0 Then
+                    Phone.UI.PBXExtensionAgentStatusChange(Grd.Selected.Rows(0).Cells("ID").Value, Phone.UI.AgentStatus.Logout)
+                End If
 
 
         End Select
@@ -702,7 +719,15 @@ Public Class Synaptic_Phone_LineList
     Private WithEvents tmrCall As System.Timers.Timer
 
     Private Sub tmrCall_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles tmrCall.Elapsed
-        CallTimer()
+        If Me.IsDisposed Then
+            DirectCast(sender, System.Timers.Timer).Stop()
+            Exit Sub
+        End If
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf CallTimer))
+        Else
+            CallTimer()
+        End If
     End Sub
 
     ' Timer role
@@ -1009,6 +1034,7 @@ Public Class Synaptic_Phone_LineList
 
 
                 Catch ex As Exception
+                    NETCore.UserInterface.UI.RaiseErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod, True)
                 End Try
 
         End Select
