@@ -20,6 +20,7 @@ Public Class Synaptic_Prehled_Zmeny
   ''' RaiseErr.
   ''' </summary>
   Public Sub Nacist(ByVal Table As String)
+    Dim RST As New ADODB.Recordset
     Try
       Dim DTS As New DataSet("DTS")
       DTS.Tables.Add(New DataTable("TBL"))
@@ -45,7 +46,6 @@ Public Class Synaptic_Prehled_Zmeny
       DTS.Tables(0).Columns("Nova_Hodnota").DataType = System.Type.GetType("System.String")
       DTS.Tables(0).Columns("Uzivatel").DataType = System.Type.GetType("System.String")
 
-      Dim RST As New ADODB.Recordset
       With RST
         .Open( _
           "SELECT " & _
@@ -78,7 +78,7 @@ Public Class Synaptic_Prehled_Zmeny
             Dim Z As Zmena
             ' Each row triggers its own translator query, and up to two more lookups, so the cost
             ' grows with the number of logged changes.
-            Z = Prelozit(RST.Fields("Tabulka").Value, RST.Fields("Sloupec").Value, RST.Fields("Puvodni_Hodnota").Value, RST.Fields("Nova_Hodnota").Value)
+            Z = Prelozit(RST.Fields("Tabulka").Value, RST.Fields("Sloupec").Value, RST.Fields("Puvodni_Hodnota").Value & "", RST.Fields("Nova_Hodnota").Value & "")
 
             .Cells("Tabulka").Value = Z.Tabulka
             .Cells("Sloupec").Value = Z.Pole
@@ -97,6 +97,8 @@ Public Class Synaptic_Prehled_Zmeny
       RST = Nothing
     Catch
       Call NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+    Finally
+      If RST IsNot Nothing AndAlso (RST.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RST.Close()
     End Try
   End Sub
 
