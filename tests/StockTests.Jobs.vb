@@ -341,6 +341,26 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub WarehouseListHidesAnArchivedWarehouse()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDArchiv As Integer = AddWarehouse("H" & t.Substring(0, 4), "Archivní " & t, -1)
+            AddWarehouse("H" & t.Substring(0, 4) & "A", "Regál " & t, IDArchiv)
+            Dim IDSklad As Integer = AddWarehouse("H" & t.Substring(0, 4) & "B", "Hlavní " & t, -1)
+            Execute("UPDATE PROVOZOVNY_CIS_Sklady SET Archivace=1 WHERE ID=" & IDArchiv)
+            Using Host As New Form, p As New Synaptic_Sklady
+                Host.Controls.Add(p)
+                Host.Show()
+                CType(p.UltraToolbarsManager1.Tools("HideArchiv"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
+                p.Nacist()
+                ' the archived warehouse and its sub-warehouse are left out; the others are listed
+                Dim IDs = p.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CInt(r.Cells("ID").Value)).ToList()
+                Assert.Contains(IDSklad, IDs)
+                Assert.DoesNotContain(IDArchiv, IDs)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub SubWarehouseDialogSavesTheTransferLock()
             Connect()
             Dim t As String = Tag()

@@ -59,6 +59,7 @@ Public Class Synaptic_Sklady
                                 "                   LEFT JOIN " & _
                                 "                   PROVOZOVNY_CIS_Strediska ON PROVOZOVNY_CIS_Strediska.ID= PROVOZOVNY_CIS_Sklady.ID_Stredisko " & _
                                 "WHERE        PROVOZOVNY_CIS_Sklady.ID_Level=1 " & _
+                                "					" & IIf(CType(UltraToolbarsManager1.Tools("HideArchiv"), StateButtonTool).Checked, " AND isnull(PROVOZOVNY_CIS_Sklady.Archivace,0)=0 ", "") & " " & _
                                 "ORDER BY   PROVOZOVNY_CIS_Sklady.Number "
 
 
@@ -75,7 +76,7 @@ Public Class Synaptic_Sklady
                                 "			CASE WHEN isnull(EshopView,0)=1 THEN 'ANO' ELSE 'NE' END as EshopView " & _
                                 "FROM       PROVOZOVNY_CIS_Sklady " & _
                                 "WHERE      ID_Level=2 " & _
-                                "					" & IIf(CType(UltraToolbarsManager1.Tools("HideArchiv"), StateButtonTool).Checked, " AND isnull(Archivace,0)=0 ", "") & " " & _
+                                "					" & IIf(CType(UltraToolbarsManager1.Tools("HideArchiv"), StateButtonTool).Checked, " AND isnull(Archivace,0)=0 AND ID_Parent NOT IN (SELECT P.ID FROM PROVOZOVNY_CIS_Sklady P WHERE P.ID_Level=1 AND isnull(P.Archivace,0)=1) ", "") & " " & _
                                 "ORDER BY   Number "
 
 
