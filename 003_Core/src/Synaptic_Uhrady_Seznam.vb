@@ -351,6 +351,7 @@ Public Class Synaptic_Uhrady_Seznam
         If Frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
+        Frm.Dispose()
     End Sub
     ''' <summary>
     ''' With a multi-row selection, only the first selected row is opened.
@@ -360,6 +361,7 @@ Public Class Synaptic_Uhrady_Seznam
         If Frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
+        Frm.Dispose()
     End Sub
     ''' <summary>
     ''' One confirmation covers all selected rows. Each row is checked against the locked periods by
@@ -411,8 +413,10 @@ Public Class Synaptic_Uhrady_Seznam
                 NETCore.Exporting.DataExporter.ExportGrid(Me.Grd_Ukoly, "", Enums.ExportVyber.Vse)
 
             Case "OpenDoklad"
-                ' Requires at least one selected row and opens only the first.
-                NETCore.Doklady.UniversalController.Open(Me.Grd_Ukoly.Selected.Rows(0).Cells("ID_Doklad").Value)
+                ' Opens only the first selected row; with none selected it does nothing.
+                If Me.Grd_Ukoly.Selected.Rows.Count > 0 Then
+                    NETCore.Doklady.UniversalController.Open(Me.Grd_Ukoly.Selected.Rows(0).Cells("ID_Doklad").Value)
+                End If
 
             Case "Zauctovat"
                 ' Only supervisors may post payments to the ledger.
