@@ -70,7 +70,11 @@ Public Class Tisk_UctoLikvidace
     ''' BtnNahled closes it the same way.
     ''' </summary>
     Private Sub BtnTisk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTisk.Click
-        Call Print()
+        Try
+            Call Print()
+        Catch
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, Reflection.MethodBase.GetCurrentMethod, False)
+        End Try
     End Sub
     Private Sub CboDokument_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles CboDokument.EditorButtonClick
         If e.Button.Key = "Set" Then
