@@ -68,13 +68,16 @@ Public Class Tisk_UctoLikvidace_Hromadna
             rs.Open(VytvorDotaz(2), Type.Missing, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End If
 
+        Try
         Do Until rs.EOF
             ' Prints one sheet per matching document, passing its ID as text. Every sheet uses the
             ' same printer, copies, quality and paper source.
             Printing.Print.PrintByServerSetting(CInt(CboDokument.SelectedItem.DataValue), "Tisk likvidačních listů", CStr(Val(rs.Fields("ID").Value)), "", "", "", "", CurrentConnection.mdCurrent.User.UserName, CStr(CboTiskarna.SelectedItem.DataValue), CStr(nm_Kopie.Value), CStr(CboKvalita.SelectedItem.DataValue), CStr(CboZdrojPapiru.SelectedItem.DataValue), PrinterUseTCPServer.uDefault)
             rs.MoveNext()
         Loop
-        rs.Close()
+        Finally
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        End Try
 
     End Sub
 
