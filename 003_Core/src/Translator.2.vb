@@ -71,7 +71,7 @@ Partial Public Class Translator
     End Sub
     Public Shared Sub TranslateContainer(ByVal Tree As Infragistics.Win.UltraWinTree.UltraTree)
         For Each temp_node As Infragistics.Win.UltraWinTree.UltraTreeNode In Tree.Nodes
-            If temp_node.Tag.ToString.Contains("<LS:") Then
+            If temp_node.Tag IsNot Nothing AndAlso temp_node.Tag.ToString.Contains("<LS:") Then
                 temp_node.Text = LocalizedStringByKey(temp_node.Tag)
             End If
 
@@ -83,7 +83,7 @@ Partial Public Class Translator
     End Sub
     Private Shared Sub TranslateNode(ByVal ndchild As Infragistics.Win.UltraWinTree.UltraTreeNode)
         For Each temp_node As Infragistics.Win.UltraWinTree.UltraTreeNode In ndchild.Nodes
-            If temp_node.Tag.ToString.Contains("<LS:") Then
+            If temp_node.Tag IsNot Nothing AndAlso temp_node.Tag.ToString.Contains("<LS:") Then
                 temp_node.Text = LocalizedStringByKey(temp_node.Tag)
             End If
 
@@ -94,7 +94,7 @@ Partial Public Class Translator
     End Sub
     Public Shared Sub TranslateContainer(ByVal EBar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
         For Each Group As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup In EBar.Groups
-            If Group.Tag.ToString.Contains("<LS:") Then
+            If Group.Tag IsNot Nothing AndAlso Group.Tag.ToString.Contains("<LS:") Then
                 Group.Text = LocalizedStringByKey(Group.Tag)
 
             End If
@@ -104,7 +104,7 @@ Partial Public Class Translator
     End Sub
     Private Shared Sub TranslateExplorerBarItem(ByVal group As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup)
         For Each Items As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem In group.Items
-            If Items.Tag.ToString.Contains("<LS:") Then
+            If Items.Tag IsNot Nothing AndAlso Items.Tag.ToString.Contains("<LS:") Then
                 Items.Text = LocalizedStringByKey(Items.Tag)
             End If
         Next
