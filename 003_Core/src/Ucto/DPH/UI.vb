@@ -100,7 +100,9 @@ Namespace Ucto.DPH
             Next i
 
             'nic se nenati vybere se prvni polozka, protoze se rvna 0
-            cbo.SelectedIndex = 0
+            If cbo.Items.Count > 0 Then
+                cbo.SelectedIndex = 0
+            End If
 
         End Sub
         ''' <summary>
@@ -147,7 +149,7 @@ Namespace Ucto.DPH
                     Exit Sub
                 End If
             Next i
-            cbo.SelectedIndex = 0 '= nic
+            If cbo.Items.Count > 0 Then cbo.SelectedIndex = 0 '= nic
 
         End Sub
 
@@ -156,9 +158,9 @@ Namespace Ucto.DPH
         ''' as IDSelected selects it.
         ''' </summary>
         Public Sub Seznam_CleneniDPH(ByVal Cbo As Infragistics.Win.UltraWinEditors.UltraComboEditor, ByVal IDSelected As Integer)
+            Dim rd As New ADODB.Recordset
             Try
                 Dim i As Integer
-                Dim rd As New ADODB.Recordset
                 Dim o As Infragistics.Win.ValueListItem
 
                 Cbo.Items.Clear()
@@ -221,6 +223,8 @@ Namespace Ucto.DPH
 
             Catch
                 NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, False)
+            Finally
+                If (rd.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rd.Close()
             End Try
         End Sub
         ''' <summary>
