@@ -18,7 +18,7 @@ Namespace Ucto.DPH
         End Sub
         Public Shared Sub PreuctovatDoklad(ByVal IDDoklad As Integer)
             Dim cmd As SqlClient.SqlCommand
-            Dim rd As SqlClient.SqlDataReader
+            Dim rd As SqlClient.SqlDataReader = Nothing
 
             Application.DoEvents()
             NETCore.UserInterface.MainForm.GetNew.SetCursor(Cursors.WaitCursor)
@@ -69,6 +69,10 @@ Namespace Ucto.DPH
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+                End If
+            Finally
+                If rd IsNot Nothing AndAlso Not rd.IsClosed Then
+                    rd.Close()
                 End If
             End Try
 
