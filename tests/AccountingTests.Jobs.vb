@@ -61,6 +61,16 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub CashAccountWrittenForANewCostCentreIsKept()
+            Connect()
+            Dim P = Ucto.Nastaveni.Predkontace.DefaultInstance
+            Dim Centre As Integer = 5700 + CInt(Scalar("SELECT count(*) FROM UCTO_SET_Predkontace"))
+            ' The first write for a centre without settings creates its row, like every other setter.
+            P.Pokladna(Centre) = "000-000-211100-000"
+            Assert.Equal("000-000-211100-000", P.Pokladna(Centre))
+        End Sub
+
+        <Fact>
         Public Sub ReceivablesOverviewCountsSettledAndOpenPackages()
             Connect()
             Dim Kontakt As Integer = 880000 + Core.NETCore.Database.NewID("DOKLADY")

@@ -131,61 +131,85 @@ Public Class Predkontace
         Get
             ControlSettingPart(IDStredisko)
             'kontrola na prazdnou classu
-            Dim CMD As SqlCommand = New SqlCommand("SELECT isnull(UCT_DPH_Samozdaneni_Vstup,'000-000-PFZ000-000') from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            Samozdnaneni_DPH_UcetVstup = Trim(CMD.ExecuteScalar & "")
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("SELECT isnull(UCT_DPH_Samozdaneni_Vstup,'000-000-PFZ000-000') from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
+                Samozdnaneni_DPH_UcetVstup = Trim(ADO.Fields(0).Value & "")
+            Else
+                Samozdnaneni_DPH_UcetVstup = ""
+            End If
+            ADO.Close()
+            ADO = Nothing
         End Get
         Set(ByVal Value As String)
             ControlSettingPart(IDStredisko)
-            Dim CMD As New SqlCommand("UPDATE UCTO_SET_Predkontace SET UCT_DPH_Samozdaneni_Vstup='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            CMD.ExecuteNonQuery()
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("UPDATE UCTO_SET_Predkontace SET UCT_DPH_Samozdaneni_Vstup='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            ADO = Nothing
         End Set
     End Property
     Public Property Samozdnaneni_DPH_UcetVystup(ByVal IDStredisko As Integer, Optional ByVal IDKontakt As Integer = -1) As String
         Get
             ControlSettingPart(IDStredisko)
             'kontrola na prazdnou classu
-            Dim CMD As SqlCommand = New SqlCommand("SELECT isnull(UCT_DPH_Samozdaneni_Vystup,'000-000-PFZ000-000') from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            Samozdnaneni_DPH_UcetVystup = Trim(CMD.ExecuteScalar & "")
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("SELECT isnull(UCT_DPH_Samozdaneni_Vystup,'000-000-PFZ000-000') from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
+                Samozdnaneni_DPH_UcetVystup = Trim(ADO.Fields(0).Value & "")
+            Else
+                Samozdnaneni_DPH_UcetVystup = ""
+            End If
+            ADO.Close()
+            ADO = Nothing
         End Get
         Set(ByVal Value As String)
             ControlSettingPart(IDStredisko)
-            Dim CMD As New SqlCommand("UPDATE UCTO_SET_Predkontace SET UCT_DPH_Samozdaneni_Vystup='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            CMD.ExecuteNonQuery()
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("UPDATE UCTO_SET_Predkontace SET UCT_DPH_Samozdaneni_Vystup='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            ADO = Nothing
         End Set
     End Property
     Public Property Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni(ByVal IDStredisko As Integer) As Boolean
         Get
             ControlSettingPart(IDStredisko)
             'kontrola na prazdnou classu
-            Dim CMD As SqlCommand = New SqlCommand("SELECT isnull(Rezim_VydanychDobropisu,0) from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni = CBool(IIf(Val(CMD.ExecuteScalar & "") = 1, True, False))
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("SELECT isnull(Rezim_VydanychDobropisu,0) from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
+                Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni = CBool(IIf(Val(ADO.Fields(0).Value & "") = 1, True, False))
+            Else
+                Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni = False
+            End If
+            ADO.Close()
+            ADO = Nothing
         End Get
         Set(ByVal Value As Boolean)
             ControlSettingPart(IDStredisko)
-            Dim CMD As New SqlCommand("UPDATE UCTO_SET_Predkontace SET Rezim_VydanychDobropisu=" & IIf(Value = True, 1, 0) & " " &
-                                      "where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            CMD.ExecuteNonQuery()
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("UPDATE UCTO_SET_Predkontace SET Rezim_VydanychDobropisu=" & IIf(Value = True, 1, 0) & " " &
+                     "where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            ADO = Nothing
         End Set
     End Property
     Public Property Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni_UCET(ByVal IDStredisko As Integer) As String
         Get
             ControlSettingPart(IDStredisko)
             'kontrola na prazdnou classu
-            Dim CMD As SqlCommand = New SqlCommand("SELECT isnull(Rezim_VydanychDobropisu_UCT,'000-000-000000-000') from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni_UCET = Trim(CMD.ExecuteScalar & "")
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("SELECT isnull(Rezim_VydanychDobropisu_UCT,'000-000-000000-000') from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
+                Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni_UCET = Trim(ADO.Fields(0).Value & "")
+            Else
+                Uctovani_DPH_VydaneDobropisy_PodleDataPotvrzeni_UCET = ""
+            End If
+            ADO.Close()
+            ADO = Nothing
         End Get
         Set(ByVal Value As String)
             ControlSettingPart(IDStredisko)
-            Dim CMD As New SqlCommand("UPDATE UCTO_SET_Predkontace SET Rezim_VydanychDobropisu_UCT='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", NETCore.Database.Connection)
-            CMD.ExecuteNonQuery()
-            NETCore.Database.Close(CMD)
+            Dim ADO As New Recordset
+            ADO.Open("UPDATE UCTO_SET_Predkontace SET Rezim_VydanychDobropisu_UCT='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            ADO = Nothing
         End Set
     End Property
 
@@ -520,8 +544,8 @@ Public Class Predkontace
         End Get
 
         Set(ByVal Value As String)
-            ' Unlike the other setters, no active row is ensured here first, so for a cost centre
-            ' that has no active row this UPDATE changes nothing.
+            ' As in the other setters, an active row is ensured here first.
+            ControlSettingPart(IDStredisko)
             Dim ADO As New Recordset
             ADO.Open("UPDATE UCTO_SET_Predkontace SET UCT_Pokladna='" & Replace(Trim(Value), "'", "''") & "' where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
             ADO = Nothing
@@ -844,15 +868,14 @@ Public Class Predkontace
     End Property
 
     ''' <summary>
-    ''' Reads through CurrentConnection.mdCurrent.ADO rather than the instance connection, so a
-    ''' CustomInstance reads this value from the current connection but writes it through its own.
+    ''' Reads and writes through the instance connection.
     ''' There is no EOF check, so reading with no active row raises an error.
     ''' </summary>
     Public Property InterniDoklad(ByVal Strana As Ucto.Enums.StranaUctu, ByVal IDStredisko As Integer) As String
         Get
             ControlSettingPart(IDStredisko)
             Dim ADO As New Recordset, Vystup As String
-            ADO.Open("SELECT * from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", CurrentConnection.mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            ADO.Open("SELECT * from UCTO_SET_Predkontace where isnull(ID_Stredisko,-1)=" & IDStredisko & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
             ' Every Strana other than MD, including neni_, reads the DL column. The setter, by
             ' contrast, ignores values other than MD and DL.
             If Strana = Ucto.Enums.StranaUctu.MD Then
@@ -913,21 +936,22 @@ Public Class Predkontace
     End Property
 
     ''' <summary>
-    ''' Keyed by income type, not by cost centre, and ControlSettingPart is not called. There is no
-    ''' EOF check, so an income type without an active row raises an error when Fields is read. The
-    ''' all-zero default survives only for a Strana other than MD or DL.
+    ''' Keyed by income type, not by cost centre, and ControlSettingPart is not called. An income
+    ''' type without an active row, or a Strana other than MD or DL, gives the all-zero default.
     ''' </summary>
     Public ReadOnly Property Polozka_Prijem(ByVal DruhPrijmu As Integer, ByVal Strana As Ucto.Enums.StranaUctu) As String
         Get
             Dim Vystup As String = "000-000-000000-000"
             Dim ADO As New Recordset
             ADO.Open("SELECT * from UCTO_SET_Predkontace_Polozky_Prijem where ID_DruhPrijmu=" & DruhPrijmu & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
             Select Case Strana
                 Case Ucto.Enums.StranaUctu.MD
                     Vystup = Trim(ADO.Fields("UCT_Ucet_Zbozi_MD").Value & "")
                 Case Ucto.Enums.StranaUctu.DL
                     Vystup = Trim(ADO.Fields("UCT_Ucet_Zbozi_DL").Value & "")
             End Select
+            End If
             ADO.Close()
             ADO = Nothing
             Return Vystup
@@ -935,20 +959,22 @@ Public Class Predkontace
     End Property
 
     ''' <summary>
-    ''' Keyed by issue type. It follows the same rules as Polozka_Prijem: there is no EOF check, and
-    ''' the default is kept only for a Strana other than MD or DL.
+    ''' Keyed by issue type. It follows the same rules as Polozka_Prijem: an issue type without an
+    ''' active row, or a Strana other than MD or DL, gives the all-zero default.
     ''' </summary>
     Public ReadOnly Property Polozka_Vydej(ByVal DruhVydeje As Integer, ByVal Strana As Ucto.Enums.StranaUctu) As String
         Get
             Dim Vystup As String = "000-000-000000-000"
             Dim ADO As New Recordset
             ADO.Open("SELECT * from UCTO_SET_Predkontace_Polozky_Vydej where ID_DruhVydeje=" & DruhVydeje & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
             Select Case Strana
                 Case Ucto.Enums.StranaUctu.MD
                     Vystup = Trim(ADO.Fields("UCT_Ucet_Zbozi_MD").Value & "")
                 Case Ucto.Enums.StranaUctu.DL
                     Vystup = Trim(ADO.Fields("UCT_Ucet_Zbozi_DL").Value & "")
             End Select
+            End If
             ADO.Close()
             ADO = Nothing
             Return Vystup
@@ -956,15 +982,15 @@ Public Class Predkontace
     End Property
 
     ''' <summary>
-    ''' Keyed by the integer value of the document type. There is no EOF check, so a missing active
-    ''' row raises an error. An item type not listed below, or a Strana other than MD or DL, leaves
-    ''' the all-zero default.
+    ''' Keyed by the integer value of the document type. A missing active row, an item type not
+    ''' listed below, or a Strana other than MD or DL, leaves the all-zero default.
     ''' </summary>
     Public ReadOnly Property Polozka_Prodej(ByVal DruhDokladu As Core.Doklady.Enums.Druhy, ByVal TypPolozky As Doklady.Enums.TypPolozky, ByVal Strana As Ucto.Enums.StranaUctu) As String
         Get
             Dim Vystup As String = "000-000-000000-000"
             Dim ADO As New Recordset
             ADO.Open("SELECT * from UCTO_SET_Predkontace_Polozky_Prodej where ID_DruhDokladu=" & CType(DruhDokladu, Integer) & " AND Active=1", Me.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+            If ADO.EOF = False Then
             Select Case Strana
                 Case Ucto.Enums.StranaUctu.MD
                     Select Case TypPolozky
@@ -1017,6 +1043,7 @@ Public Class Predkontace
                             Vystup = Trim(ADO.Fields("UCT_Ucet_Korekce_DL").Value & "")
                     End Select
             End Select
+            End If
             ADO.Close()
             ADO = Nothing
             Return Vystup
@@ -1024,15 +1051,14 @@ Public Class Predkontace
     End Property
 
     ''' <summary>
-    ''' Opened on CurrentConnection.mdCurrent.ADO with the default cursor, not on the instance
-    ''' connection.
+    ''' Opened on the instance connection with the default cursor.
     ''' </summary>
     Public ReadOnly Property Polozka_Nakup(ByVal DruhDokladu As Core.Doklady.Enums.Druhy, ByVal TypPolozky As Doklady.Enums.TypPolozky, ByVal Strana As Ucto.Enums.StranaUctu) As String
         Get
             Dim Vystup As String = "000-000-000000-000"
             Dim ADO As New Recordset
-            ADO.Open("SELECT * from UCTO_SET_Predkontace_Polozky_Nakup where ID_DruhDokladu=" & CType(DruhDokladu, Integer) & " AND Active=1 ", CurrentConnection.mdCurrent.ADO)
-            ' Unlike Polozka_Prodej, a missing row is checked for here. The user is shown a
+            ADO.Open("SELECT * from UCTO_SET_Predkontace_Polozky_Nakup where ID_DruhDokladu=" & CType(DruhDokladu, Integer) & " AND Active=1 ", Me.ADO)
+            ' A missing row is checked for here. The user is shown a
             ' message with the document-type number, and the all-zero default is returned.
             If ADO.EOF = False Then
                 Select Case Strana
