@@ -29,24 +29,29 @@ Public Class UI
     Public Shared Function EditPredkontace_Doklad(ByVal IDDoklad As Integer) As DialogResult
         Dim F As New Core.Predkontace_Doklad(IDDoklad)
         EditPredkontace_Doklad = F.ShowDialog
+        F.Dispose()
     End Function
 
     Public Shared Function EditPredkontace_PolozkaDokladu(ByVal IDPolozka As Integer) As DialogResult
         Dim F As New Core.Predkontace_PolozkaDokladu(IDPolozka)
         EditPredkontace_PolozkaDokladu = F.ShowDialog
+        F.Dispose()
     End Function
     Public Shared Function EditPredkontace_PolozkaPrijemky(ByVal IDPolozka As Integer) As DialogResult
         Dim F As New Core.Predkontace_PolozkaPrijemky(IDPolozka)
         EditPredkontace_PolozkaPrijemky = F.ShowDialog
+        F.Dispose()
     End Function
     Public Shared Function EditPredkontace_PolozkaUhrada(ByVal IDPolozka As Integer) As DialogResult
         Dim F As New Core.Predkontace_Uhrada(IDPolozka)
         EditPredkontace_PolozkaUhrada = F.ShowDialog
+        F.Dispose()
     End Function
 
     Public Shared Function EditPredkontace_Zaloha(ByVal IDPolozka As Integer) As DialogResult
         Dim F As New Core.Predkontace_Zaloha(IDPolozka)
         EditPredkontace_Zaloha = F.ShowDialog
+        F.Dispose()
     End Function
 
     ''' <summary>
@@ -61,11 +66,15 @@ Public Class UI
         VybranyUcet.Ucet = "000-000-000000-000"
         VyberUctu = New GetPredkontace(VybranyUcet)
 
+        Try
         If VyberUctu.ShowDialog() = DialogResult.OK Then
             Return VyberUctu.UcetToString
         Else
             Return Vystup
         End If
+        Finally
+            VyberUctu.Dispose()
+        End Try
     End Function
 
 End Class
