@@ -137,8 +137,9 @@ Public Class Uctovani
     ''' </summary>
     Public Shared Sub PreuctovatDoklad(ByVal IDDoklad As Integer, ByVal ShowTaskInfo As Boolean)
         If ShowTaskInfo Then NETCore.UserInterface.UI.TaskShow(Nothing, "Účtování", "Účtování", "...")
+        Dim A2 As SqlClient.SqlCommand = Nothing
+        Dim RS As SqlClient.SqlDataReader = Nothing
         Try
-            Dim A2 As SqlClient.SqlCommand
             ' -1 means "not linked". Rows linked to a payment survive this delete.
             A2 = New SqlClient.SqlCommand("DELETE UCTO_Denik WHERE ID_Doklad=@ID AND ID_Prijemka=-1 AND ID_Uhrada=-1 ", NETCore.Database.Connection)
             A2.Parameters.AddWithValue("@ID", IDDoklad)
@@ -158,13 +159,15 @@ Public Class Uctovani
 
             A2 = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Doklad=@ID", NETCore.Database.Connection)
             A2.Parameters.AddWithValue("@ID", IDDoklad)
-            Dim RS As SqlClient.SqlDataReader = A2.ExecuteReader
+            RS = A2.ExecuteReader
             Do While RS.Read
                 ' Appending "" turns a DBNull ID into "", which Val reads as 0.
                 PreuctovatPolozku(CInt(Val(RS("ID") & "")))
             Loop
             NETCore.Database.Close(RS, A2)
         Catch ex As Exception
+            If RS IsNot Nothing Then RS.Close()
+            If A2 IsNot Nothing Then NETCore.Database.Close(A2)
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
              NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
              MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -176,23 +179,31 @@ Public Class Uctovani
         PreuctovatPrijemku(IDPrijemka, True)
     End Sub
     ''' <summary>
-    ''' There is no Try here, so delete or select failures reach the caller. Item failures are still
+    ''' There is no Catch here, so delete or select failures reach the caller. Item failures are still
     ''' handled inside PreuctovatPolozku. The delete also removes rows that PreuctovatDoklad
     ''' detached from their document.
     ''' </summary>
     Public Shared Sub PreuctovatPrijemku(ByVal IDPrijemka As Integer, ByVal ShowTaskInfo As Boolean)
-        Dim A2 As SqlClient.SqlCommand
+        If ShowTaskInfo Then NETCore.UserInterface.UI.TaskShow(Nothing, "Účtování", "Účtování", "...")
+        Dim A2 As SqlClient.SqlCommand = Nothing
+        Dim RS As SqlClient.SqlDataReader = Nothing
+        Try
         A2 = New SqlClient.SqlCommand("DELETE UCTO_Denik WHERE ID_Prijemka=@ID", NETCore.Database.Connection)
         A2.Parameters.AddWithValue("@ID", IDPrijemka)
         A2.ExecuteNonQuery()
         NETCore.Database.Close(A2)
         A2 = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Prijemka=@ID", NETCore.Database.Connection)
         A2.Parameters.AddWithValue("@ID", IDPrijemka)
-        Dim RS As SqlClient.SqlDataReader = A2.ExecuteReader
+        RS = A2.ExecuteReader
         Do While RS.Read
             PreuctovatPolozku(CInt(Val(RS("ID") & "")))
         Loop
         NETCore.Database.Close(RS, A2)
+        Finally
+            If RS IsNot Nothing Then RS.Close()
+            If A2 IsNot Nothing Then NETCore.Database.Close(A2)
+            If ShowTaskInfo Then NETCore.UserInterface.UI.TaskHide()
+        End Try
     End Sub
 
 End Class
