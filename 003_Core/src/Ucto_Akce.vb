@@ -169,6 +169,8 @@ Public Class Ucto_Akce
           NETCore.Exporting.DataExporter.ExportGrid(Grd, "", Enums.ExportVyber.Vse)
       End Select
     Catch
+      UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+      Nacist()
     End Try
   End Sub
 
