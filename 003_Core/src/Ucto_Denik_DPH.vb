@@ -92,6 +92,8 @@ FROM   UCTO_DPH  with (nolock)
                     UltraToolbarsManager1.Visible = False
                     Me.AxFindBar2.Visible = False
 
+                    Me.Cursor = Cursors.Default
+                    MainForm.GetNew().SetCursor(Cursors.Default)
                     Exit Sub
                 Case Else
 
@@ -238,7 +240,7 @@ FROM   UCTO_DPH  with (nolock)
 
         Try
 
-            Edit()
+            If UltraToolbarsManager1.Tools.Item("Edit").SharedProps.Enabled Then Edit()
 
         Catch ex As Exception
 
