@@ -282,7 +282,7 @@ Public Class Ucto_Denik_Likvidace
     ''' </summary>
     Private Sub Grd_Ukoly_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Ukoly.DoubleClick
         Try
-            Edit()
+            If UltraToolbarsManager1.Tools("Edit").SharedProps.Enabled Then Edit()
         Catch
 
         End Try
@@ -296,6 +296,7 @@ Public Class Ucto_Denik_Likvidace
         ' This check takes only the record id. Add and Delete check the lock again, with the link
         ' type, before they act.
         If Periody.Overovani.Uzamceno(iIDPrvDoklad) = False Then
+            UltraToolbarsManager1.Tools("Add").SharedProps.Enabled = True
             UltraToolbarsManager1.Tools("Edit").SharedProps.Enabled = True
             UltraToolbarsManager1.Tools("Delete").SharedProps.Enabled = True
         Else
