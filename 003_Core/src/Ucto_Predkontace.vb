@@ -200,6 +200,8 @@ Public Class Ucto_Predkontace
             End Select
 
         Catch
+            UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
+            Nacist()
         End Try
 
     End Sub
