@@ -43,6 +43,23 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ChartOfAccountsReloadKeepsOnlyTheSelectedRow()
+            Connect()
+            Using Host As New System.Windows.Forms.Form, p As New Ucto_Predkontace_Editor
+                Host.Controls.Add(p)
+                Host.Show()
+                p.Nacist()
+                Assert.True(p.Grd.Rows.Count >= 3)
+                p.Grd.Selected.Rows.Clear()
+                p.Grd.Rows(2).Selected = True
+                ' A reload (a refresh or after an edit) selects that row again and no other, so a Delete takes only it.
+                p.Nacist()
+                Assert.Equal(1, p.Grd.Selected.Rows.Count)
+                Assert.Equal(2, p.Grd.Selected.Rows(0).Index)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub DefaultPostingsAreKeptPerCostCentre()
             Connect()
             Dim P = Ucto.Nastaveni.Predkontace.DefaultInstance

@@ -94,6 +94,7 @@ Public Class Ucto_Predkontace_Editor
             ' selected.
             Try
                 Grd.Rows(SelectedRowIndex).Selected = True
+                If SelectedRowIndex <> 0 Then Grd.Rows(0).Selected = False
             Catch
             End Try
 
@@ -232,8 +233,8 @@ Public Class Ucto_Predkontace_Editor
     End Sub
 
     ''' <summary>
-    ''' The empty Catch swallows errors from every action below, so a failed update or delete shows
-    ''' no message to the user.
+    ''' The Catch reports errors from every action below, so a failed update or delete shows
+    ''' a message to the user.
     ''' </summary>
     Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
         Try
@@ -264,7 +265,7 @@ Public Class Ucto_Predkontace_Editor
                 Case "Inventarizovat" : SetInventarizace(True)
                 Case "Neinventarizovat" : SetInventarizace(False)
             End Select
-        Catch
+        Catch : NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
         End Try
 
     End Sub
