@@ -195,7 +195,9 @@ Public Class Ucto_Zarazeni
                 Case "Export"
                     Exporting.DataExporter.ExportGrid(Grd, "", Enums.ExportVyber.Vse)
             End Select
-        Catch
+        Catch ex As Exception
+            Nacist()
+            UI.RaiseErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod(), True)
         End Try
     End Sub
 
