@@ -41,6 +41,20 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub NewPaymentGivesItsIDAndAChangedAmountIsConvertedAtItsRate()
+            Connect()
+            Dim Doc As Integer = NewInvoice()
+            Dim Mena As Integer = Setting.SettingForMenaKurz.HlavniObchodniMena
+            ' 10 in the payment's currency at rate 25 is 250 in the main one.
+            Dim ID As Integer = Core.Uhrady.Uhrada.UHRADY_Add(Doc, 502, Core.Uhrady.ZpusobyUhrady.BankovniPrevod, 1, Mena, 10.0, Today, "", False, 25.0)
+            Assert.Equal(CInt(Scalar("SELECT ID FROM DOKLADY_Uhrady WHERE ID_Doklad=@p0 AND ID_Uhrada=502", Doc)), ID)
+            ' 200 in the main currency at the stored rate 25 is 8 in the payment's currency.
+            Core.Uhrady.Uhrada.UHRADA_Update(ID, 200.0)
+            Assert.Equal(200.0, CDbl(Scalar("SELECT Castka FROM DOKLADY_Uhrady WHERE ID=@p0", ID)), 2)
+            Assert.Equal(8.0, CDbl(Scalar("SELECT Castka_Cizi FROM DOKLADY_Uhrady WHERE ID=@p0", ID)), 2)
+        End Sub
+
+        <Fact>
         Public Sub VatRatesGiveTheBreakdownValuesAndAnUnknownRateIsRefused()
             Connect()
             Assert.Equal(21.0, Ucto.DPH.UI.GetDPHValue(16028), 2)

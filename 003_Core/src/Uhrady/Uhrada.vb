@@ -41,9 +41,9 @@ Public Class Uhrada
         Dim SQL As New SqlClient.SqlCommand
         SQL.Connection = Database.Connection
 
+        Dim IDUhradaDefined As Integer = -1
         Try
 
-            Dim IDUhradaDefined As Integer = -1
 
             ' A payment is identified by document, paying record and payment type together.
             SQL.CommandText = "SELECT ID from DOKLADY_Uhrady WHERE  ID_Doklad=" & IDDoklad & " AND        ID_Uhrada=" & IDUhrada & " AND        ID_Uhrada_Typ=" & CInt(IDTyp)
@@ -106,6 +106,7 @@ Public Class Uhrada
 
         ' This runs even when the write above failed.
         Call DorovnatSouvisejici(IDDoklad)
+        Return IDUhradaDefined
 
     End Function
     ''' <summary>
@@ -118,9 +119,9 @@ Public Class Uhrada
         Dim SQL As New SqlClient.SqlCommand
         SQL.Connection = Database.Connection
 
+        Dim IDUhrada As Integer
         Try
 
-            Dim IDUhrada As Integer
 
             Dim Kurz As Double
 
@@ -181,6 +182,7 @@ Public Class Uhrada
         End Try
 
         Call DorovnatSouvisejici(IDDoklad)
+        Return IDUhrada
 
     End Function
 
@@ -199,8 +201,8 @@ Public Class Uhrada
             IDUhradaDefined = Val(mRs.Fields("ID").Value & "")
             mRs.Fields("Castka").Value = Castka
             ' Castka is stored as given, and Castka_Cizi is derived from it with the stored rate,
-            ' where null counts as 1.0. For example, Castka 200 at Kurz 25 gives Castka_Cizi 5000.
-            mRs.Fields("Castka_Cizi").Value = Castka * Database.cSysnum(mRs.Fields("Kurz").Value & "")
+            ' where null counts as 1.0. For example, Castka 200 at Kurz 25 gives Castka_Cizi 8.
+            mRs.Fields("Castka_Cizi").Value = Castka / Database.cSysnum(mRs.Fields("Kurz").Value & "")
 
             mRs.Update()
         End If
@@ -225,7 +227,7 @@ Public Class Uhrada
 
         If Not mRs.EOF Then
             mRs.Fields("Castka").Value = Castka
-            mRs.Fields("Castka_Cizi").Value = Castka * Database.cSysnum(mRs.Fields("Kurz").Value & "")
+            mRs.Fields("Castka_Cizi").Value = Castka / Database.cSysnum(mRs.Fields("Kurz").Value & "")
 
             IDUhrada = Val(mRs.Fields("ID_Doklad").Value & "")
 
@@ -354,7 +356,11 @@ Public Class Uhrada
 
         Dim mRs As New ADODB.Recordset
         mRs.Open("SELECT isnull(MAX(Datum),getdate()) as Datum from DOKLADY_Uhrady WHERE ID_Doklad=" & IDDoklad, mdCurrent.ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-        If Not mRs.EOF Then Return Core.DateTime.DateTimeFromString(mRs.Fields("Datum").Value & "") Else Return Now
+        Try
+            If Not mRs.EOF Then Return Core.DateTime.DateTimeFromString(mRs.Fields("Datum").Value & "") Else Return Now
+        Finally
+            mRs.Close()
+        End Try
 
     End Function
 
@@ -369,11 +375,13 @@ Public Class Uhrada
             If Form.ActiveForm IsNot Nothing Then
                 If Form.ActiveForm.Modal Then
                     .ShowDialog(Form.ActiveForm)
+                    .Dispose()
                 Else
                     .Show(Form.ActiveForm)
                 End If
             Else
                 .ShowDialog()
+                .Dispose()
             End If
         End With
     End Sub
