@@ -56,7 +56,7 @@ Partial Public Class Add_Ucet
         For I = 0 To Cbo_Skupina.Items.Count - 1
             If Cbo_Skupina.Items(I).DataValue = IDSelected Then Cbo_Skupina.SelectedIndex = I : Exit Sub
         Next
-        Cbo_Skupina.SelectedIndex = 0
+        If Cbo_Skupina.Items.Count > 0 Then Cbo_Skupina.SelectedIndex = 0
 
     End Sub
 
@@ -66,7 +66,7 @@ Partial Public Class Add_Ucet
         ' If no row has this ID, nothing is written.
         If Not Rs.EOF Then
             Rs.Fields("Login").Value = TxtLogin.Text
-            Rs.Fields("ID_Skupina").Value = Me.Cbo_Skupina.SelectedItem.DataValue
+            If Me.Cbo_Skupina.SelectedItem IsNot Nothing Then Rs.Fields("ID_Skupina").Value = Me.Cbo_Skupina.SelectedItem.DataValue
             ' Saving always marks the row as an account (ID_Typ=1), which keeps it out of the
             ' group list.
             Rs.Fields("ID_Typ").Value = 1
@@ -113,8 +113,11 @@ Partial Public Class Add_Ucet
 
     Private Sub BtnPrava_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrava.Click
         If Opravneni.OveritOpravneni(67) = False Then Exit Sub
-        ' Extended rights use the group selected in the form, which may not be saved yet.
-        Dim opr As New Uzivatele.Setting.Forms.FrmEditOpravneni(Me.iID, Me.Cbo_Skupina.SelectedItem.DataValue)
+        ' Extended rights use the group selected in the form, which may not be saved yet; -1 when
+        ' there is no group.
+        Dim IDSkupina As Integer = -1
+        If Me.Cbo_Skupina.SelectedItem IsNot Nothing Then IDSkupina = Me.Cbo_Skupina.SelectedItem.DataValue
+        Dim opr As New Uzivatele.Setting.Forms.FrmEditOpravneni(Me.iID, IDSkupina)
         opr.ShowDialog()
     End Sub
 
@@ -125,7 +128,8 @@ Partial Public Class Add_Ucet
 
     Private Sub BtnCisSkupiny_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCisSkupiny.Click
         ' Remember the selected group, because editing the group list reloads the combo.
-        Dim ID As Integer = Me.Cbo_Skupina.SelectedItem.DataValue
+        Dim ID As Integer = -1
+        If Me.Cbo_Skupina.SelectedItem IsNot Nothing Then ID = Me.Cbo_Skupina.SelectedItem.DataValue
         Call Core.Setting.UI.ShowSetting(Core.Setting.Enums.SectionList.UZ_Skupiny, True)
         Call NacistSkupiny(ID)
     End Sub
