@@ -13,6 +13,7 @@ Public Class Add_Uzivatel
     ''' </summary>
     ''' <remarks></remarks>
     Private AddNewMode As Boolean = False
+    Private UlozitChyba As Boolean = False
     Public Sub New(ByVal ID As Integer, ByVal AddNewMode As Boolean)
 
         ' Tento volání je požadováno návrhářem.
@@ -153,6 +154,7 @@ Public Class Add_Uzivatel
     Private Sub Ulozit()
 
         Try
+            UlozitChyba = False
             Dim rs As New ADODB.Recordset
             Dim kontrola As String
             kontrola = "SELECT * from UZIVATELE where ID=" & iID
@@ -160,6 +162,7 @@ Public Class Add_Uzivatel
             ' ADO cursor type 2 is dynamic and lock type 3 is optimistic, which lets rs.Update
             ' write the row.
             rs.Open(kontrola, CurrentConnection.mdCurrent.ADO, 2, 3)
+            Try
 
 
             If rs.EOF = False Then
@@ -204,7 +207,9 @@ Public Class Add_Uzivatel
                 rs.Update()
 
             End If
-            rs.Close()
+            Finally
+                rs.Close()
+            End Try
             rs = Nothing
 
             ' This is written even when no row was found above.
@@ -213,6 +218,7 @@ Public Class Add_Uzivatel
             Set_Tlacitka()
 
         Catch ex As Exception
+            UlozitChyba = True
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug_Typical Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
@@ -278,6 +284,7 @@ Public Class Add_Uzivatel
                 'Akce kdyz chces uzivatele zmenit
                 If ValidateForm() Then
                     Ulozit()
+                    If UlozitChyba Then e.Cancel = True
                 Else
                     e.Cancel = True
                 End If
