@@ -163,7 +163,7 @@ Public Class VyberUzivatele
     Private Sub Grd_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grd.InitializeLayout
         With e.Layout
 
-            .Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+            .Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
             .AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ExtendLastColumn
             .Bands(0).ColHeadersVisible = False
             ' Columns are hidden by position. Positions 0 to 7 follow the SELECT order ID through
