@@ -38,6 +38,7 @@ Public Class Opravneni
             rst = cmd.ExecuteReader
             If rst.Read = True Then
                 OveritOpravneni = True 'Skupina má oprávnění
+                rst.Close()
             Else
                 OveritOpravneni = False
                 ' The reader is closed before the same command runs the second query, as SqlClient
@@ -53,6 +54,7 @@ Public Class Opravneni
                                     & "                ID_Opravneni=" & IDOpravneni
                     rst = cmd.ExecuteReader
                     If rst.Read = True Then 'Má oprávnění uživatel
+                        rst.Close()
                         ' A temporary grant counts only while PlatnostDo is still ahead. A
                         ' permanent one always counts.
                         If JeOpravneniDocasne(IDOpravneni, IDUcetUzivatele) = True Then
