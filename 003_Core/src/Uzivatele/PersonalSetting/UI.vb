@@ -10,6 +10,7 @@ Namespace Uzivatele.PersonalSetting
             ' Opens the settings dialog modally; the call returns only after the user closes it.
             Dim NewForm As New frmNastaveni()
             NewForm.ShowDialog()
+            NewForm.Dispose()
             NewForm = Nothing
         End Sub
 
@@ -21,6 +22,7 @@ Namespace Uzivatele.PersonalSetting
             ' Same dialog, opened on the given section.
             Dim NewForm As New frmNastaveni(Section)
             NewForm.ShowDialog()
+            NewForm.Dispose()
             NewForm = Nothing
         End Sub
 
