@@ -205,6 +205,29 @@ Namespace Tests
             Znovu.Dispose()
         End Sub
 
+        <Fact>
+        Public Sub ValidityOfOneRightIsNotCarriedOverToTheNextRightOnSave()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
+                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
+                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+            NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            ' the account holds 258 until the end of 2031, and 259 (listed after it) without any dates
+            Execute("UPDATE UZIVATELE_Opravneni SET ID_Uzivatel=@p0, ID_Opravneni=258, ID_Pridelil=1, OmezitPlatnost=1, PlatnostOd=@p1, PlatnostDo=@p2 WHERE ID=@p3",
+                    IDUcet, New Date(2026, 1, 1), New Date(2031, 12, 31), NETCore.Database.NewID("UZIVATELE_Opravneni"))
+            Execute("UPDATE UZIVATELE_Opravneni SET ID_Uzivatel=@p0, ID_Opravneni=259, ID_Pridelil=1, OmezitPlatnost=0 WHERE ID=@p1",
+                    IDUcet, NETCore.Database.NewID("UZIVATELE_Opravneni"))
+            Dim Editor As New Uzivatele.Setting.ActiveXControls.sctlEditorOpravneni
+            Editor.Nacist(IDUcet, IDSkupina)
+            Editor.Ulozit_Opravneni()
+            Editor.Dispose()
+            Dim Do2031 As String = " AND PlatnostDo >= '2031-12-31' AND PlatnostDo < '2032-01-01'"
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM UZIVATELE_Opravneni WHERE ID_Uzivatel=" & IDUcet & " AND ID_Opravneni=258" & Do2031)))
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM UZIVATELE_Opravneni WHERE ID_Uzivatel=" & IDUcet & " AND ID_Opravneni=259" & Do2031)))
+        End Sub
+
         Private Shared Function ListObsahuje(ByVal Kolekce As Collection, ByVal ID As Integer) As Boolean
             For Each Polozka As Object In Kolekce
                 If CInt(Polozka) = ID Then Return True

@@ -229,7 +229,7 @@ Namespace Uzivatele.Setting.ActiveXControls
                                     nd.LeftImages.Add(My.Resources.ChronoSync_16)
                                 End If
 
-                                Dim RS As RightSetting
+                                Dim RS As RightSetting = Nothing
 
                                 RS.ID = rsTemp.Fields("ID").Value
                                 RS.Nazev = Trim(rsTemp.Fields("Nazev").Value & "")
@@ -367,7 +367,7 @@ Namespace Uzivatele.Setting.ActiveXControls
                             ' Unlike level 1, labels here also get a RightSetting and go into
                             ' cTree. With JeDodatecnePravo False, their ID is deleted for the
                             ' account on save, the same as tri-state nodes.
-                            Dim RS As RightSetting
+                            Dim RS As RightSetting = Nothing
 
                             RS.ID = rsTemp.Fields("ID").Value
                             RS.Nazev = Trim(rsTemp.Fields("Nazev").Value & "")
@@ -907,14 +907,14 @@ Namespace Uzivatele.Setting.ActiveXControls
 
                 RS = CType(nd.Tag, RightSetting)
 
-                ' All left images are removed, including those set while loading. Only the
-                ' ChronoSync icon is added back, for a checked right with limited validity.
-                nd.LeftImages.Clear()
-
-                ' Nodes that are not plain check boxes keep their current text.
+                ' Nodes that are not plain check boxes keep their current text and images.
                 If Not RS.JeDodatecnePravo Then
                     Exit Sub
                 End If
+
+                ' For plain check boxes all left images are removed. Only the ChronoSync icon
+                ' is added back, for a checked right with limited validity.
+                nd.LeftImages.Clear()
 
                 If nd.CheckedState = System.Windows.Forms.CheckState.Checked Then
 
