@@ -179,7 +179,7 @@ Public Class sctlUctyUzivatele
             Edit()
 
         Catch
-
+            MsgBox(Err.Description)
         End Try
 
     End Sub
