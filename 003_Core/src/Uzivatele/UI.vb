@@ -42,13 +42,14 @@ Namespace Uzivatele
         Public Shared Function List(ByVal SelectedID As Integer, ByVal Typ As Enums.Typ, ByVal ZobrazitArchivovane As Boolean, ByVal ZobrazitsPokladnou As Boolean) As Integer
             ' Opens the picker modally. It returns the chosen ID only when the dialog closes with
             ' OK; any other result, including cancel, gives -1.
-            Dim FUzivatel As New VyberUzivatele(SelectedID, Typ, ZobrazitArchivovane, ZobrazitsPokladnou)
+            Using FUzivatel As New VyberUzivatele(SelectedID, Typ, ZobrazitArchivovane, ZobrazitsPokladnou)
 
             If FUzivatel.ShowDialog = DialogResult.OK Then
                 Return FUzivatel.iSeletcedID
             Else
                 Return -1
             End If
+            End Using
 
         End Function
 
