@@ -308,6 +308,23 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReceiptCheckListsALineWithoutProductAndPriceAndKeepsOKOff()
+            Connect()
+            Dim IDDodavatel As Integer = NewPartner()
+            Dim Mena As Integer = Setting.SettingForMenaKurz.HlavniObchodniMena
+            Dim Doc As Integer = Doklady.Prijate.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDDodavatel, CurrentConnection.mdCurrent.IDStredisko, "DF-" & IDDodavatel, Today, Today.AddDays(14), Today, Today, False, False, False, Today.Year, Today.Month, Mena, 1, 1)
+            Dim Polozky = Doklady.Prijate.Enums.TypZobrazeniPolozek.PolozkyDokladu
+            Dim Radek As Integer = Doklady.Prijate.Doklad.CreateItem(Doc, Polozky, False, 1, 3, CStr(NewGroup("V")), "K3", "Dodávka", "", 10, 30, 0, 0, 0)
+            ' A line to be stocked that has no product yet and no price.
+            Execute("UPDATE DOKLADY_Polozky SET ID_Produkt=NULL, Cena_MJ_PoSleve=0, PrijmoutNaSklad=1 WHERE ID=" & Radek)
+            Using v As New ValidacePrijmu(Doc, Polozky)
+                ' Both problems of the line are listed, and OK stays off.
+                Assert.True(v.LstInfo.Items.Count >= 2)
+                Assert.False(v.BtnOK.Enabled)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub CustomerAndSupplierOrdersAreFinishedWithTheirLines()
             Connect()
             Dim r As New Robot()

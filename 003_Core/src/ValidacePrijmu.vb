@@ -56,9 +56,9 @@ Public Class ValidacePrijmu
         NETCore.UserInterface.MainForm.GetNew.SetCursor(Cursors.WaitCursor)
         Application.DoEvents()
 
+        Dim rec As New Recordset
         Try
             Me.LstInfo.Items.Clear()
-            Dim rec As New Recordset
 
             If iTypZobrazeni = NETCore.Doklady.Prijate.Enums.TypZobrazeniPolozek.PolozkyDokladu Then
                 ' 2 and 3 are adOpenDynamic and adLockOptimistic.
@@ -75,7 +75,7 @@ Public Class ValidacePrijmu
                 End If
 
                 If NETCore.Database.cSysnum(rec.Fields("Cena_MJ_PoSleve").Value & "") = 0 And Val(rec.Fields("PrijmoutNaSklad").Value & "") = 1 Then
-                    Me.LstInfo.Items.Add(Translator.LocalizedString(4171) & " " & df.PRODUKTY_GetSkladoveCislo(CInt(rec.Fields("ID_Produkt").Value & "")) & " - " & Core.NETCore.Produkty.Skupina.Nazev(CInt(rec.Fields("ID_Produkt").Value & "")) & " " & Translator.LocalizedString(1172), 0)
+                    Me.LstInfo.Items.Add(Translator.LocalizedString(4171) & " " & df.PRODUKTY_GetSkladoveCislo(CInt(Val(rec.Fields("ID_Produkt").Value & ""))) & " - " & Core.NETCore.Produkty.Skupina.Nazev(CInt(Val(rec.Fields("ID_Produkt").Value & ""))) & " " & Translator.LocalizedString(1172), 0)
                 End If
                 rec.MoveNext()
             Loop
@@ -101,6 +101,7 @@ Public Class ValidacePrijmu
             End If
 
         Catch ex As Exception
+            If rec.State = adStateOpen Then rec.Close()
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.EventsDebugging Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
