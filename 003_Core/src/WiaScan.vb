@@ -111,6 +111,7 @@ Module WiaScan
                 encoderParams.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, kvalitakomprese)
                 ms = New System.IO.MemoryStream
                 imgData.Save(ms, jgpEncoder, encoderParams)
+                ms.Position = 0
 
                 ' GDI+ needs the source stream to stay open for the whole life of an image loaded
                 ' from it, so ms must not be closed or disposed here.
@@ -151,6 +152,7 @@ Module WiaScan
                 encoderParams.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, kvalitakomprese)
                 ms = New System.IO.MemoryStream
                 imgData.Save(ms, jgpEncoder, encoderParams)
+                ms.Position = 0
 
                 newimgjpg = Image.FromStream(ms)
 
