@@ -4,6 +4,7 @@ Imports System.Reflection
 Public Class addMeziskupina
     Dim iID As Integer = -1
     Dim iNewMode As Boolean = False
+    Dim iUlozitChyba As Boolean = False
     Public Sub New(ByVal ID As Integer, ByVal NewMode As Boolean)
         InitializeComponent()
         iID = ID
@@ -44,6 +45,7 @@ Public Class addMeziskupina
     ''' already exist or nothing is saved.
     ''' </summary>
     Private Sub Ulozit()
+        iUlozitChyba = False
         Dim oCmd As New SqlClient.SqlCommand
 
 
@@ -59,6 +61,7 @@ Public Class addMeziskupina
             oCmd.Connection = Database.Connection
             oCmd.ExecuteNonQuery()
         Catch ex As Exception
+            iUlozitChyba = True
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._private Then
                 EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
@@ -100,6 +103,10 @@ Public Class addMeziskupina
                 Exit Sub
             End If
             Ulozit()
+            If iUlozitChyba Then
+                ' Keeping the dialog open when saving failed, so OK is not returned.
+                e.Cancel = True
+            End If
 
 
         Else
