@@ -10,6 +10,7 @@ Imports System.Reflection
 Public Class addSezona
     Private iID As Integer = -1
     Private iNewMode As Boolean = False
+    Private iSaved As Boolean = False
 
     ''' <summary>
     ''' ID must name an existing GLOBAL_CIS_Seasons row, even in new mode, because saving is an
@@ -80,6 +81,7 @@ Public Class addSezona
 
             cmd.Connection = Database.Connection
             cmd.ExecuteNonQuery()
+            iSaved = True
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Audit_1 Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
@@ -121,9 +123,10 @@ Public Class addSezona
             If Not ValidateForm() Then
                 e.Cancel = True
             Else
-                ' Ulozit reports its errors instead of throwing, so the form still closes when the
+                ' Ulozit reports its errors instead of throwing, so the form stays open when the
                 ' update fails.
                 Ulozit()
+                If Not iSaved Then e.Cancel = True
             End If
         Else
             If iNewMode Then DeleteOnCancelNew()
