@@ -76,15 +76,20 @@ Public Class ctlChipCard
 
         ' A code is accepted only when the buffer holds exactly DelkaKodu characters ending in a
         ' line feed, so DelkaKodu must count the line terminator.
-        If data.Length = serport.DelkaKodu And Asc(Mid(data, data.Length, 1)) = 10 Then
+        If data.Length = serport.DelkaKodu AndAlso Asc(Mid(data, data.Length, 1)) = 10 Then
             sp.DiscardInBuffer()
             data = data.Replace(vbLf, "")
             data = data.Replace(vbCr, "")
-            Me.TxtCardCode.Text = data
+            ' The text box belongs to the UI thread; without a window handle it is set here.
+            If Me.InvokeRequired Then Me.BeginInvoke(New Action(Of String)(AddressOf SetCardCode), data) Else SetCardCode(data)
             RaiseEvent DataReaded(Trim(data))
             data = ""
         End If
 
+    End Sub
+
+    Private Sub SetCardCode(ByVal kod As String)
+        Me.TxtCardCode.Text = kod
     End Sub
 
     ''' <summary>
