@@ -405,6 +405,26 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub UnlockingALevelTellsItsHandlerThatLevel()
+            Connect()
+            Dim i1, i2 As Integer
+            Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+            Execute("UPDATE DOKLADY SET Podpis_LEVEL1=1, Podpis_LEVEL1_IDUzivatel=1, Podpis_LEVEL1_Datum=GetDate(), Podpis_LEVEL2=1, Podpis_LEVEL2_IDUzivatel=1, Podpis_LEVEL2_Datum=GetDate() WHERE ID=" & Doc)
+            Dim ctl As New Core.ctlLevelLock
+            ctl.Init(Doc)
+            ' The handler is asked about level 2 and refuses, so nothing is unlocked.
+            Dim Uroven As Doklady.LevelLock.LevelLockLevels = Nothing
+            AddHandler ctl.OnUnlock, Sub(Level As Doklady.LevelLock.LevelLockLevels, ByRef Cancel As Boolean)
+                                         Uroven = Level
+                                         Cancel = True
+                                     End Sub
+            ctl.Podpis2.ButtonsRight("Unlock").PerformClick()
+            Assert.Equal(Doklady.LevelLock.LevelLockLevels.LEVEL2, Uroven)
+            Assert.True(Doklady.LevelLock.LockState(Doc, Doklady.LevelLock.LevelLockLevels.LEVEL2))
+            ctl.Dispose()
+        End Sub
+
+        <Fact>
         Public Sub AutomaticInvoicingShowsItsSettingsAndHandsThemBack()
             Connect()
             Dim r As New Robot()

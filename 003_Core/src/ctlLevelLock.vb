@@ -190,6 +190,7 @@ Public Class ctlLevelLock
             ' every lock and unlock statement.
             Dim Prikaz As New SqlClient.SqlCommand("SELECT * FROM DOKLADY with (nolock) WHERE ID=" & iIDDoklad, NETCore.Database.Connection)
             Dim Tabulka As SqlClient.SqlDataReader = Prikaz.ExecuteReader
+            Try
 
             ' If no row matches the ID, no editor is updated and no OnLoadLockStates event is
             ' raised, so the controls keep whatever they showed before.
@@ -326,8 +327,10 @@ Public Class ctlLevelLock
 
             End If
 
-            ' The reader is closed here only on the normal path.
+            Finally
+            ' The reader is closed also when reading the row fails.
             NETCore.Database.Close(Tabulka, Prikaz)
+            End Try
         Catch ex As Exception
             ' In the private interface type the error is logged as an event. In any other
             ' interface type it is shown to the user in a message box.
@@ -348,6 +351,8 @@ Public Class ctlLevelLock
         ' OnLock handler runs.
         If Not MdCore.df.UZIVATELE_PotvrzeniHeslem Then Return Nothing
 
+        Try
+
         ' Each block below tests the lock state of the requested Level, not the level it writes,
         ' and is entered only when Level is at or above the block's own level. One click can
         ' therefore sign every lower level up to the requested one. VB "And" does not
@@ -358,8 +363,8 @@ Public Class ctlLevelLock
             ' Level, so a handler can be called several times for one click. Setting Cancel stops
             ' the remaining levels, but levels already written in earlier blocks stay signed.
             RaiseEvent OnLock(Level, Cancel)
-            ' Exiting here also skips the NacistStavZpracovani call at the end, so the editors
-            ' keep showing the state from before this click until the next reload.
+            ' Exiting here still runs the NacistStavZpracovani call at the end, so the editors
+            ' show the levels already written in this click.
             If Cancel Then Exit Function
 
             ' The isnull(...)=0 guard means a level that is already signed keeps its original
@@ -485,9 +490,11 @@ Public Class ctlLevelLock
 
 
         End If
+        Finally
         ' This reloads all eight levels from the database, which refreshes the texts, the buttons,
         ' the icons, and the OnLoadLockStates events.
         NacistStavZpracovani()
+        End Try
     End Function
 
     ''' <summary>
@@ -498,7 +505,7 @@ Public Class ctlLevelLock
         Dim Cancel As Boolean = False
         ' OnUnlock is raised before the password prompt, so a handler that cancels stops the
         ' action without the user being asked for a password.
-        RaiseEvent OnUnlock(Core.NETCore.Doklady.LevelLock.LevelLockLevels.LEVEL1, Cancel)
+        RaiseEvent OnUnlock(Level, Cancel)
 
         If Cancel Then Exit Sub
 
@@ -506,8 +513,9 @@ Public Class ctlLevelLock
 
 
         Dim rsDoklady As New ADODB.Recordset
-        ' This opens an optimistic ADO recordset, so the row is written only at Update. Unlock has
-        ' no error handler, so any ADO error propagates out of the button click handler.
+        ' This opens an optimistic ADO recordset, so the row is written only at Update. An ADO
+        ' error is reported the same way as in the loader, and the recordset is closed.
+        Try
         rsDoklady.Open("SELECT * FROM DOKLADY WHERE ID=" & iIDDoklad,
                        CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' If there is no row for the ID, nothing is written, but the editors are still reloaded
@@ -561,7 +569,16 @@ Public Class ctlLevelLock
             End Select
             rsDoklady.Update()
         End If
-        rsDoklady.Close()
+        Catch ex As Exception
+            If rsDoklady.State = ADODB.ObjectStateEnum.adStateOpen AndAlso rsDoklady.EditMode <> ADODB.EditModeEnum.adEditNone Then rsDoklady.CancelUpdate()
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+                Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
+        Finally
+            If rsDoklady.State = ADODB.ObjectStateEnum.adStateOpen Then rsDoklady.Close()
+        End Try
         rsDoklady = Nothing
 
         ' This reloads the state so the Unlock button is disabled and the Lock button is enabled
