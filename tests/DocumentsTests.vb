@@ -425,6 +425,20 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ApprovalPanelLoadedBeforeItsFormIsShownSaysTheDocumentIsNotClosed()
+            Connect()
+            Dim i1, i2 As Integer
+            Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
+            ' As in a form's Load: the panel sits on a form not shown yet, and no level is closed.
+            Using f As New Form
+                Dim ctl As New Core.ctlLevelLock2
+                f.Controls.Add(ctl)
+                ctl.Init(Doc)
+                Assert.Equal("Doklad není uzavřen.", ctl.lblInfo.Text)
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub AutomaticInvoicingShowsItsSettingsAndHandsThemBack()
             Connect()
             Dim r As New Robot()

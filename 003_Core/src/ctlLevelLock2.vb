@@ -13,6 +13,14 @@ Public Class ctlLevelLock2
     Dim iLevel6Text As String = ""
     Dim iLevel7Text As String = ""
     Dim iLevel8Text As String = ""
+    Dim bViewLevel1 As Boolean
+    Dim bViewLevel2 As Boolean
+    Dim bViewLevel3 As Boolean
+    Dim bViewLevel4 As Boolean
+    Dim bViewLevel5 As Boolean
+    Dim bViewLevel6 As Boolean
+    Dim bViewLevel7 As Boolean
+    Dim bViewLevel8 As Boolean
     ''' <summary>
     ''' Stays -1 until Init. Buttons clicked before Init work against that ID.
     ''' </summary>
@@ -38,67 +46,75 @@ Public Class ctlLevelLock2
 
     Public Property ViewLevel1() As Boolean
         Get
-            ' Visible reads False while this control or any parent is not shown, even if the level
-            ' was set visible. ShowTotalState then skips the level.
-            Return pn1.Visible
+            ' The stored setting is returned, so a level set visible counts even while this control
+            ' or any parent is not shown yet.
+            Return bViewLevel1
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel1 = value
             pn1.Visible = value
         End Set
     End Property
     Public Property ViewLevel2() As Boolean
         Get
-            Return pn2.Visible
+            Return bViewLevel2
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel2 = value
             pn2.Visible = value
         End Set
     End Property
     Public Property ViewLevel3() As Boolean
         Get
-            Return pn3.Visible
+            Return bViewLevel3
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel3 = value
             pn3.Visible = value
         End Set
     End Property
     Public Property ViewLevel4() As Boolean
         Get
-            Return pn4.Visible
+            Return bViewLevel4
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel4 = value
             pn4.Visible = value
         End Set
     End Property
     Public Property ViewLevel5() As Boolean
         Get
-            Return pn5.Visible
+            Return bViewLevel5
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel5 = value
             pn5.Visible = value
         End Set
     End Property
     Public Property ViewLevel6() As Boolean
         Get
-            Return pn6.Visible
+            Return bViewLevel6
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel6 = value
             pn6.Visible = value
         End Set
     End Property
     Public Property ViewLevel7() As Boolean
         Get
-            Return pn7.Visible
+            Return bViewLevel7
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel7 = value
             pn7.Visible = value
         End Set
     End Property
     Public Property ViewLevel8() As Boolean
         Get
-            Return pn8.Visible
+            Return bViewLevel8
         End Get
         Set(ByVal value As Boolean)
+            bViewLevel8 = value
             pn8.Visible = value
         End Set
     End Property
@@ -196,6 +212,7 @@ Public Class ctlLevelLock2
             Dim oReader As SqlClient.SqlDataReader
 
             oReader = oCommand.ExecuteReader
+            Try
             ' If no row matches, the labels, buttons and Tags keep their previous or designer
             ' values, and OnLoadLockStates is not raised.
             If oReader.Read Then
@@ -345,8 +362,10 @@ Public Class ctlLevelLock2
 
             End If
 
-            ' Closes the reader and command on the shared connection only on the success path.
+            Finally
+            ' Closes the reader and command on the shared connection, also when reading a row fails.
             NETCore.Database.Close(oReader, oCommand)
+            End Try
 
         Catch ex As Exception
             ' For interface type 3 the error goes to the private event list instead of a blocking
@@ -493,12 +512,13 @@ Public Class ctlLevelLock2
     ''' </summary>
     Private Sub Unlock(ByVal Level As NETCore.Doklady.LevelLock.LevelLockLevels)
         Dim bCancel As Boolean = False
-        ' The handler always receives LEVEL1 here, whatever level is being reopened.
-        RaiseEvent OnUnlock(LevelLockLevels.LEVEL1, bCancel)
+        ' The handler receives the level that is being reopened.
+        RaiseEvent OnUnlock(Level, bCancel)
         ' A cancelled reopen returns without reloading, so the panel keeps its current state.
         If bCancel Then Exit Sub
 
         Dim rsInserter As New ADODB.Recordset
+        Try
         ' The row is opened with an optimistic lock, so Update can fail if the row changed after
         ' this read.
         rsInserter.Open("SELECT * FROM DOKLADY WHERE ID=" & iIDDoklad, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -544,8 +564,19 @@ Public Class ctlLevelLock2
             End Select
             rsInserter.Update()
         End If
-        rsInserter.Close()
+        Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
+        Finally
+        If (rsInserter.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then
+            If rsInserter.EditMode <> ADODB.EditModeEnum.adEditNone Then rsInserter.CancelUpdate()
+            rsInserter.Close()
+        End If
         rsInserter = Nothing
+        End Try
         ' The reload runs even when no row was found, so the panel matches the table afterwards.
         NacistStavZpracovani()
     End Sub
@@ -556,6 +587,14 @@ Public Class ctlLevelLock2
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
+        bViewLevel1 = pn1.Visible
+        bViewLevel2 = pn2.Visible
+        bViewLevel3 = pn3.Visible
+        bViewLevel4 = pn4.Visible
+        bViewLevel5 = pn5.Visible
+        bViewLevel6 = pn6.Visible
+        bViewLevel7 = pn7.Visible
+        bViewLevel8 = pn8.Visible
 
     End Sub
     Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
