@@ -156,7 +156,12 @@ Public Class ctlMeziskupiny
                 Case "Refresh"
                     Nacist()
             End Select
-        Catch
+        Catch ex As Exception
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug Then
+                UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
     End Sub
 
