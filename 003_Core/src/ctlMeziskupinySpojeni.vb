@@ -27,6 +27,7 @@ Public Class ctlMeziskupinySpojeni
             Case "Setting"
                 Dim sestava As New frmMeziskupiny
                 sestava.ShowDialog()
+                sestava.Dispose()
 
                 ' Reloading rebuilds the list from the database, so ticks not yet saved are lost.
                 Nacist()
