@@ -68,8 +68,9 @@ Public Class ctlPhoneLine
 
             Case NETCore.EventsWatcher.Enums.Events.NETPHONE_LineChangeUser
                 NacistDostupneLinky()
-                ' Only this event and GlobalStartHandling copy CurrentUserLine into iIDLine.
-                ' LineChangeState refreshes the shown line without changing which line it is.
+                ' This event, GlobalStartHandling and the log-on and log-off clicks copy
+                ' CurrentUserLine into iIDLine. LineChangeState refreshes the shown line without
+                ' changing which line it is.
                 iIDLine = CurrentUserLine
                 LoadActiveLineInfo()
 
@@ -242,7 +243,7 @@ Public Class ctlPhoneLine
     Dim iIDProvozovna As Integer = -1
     Dim iIDOsoba As Integer = -1
     Private Sub ShowLineState()
-        Dim rsData As ADODB.Recordset
+        Dim rsData As ADODB.Recordset = Nothing
         Dim sSQLString As String
         Try
 
@@ -357,6 +358,7 @@ Public Class ctlPhoneLine
                 MsgBox("Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString, MsgBoxStyle.Exclamation)
             End If
         Finally
+            If rsData IsNot Nothing AndAlso rsData.State = ADODB.ObjectStateEnum.adStateOpen Then rsData.Close()
             'Enabled proměnnách tlačítka ovlivňuje aktivita linek, a zároveň pokud je selectnuti kontakt povoluji odebrání - pokud je kontakt prázdný povoluji si vložit nový
             SetTlacitka()
 
@@ -409,6 +411,7 @@ Public Class ctlPhoneLine
                 If frm.ShowDialog = DialogResult.OK Then
                     Phone.UI.CurrentUserLine = frm.IDLine
                     PBXExtensionAgentStatusChange(CurrentUserLine, Phone.UI.AgentStatus.Login)
+                    iIDLine = CurrentUserLine
                     NETCore.EventsWatcher.UI.AddEvent(NETCore.EventsWatcher.Enums.Events.NETPHONE_LineChangeState)
                 End If
             Else
@@ -416,6 +419,7 @@ Public Class ctlPhoneLine
                 ' it is reset to -1.
                 PBXExtensionAgentStatusChange(CurrentUserLine, Phone.UI.AgentStatus.Logout)
                 CurrentUserLine = -1
+                iIDLine = CurrentUserLine
                 ' The raised event comes back through GlobalEventHandled and refreshes this panel.
                 NETCore.EventsWatcher.UI.AddEvent(NETCore.EventsWatcher.Enums.Events.NETPHONE_LineChangeState)
 
@@ -438,11 +442,13 @@ Public Class ctlPhoneLine
                 If frm.ShowDialog = DialogResult.OK Then
                     CurrentUserLine = frm.IDLine
                     PBXExtensionAgentStatusChange(CurrentUserLine, Phone.UI.AgentStatus.Login)
+                    iIDLine = CurrentUserLine
                     NETCore.EventsWatcher.UI.AddEvent(NETCore.EventsWatcher.Enums.Events.NETPHONE_LineChangeState)
                 End If
             Else
                 PBXExtensionAgentStatusChange(CurrentUserLine, Phone.UI.AgentStatus.Logout)
                 CurrentUserLine = -1
+                iIDLine = CurrentUserLine
                 NETCore.EventsWatcher.UI.AddEvent(NETCore.EventsWatcher.Enums.Events.NETPHONE_LineChangeState)
             End If
         End If
