@@ -32,9 +32,10 @@ Public Class ctlPhoneLines
 #End Region
 
 
-    Private Sub ThisDisposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ThisDisposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' Releases the private event handler that feeds eh_eEventHandled.
         Me.SystemEvents.Dispose()
+        If tmrCall IsNot Nothing Then tmrCall.Dispose()
     End Sub
 
     ''' <summary>
@@ -76,7 +77,9 @@ Public Class ctlPhoneLines
     ''' </summary>
     Private Sub eh_eStartHandling() Handles SystemEvents.GlobalStartHandling
         PopulateLines()
+        If tmrCall IsNot Nothing Then tmrCall.Dispose()
         tmrCall = New System.Timers.Timer(500)
+        tmrCall.SynchronizingObject = Me
         tmrCall.Start()
     End Sub
 
@@ -475,10 +478,14 @@ Public Class ctlPhoneLines
 
             Case "AgentLogin"
                 ' Needs at least one selected row with a numeric ID.
-                PBXExtensionAgentStatusChange(CInt(Grd.Selected.Rows(0).Cells("ID").Value), AgentStatus.Login)
+                If Grd.Selected.Rows.Count > 0 Then
+                    PBXExtensionAgentStatusChange(CInt(Grd.Selected.Rows(0).Cells("ID").Value), AgentStatus.Login)
+                End If
 
             Case "AgentLogout"
-                PBXExtensionAgentStatusChange(CInt(Grd.Selected.Rows(0).Cells("ID").Value), AgentStatus.Logout)
+                If Grd.Selected.Rows.Count > 0 Then
+                    PBXExtensionAgentStatusChange(CInt(Grd.Selected.Rows(0).Cells("ID").Value), AgentStatus.Logout)
+                End If
 
 
         End Select
@@ -497,6 +504,7 @@ Public Class ctlPhoneLines
 
             tmrCall = New System.Timers.Timer
             tmrCall.Interval = 800
+            tmrCall.SynchronizingObject = Me
             tmrCall.Start()
 
         End If
