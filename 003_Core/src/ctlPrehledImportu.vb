@@ -114,7 +114,7 @@ Public Class ctlPrehledImportu
             ' ID_Skupina. Only unused products of this import are removed. The import-tagged rows
             ' in the other tables are deleted without that check. The import itself is only marked
             ' Zruseno=1 with a date, so it stays in the list. Everything runs in one transaction.
-            cCommand.CommandText = "BEGIN TRAN DECLARE @IDImport int ; SET @IDImport = " & cImportID & _
+            cCommand.CommandText = "SET XACT_ABORT ON BEGIN TRAN DECLARE @IDImport int ; SET @IDImport = " & cImportID & _
                                     " DELETE	SKLAD_Produkty_Ceny  FROM    SKLAD_Produkty_Ceny 		LEFT JOIN 		SKLAD_Produkty ON SKLAD_Produkty.ID=SKLAD_Produkty_Ceny.ID_Produkt  		LEFT JOIN 		(SELECT COUNT(ID) as Pocet ,ID_Produkt FROM DOKLADY_Polozky GROUP BY ID_Produkt) as PDoklady1 ON PDoklady1.ID_Produkt = SKLAD_Produkty.ID  		LEFT JOIN 		(SELECT COUNT(ID) as Pocet ,ID_Skupina FROM DOKLADY_Polozky GROUP BY ID_Skupina) as PDoklady2 ON PDoklady2.ID_Skupina = SKLAD_Produkty.ID  WHERE	SKLAD_Produkty.ID is not null AND PDoklady1.Pocet  is null AND PDoklady2.Pocet  is null AND SKLAD_Produkty.ID_Import = @IDImport" & _
                                     " DELETE	SKLAD_Produkty_Obrazky  FROM    SKLAD_Produkty_Obrazky 		LEFT JOIN 		SKLAD_Produkty ON SKLAD_Produkty.ID=SKLAD_Produkty_Obrazky.ID_Produkt  		LEFT JOIN 		(SELECT COUNT(ID) as Pocet ,ID_Produkt FROM DOKLADY_Polozky GROUP BY ID_Produkt) as PDoklady1 ON PDoklady1.ID_Produkt = SKLAD_Produkty.ID  		LEFT JOIN 		(SELECT COUNT(ID) as Pocet ,ID_Skupina FROM DOKLADY_Polozky GROUP BY ID_Skupina) as PDoklady2 ON PDoklady2.ID_Skupina = SKLAD_Produkty.ID  WHERE	SKLAD_Produkty.ID is not null AND PDoklady1.Pocet  is null AND PDoklady2.Pocet  is null AND SKLAD_Produkty.ID_Import = @IDImport" & _
                                     " DELETE	SKLAD_Produkty_Nahrady  FROM    SKLAD_Produkty_Nahrady 		LEFT JOIN 		SKLAD_Produkty ON SKLAD_Produkty.ID=SKLAD_Produkty_Nahrady.ID_Nahrada  		LEFT JOIN 		(SELECT COUNT(ID) as Pocet ,ID_Produkt FROM DOKLADY_Polozky GROUP BY ID_Produkt) as PDoklady1 ON PDoklady1.ID_Produkt = SKLAD_Produkty.ID  		LEFT JOIN 		(SELECT COUNT(ID) as Pocet ,ID_Skupina FROM DOKLADY_Polozky GROUP BY ID_Skupina) as PDoklady2 ON PDoklady2.ID_Skupina = SKLAD_Produkty.ID  WHERE	SKLAD_Produkty.ID is not null AND PDoklady1.Pocet  is null AND PDoklady2.Pocet  is null AND SKLAD_Produkty.ID_Import = @IDImport" & _
@@ -166,7 +166,7 @@ Public Class ctlPrehledImportu
                 Case "Detail"
 
                     ' This uses the first selected row. With no selection, the indexing throws and
-                    ' the surrounding Try ends the click.
+                    ' the surrounding Try reports the error and ends the click.
                     Dim Frm As New FrmImportDetail(Grd.Selected.Rows(0).Cells("ID").Value)
                     Frm.Show()
 
@@ -194,7 +194,12 @@ Public Class ctlPrehledImportu
 
             End Select
 
-        Catch
+        Catch Ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.XPA Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Ex.ToString)
+            Else
+                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Ex.ToString, MsgBoxStyle.Exclamation)
+            End If
         End Try
 
     End Sub
@@ -221,8 +226,8 @@ Public Class ctlPrehledImportu
 
         Try
 
-            ' The detail opens for the selected row, not one looked up from oRowElement.
-            Dim Frm As New FrmImportDetail(Grd.Selected.Rows(0).Cells("ID").Value)
+            ' The detail opens for the row looked up from oRowElement.
+            Dim Frm As New FrmImportDetail(oRowElement.Row.Cells("ID").Value)
             Frm.Show()
 
         Catch
