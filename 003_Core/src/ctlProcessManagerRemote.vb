@@ -9,6 +9,10 @@ Public Class ctlProcessManagerRemote
     End Sub
 #Region "PROCESS MANAGER"
     Private WithEvents pmanager As NETCore.ThreadProcessing.ProcessManager
+
+    Private Sub ctlProcessManagerRemote_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        pmanager = Nothing
+    End Sub
 #End Region
 
 #Region "CONTROLS"
@@ -27,6 +31,10 @@ Public Class ctlProcessManagerRemote
     ''' The whole list is rebuilt on every state change instead of updating existing rows.
     ''' </summary>
     Private Sub pmanager_OnRemoteProcessStateChange() Handles pmanager.OnRemoteProcessStateChange
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf pmanager_OnRemoteProcessStateChange))
+            Return
+        End If
         Try
             Me.SuspendLayout()
             For Each c As Control In Me.Controls.Cast(Of Control)().ToArray()
@@ -48,9 +56,10 @@ Public Class ctlProcessManagerRemote
             Next
 
 
-            Me.ResumeLayout(True)
         Catch
 
+        Finally
+            Me.ResumeLayout(True)
         End Try
     End Sub
 
