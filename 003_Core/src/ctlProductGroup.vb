@@ -211,12 +211,13 @@ Public Class ctlProductGroup
                 If Reader.Read Then
                     ' Without a warehouse of its own the control uses the warehouse of the current
                     ' connection.
-                    Dim frmUpresnitProdukt As New Produkty.ActiveXForms.Frm_Upresnit_Podprodukt(IDProdukt, IIf(iIDSklad < 1, CurrentConnection.mdCurrent.IDSklad, iIDSklad))
-                    If frmUpresnitProdukt.ShowDialog = DialogResult.OK Then
-                        Return Val(frmUpresnitProdukt.Tag & "")
-                    Else
-                        Return -1
-                    End If
+                    Using frmUpresnitProdukt As New Produkty.ActiveXForms.Frm_Upresnit_Podprodukt(IDProdukt, IIf(iIDSklad < 1, CurrentConnection.mdCurrent.IDSklad, iIDSklad))
+                        If frmUpresnitProdukt.ShowDialog = DialogResult.OK Then
+                            Return Val(frmUpresnitProdukt.Tag & "")
+                        Else
+                            Return -1
+                        End If
+                    End Using
                 Else
                     Return ID
                 End If
