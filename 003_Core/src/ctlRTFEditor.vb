@@ -156,7 +156,8 @@ Public Class ctlRTFEditor
                 ' For "a teh b", StartIndex 2 and EndIndex 4 with "the" gives "a the b".
                 newText = buffer.Substring(0, lastClickedSpellingError.StartIndex) + replacement + buffer.Substring(lastClickedSpellingError.EndIndex + 1)
 
-                RichTextBox1.Text = newText
+                RichTextBox1.Select(lastClickedSpellingError.StartIndex, lastClickedSpellingError.EndIndex - lastClickedSpellingError.StartIndex + 1)
+                RichTextBox1.SelectedText = replacement
         End Select
     End Sub
 
@@ -175,8 +176,10 @@ Public Class ctlRTFEditor
         fontTool = CType(RTFUltraToolbarsManager.Tools("Font"), FontListTool)
         Dim fontSizeTool As ComboBoxTool
         fontSizeTool = CType(RTFUltraToolbarsManager.Tools("Font Size"), ComboBoxTool)
-        ' CSng throws when the size box is empty or not numeric.
-        Dim f As New Font(fontTool.Text, CSng(fontSizeTool.Text), fs)
+        ' When the size box is empty or not numeric, the control's own font size is used.
+        Dim size As Single
+        If Not Single.TryParse(fontSizeTool.Text, size) OrElse size <= 0 Then size = RichTextBox1.Font.Size
+        Dim f As New Font(fontTool.Text, size, fs)
         Return f
     End Function
 
@@ -195,7 +198,11 @@ Public Class ctlRTFEditor
             Case "Font"
                 fTool = CType(e.Tool, FontListTool)
                 ' Keeps the current size and style and changes only the face.
-                RichTextBox1.SelectionFont = New Font(fTool.Text, RichTextBox1.SelectionFont.Size, RichTextBox1.SelectionFont.Style)
+                If RichTextBox1.SelectionFont Is Nothing Then
+                    RichTextBox1.SelectionFont = GetCurrentFontInfo()
+                Else
+                    RichTextBox1.SelectionFont = New Font(fTool.Text, RichTextBox1.SelectionFont.Size, RichTextBox1.SelectionFont.Style)
+                End If
             Case "Font Size"
                 ' set the new font size.
                 fsTool = CType(RTFUltraToolbarsManager.Tools("Font Size"), ComboBoxTool)
@@ -304,7 +311,7 @@ Public Class ctlRTFEditor
                         Dim item As ListToolItem
                         item = listTool.ListToolItems.Add(Nothing, lastClickedSpellingError.Suggestions(i))
 
-                        If i >= MaxSuggestions Then Exit For
+                        If i >= MaxSuggestions - 1 Then Exit For
                     Next
                 End If
 
