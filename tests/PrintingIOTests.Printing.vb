@@ -75,6 +75,24 @@ Namespace Tests
             Assert.Equal("Zavolat zpět po 14:00", CStr(Scalar("SELECT Poznamka FROM NETCOM_PhoneLines_Log WHERE ID=@p0", IDLog)))
         End Sub
 
+        <Fact>
+        Public Sub MissedCallWithoutRingTimeShowsItsStoredRemark()
+            Connect()
+            Dim IDLine As Integer = Database.NewID("NETCOM_PhoneLines")
+            ' a handled missed call whose ring time was never recorded
+            Execute("INSERT INTO NETCOM_PhoneLines_Log (ID_Line, ID_Vyhodnoceni, CallerID, RingTimeSeconds, Poznamka, MissedHiden) VALUES (@p0, 2, '601123457', 12, @p1, 1)", IDLine, "Volal dvakrát")
+            Dim IDLog As Integer = CInt(Scalar("SELECT MAX(ID) FROM NETCOM_PhoneLines_Log WHERE ID_Line=@p0", IDLine))
+            Using f As New frmAddMissedCallRemark(IDLog)
+                f.Show()
+                Assert.Equal("Volal dvakrát", f.txtPoznamka.Text)
+                Assert.True(f.chkHiddenCall.Checked)
+                f.txtPoznamka.Text = "Volal dvakrát, zavolat zpět"
+                f.BtnOK.PerformClick()
+            End Using
+            Assert.Equal("Volal dvakrát, zavolat zpět", CStr(Scalar("SELECT Poznamka FROM NETCOM_PhoneLines_Log WHERE ID=@p0", IDLog)))
+            Assert.Equal(1, CInt(Scalar("SELECT MissedHiden FROM NETCOM_PhoneLines_Log WHERE ID=@p0", IDLog)))
+        End Sub
+
     End Class
 
 End Namespace

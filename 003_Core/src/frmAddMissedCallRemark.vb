@@ -29,7 +29,12 @@ Public Class frmAddMissedCallRemark
             If dr.Read Then
 
 
-                lblCasHovoru.Text = Format(dr("RingStart"), "dd.MM.yyyy HH:mm:ss")
+                ' Format throws on a null ring time, so that shows "---" and the rest still loads.
+                If IsDBNull(dr("RingStart")) Then
+                    lblCasHovoru.Text = "---"
+                Else
+                    lblCasHovoru.Text = Format(dr("RingStart"), "dd.MM.yyyy HH:mm:ss")
+                End If
 
 
                 lblCallerID.Text = Trim(dr("CallerID") & "")
@@ -69,7 +74,8 @@ Public Class frmAddMissedCallRemark
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            BtnOK.Enabled = False
         Finally
             NETCore.Database.Close(dr, cmd)
         End Try
@@ -128,6 +134,7 @@ Public Class frmAddMissedCallRemark
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            Throw
         Finally
             NETCore.Database.Close(cmd)
         End Try
@@ -136,7 +143,12 @@ Public Class frmAddMissedCallRemark
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
 
-        Ulozit()
+        Try
+            Ulozit()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
 
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
