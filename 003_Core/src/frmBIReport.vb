@@ -238,6 +238,8 @@ Public Class frmBIReport
         dt.Columns.Add("PlneniMarze", GetType(Decimal))
         dt.Columns.Add("Mena")
 
+        Me.lstReport.BeginUpdate()
+
         Try
             Dim MenaZkratka As String = Currency.aa.Zkratka
             ' The year, month and day come from the local clock at refresh time, so every refresh
