@@ -24,16 +24,20 @@ Public Class frmCenovaOblast
     Sub Ulozit()
         Dim rsTable As New ADODB.Recordset
         rsTable.Open("SELECT * from GLOBAL_PriceAreas where ID=" & iID, CurrentConnection.mdCurrent.ADO, 2, 3)
+        Try
 
-        ' If no row matches iID, nothing is written, yet the dialog still closes as OK.
-        If rsTable.EOF = False Then
-            rsTable.Fields("Nazev").Value = TxtHladina.Text
-            rsTable.Fields("Popis").Value = txtPopis.Text
-            rsTable.Update()
-        End If
+            ' If no row matches iID, nothing is written, yet the dialog still closes as OK.
+            If rsTable.EOF = False Then
+                rsTable.Fields("Nazev").Value = TxtHladina.Text
+                rsTable.Fields("Popis").Value = txtPopis.Text
+                rsTable.Update()
+            End If
 
-        rsTable.Close()
-        rsTable = Nothing
+        Finally
+            If rsTable.EditMode <> ADODB.EditModeEnum.adEditNone Then rsTable.CancelUpdate()
+            rsTable.Close()
+            rsTable = Nothing
+        End Try
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
