@@ -220,7 +220,7 @@ Partial Public Class Print
             "           DOKLADY_Polozky.Mnozstvi_Vydej ," &
             "            DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej as Cena_Sklad ," &
             "            Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)  as Obchodni_Marze ," &
-            "            CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta ," &
+            "            CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 OR Mnozstvi_Vydej=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta ," &
             "            DOKLADY_Polozky.Cena_MJ ," &
             "            DOKLADY_Polozky.Cena_Celkem ," &
             "            DOKLADY_Polozky.Cena_MJ_PoSleve ," &

@@ -219,7 +219,7 @@ Partial Public Class Print
             "           DOKLADY_Polozky.Mnozstvi_Vydej , " & _
             "            DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej as Cena_Sklad , " & _
             "            Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)  as Obchodni_Marze , " & _
-            "            CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta , " & _
+            "            CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 OR Mnozstvi_Vydej=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta , " & _
             "            DOKLADY_Polozky.Cena_MJ , " & _
             "            DOKLADY_Polozky.Cena_Celkem , " & _
             "           DOKLADY_Polozky.Cena_MJ_PoSleve , " & _
