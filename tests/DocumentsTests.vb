@@ -307,6 +307,41 @@ Namespace Tests
             Assert.Empty(r.Messages)
         End Sub
 
+        ''' <summary>The partner picker of the program: it returns the partner it is given.</summary>
+        Public Class PartnerPicker
+            Public ID As Integer
+            Public Function List() As Integer
+                Return ID
+            End Function
+        End Class
+
+        <Fact>
+        Public Sub ReceivedDocumentForACustomerTotalsVatAtTheRateOfItsGroup()
+            Connect()
+            Dim r As New Robot()
+            Dim IDSkupina As Integer = NewGroup("W")
+            Dim Mena As Integer = Setting.SettingForMenaKurz.HlavniObchodniMena
+            Dim IDDodavatel As Integer = NewPartner()
+            Dim Doc As Integer = Doklady.Prijate.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDDodavatel, CurrentConnection.mdCurrent.IDStredisko, "DW-" & IDDodavatel, Today, Today.AddDays(14), Today, Today, False, False, False, Today.Year, Today.Month, Mena, 1, 1)
+            Dim Polozky = Doklady.Prijate.Enums.TypZobrazeniPolozek.PolozkyDokladu
+            Assert.True(Doklady.Prijate.Doklad.CreateItem(Doc, Polozky, False, 1, 2, CStr(IDSkupina), "W2", "Dodávka", "", 100, 200, 0, 0, 0) > 0)
+            Dim Obrazovky As Object = Partneri.IxlezaInterfaceClass_Partner.iInterfaceClass
+            Partneri.Partner.SetNew(New PartnerPicker With {.ID = NewPartner()})
+            Try
+                Using f As New frmCopyDokladOptions2(Doc, False, True, Polozky)
+                    ' 2 x 100.00 with a 10 % markup is 220.00, with the group's 21 % VAT 266.20
+                    f.optCenaPrirazkou.Checked = True
+                    f.nmProcenta.Value = 10D
+                    Assert.Equal(220.0, Database.cSysnum(f.lblCelkemBezDPH.Text), 2)
+                    Assert.Equal(266.2, Database.cSysnum(f.lblCelkemsDPH.Text), 2)
+                End Using
+            Finally
+                Partneri.Partner.SetNew(Obrazovky)
+            End Try
+            r.Dispose()
+            Assert.Empty(r.Messages)
+        End Sub
+
         <Fact>
         Public Sub ReceiptCheckListsALineWithoutProductAndPriceAndKeepsOKOff()
             Connect()

@@ -111,7 +111,7 @@ Public Class frmCopyDokladOptions2
                 "   DOKLADY_Polozky.Mnozstvi_Prijem , " & _
                 "    DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej as Cena_Sklad , " & _
                 "    Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)  as Obchodni_Marze , " & _
-                "    CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta , " & _
+                "    CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 OR isnull(Mnozstvi_Vydej,0)=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta , " & _
                 "    DOKLADY_Polozky.Cena_MJ , " & _
                 "    DOKLADY_Polozky.Cena_Celkem , " & _
                 "    DOKLADY_Polozky.Cena_MJ_PoSleve , " & _
@@ -365,14 +365,15 @@ Public Class frmCopyDokladOptions2
                 jednotkovaCena = 0
 
                 IDSkladKarta = -1
-                dphSazba = NETCore.Produkty.Skupina.DPHSazba(IDSkladKarta).Sazba
+                IDProduktu = Val(lstItems.CheckedItems(i).SubItems.Item("ID_Produkt").Value & "")
+                ' The rate of the item's product group, as the slip created from this dialog gets it.
+                dphSazba = NETCore.Produkty.Skupina.DPHSazba(NETCore.Produkty.Produkt.IDSkupina(IDProduktu)).Sazba
 
                 ' In markup mode the base is the discounted unit price from the received document,
                 ' read back from the column text formatted "# ### ##0.00".
                 jednotkovaCena = NETCore.Database.cSysnum(lstItems.CheckedItems(i).SubItems.Item("CenaMJ").Value & "")
 
                 Mnozstvi = NETCore.Database.cSysnum(lstItems.CheckedItems(i).SubItems.Item("Mnozstvi").Value & "")
-                IDProduktu = Val(lstItems.CheckedItems(i).SubItems.Item("ID_Produkt").Value & "")
                 If optCenaPrirazkou.Checked = True Then
                     ' Markup factor is 1 + percent/100. The editor allows -100 to 100, so the
                     ' factor runs from 0 to 2. Example: unit price 100.00, markup 15, quantity 2
