@@ -29,20 +29,27 @@ Public Class frmDruhPrijmu
     Private Sub CboDruhVydeje_ValueChanged(sender As Object, e As EventArgs) Handles CboDruhPrijmu.ValueChanged
         Try
             Dim sSQLCommand As New SqlClient.SqlCommand("SELECT Popis,Statistiky from DOKLADY_CIS_Druh_Prijmu with (nolock) where ID=@ID", NETCore.Database.Connection)
+            If CboDruhPrijmu.SelectedItem Is Nothing Then
+                LblPopis.Text = ""
+                Exit Sub
+            End If
             sSQLCommand.Parameters.AddWithValue("@ID", CboDruhPrijmu.SelectedItem.DataValue)
             Dim sSQLReader As SqlClient.SqlDataReader
             sSQLReader = sSQLCommand.ExecuteReader()
-            If sSQLReader.Read Then
-                ' Concatenating "" turns a DBNull description into an empty string, so Trim does
-                ' not fail.
-                LblPopis.Text = Trim(sSQLReader.Item("Popis") & "")
+            Try
+                If sSQLReader.Read Then
+                    ' Concatenating "" turns a DBNull description into an empty string, so Trim
+                    ' does not fail.
+                    LblPopis.Text = Trim(sSQLReader.Item("Popis") & "")
 
 
-            Else
-                ' Shown when no row has the selected ID.
-                LblPopis.Text = "---"
-            End If
-            NETCore.Database.Close(sSQLReader, sSQLCommand)
+                Else
+                    ' Shown when no row has the selected ID.
+                    LblPopis.Text = "---"
+                End If
+            Finally
+                NETCore.Database.Close(sSQLReader, sSQLCommand)
+            End Try
         Catch ex As Exception
             ' For the van interface type the error is logged as an event instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.van Then
