@@ -47,7 +47,7 @@ Public Class frmGetSklad
             Next
 
             ' The first item is the fallback when IDSelected was removed or is not in the list.
-            cboSklad.SelectedIndex = 0
+            If cboSklad.Items.Count > 0 Then cboSklad.SelectedIndex = 0
             For i As Integer = 0 To cboSklad.Items.Count - 1
                 If cboSklad.Items(i).DataValue = IDSelected Then
                     cboSklad.SelectedIndex = i
