@@ -89,6 +89,7 @@ Public Class frmGetTecDocBrand
       If SelectedID > 0 Then
         For ii = 0 To Grd.Rows.Count - 1
           If Grd.Rows(ii).Cells("TecDoc_ID").Value = SelectedID Then
+            Grd.Selected.Rows.Clear()
             Grd.ActiveRow = Grd.Rows(ii)
             Grd.ActiveRow.Selected = True
 
@@ -217,7 +218,7 @@ Public Class frmGetTecDocBrand
 
   Private Sub frmGetTecDocBrand_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     If Me.DialogResult = System.Windows.Forms.DialogResult.OK Then
-      If Grd.Selected.Rows.Count = 0 Then
+      If Grd.Selected.Rows.Count = 0 AndAlso Grd.Rows.Count > 0 Then
         MsgBox(Translator.LocalizedStringByKey("<LS:2950#>"), MsgBoxStyle.Information)
         e.Cancel = True
         Me.DialogResult = Windows.Forms.DialogResult.None
