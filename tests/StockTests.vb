@@ -122,6 +122,20 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub PriceLevelPickerPreselectsTheGivenLevel()
+            Connect()
+            Core.NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            Dim t As String = Tag()
+            Dim IDHladina As Integer = NextID("GLOBAL_CenoveHladiny")
+            Execute("INSERT INTO GLOBAL_CenoveHladiny (ID, Nazev, Rabat_Procenta, Referencni) VALUES (" & IDHladina & ", 'A Hladina " & t & "', 5, 0)")
+            Execute("INSERT INTO GLOBAL_CenoveHladiny (ID, Nazev, Rabat_Procenta, Referencni) VALUES (" & IDHladina + 1 & ", 'B Hladina " & t & "', 15, 0)")
+            Using f As New frmListCenoveHladiny(IDHladina + 1)
+                Assert.Equal(1, f.Grd.Selected.Rows.Count)
+                Assert.Equal(IDHladina + 1, CInt(f.Grd.Selected.Rows(0).Cells("ID").Value))
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub PartnerLookupByIcoShortcutAndContact()
             Connect()
             Dim t As String = Tag()

@@ -19,6 +19,7 @@ Public Class frmListCenoveHladiny
     Public Sub New( ByVal IDSelected As Integer)
 
         InitializeComponent()
+        iIDSelected = IDSelected
         Nacist()
 
     End Sub
