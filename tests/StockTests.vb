@@ -136,6 +136,18 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub PriceAreaPickerPreselectsTheGivenArea()
+            Connect()
+            Core.NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            Dim IDOblast As Integer = NextID("GLOBAL_PriceAreas")
+            Execute("INSERT INTO GLOBAL_PriceAreas (ID, Nazev, Popis) VALUES (" & IDOblast & ", 'Oblast " & Tag() & "', '')")
+            Using f As New frmListCenoveOblasti(IDOblast)
+                Assert.Equal(1, f.Grd.Selected.Rows.Count)
+                Assert.Equal(IDOblast, CInt(f.Grd.Selected.Rows(0).Cells("ID").Value))
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub PartnerLookupByIcoShortcutAndContact()
             Connect()
             Dim t As String = Tag()

@@ -10,6 +10,7 @@ Public Class frmListCenoveOblasti
 #Region "Public Function"
     Public Sub New(ByVal IDSelected As Int32)
         InitializeComponent()
+        iIDSelected = IDSelected
         Nacist()
     End Sub
 
