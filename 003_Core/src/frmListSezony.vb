@@ -170,7 +170,12 @@ Public Class frmListSezony
                 Case "Refresh"
                     Me.Nacist()
             End Select
-        Catch
+        Catch ex As Exception
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Desktop Then
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
+            Else
+                MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, 48)
+            End If
         End Try
     End Sub
 
