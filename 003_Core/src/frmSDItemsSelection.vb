@@ -29,6 +29,9 @@ Public Class frmSDItemsSelection
         NETCore.UserInterface.MainForm.GetNew.SetCursor(Cursors.WaitCursor)
         Application.DoEvents()
 
+        Dim sprSeznamSkladovychKaret As SqlClient.SqlCommand = Nothing
+        Dim odrSeznamSkladovychKaret As SqlDataReader = Nothing
+
         Try
 
             Dim strSQL As String
@@ -60,7 +63,7 @@ Public Class frmSDItemsSelection
                      "           DOKLADY_Polozky.Mnozstvi_Vydej , " & _
                      "            DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej as Cena_Sklad , " & _
                      "            Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)  as Obchodni_Marze , " & _
-                     "            CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 THEN 100 ELSE  100 / (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta , " & _
+                     "            CASE WHEN isnull(Cena_MJ_Nakupni,0)=0 THEN 100 ELSE  100 / NULLIF(DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej, 0) *  (Cena_Celkem_PoSleve - (DOKLADY_Polozky.Cena_MJ_Nakupni * Mnozstvi_Vydej)) END  as Obchodni_Marze_Procenta , " & _
                      "            DOKLADY_Polozky.Cena_MJ , " & _
                      "            DOKLADY_Polozky.Cena_Celkem , " & _
                      "            DOKLADY_Polozky.Cena_MJ_PoSleve , " & _
@@ -105,9 +108,9 @@ Public Class frmSDItemsSelection
             strSQL = "SELECT * FROM (" & strSQL & ") DTBLORDER " & _
                      "ORDER BY  Kod_Zbozi Asc "
 
-            Dim sprSeznamSkladovychKaret As New SqlClient.SqlCommand(strSQL, NETCore.Database.Connection)
+            sprSeznamSkladovychKaret = New SqlClient.SqlCommand(strSQL, NETCore.Database.Connection)
 
-            Dim odrSeznamSkladovychKaret As SqlDataReader = sprSeznamSkladovychKaret.ExecuteReader
+            odrSeznamSkladovychKaret = sprSeznamSkladovychKaret.ExecuteReader
 
             ' The list is cleared first so that running the load again does not duplicate lines.
             lstItems.Items.Clear()
@@ -153,6 +156,10 @@ Public Class frmSDItemsSelection
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & objException.ToString, MsgBoxStyle.Exclamation)
             End If
+
+        Finally
+            If odrSeznamSkladovychKaret IsNot Nothing AndAlso Not odrSeznamSkladovychKaret.IsClosed Then odrSeznamSkladovychKaret.Close()
+            If sprSeznamSkladovychKaret IsNot Nothing Then sprSeznamSkladovychKaret.Dispose()
 
         End Try
 
