@@ -304,6 +304,32 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub PositionPickerListsAPositionOfTwoCardsOnce()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDSklad As Integer = AddWarehouse("R" & t.Substring(0, 4), "Pozice dvou karet " & t, -1)
+            Dim IDPozice As Integer = NextID("SKLAD_CIS_Pozice")
+            Execute("INSERT INTO SKLAD_CIS_Pozice (ID, ID_Sklad, Patro, rada, regal, Police, Oddil) VALUES (" & IDPozice & ", " & IDSklad & ", '8', 'D" & t.Substring(0, 3) & "', '02', '1', '1')")
+            Dim IDDod As Integer = AddPartner("D2 " & t, "3" & t.Substring(0, 7), "Y" & t.Substring(0, 4), 0)
+            ' two cards share the position
+            For Each Kod As String In {"R", "S"}
+                Dim g As Integer = AddGroupCard(Kod & t, "BOSCH", AddStructureRows("Dvě " & Kod & t, "P " & Kod & t, "S " & Kod & t, "N " & Kod & t))
+                NETCore.Sklad.SkladoveKarty.Karta.AddPozice(IDPozice, NETCore.Sklad.SkladoveKarty.Karta.GetID(Produkty.Produkt.GetID(g, IDDod, True), IDSklad, True))
+            Next
+            ' the picker of all positions offers it once
+            Dim Offered As New List(Of Integer)
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                          Dim v As frmSkladVyberPozice = TryCast(f, frmSkladVyberPozice)
+                                                          If v Is Nothing Then f.Close() : Return
+                                                          For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In v.grd.Rows
+                                                              Offered.Add(CInt(r.Cells("ID").Value))
+                                                          Next
+                                                          v.BtnStorno.PerformClick()
+                                                      End Sub, Sub() Assert.Equal(-1, NETCore.Sklad.SkladoveKarty.Karta.GetPositionList(False)))
+            Assert.Equal(1, Offered.Where(Function(i) i = IDPozice).Count())
+        End Sub
+
+        <Fact>
         Public Sub PartnerListShowsCompaniesWithTheirBranches()
             Connect()
             Dim t As String = Tag()

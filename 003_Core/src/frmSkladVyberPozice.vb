@@ -34,7 +34,7 @@ Public Class frmSkladVyberPozice
             ' example, Patro '1', Rada null, Regal '3', Police '2' and Oddil 'A' give "1-X-3-2-A".
             ' Ulice is not part of it. The grid column OddilPolice is filled from Oddil, and
             ' OddilPolicePoradi from OddilPolice.
-            SQLStr = "SELECT " _
+            SQLStr = "SELECT DISTINCT " _
                              & "         SKLAD_CIS_Pozice.ID, " _
                              & "         isnull(SKLAD_CIS_Pozice.Patro, 'X') " _
                              & "           + '-' + isnull(SKLAD_CIS_Pozice.Rada, 'X') " _
