@@ -12,6 +12,11 @@ Public Class frmVzhled_Copy
     ''' </summary>
     Dim iID As Integer = -1
 
+    ''' <summary>
+    ''' Set by Ulozit when an insert fails.
+    ''' </summary>
+    Dim bChyba As Boolean = False
+
     Public Sub New(ByVal ID As Integer)
 
         InitializeComponent()
@@ -90,9 +95,14 @@ Public Class frmVzhled_Copy
 
             If ValidateForm() Then
 
+                bChyba = False
                 Ulozit()
 
-                MsgBox("Kopírování je dokončeno.", MsgBoxStyle.Information)
+                If bChyba Then
+                    e.Cancel = True
+                Else
+                    MsgBox("Kopírování je dokončeno.", MsgBoxStyle.Information)
+                End If
 
             Else
 
@@ -124,6 +134,7 @@ Public Class frmVzhled_Copy
             Next
 
         Catch ex As Exception
+            bChyba = True
             If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Core Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
