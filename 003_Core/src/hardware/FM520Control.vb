@@ -550,8 +550,8 @@ Namespace hardware
 		''' Funkce pro odeslani dat na take pokud je potreba vratit zpravu - overload pro vice radku
 		''' </summary>
 		Private Function SendDataToPrinter(ByVal Kod As KodyModulu, ByVal DatovyRamecCol As Collection) As NavratovyStav
-			' In this overload the items are sent as given. There is no DLE doubling, and the CRC
-			' is taken over the same collection.
+			' In this overload the items are sent as given, with a data byte equal to DLE doubled,
+			' and the CRC is taken over the same collection.
 			Me.ModuleResponse = False
 			Me.TimerElapsed = False
 
@@ -568,7 +568,7 @@ Namespace hardware
 				Dim zdvojenidle As Integer = 0
 
 
-				' The length is the item count, because nothing is doubled here.
+				' The length is the item count, before DLE doubling.
 				hexdelka = DecToHex(DatovyRamecCol.Count)
 
 				If hexdelka <> "&h10" Then
@@ -587,6 +587,11 @@ Namespace hardware
 					' Each item goes through DecToHex, so a string item must hold a decimal number
 					' from 0 to 255. For example, "27" is sent as 0x1B.
 					buff(3 + zdvojenidle + i) = DecToHex(DatovyRamecCol.Item(i))
+					If buff(3 + zdvojenidle + i) = KodySeriovehoPortu.DLE Then
+						ReDim Preserve buff(buff.Length)
+						zdvojenidle += 1
+						buff(3 + zdvojenidle + i) = KodySeriovehoPortu.DLE
+					End If
 				Next
 
 				Dim worddelka As Integer = buff.Length - 3
@@ -755,7 +760,7 @@ Namespace hardware
 			' The module reply is read as exactly five bytes, with the status in the third.
 			' ReadByte blocks until each byte arrives.
 			Dim cache(0 To 4) As Byte
-			Me.ModuleResponse = False 'reset fleg
+			If Me.serport.BytesToRead = 0 Then Exit Sub
 
 
 			For i = 0 To 4
