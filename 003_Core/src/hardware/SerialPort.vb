@@ -24,7 +24,6 @@ Public Class SerialPort
         cbox.Items.Add(19200, 19200)
         cbox.Items.Add(38400, 38400)
         cbox.Items.Add(57600, 57600)
-        cbox.Items.Add(19200, 19200)
         cbox.Items.Add(115200, 115200)
         cbox.Items.Add(128000, 128000)
     End Sub
@@ -47,7 +46,6 @@ Public Class SerialPort
         cbox.Items.Add(19200, 19200)
         cbox.Items.Add(38400, 38400)
         cbox.Items.Add(57600, 57600)
-        cbox.Items.Add(19200, 19200)
         cbox.Items.Add(115200, 115200)
         cbox.Items.Add(128000, 128000)
 
