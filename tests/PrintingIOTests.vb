@@ -199,6 +199,28 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReaderPortSettings_SavedAfterAnEmptyFileAreReadBack()
+            Dim Old As String = hardware.SerialPortCtecka.Cfile
+            Directory.CreateDirectory(Work)
+            hardware.SerialPortCtecka.Cfile = Path.Combine(Work, "hardware-" & Guid.NewGuid.ToString("N") & ".ns")
+            Try
+                ' An empty settings file gives the defaults.
+                File.WriteAllText(hardware.SerialPortCtecka.Cfile, "")
+                Dim Nastaveni = hardware.SerialPortCtecka.LoadSerPortSettings()
+                Assert.False(Nastaveni.SavedSetting)
+                Nastaveni.Port = "COM3"
+                Nastaveni.Baud = 19200
+                hardware.SerialPortCtecka.SaveSerPortSettings(Nastaveni)
+                Dim Znovu = hardware.SerialPortCtecka.LoadSerPortSettings()
+                Assert.True(Znovu.SavedSetting)
+                Assert.Equal("COM3", Znovu.Port)
+                Assert.Equal(19200, Znovu.Baud)
+            Finally
+                hardware.SerialPortCtecka.Cfile = Old
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub FolderDeletedForGood_TakesItsWholeSubtreeWithTheFiles()
             Connect()
             Dim Archiv As Integer = IO.Folders.Folder.AddNew("Archiv C17", 1)

@@ -30,8 +30,11 @@ Public Class SerialPortCtecka
                 Dim Setting As New SerialPortSettings
 
                 FileOpen(1, Cfile, OpenMode.Input)
-                Input(1, Data)
-                FileClose(1)
+                Try
+                    Input(1, Data)
+                Finally
+                    FileClose(1)
+                End Try
 
                 aes = New clsAESV2(clsAESV2.KeySize.Bits128, "ENCRYPTION_KEY_PLACEHOLDER") 'Nastavíme klíč pro šifrování
                 Data = aes.Decrypt(Data)
