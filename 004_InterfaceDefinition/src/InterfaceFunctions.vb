@@ -70,7 +70,7 @@ Public Class InterfaceFunctions
     End Function
     Public Shared Function cStringDate(ByVal d As Object, ByVal Format As String, ByVal NullText As String) As String
         Try
-            If d Is Nothing Then Return NullText
+            If d Is Nothing OrElse IsDBNull(d) Then Return NullText
             Return Strings.Format(d, Format)
         Catch
             Return NullText

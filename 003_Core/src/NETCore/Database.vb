@@ -294,7 +294,7 @@ Public Class Database
         Try
             ' Strings.Format is qualified because the Format parameter hides the function. Any
             ' formatting failure returns NullText.
-            If d Is Nothing Then Return NullText
+            If d Is Nothing OrElse IsDBNull(d) Then Return NullText
             Return Strings.Format(d, Format)
         Catch
             Return NullText
