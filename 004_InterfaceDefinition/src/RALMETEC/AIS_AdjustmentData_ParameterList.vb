@@ -44,7 +44,7 @@ End Class
 ''' <summary>
 ''' Holds the parameters of one group, keyed by "KEY_" plus the parameter ID.
 ''' </summary>
-Public Class AIS_AdjustmentData_ParameterGroup
+<Serializable()> Public Class AIS_AdjustmentData_ParameterGroup
     Private iList As Collection
     Private iGroupName As String
     Private iGroupID As Integer
