@@ -24,6 +24,19 @@ Public Class InterfaceDefinitionTests
     End Sub
 
     <Fact>
+    Public Sub AManualListWalkedByItsOwnCursorGivesEveryGroupInOrder()
+        Dim l As New RALMETEC.AIS_TechnicalManual_List
+        l.Add(New RALMETEC.AIS_TechnicalManuals_ManualGroups(5, "Motor"))
+        l.Add(New RALMETEC.AIS_TechnicalManuals_ManualGroups(9, "Brzdy"))
+        Dim Names As New List(Of String)
+        l.Reset()
+        While l.MoveNext()
+            Names.Add(CType(l.Current, RALMETEC.AIS_TechnicalManuals_ManualGroups).ManualGroupName)
+        End While
+        Assert.Equal("Motor,Brzdy", String.Join(",", Names))
+    End Sub
+
+    <Fact>
     Public Sub Web2ConfigurationSaveThenLoadKeepsValues()
         Dim file = Path.GetTempFileName()
         Dim cfg = WEB2Configuration.GetDefaultConfiguration

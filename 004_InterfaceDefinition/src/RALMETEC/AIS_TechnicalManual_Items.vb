@@ -69,7 +69,7 @@ Namespace RALMETEC
         End Sub
         Readonly Property Current() As Object Implements System.Collections.IEnumerator.Current
             Get
-                Return iList.Item(position)
+                Return iList.Item(position + 1)
             End Get
         End Property
         ''' <summary>
@@ -89,7 +89,7 @@ Namespace RALMETEC
     ''' One manual group. Its subgroups follow the same duplicate, key and 1-based index rules as
     ''' the list above.
     ''' </summary>
-    Public Class AIS_TechnicalManuals_ManualGroups
+    <Serializable()> Public Class AIS_TechnicalManuals_ManualGroups
         Implements System.Collections.IEnumerator, System.Collections.IEnumerable
 
         Private iManualGroupID As Integer
@@ -148,7 +148,7 @@ Namespace RALMETEC
         End Sub
         Readonly Property Current() As Object Implements System.Collections.IEnumerator.Current
             Get
-                Return iList.Item(position)
+                Return iList.Item(position + 1)
             End Get
         End Property
         Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
@@ -224,7 +224,7 @@ Namespace RALMETEC
         End Sub
         Readonly Property Current() As Object Implements System.Collections.IEnumerator.Current
             Get
-                Return iList.Item(position)
+                Return iList.Item(position + 1)
             End Get
         End Property
         Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
