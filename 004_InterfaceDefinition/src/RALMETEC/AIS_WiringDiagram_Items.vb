@@ -64,7 +64,7 @@ Namespace RALMETEC
         End Sub
         Readonly Property Current() As Object Implements System.Collections.IEnumerator.Current
             Get
-                Return iList.Item(position)
+                Return iList.Item(position + 1)
             End Get
         End Property
         Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
@@ -80,7 +80,7 @@ Namespace RALMETEC
     ''' One diagram group. The same duplicate and key rules apply one level down, keyed by
     ''' WiringDiagramSubGroupID.
     ''' </summary>
-    Public Class AIS_WiringDiagram_DiagramGroups
+    <Serializable()> Public Class AIS_WiringDiagram_DiagramGroups
         Implements System.Collections.IEnumerator, System.Collections.IEnumerable
 
         Private iWiringDiagramGroupID As Integer
@@ -136,7 +136,7 @@ Namespace RALMETEC
         End Sub
         Readonly Property Current() As Object Implements System.Collections.IEnumerator.Current
             Get
-                Return iList.Item(position)
+                Return iList.Item(position + 1)
             End Get
         End Property
         Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
@@ -213,7 +213,7 @@ Namespace RALMETEC
         End Sub
         Readonly Property Current() As Object Implements System.Collections.IEnumerator.Current
             Get
-                Return iList.Item(position)
+                Return iList.Item(position + 1)
             End Get
         End Property
         Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
