@@ -48,7 +48,7 @@ Namespace RALMETEC
     Public ReadOnly Property Current() As Object Implements _
             System.Collections.IEnumerator.Current
         Get
-            Return iList.Item(position)
+            Return iList.Item(position + 1)
         End Get
     End Property
 
