@@ -265,7 +265,7 @@ Namespace RALMETEC
                         oItemSupplier.StavySkladu.Sklad_Dodavatel_Dispozice > 0 Then
                             Return True
                         Else
-                            Return False
+                            Continue For
                         End If
                     Else
                         oItem = CType(iList.Item(i), CatalogItemDetail)
@@ -275,7 +275,7 @@ Namespace RALMETEC
                         oItem.StavySkladu.Sklad_Hlavni_Dispozice > 0 Then
                             Return True
                         Else
-                            Return False
+                            Continue For
                         End If
                     End If
                 Next
