@@ -114,12 +114,12 @@ Namespace RALMETEC
 
             Public ReadOnly Property Current() As Object Implements IEnumerator.Current
                 Get
-                    Return iList(_pos)
+                    Return iList(_pos + 1)
                 End Get
             End Property
 
             Public Function MoveNext() As Boolean Implements System.Collections.IEnumerator.MoveNext
-                If _pos < iList.Count Then
+                If _pos + 1 < iList.Count Then
                     _pos = _pos + 1
                     Return True
                 Else
