@@ -383,7 +383,10 @@ FilterOK:
                             slMapa.Add(Replace(x.Brand(cf.InformationSourcePriorityBrands), " ", "") & "___" & x.ID, x.ID)
 
                         Case WebCatalogItemSortMode.Znacka_KodPolozky
-                            slMapa.Add(Replace(x.Brand(cf.InformationSourcePriorityBrands), " ", "") & "_" & x.TecDocItem.ArticleNo & "___" & x.ID, x.ID)
+                            slMapa.Add(Replace(x.Brand(cf.InformationSourcePriorityBrands), " ", "") & "_" & x.CatalogItem.KodSkupiny & "___" & x.ID, x.ID)
+
+                        Case WebCatalogItemSortMode.KodTecDoc
+                            slMapa.Add(x.TecDocItem.ArticleNo & "___" & x.ID, x.ID)
 
                     End Select
                 Next
