@@ -37,6 +37,19 @@ Public Class InterfaceDefinitionTests
     End Sub
 
     <Fact>
+    Public Sub EachItemOfADeliveryNoteKeepsItsOwnIDInTheXml()
+        Dim d As New RALMETECInformation.DeliveryAdvice(7001, 1, "DL-7001", New Date(2026, 3, 2), "DL", "Osobně", "ACME", 100, 121, 0, 121, False, "CZK", "CZK", "Hotově")
+        d.Items.Add("A", New RALMETECInformation.DeliveryAdviceItem With {.ID = 11, .KodProduktu = "P1"})
+        d.Items.Add("B", New RALMETECInformation.DeliveryAdviceItem With {.ID = 12, .KodProduktu = "P2"})
+        Dim Ids As New List(Of String)
+        For Each n As Xml.XmlNode In d.SaveToXML().SelectNodes("//DeliveryAdvice/InvoiceItems/Item")
+            Ids.Add(n.Attributes("ID").Value)
+        Next
+        Ids.Sort()
+        Assert.Equal("11,12", String.Join(",", Ids))
+    End Sub
+
+    <Fact>
     Public Sub Web2ConfigurationSaveThenLoadKeepsValues()
         Dim file = Path.GetTempFileName()
         Dim cfg = WEB2Configuration.GetDefaultConfiguration

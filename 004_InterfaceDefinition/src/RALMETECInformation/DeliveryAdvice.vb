@@ -250,7 +250,7 @@ Public Class DeliveryAdvice
                     iNode.AppendChild(iSubNode)
 
                     iAttribute = iDoc.CreateAttribute("ID")
-                    iAttribute.Value = Trim(.ID)
+                    iAttribute.Value = Trim(iInvoiceItem.ID)
                     iSubNode.Attributes.Append(iAttribute)
 
                     iAttribute = iDoc.CreateAttribute("ItemTypeID")
