@@ -8,6 +8,7 @@ Public Class AddProjectItem
     Dim iNewMode As Boolean = False
     Dim iLoaded As Boolean = False
     Dim CommentAdded As Boolean = False
+    Dim iSaveFailed As Boolean = False
 
     ''' <summary>
     ''' Constructor. Shows form in edit mode with data of task with spec. ID. in the iID argument.
@@ -49,6 +50,12 @@ Public Class AddProjectItem
 
                 SaveForm()
 
+                ' A failed save keeps the dialog open, as a failed validation does.
+                If iSaveFailed Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
+
                 ' Raised after SaveForm, so handlers read the saved row.
                 ProjectCore.ProjectEventsHandler.Raise_OnTaskChange(iID)
 
@@ -71,8 +78,9 @@ Public Class AddProjectItem
 
         End If
 
-        ' A comment that was added still triggers the email when the dialog is cancelled.
-        If (Me.DialogResult = Windows.Forms.DialogResult.OK) Or CommentAdded Then
+        ' A comment that was added still triggers the email when the dialog is cancelled,
+        ' unless the new row was deleted above.
+        If (Me.DialogResult = Windows.Forms.DialogResult.OK) Or (CommentAdded And Not iNewMode) Then
 
             ProjectCore.SendTaskInfoEmail(iID, Me, iIDPartner)
 
@@ -165,6 +173,7 @@ Public Class AddProjectItem
     ''' <remarks></remarks>
     Sub SaveForm()
         Dim cmd As New SqlCommand
+        iSaveFailed = False
 
         Try
 
@@ -197,8 +206,8 @@ Public Class AddProjectItem
 
         Catch ex As Exception
 
-            ' A failure is only shown. The dialog still closes and the change event is still
-            ' raised.
+            ' A failure is shown and flagged, so the closing dialog stays open.
+            iSaveFailed = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
 
         Finally

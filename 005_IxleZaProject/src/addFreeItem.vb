@@ -19,6 +19,7 @@ Public Class addFreeItem
     ''' </summary>
     Private iNewMode As Boolean = False
     Private CommentAdded As Boolean = False
+    Private iSaveFailed As Boolean = False
 
     Public Sub New(ByVal ID As Integer, ByVal IDRecurrency As Integer, ByVal NewMode As Boolean)
         InitializeComponent()
@@ -59,10 +60,13 @@ Public Class addFreeItem
     Private Sub addTemplate_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             ' A failed check cancels the close and the dialog stays open. SaveForm reports its own
-            ' errors in a message box and does not rethrow, so the change event is raised either
-            ' way.
+            ' errors in a message box, and a failed save keeps the dialog open too.
             If ValidateForm() Then
                 SaveForm()
+                If iSaveFailed Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
                 ProjectCore.ProjectEventsHandler.Raise_OnTaskChange(iID)
             Else
                 e.Cancel = True
@@ -76,9 +80,10 @@ Public Class addFreeItem
             End If
         End If
 
-        ' A comment added in this session sends the mail even when the dialog is cancelled. The
-        ' call reads cboPartner.SelectedItem, so a partner must be selected.
-        If Me.DialogResult = DialogResult.OK Or CommentAdded = True Then
+        ' A comment added in this session sends the mail even when the dialog is cancelled, unless
+        ' the new row was deleted above. The call reads cboPartner.SelectedItem, so a partner must
+        ' be selected.
+        If Me.DialogResult = DialogResult.OK Or (CommentAdded = True And Not iNewMode) Then
             ProjectCore.SendTaskInfoEmail(iID, Me, CInt(cboPartner.SelectedItem.DataValue))
         End If
     End Sub
@@ -233,6 +238,7 @@ Public Class addFreeItem
 
     Public Sub SaveForm()
         Dim Cmd As New SqlClient.SqlCommand()
+        iSaveFailed = False
 
         Try
             ' IDProject, IDPredecessor and IDTemplateItem are always written as -1 for a free
@@ -292,6 +298,7 @@ Public Class addFreeItem
                 Cmd.ExecuteNonQuery()
             End If
         Catch ex As Exception
+            iSaveFailed = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
         Finally
             Database.Close(Cmd)
