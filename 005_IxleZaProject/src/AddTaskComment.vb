@@ -8,6 +8,7 @@ Public Class AddTaskComment
     Private iIDTaskItem As Integer = -1
     Private iIDProject As Integer = -1
     Private AddNewMode As Boolean = False
+    Private bSaveFailed As Boolean = False
 
 
     ''' <summary>
@@ -72,6 +73,7 @@ Public Class AddTaskComment
                 cmd.Connection = Database.Connection
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
+                bSaveFailed = True
                 MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
             End Try
 
@@ -93,14 +95,16 @@ Public Class AddTaskComment
     End Sub
 
     ''' <summary>
-    ''' Closing with OK saves the comment, or keeps the dialog open when the text is empty; any
+    ''' Closing with OK saves the comment, or keeps the dialog open when the text is empty or saving fails; any
     ''' other result deletes the record in add-new mode.
     ''' </summary>
     Private Sub AddTaskComment_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             ' Only an empty string is refused; text of only spaces is saved.
             If txtPoznamky.Text.Length > 0 Then
+                bSaveFailed = False
                 SaveForm()
+                If bSaveFailed Then e.Cancel = True
             Else
                 MsgBox("Není zadán text", MsgBoxStyle.Exclamation)
                 e.Cancel = True
