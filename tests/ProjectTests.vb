@@ -108,6 +108,19 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub TheGlobalSmtpPasswordReadsBackAsSaved()
+            SignIn()
+            Dim Old As String = ProjectSetting.System.Email.SMTPServerPass
+            Try
+                ProjectSetting.System.Email.SMTPServerPass = " heslo 42 "
+                Assert.Equal(" heslo 42 ", ProjectSetting.System.Email.SMTPServerPass)
+                Assert.Equal(" heslo 42 ", ProjectSetting.System.Email.SMTPSetting.SMTPServerPass)
+            Finally
+                ProjectSetting.System.Email.SMTPServerPass = Old
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub RecurrenceWritesOneRowPerOccurrenceAndFlagsTheTask()
             SignIn()
             Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")

@@ -226,12 +226,9 @@ Public Class GlobalSettingClass
     End Property
 
     Private iSMTPServerPass As String = ""
-    ''' <summary>
-    ''' Trim on read means a password's leading or trailing spaces are never returned to callers.
-    ''' </summary>
     Public Property SMTPServerPass() As String
         Get
-            Return iSMTPServerPass.Trim
+            Return iSMTPServerPass
         End Get
         Set(ByVal value As String)
             iSMTPServerPass = value

@@ -195,7 +195,7 @@ Namespace Settings.User
                         ' There is no default here: an empty or NULL port reads as 0.
                         Nastaveni.SMTPServerPort = Val(CommandF("SMTPPort") & "")
                         Nastaveni.SMTPServerLogin = Trim(CommandF("SMTPLogin") & "")
-                        Nastaveni.SMTPServerPass = Trim(CommandF("SMTPPass") & "")
+                        Nastaveni.SMTPServerPass = CommandF("SMTPPass") & ""
                         Nastaveni.SMTPServerMailFrom = Trim(CommandF("SMTPMailFrom") & "")
                         ' As with UseSMTPSSL, only a stored 1 turns SSL on.
                         Nastaveni.SMTPUseSSL = IIf(Val(CommandF("SMTPUseSSL") & "") = 1, True, False)

@@ -19,7 +19,7 @@ Namespace ProjectSetting.System
             Try
                 ' Any exception from the native call, such as a failed library load, gives False
                 ' instead of being raised.
-                If PathIsURL(sPath) > 0 Then
+                If (PathIsURL(sPath) And &HFFFFFFFFL) > 0 Then
                     VerifyIsStringURL = True
                 Else
                     VerifyIsStringURL = False
@@ -56,10 +56,9 @@ Namespace ProjectSetting.System
                     SETcmd.CommandText = "UPDATE SETTING_Global SET SET_VALUE=@Value where SET_ID=808810301"
                     SETcmd.Parameters.AddWithValue("@Value", ls)
                     SETcmd.Connection = Core.NETCore.Database.Connection
-                    ' Errors here are swallowed, so the caller cannot tell whether the value was
+                    ' Errors here are passed on to the caller, so it can tell whether the value was
                     ' stored.
                     SETcmd.ExecuteNonQuery()
-                Catch
                 Finally
                     Core.NETCore.Database.Close(SETcmd)
                 End Try
@@ -143,15 +142,15 @@ Namespace ProjectSetting.System
         Public Shared Property SMTPServerPass() As String
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_Global with (nolock) where SET_ID=909910304", Core.NETCore.Database.Connection)
-                Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
+                Dim ls As String = SETcmd.ExecuteScalar & ""
                 Core.NETCore.Database.Close(SETcmd)
                 Return ls
             End Get
             Set(ByVal value As String)
                 Service.VerifySetID(909910304, "")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_Global SET SET_VALUE=@Value where SET_ID=909910304", Core.NETCore.Database.Connection)
-                ' The password is stored untrimmed, but the getter trims it, so leading or
-                ' trailing spaces do not come back.
+                ' The password is stored untrimmed, and the getter returns it untrimmed, so leading
+                ' or trailing spaces come back.
                 SETcmd.Parameters.AddWithValue("@Value", value & "")
                 SETcmd.ExecuteNonQuery()
                 Core.NETCore.Database.Close(SETcmd)

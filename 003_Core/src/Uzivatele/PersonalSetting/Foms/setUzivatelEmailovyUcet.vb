@@ -35,7 +35,7 @@ Public Class setUzivatelEmailovyUcet
                 Me.txtMailFrom.Text = Trim(SQLReader("SMTPMailFrom") & "")
                 Me.txtSMTPServer.Text = Trim(SQLReader("SMTPServer") & "")
                 Me.txtSMTPLogin.Text = Trim(SQLReader("SMTPLogin") & "")
-                Me.txtSMTPPass.Text = Trim(SQLReader("SMTPPass") & "")
+                Me.txtSMTPPass.Text = SQLReader("SMTPPass") & ""
                 Me.nmSMTPPort.Value = Val(SQLReader("SMTPPort") & "")
                 If Val(SQLReader("SMTPUseSSL") & "") = 1 Then
                     Me.chkUseSSL.Checked = True
@@ -144,7 +144,7 @@ Public Class setUzivatelEmailovyUcet
                 With s
                     .SMTPServer = Trim(Me.txtSMTPServer.Text)
                     .SMTPServerLogin = Trim(Me.txtSMTPLogin.Text)
-                    .SMTPServerPass = Trim(Me.txtSMTPPass.Text)
+                    .SMTPServerPass = Me.txtSMTPPass.Text
                     .SMTPServerPort = Me.nmSMTPPort.Value
                     .SMTPUseSSL = Me.chkUseSSL.Checked
                     .SMTPServerMailFrom = Trim(Me.txtMailFrom.Text)
