@@ -329,6 +329,19 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub AUsersSmtpPasswordWithSpacesReadsBackAsSaved()
+            SignIn()
+            Dim Old As String = ProjectSetting.User.Email.SMTPServerPass(ProjectUsers.IDUser)
+            Try
+                ProjectSetting.User.Email.SMTPServerPass(ProjectUsers.IDUser) = " tajné heslo "
+                Assert.Equal(" tajné heslo ", ProjectSetting.User.Email.SMTPServerPass(ProjectUsers.IDUser))
+                Assert.Equal(" tajné heslo ", ProjectSetting.User.Email.SMTPSetting(ProjectUsers.IDUser).SMTPServerPass)
+            Finally
+                ProjectSetting.User.Email.SMTPServerPass(ProjectUsers.IDUser) = Old
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub ATaskGroupOpenedByEditAndCancelledStays()
             SignIn()
             Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_ItemsGroups")

@@ -867,9 +867,7 @@ Namespace Setting
         Public Shared Property SMTPServerPass As String
             Get
                 Dim SQL As New SqlClient.SqlCommand("SELECT SET_VALUE from Z_SYSTEM_GLOBAL_SETTING with (nolock) where SET_ID=20000023", NETCore.Database.Connection)
-                ' Trim applies here too, so a password with leading or trailing spaces does not
-                ' read back as it was saved.
-                Dim Temp As String = Trim(SQL.ExecuteScalar & "")
+                Dim Temp As String = SQL.ExecuteScalar & ""
                 NETCore.Database.Close(SQL)
                 Return Temp
             End Get

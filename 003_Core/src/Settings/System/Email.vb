@@ -76,7 +76,7 @@ Public Class Email
     Public Shared Property SMTPServerPass As String
         Get
             Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from Z_SYSTEM_GLOBAL_SETTING with (nolock) where SET_ID=909910304", NETCore.Database.Connection)
-            Dim Result As String = Trim(cmd.ExecuteScalar & "")
+            Dim Result As String = cmd.ExecuteScalar & ""
             NETCore.Database.Close(cmd)
             Return Result
         End Get

@@ -84,7 +84,7 @@ Namespace Settings.User
         Public Shared Property SMTPServerPass(ByVal IDUzivatel As Integer) As String
             Get
                 Dim Command As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=909910304 AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-                Dim Value As String = Trim(Command.ExecuteScalar & "")
+                Dim Value As String = Command.ExecuteScalar & ""
                 NETCore.Database.Close(Command)
                 Return Value
             End Get
@@ -92,7 +92,7 @@ Namespace Settings.User
                 Setting.Service.VerifySetID(909910304, IDUzivatel, "")
                 Dim Command As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE=@Value where SET_ID=909910304 AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
                 ' Unlike the other text settings, the password is written without Trim, so spaces
-                ' at either end are stored. The getter still trims them on read. Appending ""
+                ' at either end are stored, and the getter reads them back. Appending ""
                 ' turns a Nothing value into an empty string.
                 Command.Parameters.AddWithValue("@Value", Value & "")
                 Command.ExecuteNonQuery()

@@ -28,84 +28,114 @@ Namespace ProjectSetting.User
             Get
                 ' A missing row for this user reads as "".
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910301 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                Core.NETCore.Database.Close(SETcmd)
-                Return ls
+                Try
+                    Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
+                    Return ls
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Get
             Set(ByVal Value As String)
                 ' Creates this user's row first, so the UPDATE has something to change.
                 ProjectSetting.Service.VerifySetID(909910301, IDUzivatel, "")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE=@Value where SET_ID=909910301 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 SETcmd.Parameters.AddWithValue("@Value", Trim(Value))
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
 
         Public Shared Property SMTPServerPort(ByVal IDUzivatel As Integer) As Integer
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910302 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                ' Val turns a missing or non-numeric value into 0. "465" reads as 465.
-                Dim ls As Integer = Val(SETcmd.ExecuteScalar & "")
-                Core.NETCore.Database.Close(SETcmd)
-                Return ls
+                Try
+                    ' Val turns a missing or non-numeric value into 0. "465" reads as 465.
+                    Dim ls As Integer = Val(SETcmd.ExecuteScalar & "")
+                    Return ls
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Get
             Set(ByVal value As Integer)
                 ' "25" lands only in a newly created row and is overwritten at once by the UPDATE.
                 ProjectSetting.Service.VerifySetID(909910302, IDUzivatel, "25")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE='" & Trim(value) & "' where SET_ID=909910302 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
 
         Public Shared Property SMTPServerLogin(ByVal IDUzivatel As Integer) As String
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910303 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                Core.NETCore.Database.Close(SETcmd)
-                Return ls
+                Try
+                    Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
+                    Return ls
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Get
             Set(ByVal value As String)
                 ProjectSetting.Service.VerifySetID(909910303, IDUzivatel, "")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE=@Value where SET_ID=909910303 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 SETcmd.Parameters.AddWithValue("@Value", Trim(value))
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
 
         Public Shared Property SMTPServerPass(ByVal IDUzivatel As Integer) As String
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910304 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                Core.NETCore.Database.Close(SETcmd)
-                Return ls
+                Try
+                    Dim ls As String = SETcmd.ExecuteScalar & ""
+                    Return ls
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Get
             Set(ByVal value As String)
                 ProjectSetting.Service.VerifySetID(909910304, IDUzivatel, "")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE=@Value where SET_ID=909910304 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                ' Written untrimmed, while the getter trims on read, so surrounding spaces are
-                ' lost when the value is read back.
+                ' Written untrimmed, and the getter reads it untrimmed, so surrounding spaces are
+                ' kept when the value is read back.
                 SETcmd.Parameters.AddWithValue("@Value", value & "")
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
 
         Public Shared Property SMTPServerMailFrom(ByVal IDUzivatel As Integer) As String
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910305 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                Core.NETCore.Database.Close(SETcmd)
-                Return ls
+                Try
+                    Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
+                    Return ls
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Get
             Set(ByVal value As String)
                 ProjectSetting.Service.VerifySetID(909910305, IDUzivatel, "")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE=@Value where SET_ID=909910305 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 SETcmd.Parameters.AddWithValue("@Value", Trim(value))
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
 
@@ -113,17 +143,23 @@ Namespace ProjectSetting.User
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910306  AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Dim lb As Boolean
-                ' Only a stored 1 is True. Anything else, or no row, is False.
-                If Val(SETcmd.ExecuteScalar & "") = 1 Then lb = True Else lb = False
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    ' Only a stored 1 is True. Anything else, or no row, is False.
+                    If Val(SETcmd.ExecuteScalar & "") = 1 Then lb = True Else lb = False
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
                 Return lb
             End Get
             Set(ByVal value As Boolean)
                 ProjectSetting.Service.VerifySetID(909910306, IDUzivatel, "0")
                 ' Stored as "1" or "0" to match the getter.
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=909910306 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
 
@@ -135,17 +171,23 @@ Namespace ProjectSetting.User
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=969910306  AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Dim lb As Boolean
-                ' Reads False until the user has a row holding 1.
-                If Val(SETcmd.ExecuteScalar & "") = 1 Then lb = True Else lb = False
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    ' Reads False until the user has a row holding 1.
+                    If Val(SETcmd.ExecuteScalar & "") = 1 Then lb = True Else lb = False
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
                 Return lb
             End Get
             Set(ByVal value As Boolean)
                 ' A new row starts at "0", which means off.
                 ProjectSetting.Service.VerifySetID(969910306, IDUzivatel, "0")
                 Dim SETcmd As New SqlClient.SqlCommand("UPDATE SETTING_USER SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=969910306 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
-                SETcmd.ExecuteNonQuery()
-                Core.NETCore.Database.Close(SETcmd)
+                Try
+                    SETcmd.ExecuteNonQuery()
+                Finally
+                    Core.NETCore.Database.Close(SETcmd)
+                End Try
             End Set
         End Property
     End Class
