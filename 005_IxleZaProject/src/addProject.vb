@@ -215,7 +215,7 @@ Public Class addProject
             cmd1.Connection = Database.Connection
             cmd1.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Throw
         Finally
             Database.Close(cmd1)
         End Try
