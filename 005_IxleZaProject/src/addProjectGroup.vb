@@ -7,6 +7,7 @@ Public Class addProjectGroup
     Dim iID As Integer = -1
     Dim iLoaded As Boolean = False
     Dim iNewMode As Boolean = False
+    Dim iSaveOK As Boolean = False
 
     Public Sub New(ID As Integer, NewMode As Boolean)
 
@@ -58,9 +59,11 @@ Public Class addProjectGroup
 
             mCommand.Connection = NETCore.Database.Connection
             mCommand.ExecuteNonQuery()
+            iSaveOK = True
 
         Catch ex As Exception
-            ' Errors are only shown, so the dialog still closes with OK after a failed save.
+            ' Errors are shown and the save is marked as failed, so the dialog stays open.
+            iSaveOK = False
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
         Finally
             NETCore.Database.Close(mCommand)
@@ -82,6 +85,7 @@ Public Class addProjectGroup
         If (DialogResult = DialogResult.OK) Then
             If ValidateForm() Then
                 Ulozit()
+                If Not iSaveOK Then e.Cancel = True
             Else
                 ' Cancelling the close keeps the dialog open so the user can correct the input.
                 e.Cancel = True
