@@ -59,6 +59,7 @@ Public Class addProjectItemGroup
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Me.DialogResult = Windows.Forms.DialogResult.None
         Finally
             Core.NETCore.Database.Close(proCmd)
         End Try
@@ -79,6 +80,7 @@ Public Class addProjectItemGroup
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             If ValidateForm() Then
                 Ulozit()
+                If Me.DialogResult <> Windows.Forms.DialogResult.OK Then e.Cancel = True
             Else
                 ' Cancelling the close keeps the dialog open and nothing is saved.
                 e.Cancel = True

@@ -54,6 +54,7 @@ Public Class addTemplate
             mCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            DialogResult = DialogResult.None
         Finally
             Database.Close(mCommand)
         End Try
@@ -105,6 +106,7 @@ Public Class addTemplate
         If DialogResult = DialogResult.OK Then
             If ValidateForm() Then
                 Ulozit()
+                If DialogResult <> DialogResult.OK Then e.Cancel = True
             Else
                 ' Keeps the dialog open for the name to be filled in.
                 e.Cancel = True

@@ -30,6 +30,7 @@ Public Class editProject
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             If ValidateForm() = True Then
                 SaveForm()
+                If Me.DialogResult <> Windows.Forms.DialogResult.OK Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -114,6 +115,7 @@ Public Class editProject
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Me.DialogResult = Windows.Forms.DialogResult.None
         Finally
             NETCore.Database.Close(cmd)
         End Try

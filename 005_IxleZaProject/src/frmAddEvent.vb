@@ -94,6 +94,7 @@ Public Class frmAddEvent
             mCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            DialogResult = DialogResult.None
         Finally
             Database.Close(mCommand)
         End Try
@@ -141,6 +142,10 @@ Public Class frmAddEvent
         If DialogResult = DialogResult.OK Then
             If ValidateForm() Then
                 SaveForm()
+                If DialogResult <> DialogResult.OK Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
                 ProjectCore.ProjectEventsHandler.Raise_OnEventChange(iID)
             Else
                 e.Cancel = True

@@ -109,6 +109,7 @@ Public Class frmAddPartner
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            DialogResult = Windows.Forms.DialogResult.None
         Finally
             '/ Uvolneni zdroju 
             Database.Close(cmd)
@@ -139,6 +140,7 @@ Public Class frmAddPartner
         If DialogResult = Windows.Forms.DialogResult.OK Then
             If ValidateForm() Then
                 Ulozit()
+                If DialogResult <> Windows.Forms.DialogResult.OK Then e.Cancel = True
             Else
                 e.Cancel = True
             End If

@@ -46,8 +46,10 @@ Public Class frmMoveFreeTaskToProject
                     oCmd.Connection = Core.NETCore.Database.Connection
                     oCmd.ExecuteNonQuery()
                 Catch ex As Exception
-                    ' A failed update is only reported here; the dialog still closes with OK.
+                    ' A failed update is reported and keeps the dialog open.
                     MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+                    e.Cancel = True
+                    Me.DialogResult = Windows.Forms.DialogResult.None
                 Finally
                     Core.NETCore.Database.Close(oCmd)
                 End Try
