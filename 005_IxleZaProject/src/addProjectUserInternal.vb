@@ -3,6 +3,7 @@ Public Class addProjectUserInternal
     Private iIDPartner As Integer = -1
     Private iLoaded As Boolean = False
     Private iNewMode As Boolean = False
+    Private iSaveFailed As Boolean = False
 
     Public Sub New(ByVal ID As Integer, ByVal IDPartner As Integer, ByVal NewMode As Boolean)
         ' This call is required by the designer.
@@ -53,6 +54,7 @@ Public Class addProjectUserInternal
 
     Private Sub Ulozit()
         Dim cmd As New SqlClient.SqlCommand
+        iSaveFailed = False
 
         Try
             cmd.CommandText = "UPDATE     PROJECT_Resources " & _
@@ -81,6 +83,7 @@ Public Class addProjectUserInternal
             SaveUsers()
             ProjectSetting.User.Email.SendInfoEmail(iID) = chkSendInfoEmail.Checked
         Catch ex As Exception
+            iSaveFailed = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
         Finally
             Core.NETCore.Database.Close(cmd)
@@ -101,6 +104,9 @@ Public Class addProjectUserInternal
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             If ValidateForm() Then
                 Ulozit()
+                If iSaveFailed Then
+                    e.Cancel = True
+                End If
             Else
                 e.Cancel = True
             End If
