@@ -79,6 +79,7 @@ Public Class addProjectUserPartner
             ProjectSetting.User.Email.SendInfoEmail(iID) = chkSendInfoEmail.Checked
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
+            Me.DialogResult = Windows.Forms.DialogResult.None
         Finally
             Core.NETCore.Database.Close(A)
         End Try
@@ -98,6 +99,7 @@ Public Class addProjectUserPartner
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             If ValidateForm() Then
                 Ulozit()
+                If Me.DialogResult <> Windows.Forms.DialogResult.OK Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
