@@ -13,6 +13,7 @@ Public Class addTemplateItem
 
     Dim iID As Integer = -1
     Dim iIDTemplate As Integer = -1
+    Dim bSaveFailed As Boolean = False
 
 #Region "Form Initializing"
 
@@ -50,7 +51,9 @@ Public Class addTemplateItem
     Private Sub addTemplate_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If (Me.DialogResult = Windows.Forms.DialogResult.OK) Then
             If Me.ValidateForm Then
+                bSaveFailed = False
                 Me.SaveForm()
+                If bSaveFailed Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -187,6 +190,7 @@ Public Class addTemplateItem
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            bSaveFailed = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
         Finally
             Database.Close(cmd)
