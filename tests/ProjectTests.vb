@@ -408,6 +408,35 @@ Namespace Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub AFreeTaskWithoutAPlannedStartDueTomorrowIsInTheCurrentView()
+            SignIn()
+            Dim Token As String = "Dnes" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Scalar("UPDATE PROJECT_Items SET IDProject=-1, TaskName=@N, IDUserAssigned=@U, IDUserCreated=@U, Duration_Days=1 WHERE ID=@ID",
+                   "@N", "Úkol " & Token, "@U", ProjectUsers.IDUser, "@ID", ID)
+            Try
+                Using f As New System.Windows.Forms.Form
+                    Dim c As New ctlAllTasks
+                    f.Controls.Add(c)
+                    f.Show()
+                    Dim Loads As Integer = 0
+                    AddHandler c.IxleZaGrid1.OnAsyncLoadEnd, Sub() Loads += 1
+                    c.txtHledani.Text = Token
+                    c.LoadForm()
+                    PumpUntil(10, Function() Loads > 0)
+                    ' "Aktuální": the tasks due within the next two days.
+                    CType(c.UltraToolbarsManager1.Tools("cboView"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).SelectedIndex = 1
+                    c.UltraToolbarsManager1.Tools("Refresh").PerformClick()
+                    PumpUntil(10, Function() Loads > 1)
+                    Assert.Equal(1, c.IxleZaGrid1.Rows.Count)
+                    Assert.Equal(1, CInt(c.IxleZaGrid1.Rows(0).Cells("DaysToFinishTerm").Value))
+                End Using
+            Finally
+                Scalar("DELETE PROJECT_Items WHERE ID=@ID", "@ID", ID)
+            End Try
+        End Sub
+
         ''' <summary>The web service client at the stand-in's address (IXLEZA_PWS) as InitProjectWS makes it.</summary>
         Private Shared Function PointWSAtStandIn() As String
             Dim Old As String = ProjectSetting.System.WebService.WebServiceURL

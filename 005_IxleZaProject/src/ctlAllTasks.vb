@@ -120,7 +120,7 @@ Public Class ctlAllTasks
             " WHERE" & vbTab & "        (Predec.TaskFinished=1 " & _
             IIf(iTumbType <> TermViewType.All, " AND isnull(Items.TaskFinished,0) = " & IIf(iTumbType = TermViewType.Finished, "1", "0") & " ", " ") & _
             ") OR " & _
-               "(Items.IDPredecessor=-1 AND isnull(Items.TaskFinished,0)=" & IIf(iTumbType = TermViewType.Finished, "1", "0") & ") " & _
+               "(Items.IDPredecessor=-1" & IIf(iTumbType <> TermViewType.All, " AND isnull(Items.TaskFinished,0)=" & IIf(iTumbType = TermViewType.Finished, "1", "0"), "") & ") " & _
                "UNION " & _
                "SELECT" & vbTab & "        convert(nvarchar(15),Items.ID)  + '_-1' as ID, " & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "Items.ID as TaskID, " & _
@@ -162,7 +162,7 @@ Public Class ctlAllTasks
             "                       Items.IsCharged, " & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "Items.ChargeTotal, " & _
             "                       DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start, GetDate())) as MaxDate, " & _
-            "                       DateDiff(Day,GetDate(), DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start,PROJECT.DateStart))) as DaysToFinishTerm, " & _
+            "                       DateDiff(Day,GetDate(), DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start, GetDate()))) as DaysToFinishTerm, " & _
             "                       CASE WHEN Len(isnull(Items.Resources,'')) > 0 THEN Items.Resources ELSE '<not set>' END as Resources, " & _
             "                       Items.ChargeConfirmed, " & _
             "                       Items.ChargeFinished, " & _
@@ -628,13 +628,17 @@ Public Class ctlAllTasks
     End Sub
 
     ''' <summary>
-    ''' Any task change anywhere reloads this grid. The IsDisposed check matters because Eh holds
-    ''' ProjectEventsHandler, and the WithEvents subscription is not removed when the control is
+    ''' Any task change anywhere reloads this grid. The IsDisposed check guards against an event
+    ''' arriving during disposal; the WithEvents subscription is removed when the control is
     ''' disposed.
     ''' </summary>
     Private Sub Eh_OnTaskChange(TaskID As Integer) Handles Eh.OnTaskChange
         If Not Me.IsDisposed Then LoadFormInternal()
 
+    End Sub
+
+    Private Sub ctlAllTasks_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        Eh = Nothing
     End Sub
 
     ''' <summary>
