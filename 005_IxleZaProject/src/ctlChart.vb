@@ -103,10 +103,12 @@ Public Class ctlChart
 
         Try
 
-            Dim cmdLastMonth As New SqlCommand(iQry, Core.NETCore.Database.Connection)
-
             Dim dtLastMonth As New DataTable
-            dtLastMonth.Load(cmdLastMonth.ExecuteReader)
+            Using cmdLastMonth As New SqlCommand(iQry, Core.NETCore.Database.Connection)
+                Using rdLastMonth As SqlDataReader = cmdLastMonth.ExecuteReader(CommandBehavior.CloseConnection)
+                    dtLastMonth.Load(rdLastMonth)
+                End Using
+            End Using
 
             chLastMonth.DataSource = dtLastMonth
             chLastMonth.DataBind()
