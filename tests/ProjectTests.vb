@@ -575,6 +575,36 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ADownloadCancelledOnItsWayIsNotHandedOutAsGood()
+            SignIn()
+            Dim Old As String = PointWSAtStandIn()
+            Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "pt-" & Guid.NewGuid.ToString("N"))
+            IO.Directory.CreateDirectory(Dir)
+            Dim IDItem As Integer = 900000 + New Random().Next(99999)
+            Try
+                Dim Source As String = IO.Path.Combine(Dir, "vykres.bin")
+                IO.File.WriteAllBytes(Source, New Byte(70000) {})
+                Dim up As New ctlFilesView.FileUploader(ProjectCore.ProjectWS)
+                up.UploadFile(-1, IDItem, ProjectUsers.IDUser, Source)
+                Dim Stored = ProjectCore.ProjectWS.GetFileList(-1, IDItem).Items(0)
+                Try
+                    ' "Storno" pressed once the first block has come in.
+                    AddHandler up.TransferProgress, Sub(Percent As Integer, Bytes As Long, Speed As Integer, Past As Integer, Remaining As Integer, Name As String, Act As ctlFilesView.FileUploader.FileAction)
+                                                        If Bytes > 0 Then up.CancelTransfer()
+                                                    End Sub
+                    Dim FL = up.DownloadFile(Stored.ID, Dir & IO.Path.DirectorySeparatorChar, "")
+                    Assert.False(FL.Valid)
+                    Assert.Equal(New String() {Source}, IO.Directory.GetFiles(Dir))
+                Finally
+                    ProjectCore.ProjectWS.DeleteFile(Stored.ID)
+                End Try
+            Finally
+                ProjectSetting.System.WebService.WebServiceURL = Old
+                IO.Directory.Delete(Dir, True)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub ATaskNoticeToATickedColleagueReachesTheOutbox()
             SignIn()
             Dim Old As String = PointWSAtStandIn()

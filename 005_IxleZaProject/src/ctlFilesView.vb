@@ -31,9 +31,12 @@ Public Class ctlFilesView
         ' Progress 0 and 100 are only signals to disable and re-enable the toolbar.
         ' ProgressChanged runs on the UI thread.
         bg.ReportProgress(0)
-        Dim FL As pws.FileList = iws.GetFileList(iIDProject, iIDProjectItem)
-        e.Result = FL
-        bg.ReportProgress(100)
+        Try
+            Dim FL As pws.FileList = iws.GetFileList(iIDProject, iIDProjectItem)
+            e.Result = FL
+        Finally
+            bg.ReportProgress(100)
+        End Try
     End Sub
 
     Private Sub bg_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bg.ProgressChanged
@@ -434,6 +437,8 @@ Public Class ctlFilesView
         ''' never reaches the service.
         ''' </summary>
         Public Sub UploadFile(TempFileFullPath As String, FileInfo As pws.File)
+            Dim br As IO.BinaryReader = Nothing
+            Dim fs As IO.FileStream = Nothing
             Try
                 Dim BytesSent As Long
                 Dim FileExt, FilePath, FileName As String
@@ -442,8 +447,6 @@ Public Class ctlFilesView
                 Dim StartTime As DateTime
                 Dim Buffer() As Byte
                 Dim fi As IO.FileInfo
-                Dim br As IO.BinaryReader
-                Dim fs As IO.FileStream
                 Dim rsp As pws.wsResponse
                 Dim TickEnd, TickStart As Long
 
@@ -498,7 +501,9 @@ Public Class ctlFilesView
                         End If
                     Loop
 
-                    rsp = iws.UploadFileCommit(IDProject, IDProjectItem, IDUser, FileName, FileExt, fi.Length)
+                    If Not isCanceled Then
+                        rsp = iws.UploadFileCommit(IDProject, IDProjectItem, IDUser, FileName, FileExt, fi.Length)
+                    End If
                 End If
 
                 fi = Nothing
@@ -513,11 +518,15 @@ Public Class ctlFilesView
             Finally
                 ' Finally always raises TransferEnd, which hides the progress panel even when the
                 ' upload threw.
+                If br IsNot Nothing Then br.Close()
+                If fs IsNot Nothing Then fs.Close()
                 RaiseEvent TransferEnd(FileAction.Upload)
             End Try
         End Sub
 
         Public Sub UploadFile(IDProject As Integer, IDProjectItem As Integer, IDUser As Integer, FullPath As String)
+            Dim br As IO.BinaryReader = Nothing
+            Dim fs As IO.FileStream = Nothing
             Try
                 Dim BytesSent As Long
                 Dim FileExt, FilePath, FileName As String
@@ -525,8 +534,6 @@ Public Class ctlFilesView
                 Dim StartTime As DateTime
                 Dim Buffer() As Byte
                 Dim fi As IO.FileInfo
-                Dim br As IO.BinaryReader
-                Dim fs As IO.FileStream
                 Dim rsp As pws.wsResponse
                 Dim TickEnd, TickStart As Long
 
@@ -571,7 +578,9 @@ Public Class ctlFilesView
                         End If
                     Loop
 
-                    rsp = iws.UploadFileCommit(IDProject, IDProjectItem, IDUser, FileName, FileExt, fi.Length)
+                    If Not isCanceled Then
+                        rsp = iws.UploadFileCommit(IDProject, IDProjectItem, IDUser, FileName, FileExt, fi.Length)
+                    End If
                 End If
 
                 fi = Nothing
@@ -584,6 +593,8 @@ Public Class ctlFilesView
             Catch ex As Exception
                 MsgBox("Chyba v: " & Reflection.MethodBase.GetCurrentMethod.ToString & vbNewLine & ex.Message.ToString)
             Finally
+                If br IsNot Nothing Then br.Close()
+                If fs IsNot Nothing Then fs.Close()
                 RaiseEvent TransferEnd(FileAction.Upload)
             End Try
         End Sub
@@ -621,6 +632,7 @@ Public Class ctlFilesView
 
             Try
                 RaiseEvent TransferStart("Zjištování informací o souboru", FileAction.Download)
+                isCanceled = False
                 f = iws.GetFileInfo(ID)
                 RaiseEvent TransferProgress(0, 0, 0, 0, 0, f.FileName & "." & f.FileExt, FileAction.Download)
 
@@ -640,6 +652,9 @@ Public Class ctlFilesView
 
                 Try
                     Do While BytesReceived < f.FileSize
+                        If isCanceled Then
+                            Throw New OperationCanceledException()
+                        End If
                         RetryCount = 0
                         TickStart = Environment.TickCount
 
@@ -673,7 +688,7 @@ Public Class ctlFilesView
                                     Exit Do
                                 Catch
                                     If RetryCount >= 2 Then
-                                        Exit Do
+                                        Throw
                                     End If
                                     RetryCount += 1
                                 End Try
@@ -694,9 +709,10 @@ Public Class ctlFilesView
                         End If
                     Loop
                 Catch
-                    If IO.File.Exists(DestFileName) Then
+                    If IO.File.Exists(LocalFile) Then
                         IO.File.Delete(LocalFile)
                     End If
+                    Return New DownloadedFile()
                 End Try
 
                 RaiseEvent TransferEnd(FileAction.Download)
