@@ -72,7 +72,7 @@ Partial Public Class ctlLastEvents
 "                       Items.TaskFinished, " & _
 "                       Items.TaskFinishedDate, " & _
 "                       DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start, GetDate())) as MaxDate, " & _
-"                       DateDiff(Day,GetDate(), DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start,PROJECT.DateStart))) as DaysToFinishTerm, " & _
+"                       DateDiff(Day,GetDate(), DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start, GetDate()))) as DaysToFinishTerm, " & _
 "                       Items.Resources " & _
 " FROM	            (SELECT * FROM project_items WHERE IDProject =-1) Items " & _
 "                       JOIN (SELECT IDResourceAllowed FROM PROJECT_Resources_Allow WHERE IDResource=@IDUser UNION SELECT @IDUser) ALR " & _
