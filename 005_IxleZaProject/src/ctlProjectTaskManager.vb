@@ -27,7 +27,7 @@ Public Class ctlProjectTaskManager
             ' The selected row's ID is remembered only when exactly one row is selected, so it can
             ' be selected again after the reload. With zero or several rows selected nothing is
             ' reselected.
-            If UltraGrid1.Selected.Rows.Count = 1 Then
+            If UltraGrid1.Selected.Rows.Count = 1 AndAlso UltraGrid1.Selected.Rows(0).IsDataRow Then
                 ActiveCompany = UltraGrid1.Selected.Rows(0).Cells("ID").Value
             End If
             ' Three branches joined by UNION, told apart by IDTyp: 1 project task, 2 free task
@@ -93,7 +93,7 @@ Public Class ctlProjectTaskManager
                                         "                               ELSE 'Více než měsíc'" & vbNewLine &
                                         "                       END as DokoncenoInfo ," & vbNewLine &
                                         "                       DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start, GetDate())) as MaxDate," & vbNewLine &
-                                        "                       DateDiff(Day,GetDate(), DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start,PROJECT.DateStart))) as DaysToFinishTerm," & vbNewLine &
+                                        "                       DateDiff(Day,GetDate(), DateAdd(Day,Items.Duration_Days, isnull(Items.PlanedDate_Start, GetDate()))) as DaysToFinishTerm," & vbNewLine &
                                         "                       Items.Resources " & vbNewLine &
                                         " FROM" & vbNewLine &
                                         "	            (SELECT * FROM project_items WHERE IDProject =-1) Items" & vbNewLine &
@@ -148,7 +148,7 @@ Public Class ctlProjectTaskManager
 
             ' Reselects the row whose composite ID matches the one saved before the reload, and
             ' makes it the active row too.
-            For Each row As UltraGridRow In UltraGrid1.Rows
+            For Each row As UltraGridRow In UltraGrid1.Rows.GetAllNonGroupByRows()
                 If row.Cells("ID").Value = ActiveCompany Then
                     row.Selected = True
                     row.Activate()
