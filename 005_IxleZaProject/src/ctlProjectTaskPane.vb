@@ -63,15 +63,17 @@ Public Class ctlProjectTaskPane
     Private Sub btnOpenTask_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenTask.Click
         ' Reloads only when the dialog returns OK.
         If iIsProjectTask Then
-            Dim oDialog As New AddProjectItem(iIDItem, iIDProject, False)
-            If oDialog.ShowDialog() = DialogResult.OK Then
-                LoadForm()
-            End If
+            Using oDialog As New AddProjectItem(iIDItem, iIDProject, False)
+                If oDialog.ShowDialog() = DialogResult.OK Then
+                    LoadForm()
+                End If
+            End Using
         Else
-            Dim oDialog As New addFreeItem(iIDItem, iIDRecurrenceItem, False)
-            If oDialog.ShowDialog() = DialogResult.OK Then
-                LoadForm()
-            End If
+            Using oDialog As New addFreeItem(iIDItem, iIDRecurrenceItem, False)
+                If oDialog.ShowDialog() = DialogResult.OK Then
+                    LoadForm()
+                End If
+            End Using
         End If
     End Sub
 End Class
