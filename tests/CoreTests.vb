@@ -142,6 +142,23 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub TheLayoutsColumnListKeepsAColumnWhoseNameIsPartOfAHiddenOne()
+            Connect()
+            Using f As New System.Windows.Forms.Form
+                Dim g As New IxleZaGrid
+                f.Controls.Add(g)
+                g.LoadData("SELECT ID_Event, Datum, UsersDestination FROM _Sysevents WHERE ID_Event = -1", True)
+                Dim v As New ctlVzhled
+                f.Controls.Add(v)
+                v.Grid = g
+                v.HiddenColumns = "DatumOdeslani;UsersDestination"
+                ' What opening the layout's column list does.
+                GetType(ctlVzhled).GetMethod("SeznamSloupcu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v, Nothing)
+                Assert.Equal({"0___Datum"}, v.LstSloupce.Items.Cast(Of System.Windows.Forms.ListViewItem).Select(Function(x) CStr(x.Tag)).ToArray())
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub IxleZaGridReloadedForEditingHasEditableColumnsOfTheNewQueryOnly()
             Connect()
             Dim Base As Integer = 920000 + New Random().Next(1, 9999) * 10

@@ -471,9 +471,9 @@ Partial Public Class AXFindBar
 
         For i = 0 To iGrid.DisplayLayout.Bands(0).Columns.Count - 1
             ' Columns are left out of the list when the caption starts with "ID_", when the key
-            ' occurs anywhere in HiddenColumns (a substring match), or when the caption is blank.
+            ' is one of the names in HiddenColumns, or when the caption is blank.
             If Mid(iGrid.DisplayLayout.Bands(0).Columns(i).Header.Caption, 1, 3) = "ID_" Or _
-               InStr(Me.HidenColumns, iGrid.DisplayLayout.Bands(0).Columns(i).Key) Or _
+               ctlVzhled.ObsahujeSloupec(Me.HidenColumns, iGrid.DisplayLayout.Bands(0).Columns(i).Key) Or _
                Trim(iGrid.DisplayLayout.Bands(0).Columns(i).Header.Caption) = "" Then GoTo NextColumn
             ' Line breaks in captions become spaces so each column fits on one list line. The key
             ' is kept in Tag.

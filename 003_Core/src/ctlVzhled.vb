@@ -154,6 +154,7 @@ Public Class ctlVzhled
     ''' stored XML into Layout.
     ''' </summary>
     Private Sub LoadVzhled(ID As Integer, Layout As Infragistics.Win.UltraWinGrid.UltraGridLayout)
+        Dim cmd As SqlClient.SqlCommand = Nothing
         Try
             If ID = -1 Then
                 iVzhled = -1
@@ -163,9 +164,8 @@ Public Class ctlVzhled
             End If
             btnVzhled.Appearance.Image = My.Resources.online_16
 
-            Dim cmd As New SqlClient.SqlCommand("SELECT Nastaveni from GLOBAL_Seting_User WHERE ID=" & ID, Database.Connection)
+            cmd = New SqlClient.SqlCommand("SELECT Nastaveni from GLOBAL_Seting_User WHERE ID=" & ID, Database.Connection)
             Dim Data As Byte() = cmd.ExecuteScalar()
-            Database.Close(cmd)
 
             ' A missing row returns Nothing, and a NULL value cannot be cast to Byte(). Both end
             ' in the Catch, not in this message. iVzhled changes only after a successful load.
@@ -187,6 +187,7 @@ Public Class ctlVzhled
             End If
 
         Finally
+            If cmd IsNot Nothing Then Database.Close(cmd)
             'sumarizace
             RefreshSummaries()
         End Try
@@ -540,20 +541,40 @@ Public Class ctlVzhled
     ''' </summary>
     Private Sub UltraToolbarsManager1_BeforeToolDropdown(sender As Object, e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles umVzhled.BeforeToolDropdown
         Stopped = True
-        Select Case e.Tool.Key
+        Try
+            Select Case e.Tool.Key
 
-            Case "mn_Columns"
-                SeznamSloupcu()
+                Case "mn_Columns"
+                    SeznamSloupcu()
 
-            Case "mn_Options"
-                SeznamCheckBoxy()
+                Case "mn_Options"
+                    SeznamCheckBoxy()
 
-            Case "Vzhled"
-                SetTlacitkaGrid()
+                Case "Vzhled"
+                    SetTlacitkaGrid()
 
-        End Select
-        Stopped = False
+            End Select
+        Finally
+            Stopped = False
+        End Try
     End Sub
+
+    Friend Shared Function ObsahujeSloupec(Seznam As String, Klic As String) As Boolean
+        If Klic = "" Then Return InStr(Seznam, Klic) > 0
+        Dim pos As Integer = InStr(Seznam, Klic)
+        Do While pos > 0
+            Dim za As Integer = pos + Len(Klic)
+            Dim okPred As Boolean = (pos = 1) OrElse Not JeZnakNazvu(Mid(Seznam, pos - 1, 1))
+            Dim okZa As Boolean = (za > Len(Seznam)) OrElse Not JeZnakNazvu(Mid(Seznam, za, 1))
+            If okPred AndAlso okZa Then Return True
+            pos = InStr(pos + 1, Seznam, Klic)
+        Loop
+        Return False
+    End Function
+
+    Private Shared Function JeZnakNazvu(Znak As String) As Boolean
+        Return Char.IsLetterOrDigit(Znak, 0) OrElse Znak = "_"
+    End Function
 
     ''' <summary>
     ''' Delete, copy and rename need a saved layout, so they are disabled while the base layout (-1)
@@ -584,7 +605,7 @@ Public Class ctlVzhled
 
                 '-- vlastni filtrovani
                 If (Mid(iGrid.DisplayLayout.Bands(i).Columns.Item(ii).Header.Caption, 1, 3) = "ID_" Or
-                   InStr(HidenColumns, iGrid.DisplayLayout.Bands(i).Columns.Item(ii).Key) Or
+                   ObsahujeSloupec(HidenColumns, iGrid.DisplayLayout.Bands(i).Columns.Item(ii).Key) Or
                    Trim(iGrid.DisplayLayout.Bands(i).Columns.Item(ii).Header.Caption) = "") And
                    (iGrid.DisplayLayout.Bands(i).Columns.Item(ii).Header.Caption <> "ID") Then
 
