@@ -144,8 +144,6 @@ Public Class frmSDItemsSelection
 
             Loop 'odrSeznamSkladovychKaret.Read
 
-            NETCore.Database.Close(odrSeznamSkladovychKaret, sprSeznamSkladovychKaret)
-
 
         Catch objException As Exception
 
@@ -158,7 +156,7 @@ Public Class frmSDItemsSelection
             End If
 
         Finally
-            If odrSeznamSkladovychKaret IsNot Nothing AndAlso Not odrSeznamSkladovychKaret.IsClosed Then odrSeznamSkladovychKaret.Close()
+            If sprSeznamSkladovychKaret IsNot Nothing Then NETCore.Database.Close(odrSeznamSkladovychKaret, sprSeznamSkladovychKaret)
             If sprSeznamSkladovychKaret IsNot Nothing Then sprSeznamSkladovychKaret.Dispose()
 
         End Try

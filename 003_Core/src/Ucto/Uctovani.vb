@@ -198,10 +198,8 @@ Public Class Uctovani
         Do While RS.Read
             PreuctovatPolozku(CInt(Val(RS("ID") & "")))
         Loop
-        NETCore.Database.Close(RS, A2)
         Finally
-            If RS IsNot Nothing Then RS.Close()
-            If A2 IsNot Nothing Then NETCore.Database.Close(A2)
+            If A2 IsNot Nothing Then NETCore.Database.Close(RS, A2)
             If ShowTaskInfo Then NETCore.UserInterface.UI.TaskHide()
         End Try
     End Sub

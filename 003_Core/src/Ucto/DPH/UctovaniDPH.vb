@@ -17,7 +17,7 @@ Namespace Ucto.DPH
             NETCore.Database.Close(cmd)
         End Sub
         Public Shared Sub PreuctovatDoklad(ByVal IDDoklad As Integer)
-            Dim cmd As SqlClient.SqlCommand
+            Dim cmd As SqlClient.SqlCommand = Nothing
             Dim rd As SqlClient.SqlDataReader = Nothing
 
             Application.DoEvents()
@@ -62,7 +62,6 @@ Namespace Ucto.DPH
                     PreuctovatPolozku(Val(rd("ID") & ""))
 
                 Loop
-                NETCore.Database.Close(rd, cmd)
 
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Desktop Then
@@ -71,9 +70,7 @@ Namespace Ucto.DPH
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
             Finally
-                If rd IsNot Nothing AndAlso Not rd.IsClosed Then
-                    rd.Close()
-                End If
+                If cmd IsNot Nothing Then NETCore.Database.Close(rd, cmd)
             End Try
 
             ' Placed after the Try, so the progress bar and cursor are reset even when an error
