@@ -17,31 +17,38 @@ Public Class ctlProjectUsers
                     If iIDPartner = -1 Then
                         ' The new ID is taken before the dialog opens. True marks a new record and
                         ' False an edit.
-                        Dim Q As New addProjectUserInternal(NETCore.Database.NewID("PROJECT_Resources"), iIDPartner, True)
-                        If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        Using Q As New addProjectUserInternal(NETCore.Database.NewID("PROJECT_Resources"), iIDPartner, True)
+                            If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        End Using
                     Else
-                        Dim Q As New addProjectUserPartner(NETCore.Database.NewID("PROJECT_Resources"), iIDPartner, True)
-                        If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        Using Q As New addProjectUserPartner(NETCore.Database.NewID("PROJECT_Resources"), iIDPartner, True)
+                            If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        End Using
                     End If
 
                 Case "Edit"
                     If iIDPartner = -1 Then
                         ' This reads the first selected row. SetButtonLayout disables Edit and
                         ' Delete while no row is selected.
-                        Dim Q As New addProjectUserInternal(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
-                        If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        Using Q As New addProjectUserInternal(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
+                            If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        End Using
                     Else
-                        Dim Q As New addProjectUserPartner(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
-                        If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        Using Q As New addProjectUserPartner(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
+                            If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+                        End Using
                     End If
 
                 Case "Delete"
                     If MsgBox("Opravdu odstranit", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         Dim command As New SqlClient.SqlCommand("DELETE PROJECT_Resources WHERE ID=@ID " & _
                         "", NETCore.Database.Connection)
-                        command.Parameters.AddWithValue("@ID", UltraGrid1.Selected.Rows(0).Cells("ID").Value)
-                        command.ExecuteNonQuery()
-                        NETCore.Database.Close(command)
+                        Try
+                            command.Parameters.AddWithValue("@ID", UltraGrid1.Selected.Rows(0).Cells("ID").Value)
+                            command.ExecuteNonQuery()
+                        Finally
+                            NETCore.Database.Close(command)
+                        End Try
 
                         LoadForm()
                     End If
@@ -111,11 +118,13 @@ Public Class ctlProjectUsers
 
     Private Sub UltraGrid1_OnEdit() Handles UltraGrid1.OnEdit
         If iIDPartner = -1 Then
-            Dim Q As New addProjectUserInternal(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
-            If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+            Using Q As New addProjectUserInternal(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
+                If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+            End Using
         Else
-            Dim Q As New addProjectUserPartner(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
-            If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+            Using Q As New addProjectUserPartner(UltraGrid1.Selected.Rows(0).Cells("ID").Value, iIDPartner, False)
+                If Q.ShowDialog = Windows.Forms.DialogResult.OK Then LoadForm()
+            End Using
         End If
     End Sub
 
