@@ -10,6 +10,7 @@ Public Class ctlProjectsTree
         UltraTree1.ColumnSettings.LabelStyle = Infragistics.Win.UltraWinTree.NodeLayoutLabelStyle.SingleLine
         ' Clearing first keeps a reload from adding the same templates twice.
         UltraTree1.Nodes.Clear()
+        UltraTree1.ColumnSettings.ColumnSets.Clear()
 
         Dim sqlRead As SqlClient.SqlDataReader
 
@@ -64,8 +65,8 @@ Public Class ctlProjectsTree
                 ' Adds one column per task row, keyed "Task_" plus IDTemplateItem, for example
                 ' "Task_12".
                 UltraTreeColumnSet2.Columns.Add("Task_" & sqlRead("IDTemplateItem"))
-                UltraTreeColumnSet2.Columns("Task_" & sqlRead("IDTemplateItem").ToString).Text = sqlRead("TaskName")
                 UltraTreeColumnSet2.Columns("Task_" & sqlRead("IDTemplateItem").ToString).Text = "X"
+                UltraTreeColumnSet2.Columns("Task_" & sqlRead("IDTemplateItem").ToString).Text = sqlRead("TaskName")
             End While
 
             ' The reader must be closed before the same command runs the project query.
@@ -76,7 +77,7 @@ Public Class ctlProjectsTree
             sqlRead = sqlCom.ExecuteReader()
 
             While sqlRead.Read()
-                Dim tnode As New Infragistics.Win.UltraWinTree.UltraTreeNode(sqlRead("ID"))
+                Dim tnode As New Infragistics.Win.UltraWinTree.UltraTreeNode("Project_" & sqlRead("ID").ToString)
                 ParentNode.Nodes.Add(tnode)
                 ' The set is assigned before the cells are filled, because "ProjectName" and
                 ' "ProjectDesc" exist only in this set.
