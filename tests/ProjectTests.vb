@@ -214,6 +214,31 @@ Namespace Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub TwoTemplateStepsMovedUpTogetherStayInTheirOrderAboveTheThird()
+            SignIn()
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Templates")
+            Dim Steps As New List(Of Integer)
+            For i As Integer = 0 To 2
+                Steps.Add(Core.NETCore.Database.NewID("PROJECT_Templates_Items"))
+                Scalar("UPDATE PROJECT_Templates_Items SET IDTemplate=@T, TaskIndex=@I, TaskName=@N WHERE ID=@ID", "@T", ID, "@I", i, "@N", "Krok " & i, "@ID", Steps(i))
+            Next
+            Try
+                Using f As New addTemplate(False, ID)
+                    f.Show()
+                    Dim Grid = f.CtlTemplateItems1.UltraGrid1
+                    Grid.Rows(1).Selected = True
+                    Grid.Rows(2).Selected = True
+                    f.CtlTemplateItems1.UltraToolbarsManager1.Tools("goUp").PerformClick()
+                End Using
+                ' Steps 0, 1, 2 with the lower two moved up read 1, 2, 0.
+                Assert.Equal({2, 0, 1}, Steps.Select(Function(s) CInt(Scalar("SELECT TaskIndex FROM PROJECT_Templates_Items WHERE ID=@ID", "@ID", s))).ToArray())
+            Finally
+                Scalar("DELETE PROJECT_Templates_Items WHERE IDTemplate=@ID", "@ID", ID)
+                Scalar("DELETE PROJECT_Templates WHERE ID=@ID", "@ID", ID)
+            End Try
+        End Sub
+
         Private iChangedEvent As Integer = -1
         Private Sub OnEventChange(ByVal EventID As Integer)
             iChangedEvent = EventID

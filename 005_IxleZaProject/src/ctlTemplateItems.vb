@@ -62,7 +62,7 @@ Public Class ctlTemplateItems
 
 
     ''' <summary>
-    ''' Renumbers every row 0..n-1 in display order and swaps each selected row with the one above,
+    ''' Renumbers every row 0..n-1 in display order and swaps each selected row with the row now holding the position above,
     ''' so the top row stays put. Example: A, B, C with B selected end as A=1, B=0, C=2. No skip is
     ''' needed because the row above is never visited again.
     ''' </summary>
@@ -71,8 +71,12 @@ Public Class ctlTemplateItems
             For X As Integer = 0 To UltraGrid1.Rows.Count - 1
                 UltraGrid1.Rows.Item(X).Cells.Item("TaskIndex").Value = X
                 If UltraGrid1.Rows.Item(X).Selected = True AndAlso X > 0 Then
+                    For Y As Integer = 0 To X - 1
+                        If Val(UltraGrid1.Rows.Item(Y).Cells.Item("TaskIndex").Value) = X - 1 Then
+                            UltraGrid1.Rows.Item(Y).Cells.Item("TaskIndex").Value = X
+                        End If
+                    Next
                     UltraGrid1.Rows.Item(X).Cells.Item("TaskIndex").Value = X - 1
-                    UltraGrid1.Rows.Item(X - 1).Cells.Item("TaskIndex").Value = X
 
                 End If
 
