@@ -25,7 +25,7 @@ Public Class frmCharts
                                     "                     Dokoncene.Pocet as [Počet dokončených projektů] " & _
                                     "  FROM  " & _
                                     "         " & _
-                                    "         (SELECT Month(DateStart) as Mesic, Year(DateStart)  as Rok FROM PROJECT UNION SELECT Month(DateFinished) as Mesic, Year(DateFinished)  as Rok FROM PROJECT ) Projects  " & _
+                                    "         (SELECT Month(DateStart) as Mesic, Year(DateStart)  as Rok FROM PROJECT UNION SELECT Month(DateFinished) as Mesic, Year(DateFinished)  as Rok FROM PROJECT WHERE DateFinished IS NOT NULL ) Projects  " & _
                                     "                    LEFT JOIN " & _
                                     "                    " & _
                                     "                    (SELECT Count(ID) as Pocet , Mesic,Rok FROM (SELECT ID, Month(DateStart) as Mesic, Year(DateStart) as Rok FROM PROJECT ) PROJECT GROUP BY Mesic, Rok)  Zahajene " & _
@@ -33,7 +33,8 @@ Public Class frmCharts
                                     "                     LEFT JOIN  " & _
                                     "                    " & _
                                     "                    (SELECT Count(ID) as Pocet , Mesic,Rok FROM (SELECT ID, Month(DateFinished) as Mesic, Year(DateFinished) as Rok FROM PROJECT ) PROJECT GROUP BY Mesic, Rok)  Dokoncene  " & _
-                                    "                    ON Projects.Rok=Dokoncene.Rok  AND Projects.Mesic=Dokoncene.Mesic  "
+                                    "                    ON Projects.Rok=Dokoncene.Rok  AND Projects.Mesic=Dokoncene.Mesic  " & _
+                                    "  ORDER BY Projects.Rok, Projects.Mesic "
 
         CtlChart1.InitChart(sql, ChartType.ColumnChart)
     End Sub
