@@ -165,8 +165,8 @@ Public Class frmConfirmEmailInfo
 
     Private Sub SendTaskInfoEmail()
         Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand
+        Dim dr As SqlClient.SqlDataReader = Nothing
         Try
-            Dim dr As SqlClient.SqlDataReader
             Dim strHeader As String
             Dim strBody As String
             strHeader = ""
@@ -231,8 +231,6 @@ Public Class frmConfirmEmailInfo
                 strBody = strBody & "Vytvořil: " & vbTab & ProjectUsers.UserName(CInt(dr("IDUserCreated"))) & "(" & dr("CreatedDate") & ")" & Chr(10) & Chr(13)
                 strBody = strBody & "Přiděleno: " & vbTab & ProjectUsers.UserName(CInt(dr("IDUserAssigned"))) & Chr(10) & Chr(13)
                 strBody = strBody & "Zahájeno: " & vbTab & IIf(Val(dr("TaskStarted") & "") = 1, "ANO - " & dr("TaskStartedDate"), "NE") & Chr(10) & Chr(13)
-                strBody = strBody & "Dokončeno: " & vbTab & IIf(Val(dr("TaskFinished") & "") = 1, "ANO - " & dr("TaskFinishedDate"), "NE") & Chr(10) & Chr(13)
-                strBody = strBody & "-----------------------------------------------------------------------------" & Chr(10) & Chr(13)
                 strBody = strBody & "Dokončeno: " & vbTab & IIf(Val(dr("TaskFinished") & "") = 1, "ANO - " & dr("TaskFinishedDate"), "NE") & Chr(10) & Chr(13)
                 strBody = strBody & "-----------------------------------------------------------------------------" & Chr(10) & Chr(13)
 
@@ -303,7 +301,7 @@ Public Class frmConfirmEmailInfo
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            Core.NETCore.Database.Close(cmd)
+            Core.NETCore.Database.Close(dr, cmd)
         End Try
     End Sub
 
