@@ -264,10 +264,14 @@ Public Class frmEvents
     End Sub
 
     Private Sub UltraCalendarCombo1_BeforeDropDown(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtStart.BeforeDropDown
-        ' The calendar's earliest date follows the dtStart value at the moment the drop-down
-        ' opens. The constructor sets that value to yesterday.
+        ' The calendar's earliest date follows the dtStart value when the drop-down opens and
+        ' whenever the value changes. The constructor sets that value to yesterday.
         Me.ProjectCalendar.MinDate = Me.dtStart.Value
 
+    End Sub
+
+    Private Sub dtStart_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtStart.ValueChanged
+        Me.ProjectCalendar.MinDate = Me.dtStart.Value
     End Sub
 
     Private Sub UltraDayView1_AfterAppointmentResized(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinSchedule.AppointmentEventArgs) Handles ViewDays.AfterAppointmentResized
@@ -429,7 +433,7 @@ Public Class frmEvents
 
     ''' <summary>
     ''' Builds a SQL CASE that names the period a date falls in. The base point is GETDATE() with
-    ''' its milliseconds, hours and minutes subtracted; seconds are kept. With d as that base, the
+    ''' its milliseconds, seconds, hours and minutes subtracted. With d as that base, the
     ''' labels are: [d, d+2 days) 'Dnes', [d+2, d+8) 'Dalších 7 dní', [d+8, d+36) 'Dalších 30 dní',
     ''' &gt;= d+35 'Déle než měsíc', &lt; d 'V minulosti'. The first matching WHEN wins, so the d+35
     ''' branch only takes dates from d+36 on. A NULL date fails every comparison and gets 'Ostatní'.
@@ -449,6 +453,7 @@ Public Class frmEvents
            "WHEN @Datum < DATEADD(DAY ,0, DATEADD(MILLISECOND ,datepart(MILLISECOND,GETDATE()) * -1, DATEADD( hour ,datepart(hour,GETDATE()) * -1,  DATEADD(minute ,datepart(minute,GetDate()) * -1, GetDate())))) THEN 'V minulosti'  " & _
            "ELSE 'Ostatní' " & _
            "END ", "@Datum", "[" & DateColumn & "]")
+        GetFriendlyDate = Replace(GetFriendlyDate, "DATEADD(minute ,datepart(minute,GetDate()) * -1, GetDate())", "DATEADD(second ,datepart(second,GetDate()) * -1, DATEADD(minute ,datepart(minute,GetDate()) * -1, GetDate()))")
     End Function
 
     ''' <summary>
@@ -469,6 +474,7 @@ Public Class frmEvents
            "WHEN @Datum < DATEADD(DAY ,0, DATEADD(MILLISECOND ,datepart(MILLISECOND,GETDATE()) * -1, DATEADD( hour ,datepart(hour,GETDATE()) * -1,  DATEADD(minute ,datepart(minute,GetDate()) * -1, GetDate())))) THEN 0  " & _
            "ELSE -1 " & _
            "END ", "@Datum", "[" & DateColumn & "]")
+        GetFriendlyDateIndex = Replace(GetFriendlyDateIndex, "DATEADD(minute ,datepart(minute,GetDate()) * -1, GetDate())", "DATEADD(second ,datepart(second,GetDate()) * -1, DATEADD(minute ,datepart(minute,GetDate()) * -1, GetDate()))")
     End Function
 
     Private Sub Eh_OnEventChange(ByVal EventID As Integer) Handles Eh.OnEventChange
@@ -478,6 +484,10 @@ Public Class frmEvents
 
             Me.InitForm()
         End If
+    End Sub
+
+    Private Sub frmEvents_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        Eh = Nothing
     End Sub
 
     Private Sub Eh_OnTaskChange(ByVal TaskID As Integer) Handles Eh.OnTaskChange
