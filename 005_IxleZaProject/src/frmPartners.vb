@@ -17,7 +17,7 @@ Public Class frmPartners
             Me.pnRefreshIndicator.Visible = True
             ' Lets the refresh indicator paint before the worker starts.
             System.Windows.Forms.Application.DoEvents()
-            bg.RunWorkerAsync()
+            If Not bg.IsBusy Then bg.RunWorkerAsync(txtHledani.Text)
         End If
     End Sub
     ''' <summary>
@@ -48,7 +48,7 @@ Public Class frmPartners
                             "     PROJECT_Partners.PartnerName Like '%' + @Hledani + '%'" & _
                             " ORDER BY " & _
                             "     PROJECT_Partners.PartnerName "
-            Command.Parameters.AddWithValue("@Hledani", txtHledani.Text)
+            Command.Parameters.AddWithValue("@Hledani", CStr(e.Argument))
 
             Command.Connection = Core.NETCore.Database.Connection
             Dim rsData As SqlClient.SqlDataReader = Command.ExecuteReader
@@ -56,7 +56,7 @@ Public Class frmPartners
             ' closes it in its Finally.
             e.Result = rsData
         Catch ex As Exception
-            MsgBox("Chyba v: " & System.Reflection.MethodBase.GetCurrentMethod().ToString & vbCrLf & ex.Message.ToString())
+            Throw New Exception("Chyba v: " & System.Reflection.MethodBase.GetCurrentMethod().ToString & vbCrLf & ex.Message.ToString(), ex)
         Finally
 
         End Try
@@ -65,6 +65,13 @@ Public Class frmPartners
     End Sub
     Private Sub bg_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg.RunWorkerCompleted
         Dim dr As SqlClient.SqlDataReader = Nothing
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+            Me.pnRefreshIndicator.Visible = False
+            lstPartners.Enabled = True
+            Me.UltraToolbarsManager1.Enabled = True
+            Exit Sub
+        End If
         Try
             dr = e.Result
 
