@@ -40,9 +40,12 @@ Public Class ctlProjects
                     Dim cmd As New SqlClient.SqlCommand("DELETE PROJECT WHERE ID=@ID " & _
                                     "DELETE PROJECT_Items WHERE IDProject=@ID " & _
                                     "", Database.Connection)
-                    cmd.Parameters.AddWithValue("@ID", Grd.Selected.Rows(0).Cells("ID").Value)
-                    cmd.ExecuteNonQuery()
-                    Database.Close(cmd)
+                    Try
+                        cmd.Parameters.AddWithValue("@ID", Grd.Selected.Rows(0).Cells("ID").Value)
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        Database.Close(cmd)
+                    End Try
                     LoadForm()
                 Case "Refresh"
                     LoadForm()

@@ -21,9 +21,12 @@ Public Class ctlTemplates
                     ' template, then its items.
                     Dim cmd As New SqlClient.SqlCommand("DELETE PROJECT_Templates WHERE ID=@ID" & " " & _
                                                         "DELETE PROJECT_Templates_Items WHERE IDTemplate=@ID" & " " & "", Core.NETCore.Database.Connection)
-                    cmd.Parameters.AddWithValue("@ID", UltraGrid1.Selected.Rows(0).Cells("ID").Value)
-                    cmd.ExecuteNonQuery()
-                    Core.NETCore.Database.Close(cmd)
+                    Try
+                        cmd.Parameters.AddWithValue("@ID", UltraGrid1.Selected.Rows(0).Cells("ID").Value)
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        Core.NETCore.Database.Close(cmd)
+                    End Try
                     LoadForm()
                 Case "Refresh"
                     LoadForm()

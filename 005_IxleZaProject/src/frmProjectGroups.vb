@@ -27,9 +27,12 @@ Public Class frmProjectGroups
             Case "Delete"
                Dim cmd As SqlCommand
                cmd = New SqlCommand("DELETE PROJECT_Groups WHERE ID=@ID", Database.Connection)
-               cmd.Parameters.AddWithValue("@ID", UltraGrid1.Selected.Rows(0).Cells("ID").Value)
-               cmd.ExecuteNonQuery()
-               Database.Close(cmd)
+               Try
+                  cmd.Parameters.AddWithValue("@ID", UltraGrid1.Selected.Rows(0).Cells("ID").Value)
+                  cmd.ExecuteNonQuery()
+               Finally
+                  Database.Close(cmd)
+               End Try
                LoadForm()
 
             Case "Refresh"
