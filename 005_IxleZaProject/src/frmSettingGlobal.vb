@@ -95,9 +95,10 @@ Public Class frmSettingGlobal
     Private Sub btnSendTestEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendTestEmail.Click
         Dim Email As String
 
-        ' Stores the on-screen values first; they stay stored even if the dialog is then closed
-        ' with Zavřít.
+        ' Stores the on-screen e-mail values first; they stay stored even if the dialog is then closed
+        ' with Zavřít. The service address stays as loaded until the dialog is confirmed.
         Ulozit()
+        ProjectSetting.System.WebService.WebServiceURL = iPuvodniURL
 
         Email = InputBox("Příjemce emailu", , "")
         ' InputBox returns an empty string on Cancel, so cancelling sends nothing.
