@@ -197,7 +197,7 @@ Public Class editProject
 
                 ' The current partner ID is kept before the partner list opens, so the combo can
                 ' be refilled and the same partner reselected afterwards.
-                ID = cboPartner.SelectedItem.DataValue
+                If cboPartner.SelectedItem IsNot Nothing Then ID = cboPartner.SelectedItem.DataValue
                 form = New frmPartners
                 form.ShowDialog()
                 Partners.GetListPartners(cboPartner, ID, "")
