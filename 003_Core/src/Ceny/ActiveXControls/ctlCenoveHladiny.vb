@@ -40,18 +40,25 @@ Partial Public Class ctlCenoveHladiny
 
 
     Catch ex As Exception
-      ' Under the ActiveX interface the error goes to the event list instead of a message box.
-      If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
-        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
-      Else
-        MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)
-      End If
+      ZobrazitChybu(System.Reflection.MethodBase.GetCurrentMethod().ToString(), ex)
     End Try
     ' Runs after the Try block, so the wait cursor is cleared even when loading fails.
     Application.DoEvents()
     Cursor = Cursors.Default
     NETCore.UserInterface.MainForm.GetNew.SetCursor(Cursors.Default)
     Application.DoEvents()
+  End Sub
+
+  ''' <summary>
+  ''' Reports an error caught in Metoda. Under the ActiveX interface the error goes to the event list
+  ''' instead of a message box.
+  ''' </summary>
+  Private Sub ZobrazitChybu(ByVal Metoda As String, ByVal ex As Exception)
+    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
+      NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Metoda + " " + ex.ToString())
+    Else
+      MsgBox("Chyba v : " + Metoda + " " + ex.ToString(), MsgBoxStyle.Exclamation)
+    End If
   End Sub
 
   Public Sub New()
@@ -117,11 +124,7 @@ Partial Public Class ctlCenoveHladiny
           Nacist()
       End Select
     Catch ex As Exception
-      If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
-        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
-      Else
-        MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)
-      End If
+      ZobrazitChybu(System.Reflection.MethodBase.GetCurrentMethod().ToString(), ex)
     End Try
   End Sub
 
@@ -149,11 +152,7 @@ Partial Public Class ctlCenoveHladiny
       Edit()
 
     Catch ex As Exception
-      If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
-        NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
-      Else
-        MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)
-      End If
+      ZobrazitChybu(System.Reflection.MethodBase.GetCurrentMethod().ToString(), ex)
     End Try
   End Sub
 

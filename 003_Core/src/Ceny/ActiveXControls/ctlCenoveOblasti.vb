@@ -50,18 +50,22 @@ Public Class ctlCenoveOblasti
             ' reload.
             Set_Tlacitka()
         Catch ex As Exception
-            ' Under the ActiveX interface the error is logged as an event instead of shown in a
-            ' message box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
-                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, _
-                                                            "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
-                                                            " " & ex.ToString)
-            Else
-                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
-                       " " & ex.ToString, MsgBoxStyle.Exclamation)
-            End If
+            ZobrazitChybu(System.Reflection.MethodBase.GetCurrentMethod.ToString(), ex)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Reports an error caught in Metoda. Under the ActiveX interface the error is logged as an
+    ''' event instead of shown in a message box.
+    ''' </summary>
+    Private Sub ZobrazitChybu(ByVal Metoda As String, ByVal ex As Exception)
+        If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
+            NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Metoda & " " & ex.ToString)
+        Else
+            MsgBox("Chyba v : " & Metoda & " " & ex.ToString, MsgBoxStyle.Exclamation)
+        End If
+    End Sub
+
     Private Sub Grd_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grd.InitializeLayout
 
         ' Whole-row, single selection means Edit and Delete always act on Selected.Rows(0).
@@ -130,14 +134,7 @@ Public Class ctlCenoveOblasti
                     Exit Sub
             End Select
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
-                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, _
-                                                            "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
-                                                            " " & ex.ToString)
-            Else
-                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
-                       " " & ex.ToString, MsgBoxStyle.Exclamation)
-            End If
+            ZobrazitChybu(System.Reflection.MethodBase.GetCurrentMethod.ToString(), ex)
         End Try
     End Sub
 
@@ -159,14 +156,7 @@ Public Class ctlCenoveOblasti
         Try
             Edit()
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
-                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, _
-                                                            "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
-                                                            " " & ex.ToString)
-            Else
-                MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & _
-                       " " & ex.ToString, MsgBoxStyle.Exclamation)
-            End If
+            ZobrazitChybu(System.Reflection.MethodBase.GetCurrentMethod.ToString(), ex)
         End Try
     End Sub
 
