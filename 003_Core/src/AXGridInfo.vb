@@ -104,10 +104,9 @@ Public Class AXGridInfo
         Dim Selected As Integer = 0
         If Not iGrid Is Nothing Then
             Try
-                Dim g As Object = iGrid
-                Total = g.Rows.Count
-                Visible = g.Rows.FilteredInRowCount
-                Selected = g.Selected.Rows.Count
+                Total = iGrid.Rows.Count
+                Visible = iGrid.Rows.FilteredInRowCount
+                Selected = iGrid.Selected.Rows.Count
             Catch
             End Try
         End If
