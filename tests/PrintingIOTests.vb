@@ -73,7 +73,7 @@ Namespace Tests
         Public Sub ScanPage_IntoPdfAttachment()
             Connect()
             Dim Scan = WiaScan.WiaScancl.ScanImageviaWIA(WIA.Scanner.StandInID, 100, WiaScan.colormode.ScanGray)
-            Assert.True(Scan.errstring)
+            Assert.True(Scan.success)
             Dim Doc As New iTextSharp.text.Document(iTextSharp.text.PageSize.A4)
             Dim Ms As New MemoryStream
             Dim Writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, Ms)
@@ -88,7 +88,7 @@ Namespace Tests
             Assert.Equal("%PDF", System.Text.Encoding.ASCII.GetString(Back, 0, 4))
             Assert.Equal(1, New iTextSharp.text.pdf.PdfReader(Back).NumberOfPages)
             ' A scanner that is not there gives no image.
-            Assert.False(WiaScan.WiaScancl.ScanImageviaWIA("{neni}\0009", 100, WiaScan.colormode.ScanGray).errstring)
+            Assert.False(WiaScan.WiaScancl.ScanImageviaWIA("{neni}\0009", 100, WiaScan.colormode.ScanGray).success)
         End Sub
 
         <Fact>

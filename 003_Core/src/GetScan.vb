@@ -237,7 +237,7 @@ Public Class GetScan
 
         Using img As System.Drawing.Bitmap = result.img
 
-            If result.errstring Then
+            If result.success Then
                 Using img_compressed As System.Drawing.Image = WiaScan.WiaScancl.ConvertAndCompressBitmap(img, 75)
                     WiaScan.WiaScancl.SaveToPDF(img_compressed, document)
                 End Using

@@ -32,12 +32,12 @@ Module WiaScan
         End Function
 
         '''<summary>
-        '''Scans one page on the WIA device DeviceID at DPI in the colour mode. errstring is True when an
+        '''Scans one page on the WIA device DeviceID at DPI in the colour mode. success is True when an
         '''image came back (img holds it) and False on any failure, so callers check it first.
         '''</summary>
         Public Shared Function ScanImageviaWIA(ByVal DeviceID As String, ByVal DPI As Integer, ByVal Mode As colormode) As ScanImageRT
             Dim Result As New ScanImageRT
-            Result.errstring = False
+            Result.success = False
             Try
                 Dim oManager As New WIA.DeviceManager
                 Dim oDevice As WIA.Device = oManager.DeviceInfos(DeviceID).Connect
@@ -50,17 +50,17 @@ Module WiaScan
                 Using ms As New System.IO.MemoryStream(Data)
                     Result.img = New Bitmap(Image.FromStream(ms))
                 End Using
-                Result.errstring = True
+                Result.success = True
             Catch
                 Result.img = Nothing
-                Result.errstring = False
+                Result.success = False
             End Try
             Return Result
         End Function
 
         Public Structure ScanImageRT
             Public img As Bitmap
-            Public errstring As Boolean
+            Public success As Boolean
         End Structure
 
         ''' <summary>
