@@ -168,7 +168,7 @@ Partial Public Class CoreOld
 
             Dim ID_Doprava As Integer = Core.NETCore.Doklady.Vydane.Doklad.IDDoprava(ID_Doklad)
             Dim ID_Kontakt As Integer = Core.NETCore.Doklady.Vydane.Doklad.IDOdberatel(ID_Doklad)
-            Dim ID_Stat As Integer = Core.NETCore.Partneri.Partner.get_IDCountry(ID_Kontakt)
+            Dim ID_Stat As Integer = Core.NETCore.Partneri.Partner.IDCountry(ID_Kontakt)
 
             ' internal_GetCenaDokladuCelkem returns Integer, so the sum is rounded with halves
             ' going to even. For example, 1234.5 becomes 1234 and 1235.5 becomes 1236.

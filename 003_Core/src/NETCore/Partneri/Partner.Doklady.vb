@@ -56,9 +56,9 @@ Namespace NETCore.Partneri
         End Function
 
         ''' <summary>
-        ''' The accessor name that Doklady.Common.Prijemka.vb calls.
+        ''' The partner's country, the same as IDStat.
         ''' </summary>
-        Public Shared Function get_IDCountry(ByVal IDKontakt As Integer) As Integer
+        Public Shared Function IDCountry(ByVal IDKontakt As Integer) As Integer
             Return IDStat(IDKontakt)
         End Function
 
