@@ -7,13 +7,13 @@ Public Class ctlTemplates
             Select Case e.Tool.Key
                 Case "Add" 'Template
                     ' The grid reloads only when the dialog returns OK.
-                    Dim mod_as As New addTemplate(True, Core.NETCore.Database.NewID("PROJECT_Templates"))
-                    If mod_as.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim frm As New addTemplate(True, Core.NETCore.Database.NewID("PROJECT_Templates"))
+                    If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         LoadForm()
                     End If
                 Case "Edit" 'Edit Template
-                    Dim mod_aw As New addTemplate(False, UltraGrid1.Selected.Rows(0).Cells("ID").Value)
-                    If mod_aw.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim frm As New addTemplate(False, UltraGrid1.Selected.Rows(0).Cells("ID").Value)
+                    If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         LoadForm()
                     End If
                 Case "Delete" 'Delete Template'
@@ -71,8 +71,8 @@ Public Class ctlTemplates
     ''' Opens the same editor as the Edit button.
     ''' </summary>
     Private Sub UltraGrid1_OnEdit() Handles UltraGrid1.OnEdit
-        Dim mod_aw As New addTemplate(False, UltraGrid1.Selected.Rows(0).Cells("ID").Value)
-        If mod_aw.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Dim frm As New addTemplate(False, UltraGrid1.Selected.Rows(0).Cells("ID").Value)
+        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             LoadForm()
         End If
     End Sub
