@@ -23,7 +23,7 @@ Public Class ctlProjectTasks
                          "FROM PROJECT_Items Items " & _
                          "LEFT JOIN (SELECT ID, TaskName FROM PROJECT_Items) Predec ON Predec.ID=Items.IDPredecessor " & _
                          "LEFT JOIN PROJECT_Resources Res ON Res.ID=Items.IDUserAssigned " & _
-                         "WHERE Items.IDProject=" & CInt(iIDProject) & " ORDER BY Items.TaskIndex, Items.ID", True)
+                         "WHERE Items.IDProject=" & iIDProject & " ORDER BY Items.TaskIndex, Items.ID", True)
             If Grd.DisplayLayout.Bands.Count > 0 AndAlso Grd.DisplayLayout.Bands(0).Columns.Exists("ID") Then
                 Grd.DisplayLayout.Bands(0).Columns("ID").Hidden = True
             End If
