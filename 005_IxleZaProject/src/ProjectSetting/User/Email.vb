@@ -29,8 +29,7 @@ Namespace ProjectSetting.User
                 ' A missing row for this user reads as "".
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910301 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Try
-                    Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                    Return ls
+                    Return Trim(SETcmd.ExecuteScalar & "")
                 Finally
                     Core.NETCore.Database.Close(SETcmd)
                 End Try
@@ -53,8 +52,7 @@ Namespace ProjectSetting.User
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910302 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Try
                     ' Val turns a missing or non-numeric value into 0. "465" reads as 465.
-                    Dim ls As Integer = Val(SETcmd.ExecuteScalar & "")
-                    Return ls
+                    Return Val(SETcmd.ExecuteScalar & "")
                 Finally
                     Core.NETCore.Database.Close(SETcmd)
                 End Try
@@ -75,8 +73,7 @@ Namespace ProjectSetting.User
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910303 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Try
-                    Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                    Return ls
+                    Return Trim(SETcmd.ExecuteScalar & "")
                 Finally
                     Core.NETCore.Database.Close(SETcmd)
                 End Try
@@ -97,8 +94,7 @@ Namespace ProjectSetting.User
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910304 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Try
-                    Dim ls As String = SETcmd.ExecuteScalar & ""
-                    Return ls
+                    Return SETcmd.ExecuteScalar & ""
                 Finally
                     Core.NETCore.Database.Close(SETcmd)
                 End Try
@@ -121,8 +117,7 @@ Namespace ProjectSetting.User
             Get
                 Dim SETcmd As New SqlClient.SqlCommand("SELECT SET_VALUE from SETTING_USER with (nolock) where SET_ID=909910305 AND SET_IDUser=" & IDUzivatel, Core.NETCore.Database.Connection)
                 Try
-                    Dim ls As String = Trim(SETcmd.ExecuteScalar & "")
-                    Return ls
+                    Return Trim(SETcmd.ExecuteScalar & "")
                 Finally
                     Core.NETCore.Database.Close(SETcmd)
                 End Try
