@@ -119,7 +119,7 @@ Public Class FrmConnectFileEdit
         ' The target path comes from the registry (START_RUN_SCRIPT/SCRIPT_PATH) and falls back to
         ' the application folder. The file name is the trimmed script name plus ".ns", so renaming
         ' a loaded script writes a new file rather than overwriting the one it was loaded from.
-        Dim file As String = GetSetting(My.Application.Info.ProductName.ToString(), "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath) & "\" & Trim(TxtNazev.Text) & ".ns"
+        Dim file As String = GetSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath) & "\" & Trim(TxtNazev.Text) & ".ns"
         Dim xmlDeRoot As Xml.XmlElement
         Dim xmlDe As Xml.XmlNode
         Dim xmlDoc As New Xml.XmlDocument

@@ -37,7 +37,7 @@ Public Class FrmConnectFiles
         Dim strSoubor As String
         ' Folder comes from the registry setting, defaulting to the application directory; the
         ' trailing backslash lets file names be appended directly.
-        Dim strPath As String = GetSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath) & "\"
+        Dim strPath As String = GetSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath) & "\"
         ' Dir with a pattern starts the enumeration and each Dir() call returns the next match, ""
         ' when done; calling Dir with a pattern inside the loop would restart it.
         strSoubor = Dir(strPath & "*.ns")

@@ -41,7 +41,7 @@ Friend Class frmConnect
             ' The placeholder item's value "_" is not a file path.
             CboPripojeni.Items.Add("_", "<---<není>--->")
             Dim cFileName, cPath As String
-            cPath = GetSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath) & "\"
+            cPath = GetSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath) & "\"
 
             cFileName = Dir(cPath & "*.ns", FileAttribute.Normal)
             While cFileName <> vbNullString
@@ -52,10 +52,10 @@ Friend Class frmConnect
             End While
 
             ' Automaticky spoustet? 
-            ChkAutoConnect.Checked = CBool(GetSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "DEFAULT_AUTO", CStr(False)))
+            ChkAutoConnect.Checked = CBool(GetSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "DEFAULT_AUTO", CStr(False)))
             ' The saved default is the combo text, the file name as shown. A text matching no item
             ' leaves SelectedItem empty, and TestScript then fails in its Catch.
-            CboPripojeni.Text = GetSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "DEFAULT", "")
+            CboPripojeni.Text = GetSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "DEFAULT", "")
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         End Try
@@ -116,10 +116,10 @@ Friend Class frmConnect
 
     Private Sub Ulozit()
         LangID = cboJazyk.SelectedItem.DataValue
-        SaveSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "DEFAULT", CboPripojeni.Text)
-        SaveSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "DEFAULT_AUTO", CStr(ChkAutoConnect.Checked))
+        SaveSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "DEFAULT", CboPripojeni.Text)
+        SaveSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "DEFAULT_AUTO", CStr(ChkAutoConnect.Checked))
         ' LangID comes from the selected item, not from the global TranslatorDefaults.
-        SaveSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "LANGUAGE", CStr(LangID))
+        SaveSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "LANGUAGE", CStr(LangID))
     End Sub
 
     Function TestScript() As Boolean
@@ -236,11 +236,11 @@ Friend Class frmConnect
 
             Dim Sfb As New FolderBrowserDialog
             Sfb.RootFolder = Environment.SpecialFolder.MyComputer
-            Sfb.SelectedPath = GetSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath)
+            Sfb.SelectedPath = GetSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "SCRIPT_PATH", My.Application.Info.DirectoryPath)
             Sfb.ShowNewFolderButton = True
             Sfb.Description = "Výchozí adresář připojovacích scriptů"
             If Sfb.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                SaveSetting(My.Application.Info.ProductName.ToString, "START_RUN_SCRIPT", "SCRIPT_PATH", Sfb.SelectedPath)
+                SaveSetting(My.Application.Info.ProductName, "START_RUN_SCRIPT", "SCRIPT_PATH", Sfb.SelectedPath)
                 ' Nacist also refills the language list and reapplies the saved default and
                 ' auto-connect values.
                 Nacist()
