@@ -80,7 +80,7 @@ Public Class addFreeItem
             End If
         End If
 
-        ' A comment added in this session sends the mail even when the dialog is cancelled, unless
+        ' A comment added while the dialog was open sends the mail even when the dialog is cancelled, unless
         ' the new row was deleted above. The call reads cboPartner.SelectedItem, so a partner must
         ' be selected.
         If Me.DialogResult = DialogResult.OK Or (CommentAdded = True And Not iNewMode) Then
