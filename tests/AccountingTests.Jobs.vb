@@ -1,4 +1,4 @@
-' Tests of 003 Core's accounting jobs (helper c14), one a job, through Core's own screens and classes against the SQL
+' Tests of 003 Core's accounting jobs, one a job, through Core's own screens and classes against the SQL
 ' Server stand-in (connection as in AccountingTests.vb): the chart of accounts edited in FrmUcet, default postings kept
 ' per cost centre (Ucto.Nastaveni.Predkontace), the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika) and a
 ' daily rate edited in Add_Kurz.

@@ -1,7 +1,5 @@
-' Tests of 003 Core's accounting area that need classes still left out of Core's build (helper c14/c14b):
-' Uhrady/Uhrada.vb (waits for NETCore.Doklady.UniversalController and Uzivatele.Opravneni), Ucto/DPH/UI.vb (waits for
-' CleneniDPH_*, which need Uzivatele.Uzivatel and Setting.UI) and Mzdy/Vyplata.vb (waits for Uzivatele.Uzivatel).
-' Left out of tests/Tests.vbproj by its Compile Remove line until those are in; the shared part is AccountingTests.vb.
+' Tests of 003 Core's accounting area: payments (Uhrady/Uhrada.vb), the rates of the VAT breakdown (Ucto/DPH/UI.vb)
+' and payslip proposals (Mzdy/Vyplata.vb). The connection and SQL helpers are in AccountingTests.vb.
 Imports Xunit
 Imports Core
 Imports Core.NETCore

@@ -1,11 +1,10 @@
-' Tests of 003 Core's accounting area (helper c14): a payment recorded against an invoice and found again, the VAT
+' Tests of 003 Core's accounting area: a payment recorded against an invoice and found again, the VAT
 ' rates the VAT breakdown uses, locking an accounting period (a locked journal line keeps its lock), a payslip
 ' proposal for known wage items, and reading the ČNB daily rate list from the local stand-in (stubs/CnbRates),
 ' through Core's own classes against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login
 ' IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa; the rate stand-in at IXLEZA_CNB, default http://127.0.0.1:14480).
 ' db/parts/c14.sql seeds the VAT rates, the wage group "Prodejci" with two items and employment 1 (30 000 a month).
-' The payment, VAT and payslip tests wait in AccountingTests.Pending.vb (left out of Tests.vbproj) until Uhrady/Uhrada.vb,
-' Ucto/DPH/UI.vb and Mzdy/Vyplata.vb are in Core's build.
+' The payment, VAT and payslip tests (Uhrady/Uhrada.vb, Ucto/DPH/UI.vb, Mzdy/Vyplata.vb) are in AccountingTests.Pending.vb.
 Imports Xunit
 Imports Core
 Imports Core.NETCore

@@ -1,4 +1,4 @@
-' Tests of 003 Core's documents and orders (helper c15), one a job, through Core's own entry points
+' Tests of 003 Core's documents and orders, one a job, through Core's own entry points
 ' against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB): an issued invoice's totals and
 ' rounding line, its VAT line on the fiscal receipt preview, copying it with a chosen set of items,
 ' its storno, a received document put into stock, a customer and a supplier order finished, and

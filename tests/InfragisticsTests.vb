@@ -1,4 +1,4 @@
-' Tests of the Infragistics stand-in (stubs/Infragistics), parts 1 and 2: editors, toolbars, tree.
+' Tests of the Infragistics stand-in (stubs/Infragistics): editors, toolbars, tree.
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports Infragistics.Win

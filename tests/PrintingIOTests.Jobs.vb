@@ -1,4 +1,4 @@
-' Tests of 003 Core's printing, files, process-manager and archiving screens (helper c17), one per job, driven
+' Tests of 003 Core's printing, files, process-manager and archiving screens, one per job, driven
 ' through the screens as a user would (buttons, toolbar tools, a file dropped on the list); modal dialogs the
 ' screens open are answered by a timer (WhenShown). Connection and SQL helpers: PrintingIOTests.vb.
 Imports System.IO

@@ -1,6 +1,6 @@
-' Tests of 003 Core's printing jobs (helper c17): a report printed to preview and exported to PDF with its data,
-' a job queued for the print server, a report sent by e-mail, and a remark added to a missed call. They need
-' Printing/ (Print.*, UI), frmAddMissedCallRemark and their dependencies in Core's build.
+' Tests of 003 Core's printing jobs: a report printed to preview and exported to PDF with its data,
+' a job queued for the print server, a report sent by e-mail, and a remark added to a missed call. They run
+' through Printing/ (Print.*, UI) and frmAddMissedCallRemark.
 Imports System.IO
 Imports Xunit
 Imports Core

@@ -1,4 +1,4 @@
-' Tests of 003 Core's printing, files, scanning, phone, mail and fiscal-template area (helper c17), one per job,
+' Tests of 003 Core's printing, files, scanning, phone, mail and fiscal-template area, one per job,
 ' (the jobs that need Printing/ and the missed-call form are in PrintingIOTests.Printing.vb)
 ' through Core's own classes against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login
 ' IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa). Outside products are the stand-ins in stubs/: the report

@@ -1,4 +1,4 @@
-' The StockTests of the area's jobs that run through screens and classes still out of Core's build
+' The StockTests of the area's jobs that run through its screens and classes
 ' (Sklad/Prevod.vb, NETCore/Sklad/Vydejka.vb, NETCore/Sklad/SkladoveKarty/Karta.vb, CoreOld.6.vb,
 ' NETCore/Produkty/Struktura.vb, frmMergeStructureGroup, frmSkladVyberPozice, sctlSetDopravyVyjimky):
 ' a receipt and an issue on a stock card, a structure merge through its dialog, a card's stock

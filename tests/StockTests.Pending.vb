@@ -1,6 +1,6 @@
-' The StockTests that wait for classes still out of Core's build: Produkty/Struktura.vb (waits for Nazev.vb ->
-' Nazvy/Get_Nazev.vb -> Uzivatele/Opravneni.vb), Prevodniky/Cross.vb (Opravneni), Import/Struktura.vb and
-' Doprava/Exporter.vb (Setting.SettingForBankaPokladnaUhrady, Partner.PartnerInfo, Doklady.Prijate.Doklad).
+' The StockTests of the product structure (Produkty/Struktura.vb), product names and cross numbers
+' (Prevodniky/Cross.vb), a supplier price list's structure and groups (Import/Struktura.vb) and the carrier
+' export (Doprava/Exporter.vb).
 Imports System.Data
 Imports System.IO
 Imports System.Windows.Forms

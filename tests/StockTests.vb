@@ -1,4 +1,4 @@
-' Tests of 003 Core's stock, product, price, partner, import and transport classes (area c16),
+' Tests of 003 Core's stock, product, price, partner, import and transport classes,
 ' through Core's own code against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login
 ' from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa). Each test makes its own rows, with names
 ' and codes of its own, so the tests do not depend on each other or on their order.

@@ -1,4 +1,4 @@
-' Tests of 003 Core's TecDoc catalogue jobs (area tecdoc), through Core's own classes against the TecDoc
+' Tests of 003 Core's TecDoc catalogue jobs, through Core's own classes against the TecDoc
 ' stand-in (stubs/TecDoc; address from env IXLEZA_TECDOC, default http://127.0.0.1:14490/) and the SQL Server
 ' stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa). The
 ' expected answers follow from stubs/TecDoc/catalog.xml: provider 21900, language cs, country CZ.
