@@ -4,7 +4,7 @@
 ' through Core's own classes against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login
 ' IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa; the rate stand-in at IXLEZA_CNB, default http://127.0.0.1:14480).
 ' db/parts/c14.sql seeds the VAT rates, the wage group "Prodejci" with two items and employment 1 (30 000 a month).
-' The payment, VAT and payslip tests (Uhrady/Uhrada.vb, Ucto/DPH/UI.vb, Mzdy/Vyplata.vb) are in AccountingTests.Pending.vb.
+' The payment, VAT and payslip tests (Uhrady/Uhrada.vb, Ucto/DPH/UI.vb, Mzdy/Vyplata.vb) are in AccountingTests.PaymentsVatPayslips.vb.
 Imports Xunit
 Imports Core
 Imports Core.NETCore
