@@ -1,5 +1,5 @@
 ' Stand-in for the root Infragistics.Win types that the grid namespaces need (UIElement, the draw
-' filter interface and its parameters, Infragistics.Win.Layout) and that part 1 does not hold.
+' filter interface and its parameters, Infragistics.Win.Layout) and that Win.vb does not hold.
 Namespace Infragistics.Win
 
     ''' <summary>
