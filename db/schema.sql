@@ -5,7 +5,7 @@
 -- Database.NewID inserts only ID: every other column is nullable or has a default.
 -- Other areas add their tables in db/parts/*.sql.
 
--- ---- ERP users (002 dlgLogin Q1/Q2, 003 mdCurrent) ----------------------------------------------
+-- ---- ERP users (002 dlgLogin's login queries, 003 mdCurrent) -----------------------------------
 CREATE TABLE UZIVATELE (
     ID int NOT NULL PRIMARY KEY,
     Titul_Pred nvarchar(20) NULL,

@@ -1,4 +1,4 @@
--- 003 Core: settings tree, users and rights, personal settings (helper c13). SQL Server dialect.
+-- 003 Core: settings tree, users and rights, personal settings. SQL Server dialect.
 -- Tables the settings panels (Setting/*), the user and rights screens (Uzivatele/*, AddUzivatel_Wizard,
 -- FrmZmenaHesel, Add_Skupina ...) and NETCore/Strediska read and write. Rows are numbered by the code
 -- (Database.NewID = MAX(ID)+1, then UPDATE), so every column but ID is nullable or has a default.

@@ -1,4 +1,4 @@
--- c14: accounting, VAT, exchange rates, payments, receivables, payroll, assets (003 Core).
+-- Accounting, VAT, exchange rates, payments, receivables, payroll, assets (003 Core).
 -- The tables the Ucto/, Uhrady/, Mzdy/, Banky/, Majetek/ code and the root accounting, rate and payment forms
 -- read and write (SQL Server dialect). Rows are mostly made by Database.NewID (INSERT (ID) SELECT MAX(ID)+1 and
 -- then UPDATE ... WHERE ID=), so apart from ID every column is nullable or has a default.

@@ -1,4 +1,4 @@
--- Documents, orders, offers, complaints, returns (003 Core, helper c15): the tables that
+-- Documents, orders, offers, complaints, returns (003 Core): the tables that
 -- NETCore/Doklady (issued, received, other, imports), NETCore/Objednavky, NETCore/Nabidky,
 -- NETCore/Reklamace, NETCore/ZpetneListy, the root Doklady/Nabidky/Poptavky/Objednavky folders
 -- and the document forms read and write (SQL Server dialect). Columns are the ones their SQL

@@ -1,4 +1,4 @@
--- c16 (stock, products, prices, partners, e-shop, import, transport): the tables this area reads and
+-- Stock, products, prices, partners, e-shop, import, transport (003 Core): the tables this area reads and
 -- writes (SQL Server dialect). Columns are those the area's queries name; every column but ID is
 -- nullable because Database.NewID makes the row with its ID alone and the callers fill it by UPDATE.
 
@@ -852,11 +852,11 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'IMPORT_KartySkupin' AND COLUMN_NAME = 'Cena2')
     ALTER TABLE IMPORT_KartySkupin ADD Cena2 float NULL;
 GO
--- c16 (phase 3): Add_Podsklad reads and writes the sub-warehouse's transfer lock
+-- Add_Podsklad reads and writes the sub-warehouse's transfer lock
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'Locked_Transfer')
     ALTER TABLE PROVOZOVNY_CIS_Sklady ADD Locked_Transfer int NULL;
 GO
--- c16 (phase 3): the cross control Polozka_Cross (a product card's OEM number) writes these
+-- the cross control Polozka_Cross (a product card's OEM number) writes these
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'CROSS_Oem' AND COLUMN_NAME = 'OEM_Cislo_EX2')
     ALTER TABLE CROSS_Oem ADD OEM_Cislo_EX2 nvarchar(255) NULL;
 GO
@@ -874,7 +874,7 @@ GO
 IF NOT EXISTS (SELECT * FROM GLOBAL_CenoveHladiny WHERE ID = 0)
     INSERT INTO GLOBAL_CenoveHladiny (ID, Nazev, Rabat_Procenta, Referencni) VALUES (0, N'Základní', 0, 0);
 GO
--- c16 (phase 3): seasons (frmListSezony, addSezona, NETCore.Sezony.UI.List); rows are made by Database.NewID and
+-- seasons (frmListSezony, addSezona, NETCore.Sezony.UI.List); rows are made by Database.NewID and
 -- filled by an UPDATE, so every column but ID is nullable
 CREATE TABLE GLOBAL_CIS_Seasons (
     ID int NOT NULL PRIMARY KEY,
@@ -886,7 +886,7 @@ CREATE TABLE GLOBAL_CIS_Seasons (
     ToDay int NULL
 );
 GO
--- c16 (phase 3): a partner's display name with its address, as the delivery exceptions list, the supplier
+-- a partner's display name with its address, as the delivery exceptions list, the supplier
 -- list, the call log and the printouts join it
 CREATE VIEW v_KONTAKTY_Nazev AS
 SELECT ID, isnull(NazevFirmy, Nazev) AS Nazev, JeDodavatel_Zkratka AS Dodavatel_Zkratka, Ulice AS ADR_Ulice, Mesto AS ADR_Mesto, PSC AS ADR_PSC FROM SYSTEM_Kontakty;
@@ -901,16 +901,16 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOPRAVA_CIS_SkupinyDoprav_Vyjimky' AND COLUMN_NAME = 'IDProvozovna')
     ALTER TABLE DOPRAVA_CIS_SkupinyDoprav_Vyjimky ADD IDProvozovna int NULL;
 GO
--- c16 (phase 3): a product's surcharges (Produkt.Priplatky, read when an issue line adds the chained items) have a name
+-- a product's surcharges (Produkt.Priplatky, read when an issue line adds the chained items) have a name
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'SKLAD_Produkty_VazaneProdukty' AND COLUMN_NAME = 'Nazev')
     ALTER TABLE SKLAD_Produkty_VazaneProdukty ADD Nazev nvarchar(255) NULL;
 GO
--- c16 (phase 3): a number series can put the year into its numbers (CoreOld.CislenaRada_Konecna reads Add_Year
+-- a number series can put the year into its numbers (CoreOld.CislenaRada_Konecna reads Add_Year
 -- when a receipt or an issue slip takes its number)
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'GLOBAL_CiselneRady' AND COLUMN_NAME = 'Add_Year')
     ALTER TABLE GLOBAL_CiselneRady ADD Add_Year int NULL DEFAULT (0);
 GO
--- c16 (phase 3): PROVOZOVNY_CIS_Sklady may come from an earlier part without the warehouse editor's columns:
+-- PROVOZOVNY_CIS_Sklady may come from an earlier part without the warehouse editor's columns:
 -- sub-warehouses hang under their warehouse (ID_Parent), and Add_Sklad / Add_Podsklad keep the e-shop settings
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'ID_Parent')
     ALTER TABLE PROVOZOVNY_CIS_Sklady ADD ID_Parent int NULL DEFAULT (-1);
@@ -927,14 +927,14 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PROVOZOVNY_CIS_Sklady' AND COLUMN_NAME = 'EshopFictiveStateShow')
     ALTER TABLE PROVOZOVNY_CIS_Sklady ADD EshopFictiveStateShow int NULL DEFAULT (0);
 GO
--- c16: lines the stock trigger leaves to the code while it recounts them itself (Slucovani.AddTriggerException,
+-- lines the stock trigger leaves to the code while it recounts them itself (Slucovani.AddTriggerException,
 -- Type 1 = DOKLADY_Polozky)
 CREATE TABLE GLOBAL_TriggerException (
     Type int NOT NULL,
     ID int NOT NULL
 );
 GO
--- c16: lines of stock documents not cancelled, in the order Slucovani.PrepocetFIFOPohybu replays them. Prijem is
+-- lines of stock documents not cancelled, in the order Slucovani.PrepocetFIFOPohybu replays them. Prijem is
 -- what a line adds to its card (a receipt or a negative issue), Vydej what it takes. PrijemDo / VydejDo add up the
 -- card's receipts / issues by document date up to the line, VydejCelkem all its issues.
 CREATE VIEW SKLAD_Karty_Pohyby AS
@@ -951,7 +951,7 @@ SELECT P.*,
        (SELECT isnull(sum(X.Vydej), 0.0) FROM SKLAD_Karty_Pohyby X WHERE X.ID_SkladKarta = P.ID_SkladKarta) AS VydejCelkem
 FROM SKLAD_Karty_Pohyby P
 GO
--- c16: the stock trigger. After lines change, their cards are recounted from their stock documents' lines as
+-- the stock trigger. After lines change, their cards are recounted from their stock documents' lines as
 -- Slucovani.PrepocetFIFOPohybu replays them: the issues take the oldest receipts first (free quantity and state of each line, the FIFO rows of
 -- each issue and its purchase price), then the card's stock, average price and value. Lines in
 -- GLOBAL_TriggerException are left to the code.
@@ -976,7 +976,7 @@ UPDATE SKLAD_Karty SET MJ_FIFO = isnull((SELECT sum(Sklad_Mnozstvi_Volne) FROM D
 WHERE ID IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
 UPDATE SKLAD_Karty SET FIFO_Hodnota = MJ_FIFO * FIFO_Cena WHERE ID IN (SELECT ID_SkladKarta FROM inserted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1) UNION SELECT ID_SkladKarta FROM deleted WHERE ID_SkladKarta > 0 AND ID NOT IN (SELECT ID FROM GLOBAL_TriggerException WHERE Type = 1))
 GO
--- c16: e-shop baskets and stock-taking lines that a card merge (Slucovani.SloucitKarty) moves to the kept card;
+-- e-shop baskets and stock-taking lines that a card merge (Slucovani.SloucitKarty) moves to the kept card;
 -- in the stock-taking tables ID_Produkt is the group and ID_Podprodukt the product (Inventura deletes by ID_Inventura)
 CREATE TABLE SHOP_Basket (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -1009,7 +1009,7 @@ CREATE TABLE INVENTURA_SkladAC (
     ID_Podprodukt int NULL
 );
 GO
--- c16: a product marked as its group's main one; the list of a group's products (Frm_Upresnit_Podprodukt) reads it
+-- a product marked as its group's main one; the list of a group's products (Frm_Upresnit_Podprodukt) reads it
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'SKLAD_Produkty' AND COLUMN_NAME = 'Je_Hlavni')
     ALTER TABLE SKLAD_Produkty ADD Je_Hlavni int NULL DEFAULT (0);
 GO

@@ -1,4 +1,4 @@
--- c17 (printing, fiscal printers, files and scanning, phone, mail, sync): the tables this area reads and
+-- Printing, fiscal printers, files and scanning, phone, mail, sync (003 Core): the tables this area reads and
 -- writes (SQL Server dialect). Columns are those the area's queries name; every column but ID is nullable
 -- because Database.NewID makes the row with its ID alone and the callers fill it by UPDATE. Tables that
 -- the code fills with INSERT without an ID have an IDENTITY ID. Columns added to other parts' tables are

@@ -1,5 +1,5 @@
 -- Core (003) foundation: the tables its data access, session, events and grid framework read
--- and write (SQL Server dialect). Merged into db/schema.sql by the lead.
+-- and write (SQL Server dialect).
 -- (GLOBAL_Seting_User, the saved grid layouts, and STANICE are already in db/schema.sql.)
 
 -- Global settings (Setting.Service.VerifySetID, SettingFor*, Settings.System.*).

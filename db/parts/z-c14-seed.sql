@@ -1,4 +1,4 @@
--- Seed rows of helper c14 for tables that other parts create (a_Ciselnik in c16.sql, Z_SYSTEM_GLOBAL_SETTING in
+-- Seed rows of the accounting area for tables that other parts create (a_Ciselnik in c16.sql, Z_SYSTEM_GLOBAL_SETTING in
 -- core.sql), so this file is named to run after them.
 -- Currencies (code list 19: Val_1 name, Val_2 ISO code) and the main trading currency (global setting 8 = CZK), read by
 -- payments (Add_Uhrada's currency list), exchange rates and the ČNB download.
