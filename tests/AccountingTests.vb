@@ -3,7 +3,7 @@
 ' proposal for known wage items, and reading the ČNB daily rate list from the local stand-in (stubs/CnbRates),
 ' through Core's own classes against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB; login
 ' IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa; the rate stand-in at IXLEZA_CNB, default http://127.0.0.1:14480).
-' db/parts/c14.sql seeds the VAT rates, the wage group "Prodejci" with two items and employment 1 (30 000 a month).
+' db/parts/20-accounting.sql seeds the VAT rates, the wage group "Prodejci" with two items and employment 1 (30 000 a month).
 ' The payment, VAT and payslip tests (Uhrady/Uhrada.vb, Ucto/DPH/UI.vb, Mzdy/Vyplata.vb) are in AccountingTests.PaymentsVatPayslips.vb.
 Imports Xunit
 Imports Core

@@ -3,7 +3,7 @@
 ' rounded by the rounding a terminal action has stored (DateTime.mdDateTime); a user's work time and break
 ' of one day (NETCore.Dochazka.Uzivatel); the month's printout rows with their minutes and holidays
 ' (NETCore.Dochazka.Print). The connection, SQL and dialog helpers are SettingsUsersTests' (this class is
-' nested in it); tables from db/parts/c13.sql.
+' nested in it); tables from db/parts/10-settings-users.sql.
 Imports System.Windows.Forms
 Imports Xunit
 Imports Core

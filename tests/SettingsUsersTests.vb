@@ -3,7 +3,7 @@
 ' right, and the blocked-module list written for an account and read back into 002's
 ' UserSetting.GetUserBlockedModules, the user list from the view v_UZIVATELE_Seznam, and a right given in the
 ' permission tree (sctlEditorOpravneni) stored and shown again. Against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB;
-' login from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa) with db/parts/c13.sql applied.
+' login from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa) with db/parts/10-settings-users.sql applied.
 Imports Xunit
 Imports Core
 

@@ -5,7 +5,7 @@ Namespace Uzivatele
             audit_Uzivatele_Pridani = 340
         End Enum
         ' Written from its callers (NETCore.Sklad.Vydejka): the stock-slip rights, numbered in a free range
-        ' and listed in the permission tree under "Sklad" (db/parts/c13.sql).
+        ' and listed in the permission tree under "Sklad" (db/parts/10-settings-users.sql).
         Public Enum enum_Opravneni As Integer
             op_SkladoveDoklady_Delete = 701
             op_SkladoveDoklady_Polozka_Insert = 702

@@ -791,7 +791,7 @@ CREATE TABLE a_Ciselnik_Staty_Skupiny (
 );
 GO
 -- the shared tasks that import the suppliers' stock feeds (NETCore/Partneri/Dodavatel/GlobalTaskType.vb);
--- GLOBAL_TaskList itself is created in c13.sql
+-- GLOBAL_TaskList itself is created in 10-settings-users.sql
 IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1601) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1601, N'Stavy skladu dodavatele Gorecki', 'StavySkladuDodavatelGoreckiImport');
 IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1602) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1602, N'Stavy skladu dodavatele AutoPartner', 'StateOfStockImportAutoPartner');
 IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1603) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1603, N'Stavy skladu dodavatele Dorvonia', 'StavySkladuDodavatelDorvoniaImport');
@@ -813,7 +813,7 @@ FROM SYSTEM_Kontakty_CislaUctu
 WHERE isnull(Hlavni, 0) = 1
 GO
 -- user names the partner list joins (SeznamPartneri: std_Uzivatele.ID/Uzivatel, v_UZIVATELE_Jmeno Vlastnici);
--- the UZIVATELE columns used here come from schema.sql and c13.sql
+-- the UZIVATELE columns used here come from schema.sql and 10-settings-users.sql
 CREATE VIEW std_Uzivatele AS
 SELECT UZIVATELE.ID, isnull(UZIVATELE.Prijmeni, '') + ' ' + isnull(UZIVATELE.Jmeno, '') AS Uzivatel
 FROM UZIVATELE

@@ -803,7 +803,7 @@ GO
 IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=1) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (1, N'Nákup od dodavatele', 1);
 IF NOT EXISTS (SELECT 1 FROM DOKLADY_CIS_Druh_Prijmu WHERE ID=2) INSERT INTO DOKLADY_CIS_Druh_Prijmu (ID, Popis, Statistiky) VALUES (2, N'Vrácení od zákazníka', 0);
 GO
--- The VAT rows seeded with their rate in Hodnota (db/parts/c14.sql) carry it in Sazba too, the
+-- The VAT rows seeded with their rate in Hodnota (db/parts/20-accounting.sql) carry it in Sazba too, the
 -- column the document lines read.
 UPDATE GLOBAL_DPH_Sazby SET Sazba = Hodnota WHERE isnull(Sazba, 0) = 0 AND isnull(Hodnota, 0) <> 0;
 GO

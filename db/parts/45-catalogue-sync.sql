@@ -1,5 +1,5 @@
 -- 003 Core: the central catalogue sync (IxlezaSyncManager.RunSyncManager, scheduled task "SYNC").
--- SQL Server dialect. Columns and tables the sync reads and writes that db/parts/c16.sql does not have (runs after it).
+-- SQL Server dialect. Columns and tables the sync reads and writes that db/parts/40-stock.sql does not have (runs after it).
 
 -- supplier stock rows (InsertBatchStockState.AddRow)
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'SYSTEM_Kontakty_Dodavatele_StavSkladu' AND COLUMN_NAME = 'DatumAktualizace')

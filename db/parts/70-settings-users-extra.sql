@@ -1,5 +1,5 @@
 -- 003 Core settings/users area: columns and rows on tables other parts create, which run after
--- db/parts/c13.sql (so they cannot go there). Every statement is guarded, so it is a no-op once the owning part has them.
+-- db/parts/10-settings-users.sql (so they cannot go there). Every statement is guarded, so it is a no-op once the owning part has them.
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'GLOBAL_DPH_Sazby' AND COLUMN_NAME = 'Active')
 BEGIN
     ALTER TABLE GLOBAL_DPH_Sazby ADD Active int NULL DEFAULT (1);

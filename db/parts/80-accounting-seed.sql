@@ -1,5 +1,5 @@
--- Seed rows of the accounting area for tables that other parts create (a_Ciselnik in c16.sql, Z_SYSTEM_GLOBAL_SETTING in
--- core.sql), so this file is named to run after them.
+-- Seed rows of the accounting area for tables that other parts create (a_Ciselnik in 40-stock.sql, Z_SYSTEM_GLOBAL_SETTING in
+-- 60-core.sql), so this file is named to run after them.
 -- Currencies (code list 19: Val_1 name, Val_2 ISO code) and the main trading currency (global setting 8 = CZK), read by
 -- payments (Add_Uhrada's currency list), exchange rates and the ČNB download.
 IF NOT EXISTS (SELECT ID FROM a_Ciselnik WHERE ID=1901) INSERT INTO a_Ciselnik (ID, CiselnikID, Val_1, Val_2) VALUES (1901, 19, 'Koruna česká', 'CZK');
@@ -8,19 +8,19 @@ IF NOT EXISTS (SELECT ID FROM a_Ciselnik WHERE ID=1903) INSERT INTO a_Ciselnik (
 IF NOT EXISTS (SELECT SET_ID FROM Z_SYSTEM_GLOBAL_SETTING WHERE SET_ID=8) INSERT INTO Z_SYSTEM_GLOBAL_SETTING (SET_ID, SET_VALUE) VALUES (8, '1901');
 
 -- Columns the payment lists read (Synaptic_Doklady_Uhrady, Synaptic_Uhrady_Seznam: the posting accounts of a payment;
--- the document-kind abbreviation) on tables that c15.sql creates.
+-- the document-kind abbreviation) on tables that 30-documents.sql creates.
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Uhrady' AND COLUMN_NAME = 'UCT_Ucet_MD')
     ALTER TABLE DOKLADY_Uhrady ADD UCT_Ucet_MD nvarchar(50) NULL;
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_Uhrady' AND COLUMN_NAME = 'UCT_Ucet_DL')
     ALTER TABLE DOKLADY_Uhrady ADD UCT_Ucet_DL nvarchar(50) NULL;
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_CIS_Druhy' AND COLUMN_NAME = 'Zkratka')
     ALTER TABLE DOKLADY_CIS_Druhy ADD Zkratka nvarchar(20) NULL;
--- "settled" flag of a document, counted by the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika) on DOKLADY (c15.sql).
+-- "settled" flag of a document, counted by the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika) on DOKLADY (30-documents.sql).
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'Je_Uhrazeno')
     ALTER TABLE DOKLADY ADD Je_Uhrazeno int NULL DEFAULT 0;
 
 -- Posting accounts of a document and of its lines, and who pre-posted them (Predkontace_Doklad,
--- Predkontace_PolozkaDokladu through Ucto.UI.EditPredkontace_*), on tables that c15.sql creates.
+-- Predkontace_PolozkaDokladu through Ucto.UI.EditPredkontace_*), on tables that 30-documents.sql creates.
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'UCT_FUcet_MD')
     ALTER TABLE DOKLADY ADD UCT_FUcet_MD nvarchar(50) NULL;
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY' AND COLUMN_NAME = 'UCT_FUcet_DL')

@@ -4,19 +4,19 @@
 -- the code fills with INSERT without an ID have an IDENTITY ID. Columns added to other parts' tables are
 -- guarded (added only when the table is there and the column is not), so the set loads in any state.
 
--- PRINT_Report (c13.sql) lacks the template itself: Printing.IO reads/writes it as binary in Report.
+-- PRINT_Report (10-settings-users.sql) lacks the template itself: Printing.IO reads/writes it as binary in Report.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'PRINT_Report') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PRINT_Report' AND COLUMN_NAME = 'Report')
     ALTER TABLE PRINT_Report ADD Report varbinary(max) NULL
 GO
--- PRINT_Report (c13.sql): Printing.IO.SaveReport stamps the template's upload time in Datum.
+-- PRINT_Report (10-settings-users.sql): Printing.IO.SaveReport stamps the template's upload time in Datum.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'PRINT_Report') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PRINT_Report' AND COLUMN_NAME = 'Datum')
     ALTER TABLE PRINT_Report ADD Datum datetime NULL
 GO
--- PRINT_Report_Subreports (c13.sql): Printing.Print names each subreport by Report_Name.
+-- PRINT_Report_Subreports (10-settings-users.sql): Printing.Print names each subreport by Report_Name.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'PRINT_Report_Subreports') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'PRINT_Report_Subreports' AND COLUMN_NAME = 'Report_Name')
     ALTER TABLE PRINT_Report_Subreports ADD Report_Name nvarchar(150) NULL
 GO
--- NETCOM_PhoneLines (c13.sql) lacks the columns the phone screens, AddPobocka and Phone.UI name.
+-- NETCOM_PhoneLines (10-settings-users.sql) lacks the columns the phone screens, AddPobocka and Phone.UI name.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'NETCOM_PhoneLines') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'NETCOM_PhoneLines' AND COLUMN_NAME = 'Request')
     ALTER TABLE NETCOM_PhoneLines ADD Request int NULL
 GO
@@ -44,7 +44,7 @@ GO
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'NETCOM_PhoneLines') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'NETCOM_PhoneLines' AND COLUMN_NAME = 'CdorvoNiat')
     ALTER TABLE NETCOM_PhoneLines ADD CdorvoNiat datetime NULL
 GO
--- DOKLADY_CIS_FormyUhrady (c15.sql): the FT4000 settings list cash-supporting methods and map them.
+-- DOKLADY_CIS_FormyUhrady (30-documents.sql): the FT4000 settings list cash-supporting methods and map them.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'DOKLADY_CIS_FormyUhrady') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'DOKLADY_CIS_FormyUhrady' AND COLUMN_NAME = 'FiskalFormaUhrady')
     ALTER TABLE DOKLADY_CIS_FormyUhrady ADD FiskalFormaUhrady int NULL
 GO
@@ -358,7 +358,7 @@ GO
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'UZIVATELE') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UZIVATELE' AND COLUMN_NAME = 'Archivace_IDDuvod')
     ALTER TABLE UZIVATELE ADD Archivace_IDDuvod int NULL DEFAULT (-1)
 GO
--- NETCOM_PhoneLines (c13.sql): the live line list (Synaptic_Phone_LineList) orders the lines by SortIndex.
+-- NETCOM_PhoneLines (10-settings-users.sql): the live line list (Synaptic_Phone_LineList) orders the lines by SortIndex.
 IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'NETCOM_PhoneLines') AND NOT EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'NETCOM_PhoneLines' AND COLUMN_NAME = 'SortIndex')
     ALTER TABLE NETCOM_PhoneLines ADD SortIndex int NULL DEFAULT (0)
 GO
