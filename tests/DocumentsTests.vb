@@ -154,7 +154,7 @@ Namespace Tests
                 Dim i1, i2 As Integer
                 Dim Doc As Integer = InvoiceWithTwoItems(NewPartner(), i1, i2)
                 ' Printing takes the standard rate from GLOBAL_DPH_Sazby 16028 (Ucto.DPH.UI) and reads the
-                ' 21 % row of DOKLADY_DPH by WHERE Sazba=21 (Print.4.vb).
+                ' 21 % row of DOKLADY_DPH by WHERE Sazba=21 (Print.GetParagonObsah_FM520).
                 Core.Printing.Print.PreviewParagonOnFiskal_FM520(Doc, False, False)
                 r.AssertDone()
                 ' The receipt's VAT summary line ("Základ <D_Z_Zaklad> DPH <D_Z_Dan>") carries the 21 % row.

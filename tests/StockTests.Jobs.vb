@@ -1,5 +1,5 @@
 ' The StockTests of the area's jobs that run through its screens and classes
-' (Sklad/Prevod.vb, NETCore/Sklad/Vydejka.vb, NETCore/Sklad/SkladoveKarty/Karta.vb, CoreOld.6.vb,
+' (Sklad/Prevod.vb, NETCore/Sklad/Vydejka.vb, NETCore/Sklad/SkladoveKarty/Karta.vb, CoreOld.ForDelete_SKLAD_PrepocetKarty,
 ' NETCore/Produkty/Struktura.vb, frmMergeStructureGroup, frmSkladVyberPozice, sctlSetDopravyVyjimky):
 ' a receipt and an issue on a stock card, a structure merge through its dialog, a card's stock
 ' positions, the partner list with branches, and the warehouse checks the delete makes.

@@ -1,5 +1,5 @@
 ' Part of the ADODB stand-in (Microsoft ActiveX Data Objects): the ADO constants that code with
-' "Imports ADODB" names without their enum (CoreOld.3.vb: adOpenDynamic, adLockOptimistic,
+' "Imports ADODB" names without their enum (CoreOld's contact queries: adOpenDynamic, adLockOptimistic,
 ' adLockReadOnly), as ADO's type library offered them to VB.
 
 Namespace ADODB
