@@ -32,7 +32,7 @@ Public Class SettingForBankaPokladnaUhrady
             Dim cmdS As SqlCommand
             Dim drS As SqlDataReader
 
-            Dim CruIto As New NastaveniBankovnihoUctu
+            Dim Ucet As New NastaveniBankovnihoUctu
 
             Try
 
@@ -40,27 +40,27 @@ Public Class SettingForBankaPokladnaUhrady
                 ' the caller gets an empty account with ID_Mena -1 and JePlatny False.
                 If Stredisko.SamostatnaFirma(CurrentConnection.mdCurrent.IDStredisko) = False Then
 
-                    CruIto.NazevBanky = ""
-                    CruIto.KodBanky = ""
+                    Ucet.NazevBanky = ""
+                    Ucet.KodBanky = ""
 
-                    CruIto.ID_Mena = -1
-                    CruIto.Mena = ""
+                    Ucet.ID_Mena = -1
+                    Ucet.Mena = ""
 
-                    CruIto.Ucet_Predcisli = ""
-                    CruIto.Ucet_Cislo = ""
-                    CruIto.Ucet_Kompletni = ""
-                    CruIto.VolbyTisku = 0
+                    Ucet.Ucet_Predcisli = ""
+                    Ucet.Ucet_Cislo = ""
+                    Ucet.Ucet_Kompletni = ""
+                    Ucet.VolbyTisku = 0
 
-                    CruIto.num_BLZ = ""
-                    CruIto.num_IBAN = ""
-                    CruIto.num_Swift = ""
+                    Ucet.num_BLZ = ""
+                    Ucet.num_IBAN = ""
+                    Ucet.num_Swift = ""
 
-                    CruIto.JePlatny = False
-                    CruIto.JeHlavni = False
+                    Ucet.JePlatny = False
+                    Ucet.JeHlavni = False
 
-                    CruIto.Popis = ""
-                    CruIto.SystemoveCisloUctu = ""
-                    CruIto.CisloUctuProTisk = ""
+                    Ucet.Popis = ""
+                    Ucet.SystemoveCisloUctu = ""
+                    Ucet.CisloUctuProTisk = ""
 
                     ' Narrowest match is provozovna, stredisko and currency. Sorting on Je_Hlavni
                     ' descending puts the main account first, and NULL counts as not main.
@@ -112,52 +112,52 @@ Public Class SettingForBankaPokladnaUhrady
                     ' wins.
                     If dr.Read Then
 
-                        CruIto.NazevBanky = ArrangeServices.DatabaseValueToString(dr("Banka_Text"))
-                        CruIto.KodBanky = ArrangeServices.DatabaseValueToString(dr("CisloUctu_KodBanky"))
+                        Ucet.NazevBanky = ArrangeServices.DatabaseValueToString(dr("Banka_Text"))
+                        Ucet.KodBanky = ArrangeServices.DatabaseValueToString(dr("CisloUctu_KodBanky"))
 
-                        CruIto.Ucet_Predcisli = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Predcisli"))
-                        CruIto.Ucet_Cislo = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Text"))
+                        Ucet.Ucet_Predcisli = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Predcisli"))
+                        Ucet.Ucet_Cislo = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Text"))
                         ' Format is prefix, space, number, slash, bank code. If Str1 gives 19,
                         ' 123456 and 0100, the result is "19 123456/0100".
-                        CruIto.Ucet_Kompletni = Trim(ArrangeServices.Str1(CruIto.Ucet_Predcisli) & " " & ArrangeServices.Str1(CruIto.Ucet_Cislo) & "/" & ArrangeServices.Str1(CruIto.KodBanky))
-                        CruIto.SystemoveCisloUctu = ArrangeServices.DatabaseValueToString(dr("CisloUctu_System"))
+                        Ucet.Ucet_Kompletni = Trim(ArrangeServices.Str1(Ucet.Ucet_Predcisli) & " " & ArrangeServices.Str1(Ucet.Ucet_Cislo) & "/" & ArrangeServices.Str1(Ucet.KodBanky))
+                        Ucet.SystemoveCisloUctu = ArrangeServices.DatabaseValueToString(dr("CisloUctu_System"))
 
-                        CruIto.ID_Mena = Val(dr("ID_Mena"))
-                        CruIto.Mena = Ciselniky.Ciselnik.GetItem(Val(dr("ID_Mena")), 2)
+                        Ucet.ID_Mena = Val(dr("ID_Mena"))
+                        Ucet.Mena = Ciselniky.Ciselnik.GetItem(Val(dr("ID_Mena")), 2)
 
-                        CruIto.VolbyTisku = Val(dr("VolbaTisku"))
+                        Ucet.VolbyTisku = Val(dr("VolbaTisku"))
 
-                        CruIto.num_BLZ = ArrangeServices.DatabaseValueToString(dr("BLZ"))
-                        CruIto.num_IBAN = ArrangeServices.Str1(dr("IBAN"))
-                        CruIto.num_Swift = ArrangeServices.DatabaseValueToString(dr("Swift"))
+                        Ucet.num_BLZ = ArrangeServices.DatabaseValueToString(dr("BLZ"))
+                        Ucet.num_IBAN = ArrangeServices.Str1(dr("IBAN"))
+                        Ucet.num_Swift = ArrangeServices.DatabaseValueToString(dr("Swift"))
 
                         ' Only a stored value of exactly 1 counts as main. Any other number reads
                         ' as False.
                         If Val(dr("Je_Hlavni")) = 1 Then
-                            CruIto.JeHlavni = True
+                            Ucet.JeHlavni = True
                         Else
-                            CruIto.JeHlavni = False
+                            Ucet.JeHlavni = False
                         End If
 
                         If Val(dr("Je_Platny")) = 1 Then
-                            CruIto.JePlatny = True
+                            Ucet.JePlatny = True
                         Else
-                            CruIto.JePlatny = False
+                            Ucet.JePlatny = False
                         End If
 
-                        CruIto.Popis = ArrangeServices.DatabaseValueToString(dr("Popis"))
+                        Ucet.Popis = ArrangeServices.DatabaseValueToString(dr("Popis"))
 
                         ' For any VolbyTisku value other than these two, CisloUctuProTisk stays
                         ' empty.
-                        Select Case CruIto.VolbyTisku
+                        Select Case Ucet.VolbyTisku
 
                             Case Enums.VolbyTiskuBankovnihoUctu.TisknoutUcet
 
-                                CruIto.CisloUctuProTisk = CruIto.Ucet_Kompletni
+                                Ucet.CisloUctuProTisk = Ucet.Ucet_Kompletni
 
                             Case Enums.VolbyTiskuBankovnihoUctu.TisknoutIBAN
 
-                                CruIto.CisloUctuProTisk = CruIto.num_IBAN
+                                Ucet.CisloUctuProTisk = Ucet.num_IBAN
 
                         End Select
 
@@ -177,30 +177,30 @@ Public Class SettingForBankaPokladnaUhrady
 
                     drS = cmdS.ExecuteReader
 
-                    ' Without a stredisko row, CruIto keeps the values it got from New.
+                    ' Without a stredisko row, Ucet keeps the values it got from New.
                     If drS.Read Then
 
-                        CruIto.NazevBanky = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcetBanka")))
-                        CruIto.KodBanky = ""
-                        CruIto.Ucet_Predcisli = ""
-                        CruIto.Ucet_Cislo = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
-                        CruIto.Ucet_Kompletni = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
-                        CruIto.SystemoveCisloUctu = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
+                        Ucet.NazevBanky = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcetBanka")))
+                        Ucet.KodBanky = ""
+                        Ucet.Ucet_Predcisli = ""
+                        Ucet.Ucet_Cislo = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
+                        Ucet.Ucet_Kompletni = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
+                        Ucet.SystemoveCisloUctu = Trim(ArrangeServices.DatabaseValueToString(drS("ADR_BankUcet")))
 
-                        CruIto.CisloUctuProTisk = CruIto.Ucet_Kompletni
+                        Ucet.CisloUctuProTisk = Ucet.Ucet_Kompletni
 
-                        CruIto.ID_Mena = SettingForMenaKurz.HlavniObchodniMena
-                        CruIto.Mena = ""
+                        Ucet.ID_Mena = SettingForMenaKurz.HlavniObchodniMena
+                        Ucet.Mena = ""
 
-                        CruIto.JeHlavni = True
-                        CruIto.JePlatny = True
+                        Ucet.JeHlavni = True
+                        Ucet.JePlatny = True
 
-                        CruIto.VolbyTisku = 0
+                        Ucet.VolbyTisku = 0
 
-                        CruIto.num_BLZ = ""
-                        CruIto.num_IBAN = ""
-                        CruIto.num_Swift = ""
-                        CruIto.Popis = ""
+                        Ucet.num_BLZ = ""
+                        Ucet.num_IBAN = ""
+                        Ucet.num_Swift = ""
+                        Ucet.Popis = ""
 
                     End If
 
@@ -212,7 +212,7 @@ Public Class SettingForBankaPokladnaUhrady
                 NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, True)
             End Try
 
-            Return CruIto
+            Return Ucet
 
         End Get
     End Property
