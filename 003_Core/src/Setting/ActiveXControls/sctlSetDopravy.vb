@@ -146,8 +146,8 @@ Public Class sctlSetDopravy
     ''' that.
     ''' </summary>
     Private Sub Edit()
-        Dim Kum As Integer = CInt(Grd.Selected.Rows(0).Cells("ID").Value)
-        Dim Frm As New Add_Doprava(Kum, False)
+        Dim IDDoprava As Integer = CInt(Grd.Selected.Rows(0).Cells("ID").Value)
+        Dim Frm As New Add_Doprava(IDDoprava, False)
         If Frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Nacist()
         End If
