@@ -73,9 +73,9 @@ Public Class Add_BankUcet
                 End If
                 ' Values other than 1 or 2 leave both print options unchecked. Ulozit then leaves
                 ' VolbaTisku as stored.
-                If Val(Ds.Fields("VolbaTisku").Value & "") = 1 Then
+                If Val(Ds.Fields("VolbaTisku").Value & "") = Core.Setting.Enums.VolbyTiskuBankovnihoUctu.TisknoutUcet Then
                     optPrintUcet.Checked = True
-                ElseIf Val(Ds.Fields("VolbaTisku").Value & "") = 2 Then
+                ElseIf Val(Ds.Fields("VolbaTisku").Value & "") = Core.Setting.Enums.VolbyTiskuBankovnihoUctu.TisknoutIBAN Then
                     optPrintIBAN.Checked = True
                 End If
                 nm_Castka.Value = Core.NETCore.Database.cSysnum(Ds.Fields("Stav_Castka").Value & "")
