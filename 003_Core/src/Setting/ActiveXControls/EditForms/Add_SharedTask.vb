@@ -159,24 +159,24 @@ Public Class Add_SharedTask
             rsZaznam.Fields("ID_Ukol").Value = CboUkol.SelectedItem.DataValue
 
             If Opt_Denne.Checked = True Then
-                rsZaznam.Fields("ID_Typ").Value = CInt(1)
+                rsZaznam.Fields("ID_Typ").Value = 1
                 rsZaznam.Fields("Hodina").Value = nm_Den_H.Value
                 rsZaznam.Fields("Minuta").Value = nm_Den_M.Value
 
             ElseIf Opt_Tydne.Checked = True Then
-                rsZaznam.Fields("ID_Typ").Value = CInt(2)
+                rsZaznam.Fields("ID_Typ").Value = 2
                 rsZaznam.Fields("Hodina").Value = nm_Tyden_H.Value
                 rsZaznam.Fields("Minuta").Value = nm_Tyden_M.Value
                 rsZaznam.Fields("DenTydne").Value = CboDnyVTydnu.SelectedItem.DataValue
 
             ElseIf Opt_Mesicne.Checked = True Then
-                rsZaznam.Fields("ID_Typ").Value = CInt(3)
+                rsZaznam.Fields("ID_Typ").Value = 3
                 rsZaznam.Fields("Hodina").Value = nm_Mesic_H.Value
                 rsZaznam.Fields("Minuta").Value = nm_Mesic_M.Value
                 rsZaznam.Fields("Den").Value = nm_Mesic_Den.Value
 
             ElseIf Opt_Rocne.Checked = True Then
-                rsZaznam.Fields("ID_Typ").Value = CInt(4)
+                rsZaznam.Fields("ID_Typ").Value = 4
                 rsZaznam.Fields("Hodina").Value = nm_Rok_H.Value
                 rsZaznam.Fields("Minuta").Value = nm_Rok_M.Value
                 rsZaznam.Fields("Den").Value = nm_Rok_Den.Value
@@ -184,9 +184,9 @@ Public Class Add_SharedTask
             End If
 
             If ChkActive.Checked = True Then
-                rsZaznam.Fields("Active").Value = CInt(1)
+                rsZaznam.Fields("Active").Value = 1
             Else
-                rsZaznam.Fields("Active").Value = CInt(0)
+                rsZaznam.Fields("Active").Value = 0
             End If
             rsZaznam.Fields("Params").Value = TxtParametry.Text
 
