@@ -293,67 +293,67 @@ Namespace NumericFunctions
             ' A Mode outside the three cases leaves only Cislo_Puvodni filled.
             Select Case Mode
                 Case Enums.RoundType.Math
-                    Dim qqq As Long
-                    Dim www As Double
+                    Dim Krok As Long
+                    Dim Korekce As Double
 
-                    qqq = 1
-                    ' A negative count becomes a divisor. -2 gives qqq = 100 and Digits 0, so 1250
+                    Krok = 1
+                    ' A negative count becomes a divisor. -2 gives Krok = 100 and Digits 0, so 1250
                     ' becomes 12.5, rounds away from zero to 13 and returns 1300.
                     Do While Digits < 0
-                        qqq = qqq * 10
+                        Krok = Krok * 10
                         Digits = Digits + 1
                     Loop
 
-                    www = 0
+                    Korekce = 0
 
-                    ret.Cislo_Zaokrouhlene = Math.Round(n / qqq, CInt(Digits), MidpointRounding.AwayFromZero) * qqq
+                    ret.Cislo_Zaokrouhlene = Math.Round(n / Krok, CInt(Digits), MidpointRounding.AwayFromZero) * Krok
                     ' The difference is rounded minus original, to 4 decimals, and is positive
                     ' when the amount went up.
                     ret.Cislo_Rozdil = Math.Round(ret.Cislo_Zaokrouhlene - ret.Cislo_Puvodni, 4)
 
                 Case Enums.RoundType.Down
-                    Dim qqq As Double
-                    Dim www As Double
+                    Dim Krok As Double
+                    Dim Korekce As Double
 
-                    qqq = 1
-                    www = 0
+                    Krok = 1
+                    Korekce = 0
 
                     Do While Digits < 0
-                        qqq = qqq * 10
+                        Krok = Krok * 10
                         Digits = Digits + 1
                     Loop
-                    ' A positive count becomes a fractional step: 2 gives qqq = 0.01.
+                    ' A positive count becomes a fractional step: 2 gives Krok = 0.01.
                     Do While Digits > 0
-                        qqq = qqq / 10
+                        Krok = Krok / 10
                         Digits = Digits - 1
                     Loop
 
-                    ' Dropping the fractional part of n/qqq truncates toward zero. With two
+                    ' Dropping the fractional part of n/Krok truncates toward zero. With two
                     ' decimals, 1.239 gives 123.9, then 123, then 1.23, and -1.239 gives -1.23.
-                    www = n / qqq - Math.Truncate(n / qqq)
+                    Korekce = n / Krok - Math.Truncate(n / Krok)
 
-                    ret.Cislo_Zaokrouhlene = Math.Round(n / qqq - www, DIG, MidpointRounding.AwayFromZero) * qqq
+                    ret.Cislo_Zaokrouhlene = Math.Round(n / Krok - Korekce, DIG, MidpointRounding.AwayFromZero) * Krok
                     ret.Cislo_Rozdil = Math.Round(ret.Cislo_Zaokrouhlene - ret.Cislo_Puvodni, 4)
                 Case Enums.RoundType.Up
-                    Dim qqq As Double
-                    Dim www As Double
+                    Dim Krok As Double
+                    Dim Korekce As Double
 
-                    qqq = 1
-                    www = 0
+                    Krok = 1
+                    Korekce = 0
 
                     Do While Digits < 0
-                        qqq = qqq * 10
+                        Krok = Krok * 10
                         Digits = Digits + 1
                     Loop
                     Do While Digits > 0
-                        qqq = qqq / 10
+                        Krok = Krok / 10
                         Digits = Digits - 1
                     Loop
 
                     ' A fractional part is lifted to the next step away from zero. 1.231 gives
                     ' 123.1, plus 0.9, so 1.24. Whole multiples stay as they are.
-                    www = IIf(n / qqq - Math.Truncate(n / qqq) <> 0, Math.Sign(n / qqq - Math.Truncate(n / qqq)) - (n / qqq - Math.Truncate(n / qqq)), 0)
-                    ret.Cislo_Zaokrouhlene = Math.Round((n / qqq) + www, DIG, MidpointRounding.AwayFromZero) * qqq
+                    Korekce = IIf(n / Krok - Math.Truncate(n / Krok) <> 0, Math.Sign(n / Krok - Math.Truncate(n / Krok)) - (n / Krok - Math.Truncate(n / Krok)), 0)
+                    ret.Cislo_Zaokrouhlene = Math.Round((n / Krok) + Korekce, DIG, MidpointRounding.AwayFromZero) * Krok
                     ret.Cislo_Rozdil = Math.Round(ret.Cislo_Zaokrouhlene - ret.Cislo_Puvodni, 4)
             End Select
             Return ret
