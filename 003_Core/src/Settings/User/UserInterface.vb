@@ -114,11 +114,11 @@ Public Class UserInterface
         Get
             ' with (nolock) lets the read go ahead without waiting for locks, so it can see a
             ' value another session has not committed yet.
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vzhled_FormTerminalMode & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vzhled_FormTerminalMode & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
             ' Any nonzero number reads as True here, for example a stored '2'. A missing row reads
             ' False.
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, False, True)
-            NETCore.Database.Close(testBIDC)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, False, True)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
@@ -126,9 +126,9 @@ Public Class UserInterface
             ' Every setter calls VerifySetID first, because its UPDATE changes nothing when no row
             ' matches.
             Setting.Service.VerifySetID(Setting_User.SET_ID.Vzhled_FormTerminalMode, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Vzhled_FormTerminalMode & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Vzhled_FormTerminalMode & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
@@ -136,33 +136,33 @@ Public Class UserInterface
         Get
             ' Stored inverted: 0 means ask before closing. A missing row therefore reads True, and
             ' the setter writes 0 for True and 1 for False.
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vzhled_DotazPredUkoncenim & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            Dim Bd As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, True, False)
-            NETCore.Database.Close(testBIDC)
-            Return Bd
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vzhled_DotazPredUkoncenim & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, True, False)
+            NETCore.Database.Close(cmd)
+            Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Vzhled_DotazPredUkoncenim, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.Vzhled_DotazPredUkoncenim & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.Vzhled_DotazPredUkoncenim & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property AskBeforeCashPayment(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Potvrzeni_Platby_Kesou & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, False, True)
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Potvrzeni_Platby_Kesou & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, False, True)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Problikova_Zobrazit_Potvrzeni_Platby_Kesou, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Potvrzeni_Platby_Kesou & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Potvrzeni_Platby_Kesou & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
@@ -171,50 +171,50 @@ Public Class UserInterface
             ' The isnull around the subquery makes a missing row read as 1, so the payment dialog
             ' defaults to shown. AskBeforeCashPayment has no such default and reads False when its
             ' row is missing.
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT isnull((SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Dialog_Platby & " AND SET_IDUser=" & IDUzivatel & "),1) ", NETCore.Database.Connection)
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, False, True)
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("SELECT isnull((SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Dialog_Platby & " AND SET_IDUser=" & IDUzivatel & "),1) ", NETCore.Database.Connection)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, False, True)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Problikova_Zobrazit_Dialog_Platby, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Dialog_Platby & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Problikova_Zobrazit_Dialog_Platby & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property AllwaysChosePayment(ByVal IDUzivatel As Integer) As Boolean
         Get
             ' Same shape as CashDialog but defaulting to 0, so a missing row reads False.
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT isnull((SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Problikova_Prideno_Vdy_Zvolit_Platbu & " AND SET_IDUser=" & IDUzivatel & "),0) ", NETCore.Database.Connection)
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, False, True)
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("SELECT isnull((SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Problikova_Prideno_Vdy_Zvolit_Platbu & " AND SET_IDUser=" & IDUzivatel & "),0) ", NETCore.Database.Connection)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, False, True)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Problikova_Prideno_Vdy_Zvolit_Platbu, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Problikova_Prideno_Vdy_Zvolit_Platbu & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Problikova_Prideno_Vdy_Zvolit_Platbu & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property ShowAddServiceDialog(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT isnull((SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Zobrazit_Dialog_Pro_Zadani_Sluzby & " AND SET_IDUser=" & IDUzivatel & "),0) ", NETCore.Database.Connection)
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, False, True)
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("SELECT isnull((SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Zobrazit_Dialog_Pro_Zadani_Sluzby & " AND SET_IDUser=" & IDUzivatel & "),0) ", NETCore.Database.Connection)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, False, True)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Zobrazit_Dialog_Pro_Zadani_Sluzby, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Zobrazit_Dialog_Pro_Zadani_Sluzby & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Zobrazit_Dialog_Pro_Zadani_Sluzby & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 End Class
@@ -222,105 +222,105 @@ End Class
 Public Class WelcomePage
     Public Shared Property Zobrazit_PotrebaObjednani(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
             ' Only exactly 1 counts as True here, unlike the "= 0" getters where any nonzero value
             ' does. A stored 2 reads False, and a missing row reads False.
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 1, True, False)
-            NETCore.Database.Close(testBIDC)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 1, True, False)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.PotrebaObjednani_Zobrazit, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value = False, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value = False, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property PotrebaObjednani_AutoRefresh(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_AutoRefresh & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 1, True, False)
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_AutoRefresh & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 1, True, False)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
 
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.PotrebaObjednani_AutoRefresh, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value = False, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_AutoRefresh & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value = False, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.PotrebaObjednani_AutoRefresh & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property Zobrazit_Akce(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Akce_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Akce_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
             ' Stored inverted, like DotazPredUkoncenim: 0 means shown. The panel is visible when
             ' no row exists, and the setter writes 0 for True.
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, True, False)
-            NETCore.Database.Close(testBIDC)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, True, False)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Akce_Zobrazit, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.Akce_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.Akce_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property VypnoutAutomatickyVydej(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.VypnoutAvtomatickyVydej & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.VypnoutAvtomatickyVydej & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
             ' Only a stored 1 switches automatic issuing off. A missing row leaves it on.
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 1, True, False)
-            NETCore.Database.Close(testBIDC)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 1, True, False)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.VypnoutAvtomatickyVydej, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.VypnoutAvtomatickyVydej & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.VypnoutAvtomatickyVydej & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 
     Public Shared Property Zobrazit_Vyroci(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vyroci_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vyroci_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
             ' Inverted as in Zobrazit_Akce, so a missing row shows the panel.
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, True, False)
-            NETCore.Database.Close(testBIDC)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, True, False)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Vyroci_Zobrazit, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.Vyroci_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 0, 1) & "' where SET_ID=" & Setting_User.SET_ID.Vyroci_Zobrazit & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
     Public Shared Property OtevritFormularUvnitrHlavnihoOkna(ByVal IDUzivatel As Integer) As Boolean
         Get
-            Dim testBIDC As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vzhled_ChildForm & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            Dim cmd As New SqlClient.SqlCommand("SELECT SET_VALUE from GLOBAL_Setting_User with (nolock) where SET_ID=" & Setting_User.SET_ID.Vzhled_ChildForm & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
             ' Any nonzero value opens child forms inside the main window. A missing row reads
             ' False.
-            Dim con As Boolean = IIf(Val(testBIDC.ExecuteScalar & "") = 0, False, True)
-            NETCore.Database.Close(testBIDC)
+            Dim con As Boolean = IIf(Val(cmd.ExecuteScalar & "") = 0, False, True)
+            NETCore.Database.Close(cmd)
             Return con
 
         End Get
         Set(ByVal value As Boolean)
             Setting.Service.VerifySetID(Setting_User.SET_ID.Vzhled_ChildForm, IDUzivatel, 0)
-            Dim testBIDC As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Vzhled_ChildForm & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
-            testBIDC.ExecuteNonQuery()
-            NETCore.Database.Close(testBIDC)
+            Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(value, 1, 0) & "' where SET_ID=" & Setting_User.SET_ID.Vzhled_ChildForm & " AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
         End Set
     End Property
 End Class
