@@ -22,14 +22,14 @@ Public Class StringFunctions
         Dim Number_Desetiny As String = "0"
         Dim Desetiny As String = 0
         If InStr(Number, ",") Then
-            Dim ASDS() As String = Number.Split(",")
+            Dim Casti() As String = Number.Split(",")
             ' A non-numeric or empty integer part throws InvalidCastException, which is not caught
             ' here. A negative integer part produces no words.
-            Number_Sta = ASDS(0)
+            Number_Sta = Casti(0)
             ' Hundredths are padded or cut to two digits without rounding: "12,5" gives "50",
             ' "12,567" gives "56", "3,05" keeps "05".
-            Number_Desetiny = Mid(ASDS(1).PadRight(2, "0"), 1, 2)
-            Desetiny = CLng(Mid(ASDS(1).PadRight(2, "0"), 1, 2))
+            Number_Desetiny = Mid(Casti(1).PadRight(2, "0"), 1, 2)
+            Desetiny = CLng(Mid(Casti(1).PadRight(2, "0"), 1, 2))
         Else
             Number_Sta = Number
         End If
