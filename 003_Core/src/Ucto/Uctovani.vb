@@ -32,31 +32,31 @@ Public Class Uctovani
     ''' a message box. The command is closed in either case.
     ''' </summary>
     Public Shared Sub PreuctovatPolozku(ByVal IDPolozka As Integer)
-        Dim A2 As SqlClient.SqlCommand
-        A2 = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Polozka @ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDPolozka)
+        Dim cmd As SqlClient.SqlCommand
+        cmd = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Polozka @ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDPolozka)
         Try
-            A2.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            NETCore.Database.Close(A2)
+            NETCore.Database.Close(cmd)
         End Try
     End Sub
     Public Shared Sub PreuctovatZalohu(ByVal IDZaloha As Integer)
-        Dim A2 As SqlClient.SqlCommand
-        A2 = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Zaloha @ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDZaloha)
+        Dim cmd As SqlClient.SqlCommand
+        cmd = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Zaloha @ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDZaloha)
         Try
-            A2.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            NETCore.Database.Close(A2)
+            NETCore.Database.Close(cmd)
         End Try
     End Sub
     ''' <summary>
@@ -77,17 +77,17 @@ Public Class Uctovani
     ''' existing journal rows first.
     ''' </summary>
     Public Sub PreuctovatFactoring(ByVal IDDoklad As Integer)
-        Dim A2 As SqlClient.SqlCommand
-        A2 = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Doklad @ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDDoklad)
+        Dim cmd As SqlClient.SqlCommand
+        cmd = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Doklad @ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDDoklad)
         Try
-            A2.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            NETCore.Database.Close(A2)
+            NETCore.Database.Close(cmd)
         End Try
     End Sub
 
@@ -95,34 +95,34 @@ Public Class Uctovani
     ''' Identical to PreuctovatFactoring.
     ''' </summary>
     Public Sub PreuctovatZapocet(ByVal IDDoklad As Integer)
-        Dim A2 As SqlClient.SqlCommand
-        A2 = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Doklad @ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDDoklad)
+        Dim cmd As SqlClient.SqlCommand
+        cmd = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Doklad @ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDDoklad)
         Try
-            A2.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            NETCore.Database.Close(A2)
+            NETCore.Database.Close(cmd)
         End Try
     End Sub
 
     Public Sub PreuctovatUhradu(ByVal IDUhrada As Integer)
-        Dim A2 As SqlClient.SqlCommand
+        Dim cmd As SqlClient.SqlCommand
         ' Both statements run in one batch with the one @ID parameter, so old rows are removed
         ' before the procedure runs.
-        A2 = New SqlClient.SqlCommand("DELETE UCTO_Denik where ID_Uhrada=@ID EXEC sp_UCTO_Predkontace_Uhrada @ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDUhrada)
+        cmd = New SqlClient.SqlCommand("DELETE UCTO_Denik where ID_Uhrada=@ID EXEC sp_UCTO_Predkontace_Uhrada @ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDUhrada)
         Try
-            A2.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Catch ex As Exception
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
-            NETCore.Database.Close(A2)
+            NETCore.Database.Close(cmd)
         End Try
     End Sub
 
@@ -137,37 +137,37 @@ Public Class Uctovani
     ''' </summary>
     Public Shared Sub PreuctovatDoklad(ByVal IDDoklad As Integer, ByVal ShowTaskInfo As Boolean)
         If ShowTaskInfo Then NETCore.UserInterface.UI.TaskShow(Nothing, "Účtování", "Účtování", "...")
-        Dim A2 As SqlClient.SqlCommand = Nothing
+        Dim cmd As SqlClient.SqlCommand = Nothing
         Dim RS As SqlClient.SqlDataReader = Nothing
         Try
             ' -1 means "not linked". Rows linked to a payment survive this delete.
-            A2 = New SqlClient.SqlCommand("DELETE UCTO_Denik WHERE ID_Doklad=@ID AND ID_Prijemka=-1 AND ID_Uhrada=-1 ", NETCore.Database.Connection)
-            A2.Parameters.AddWithValue("@ID", IDDoklad)
-            A2.ExecuteNonQuery()
-            NETCore.Database.Close(A2)
+            cmd = New SqlClient.SqlCommand("DELETE UCTO_Denik WHERE ID_Doklad=@ID AND ID_Prijemka=-1 AND ID_Uhrada=-1 ", NETCore.Database.Connection)
+            cmd.Parameters.AddWithValue("@ID", IDDoklad)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
 
             ' Receipt rows are kept but moved off the document, so re-posting cannot double them.
-            A2 = New SqlClient.SqlCommand("UPDATE UCTO_Denik SET ID_Doklad=-1 WHERE ID_Doklad=@ID AND ID_Prijemka<>-1", NETCore.Database.Connection)
-            A2.Parameters.AddWithValue("@ID", IDDoklad)
-            A2.ExecuteNonQuery()
-            NETCore.Database.Close(A2)
+            cmd = New SqlClient.SqlCommand("UPDATE UCTO_Denik SET ID_Doklad=-1 WHERE ID_Doklad=@ID AND ID_Prijemka<>-1", NETCore.Database.Connection)
+            cmd.Parameters.AddWithValue("@ID", IDDoklad)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
 
-            A2 = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Doklad @ID", NETCore.Database.Connection)
-            A2.Parameters.AddWithValue("@ID", IDDoklad)
-            A2.ExecuteNonQuery()
-            NETCore.Database.Close(A2)
+            cmd = New SqlClient.SqlCommand("EXEC sp_UCTO_Predkontace_Doklad @ID", NETCore.Database.Connection)
+            cmd.Parameters.AddWithValue("@ID", IDDoklad)
+            cmd.ExecuteNonQuery()
+            NETCore.Database.Close(cmd)
 
-            A2 = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Doklad=@ID", NETCore.Database.Connection)
-            A2.Parameters.AddWithValue("@ID", IDDoklad)
-            RS = A2.ExecuteReader
+            cmd = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Doklad=@ID", NETCore.Database.Connection)
+            cmd.Parameters.AddWithValue("@ID", IDDoklad)
+            RS = cmd.ExecuteReader
             Do While RS.Read
                 ' Appending "" turns a DBNull ID into "", which Val reads as 0.
                 PreuctovatPolozku(CInt(Val(RS("ID") & "")))
             Loop
-            NETCore.Database.Close(RS, A2)
+            NETCore.Database.Close(RS, cmd)
         Catch ex As Exception
             If RS IsNot Nothing Then RS.Close()
-            If A2 IsNot Nothing Then NETCore.Database.Close(A2)
+            If cmd IsNot Nothing Then NETCore.Database.Close(cmd)
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PowerUser Then _
              NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) Else _
              MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -185,21 +185,21 @@ Public Class Uctovani
     ''' </summary>
     Public Shared Sub PreuctovatPrijemku(ByVal IDPrijemka As Integer, ByVal ShowTaskInfo As Boolean)
         If ShowTaskInfo Then NETCore.UserInterface.UI.TaskShow(Nothing, "Účtování", "Účtování", "...")
-        Dim A2 As SqlClient.SqlCommand = Nothing
+        Dim cmd As SqlClient.SqlCommand = Nothing
         Dim RS As SqlClient.SqlDataReader = Nothing
         Try
-        A2 = New SqlClient.SqlCommand("DELETE UCTO_Denik WHERE ID_Prijemka=@ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDPrijemka)
-        A2.ExecuteNonQuery()
-        NETCore.Database.Close(A2)
-        A2 = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Prijemka=@ID", NETCore.Database.Connection)
-        A2.Parameters.AddWithValue("@ID", IDPrijemka)
-        RS = A2.ExecuteReader
+        cmd = New SqlClient.SqlCommand("DELETE UCTO_Denik WHERE ID_Prijemka=@ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDPrijemka)
+        cmd.ExecuteNonQuery()
+        NETCore.Database.Close(cmd)
+        cmd = New SqlClient.SqlCommand("SELECT ID FROM DOKLADY_Polozky WHERE ID_Prijemka=@ID", NETCore.Database.Connection)
+        cmd.Parameters.AddWithValue("@ID", IDPrijemka)
+        RS = cmd.ExecuteReader
         Do While RS.Read
             PreuctovatPolozku(CInt(Val(RS("ID") & "")))
         Loop
         Finally
-            If A2 IsNot Nothing Then NETCore.Database.Close(RS, A2)
+            If cmd IsNot Nothing Then NETCore.Database.Close(RS, cmd)
             If ShowTaskInfo Then NETCore.UserInterface.UI.TaskHide()
         End Try
     End Sub
