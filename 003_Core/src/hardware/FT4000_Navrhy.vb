@@ -58,7 +58,7 @@ Namespace hardware
             Return sb.ToString.Normalize(NormalizationForm.FormC)
         End Function
 
-        Protected Shared Function Hotovo(ByVal Text As String, ByVal OdstranitDiakritiku As Boolean) As String
+        Protected Shared Function DiakritikaPodleNastaveni(ByVal Text As String, ByVal OdstranitDiakritiku As Boolean) As String
             If OdstranitDiakritiku Then Return BezDiakritiky(Text)
             Return Text
         End Function
@@ -81,7 +81,7 @@ Namespace hardware
             s = s.Replace("<D_O_Zaklad>", FiskalniNavrhStore.Castka(d.SazbaOsvobozena.ZakladDane, ZarovnatCastky)).Replace("<D_O_Dan>", FiskalniNavrhStore.Castka(d.SazbaOsvobozena.DPH, ZarovnatCastky)).Replace("<D_O_SDani>", FiskalniNavrhStore.Castka(d.SazbaOsvobozena.CenasDPH, ZarovnatCastky))
             s = s.Replace("<D_S_Zaklad>", FiskalniNavrhStore.Castka(d.SazbaSnizena.ZakladDane, ZarovnatCastky)).Replace("<D_S_Dan>", FiskalniNavrhStore.Castka(d.SazbaSnizena.DPH, ZarovnatCastky)).Replace("<D_S_SDani>", FiskalniNavrhStore.Castka(d.SazbaSnizena.CenasDPH, ZarovnatCastky))
             s = s.Replace("<D_Z_Zaklad>", FiskalniNavrhStore.Castka(d.SazbaZakladni.ZakladDane, ZarovnatCastky)).Replace("<D_Z_Dan>", FiskalniNavrhStore.Castka(d.SazbaZakladni.DPH, ZarovnatCastky)).Replace("<D_Z_SDani>", FiskalniNavrhStore.Castka(d.SazbaZakladni.CenasDPH, ZarovnatCastky))
-            Return Hotovo(s, OdstranitDiakritiku)
+            Return DiakritikaPodleNastaveni(s, OdstranitDiakritiku)
         End Function
 
         ''' <summary>Tags of one receipt line; the quantity is right-aligned to ZarovnatKusy characters.</summary>
@@ -94,7 +94,7 @@ Namespace hardware
             s = s.Replace("<Fiskal_CelkemsDPH>", FiskalniNavrhStore.Castka(polozka.CenaCelkemsDPH, ZarovnatCastky))
             s = s.Replace("<PocetMJ>", polozka.Mnozstvi.ToString("0.###").PadLeft(Math.Max(0, ZarovnatKusy)))
             s = s.Replace("<MJ>", polozka.MJ & "")
-            Return Hotovo(s, OdstranitDiakritiku)
+            Return DiakritikaPodleNastaveni(s, OdstranitDiakritiku)
         End Function
     End Class
 
@@ -210,7 +210,7 @@ Namespace hardware
             s = s.Replace("<Ucel>", FiskalniNavrhStore.Nazev(obsah.Ucel, DelkaUcelu).TrimEnd)
             s = s.Replace("<Castka>", FiskalniNavrhStore.Castka(Celkem, ZarovnatCastky))
             s = s.Replace("<Vystavil>", obsah.Vystavil & "")
-            Return Hotovo(s, OdstranitDiakritiku)
+            Return DiakritikaPodleNastaveni(s, OdstranitDiakritiku)
         End Function
     End Class
 
@@ -286,7 +286,7 @@ Namespace hardware
             s = s.Replace("<Castka>", FiskalniNavrhStore.Castka(i.Castka, ZarovnatCastky))
             s = s.Replace("<Vystavil>", i.Vystavil & "")
             s = s.Replace("<ODB_Nazev>", i.Odberatel.Nazev & "").Replace("<ODB_Ulice>", i.Odberatel.Ulice & "").Replace("<ODB_Mesto>", i.Odberatel.Mesto & "").Replace("<ODB_PCS>", i.Odberatel.PSC & "")
-            Return Hotovo(s, OdstranitDiakritiku)
+            Return DiakritikaPodleNastaveni(s, OdstranitDiakritiku)
         End Function
     End Class
 
