@@ -27,6 +27,6 @@ Namespace Enums
         SKLAD_ProduktoveNazvy_Novy = 207
         SKLAD_ProduktoveNazvy_Uprava = 208
         SKLAD_ProduktoveNazvy_Smazani = 209
-        PodoklPoAd = 708
+        UHRADY_Smazani = 708
     End Enum
 End Namespace

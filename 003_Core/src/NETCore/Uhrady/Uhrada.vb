@@ -10,7 +10,7 @@ Namespace NETCore.Uhrady
     ''' </summary>
     Public Shared Function Delete(ByVal ID As Integer, Optional ByVal ConfirmDialog As Boolean = False) As Boolean
       '--Odstraní označenou úhradu
-      If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.PodoklPoAd) Then Return False
+      If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.UHRADY_Smazani) Then Return False
       ' Datum returns Now() when the row is missing, has no date or the read fails, so in those
       ' cases the lock is judged against today's date.
       If Not Core.Periody.Overovani.Uzamceno(Uhrada.Datum(ID)) Then
