@@ -210,7 +210,7 @@ Namespace Printing
                     se.PrintOptions.PaperSource = CrystalDecisions.Shared.PaperSource.Auto
                 End If
                 '+++ Printing 
-                se.PrintToPrinter(CInt(CInt(cPrinterCopies)), False, CInt(Startpage), EndPage)
+                se.PrintToPrinter(CInt(cPrinterCopies), False, CInt(Startpage), EndPage)
 
                 If ShowProgress Then
                     UserInterface.MainForm.GetNew.RaiseProgress(5, 4, Translator.LocalizedStringByKey("<LS:993#>"))

@@ -384,9 +384,9 @@ Public Class UI
         Using frm As New frmGetSklad(IDSelected, IDIgnored, JenAktualniStredisko, Caption, Desc)
             If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ' Relies on cboSklad having a selected item whenever the dialog returns OK.
-                Return CType(frm.cboSklad.SelectedItem.DataValue, Object)
+                Return frm.cboSklad.SelectedItem.DataValue
             Else
-                Return CType(-1, Object)
+                Return -1
             End If
         End Using
     End Function
