@@ -294,7 +294,6 @@ Namespace NumericFunctions
             Select Case Mode
                 Case Enums.RoundType.Math
                     Dim Krok As Long
-                    Dim Korekce As Double
 
                     Krok = 1
                     ' A negative count becomes a divisor. -2 gives Krok = 100 and Digits 0, so 1250
@@ -303,8 +302,6 @@ Namespace NumericFunctions
                         Krok = Krok * 10
                         Digits = Digits + 1
                     Loop
-
-                    Korekce = 0
 
                     ret.Cislo_Zaokrouhlene = Math.Round(n / Krok, CInt(Digits), MidpointRounding.AwayFromZero) * Krok
                     ' The difference is rounded minus original, to 4 decimals, and is positive
