@@ -265,23 +265,23 @@ Namespace NumericFunctions
             ' hundreds or thousands, e.g. Na_100 gives -2 and Na_1000 gives -3.
             Select Case Digits
                 Case Enums.RoundStyle.Nezaokrouhlovat
-                    Digits = Enums.RoundStyle.Na_10
+                    Digits = 4
                 Case Enums.RoundStyle.Na_0001
-                    Digits = Enums.RoundStyle.Na_1
+                    Digits = 3
                 Case Enums.RoundStyle.Na_001
                     Digits = 2
                 Case Enums.RoundStyle.Na_01
-                    Digits = Enums.RoundStyle.Na_01
+                    Digits = 1
                 Case Enums.RoundStyle.Na_1
-                    Digits = Enums.RoundStyle.Nezaokrouhlovat
+                    Digits = 0
                 Case Enums.RoundStyle.Na_10
-                    Digits = Enums.RoundStyle._NA
+                    Digits = -1
                 Case Enums.RoundStyle.Na_100
                     Digits = -2
                 Case Enums.RoundStyle.Na_1000
                     Digits = -3
                 Case Else
-                    Digits = Enums.RoundStyle.Na_10
+                    Digits = 4
             End Select
 
             ' DIG is the absolute decimal count, used by Down and Up as the Math.Round precision.
