@@ -32,7 +32,7 @@ Partial Public Class CoreOld
         Public Celkem As Double
     End Structure
 
-#If False Then ' repeat of CoreOld.9.vb structure_LicenceInfo and structure_Ukoly: one copy is built
+#If False Then ' repeat of CoreOld.System.vb structure_LicenceInfo and structure_Ukoly: one copy is built
     Public Structure structure_LicenceInfo
         Public NazevFirmy As String
         Public Ulice As String
@@ -241,7 +241,7 @@ Partial Public Class CoreOld
     End Structure
 
 
-#If False Then ' repeat of CoreOld.6.vb enums_TypObjednavky (other members, unused): one copy is built
+#If False Then ' repeat of CoreOld.Produkty.vb enums_TypObjednavky (other members, unused): one copy is built
     Public Enum enums_TypObjednavky
         ObjednavkaOdberatele = 1
         ObjednavkauDodavatele = 2
@@ -284,7 +284,7 @@ Partial Public Class CoreOld
         Dim ID As Integer
     End Structure
 
-#If False Then ' repeat of CoreOld.6.vb NakupniCena: one copy is built
+#If False Then ' repeat of CoreOld.Produkty.vb NakupniCena: one copy is built
     Public Structure NakupniCena
         Dim IDDodavatel As Integer
         Dim Cena As Double

@@ -1,4 +1,4 @@
-' Written from its callers (CoreOld.3.vb, CoreOld.6.vb, AddSortimentUmisteni.vb, frmListCenoveOblasti.vb,
+' Written from its callers (CoreOld.Kontakty.vb, CoreOld.Produkty.vb, AddSortimentUmisteni.vb, frmListCenoveOblasti.vb,
 ' Frm_Upresnit_Minicross.vb): Translate/TranslateLabel take either a "<LS:n#>" tag, which is looked up
 ' in the text table like LocalizedStringByKey, or plain (Czech) text, optionally marked with a leading
 ' "<T>", which is shown as it is.

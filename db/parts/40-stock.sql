@@ -797,7 +797,7 @@ IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1602) INSERT INTO GLOBAL
 IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1603) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1603, N'Stavy skladu dodavatele Dorvonia', 'StavySkladuDodavatelDorvoniaImport');
 IF NOT EXISTS (SELECT 1 FROM GLOBAL_TaskList WHERE ID = 1604) INSERT INTO GLOBAL_TaskList (ID, Nazev, TaskKey) VALUES (1604, N'Stavy skladu dodavatele NSG', 'StavySkladuDodavatelNSGImport');
 GO
--- partners' bank accounts (CoreOld KONTAKTY_FindByUcet, CoreOld.3 merging) and the main account the partner
+-- partners' bank accounts (CoreOld KONTAKTY_FindByUcet, CoreOld.Kontakty merging) and the main account the partner
 -- list shows (NETCore/Partneri/AX/SeznamPartneri.vb: v_KONTAKTY_Hlavnibankucet.ID_Kontakt, Ucet, Mena)
 CREATE TABLE SYSTEM_Kontakty_CislaUctu (
     ID int NOT NULL PRIMARY KEY,
