@@ -427,9 +427,9 @@ Partial Public Class AXFindBar
         Else
             UltraToolbarsManager1.Tools("LblDatum").SharedProps.Caption = "Datum (od):"
         End If
-        ' A change of date option searches again only after Loaded_1 is set and only while the
-        ' date filter is ticked.
-        If Loaded_1 And ChkDatum.Checked Then RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
+        ' A change of date option searches again only after Init_FindBar has run (FindBarInitialized)
+        ' and only while the date filter is ticked.
+        If FindBarInitialized And ChkDatum.Checked Then RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
     End Sub
     Private Sub OptText_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptText.ValueChanged
         If OptText.Items.Count > 0 Then
@@ -439,7 +439,7 @@ Partial Public Class AXFindBar
         End If
         ' A change of text option searches again only when FindedText is not empty, since an empty
         ' search would not change.
-        If Loaded_1 And Not FindedText = "" Then RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
+        If FindBarInitialized And Not FindedText = "" Then RaiseEvent Find(FindEventRaiseBy.RaiseByOthersControls)
     End Sub
 
     Private Sub CboTopSelect_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboTopSelect.ValueChanged

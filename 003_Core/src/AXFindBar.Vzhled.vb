@@ -10,7 +10,7 @@ Imports Infragistics.Win
 Partial Public Class AXFindBar
     Inherits System.Windows.Forms.UserControl
 
-    Private Loaded_1 As Boolean
+    Private FindBarInitialized As Boolean
 
 
 
@@ -71,7 +71,7 @@ Partial Public Class AXFindBar
         End Try
 
         ' This runs after End Try, so it is set even when the column lists failed to parse.
-        Me.Loaded_1 = True
+        Me.FindBarInitialized = True
         ' Each option takes 16 pixels plus 12 of padding. For example, 3 items give 60.
         OptText.Height = OptText.Items.Count * 16 + 12
         OptDatum.Height = OptDatum.Items.Count * 16 + 12
