@@ -83,14 +83,14 @@ Partial Public Class CoreOld
 #Region "Zásilky Dodavatelů"
     ''' <summary>
     ''' Picks the unsent shipment with the highest ID, where a null Odeslano counts as unsent, and
-    ''' returns -1 when there is none. The 2 and 3 are adOpenDynamic and adLockOptimistic.
+    ''' returns -1 when there is none.
     ''' </summary>
     Public Function ZASILKY_IDOtevrene(IDDodavatel As Integer) As Integer
 
         Dim rec As New ADODB.Recordset
 
         rec.Open("SELECT TOP 1 * from ZASILKY_DODAVATEL WHERE          isnull(Odeslano,0)=0 AND                ID_Kontakt=" & IDDodavatel & " ORDER BY       ID Desc",
-                 CurrentConnection.mdCurrent.ADO, 2, 3)
+                 CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
 
         If Not rec.EOF Then
             ZASILKY_IDOtevrene = Val(rec.Fields("ID").Value & "")
@@ -126,7 +126,7 @@ Partial Public Class CoreOld
 
         Dim rec As New ADODB.Recordset
 
-        rec.Open("SELECT * from ZASILKY_DODAVATEL where ID=" & NewID("ZASILKY_DODAVATEL"), CurrentConnection.mdCurrent.ADO, 2, 3)
+        rec.Open("SELECT * from ZASILKY_DODAVATEL where ID=" & NewID("ZASILKY_DODAVATEL"), CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
 
 
         ' When no row exists for the NewID value, nothing is written and -1 is returned.
@@ -173,7 +173,7 @@ Partial Public Class CoreOld
 
         Dim rec As New ADODB.Recordset
 
-        rec.Open("SELECT * from ZASILKY_DODAVATEL_Polozky WHERE ID=" & NewID("ZASILKY_DODAVATEL_Polozky"), CurrentConnection.mdCurrent.ADO, 2, 3)
+        rec.Open("SELECT * from ZASILKY_DODAVATEL_Polozky WHERE ID=" & NewID("ZASILKY_DODAVATEL_Polozky"), CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
 
         If Not rec.EOF Then
 
@@ -239,7 +239,7 @@ Partial Public Class CoreOld
         int_ZASILKY_GetCiziCislo.CiziNazev = ""
 
         Dim rec As New ADODB.Recordset
-        rec.Open("SELECT * from DOKLADY_Polozky WHERE ID=" & IDPolozkaDokladu, CurrentConnection.mdCurrent.ADO, 2, 3)
+        rec.Open("SELECT * from DOKLADY_Polozky WHERE ID=" & IDPolozkaDokladu, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
 
         If rec.EOF = False Then
             int_ZASILKY_GetCiziCislo.CiziKod = Trim(rec.Fields("Cizi_Kod").Value & "")
@@ -348,7 +348,7 @@ Partial Public Class CoreOld
         Get
             Try
                 Dim rec As New ADODB.Recordset
-                rec.Open("SELECT * from DOKLADY WHERE ID=" & IDDoklad, CurrentConnection.mdCurrent.ADO, 2, 3)
+                rec.Open("SELECT * from DOKLADY WHERE ID=" & IDDoklad, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
                 If rec.EOF = False Then
                     DOKLADY_Cislo = Trim(rec.Fields("Cislo_Dokladu").Value & "")
                 Else
@@ -366,7 +366,7 @@ Partial Public Class CoreOld
         Get
             Try
                 Dim rec As New ADODB.Recordset
-                rec.Open("SELECT * from DOKLADY WHERE ID=" & IDDoklad, CurrentConnection.mdCurrent.ADO, 2, 3)
+                rec.Open("SELECT * from DOKLADY WHERE ID=" & IDDoklad, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
                 If rec.EOF = False Then
                     DOKLADY_CisloInterni = Trim(rec.Fields("Cislo_Interni").Value & "")
                 Else
@@ -389,7 +389,7 @@ Partial Public Class CoreOld
 
             Try
                 Dim rec As New ADODB.Recordset
-                rec.Open("SELECT ID_Mena_Cizi from DOKLADY WHERE ID=" & IDDoklad, CurrentConnection.mdCurrent.ADO, 2, 3)
+                rec.Open("SELECT ID_Mena_Cizi from DOKLADY WHERE ID=" & IDDoklad, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
 
                 If rec.EOF = False Then
                     DOKLADY_Mena = Val(rec.Fields("ID_Mena_Cizi").Value & "")
@@ -422,7 +422,7 @@ Partial Public Class CoreOld
         cBox.Items.Add(-1, " ")
 
         Dim r As New ADODB.Recordset
-        r.Open("SELECT * from DOKLADY_CIS_Druhy", CurrentConnection.mdCurrent.ADO, 2, 3)
+        r.Open("SELECT * from DOKLADY_CIS_Druhy", CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
         Do While r.EOF = False
 
             cBox.Items.Add(r.Fields("ID").Value, "(" & Trim(r.Fields("Zkratka").Value & "") & ")-" & Trim(r.Fields("Nazev").Value & ""))
@@ -468,13 +468,13 @@ konec:
     Public Function DOKLADY_VazbaAdd(ByVal IDDoklad_1 As Integer, ByVal IDDruhDokladu1 As enums_DokladyDruhy, ByVal IDDoklad_2 As Integer, ByVal IDDruhDokladu2 As enums_DokladyDruhy) As Integer
 
         Dim rec As New ADODB.Recordset
-        rec.Open("SELECT * from DOKLADY_Vazby WHERE      ID_Doklad=" & IDDoklad_1 & " AND            ID_Doklad_Druh=" & IDDruhDokladu1 & " AND            ID_Vazba=" & IDDoklad_2 & " AND            ID_Vazba_Typ=" & IDDruhDokladu2, CurrentConnection.mdCurrent.ADO, 2, 3)
+        rec.Open("SELECT * from DOKLADY_Vazby WHERE      ID_Doklad=" & IDDoklad_1 & " AND            ID_Doklad_Druh=" & IDDruhDokladu1 & " AND            ID_Vazba=" & IDDoklad_2 & " AND            ID_Vazba_Typ=" & IDDruhDokladu2, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
 
         If Not rec.EOF Then
             DOKLADY_VazbaAdd = rec.Fields("ID").Value
         Else
             rec.Close()
-            rec.Open("SELECT * from DOKLADY_Vazby WHERE      ID=" & NewID("DOKLADY_Vazby"), CurrentConnection.mdCurrent.ADO, 2, 3)
+            rec.Open("SELECT * from DOKLADY_Vazby WHERE      ID=" & NewID("DOKLADY_Vazby"), CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
             rec.Fields("ID_Doklad").Value = IDDoklad_1
             rec.Fields("ID_Doklad_Druh").Value = IDDruhDokladu1
 
@@ -499,14 +499,14 @@ konec:
     ''' </summary>
     Public Sub DOKLADY_VazbaDelete(ByVal IDDoklad_1 As Integer, ByVal IDDruhDokladu1 As enums_DokladyDruhy, ByVal IDDoklad_2 As Integer, ByVal IDDruhDokladu2 As enums_DokladyDruhy)
         Dim rec As New ADODB.Recordset
-        rec.Open("DELETE DOKLADY_Vazby WHERE      ID_Doklad=" & IDDoklad_1 & " AND            ID_Doklad_Druh=" & IDDruhDokladu1 & " AND            ID_Vazba=" & IDDoklad_2 & " AND            ID_Vazba_Typ=" & IDDruhDokladu2, CurrentConnection.mdCurrent.ADO, 2, 3)
+        rec.Open("DELETE DOKLADY_Vazby WHERE      ID_Doklad=" & IDDoklad_1 & " AND            ID_Doklad_Druh=" & IDDruhDokladu1 & " AND            ID_Vazba=" & IDDoklad_2 & " AND            ID_Vazba_Typ=" & IDDruhDokladu2, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
         rec = Nothing
     End Sub
 
     Public Sub DOKLADY_VazbaDelete(ByVal IDVazba As Integer)
 
         Dim rec As New ADODB.Recordset
-        rec.Open("DELETE DOKLADY_Vazby WHERE      ID=" & IDVazba, CurrentConnection.mdCurrent.ADO, 2, 3)
+        rec.Open("DELETE DOKLADY_Vazby WHERE      ID=" & IDVazba, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
         rec = Nothing
     End Sub
 #End Region
