@@ -51,7 +51,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
         End If
         While Not rst.EOF
             Dim li As New System.Web.UI.WebControls.ListItem
-            li.Text = Trim(CStr(rst.Fields("Val_" & cSloupec).Value & ""))
+            li.Text = Trim(rst.Fields("Val_" & cSloupec).Value & "")
             li.Value = CStr(rst.Fields("ID").Value)
             cBox.Items.Add(li)
             rst.MoveNext()
@@ -94,8 +94,8 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
         If cAddNullValue = True Then
             Dim li As New Infragistics.Win.ValueListItem
             li.DisplayText = cNullText
-            li.DataValue = CInt(-1)
-            li.Tag = CInt(-1)
+            li.DataValue = -1
+            li.Tag = -1
             cBoxInfrag.Items.Add(li)
         End If
         While Not rst.EOF
@@ -250,7 +250,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
             ' sorts as 0, so the first row is taken when none is marked.
             rst.Open("SELECT * from SYSTEM_Kontakty_SeznamKontaktu where KontaktID=" & cKontaktID & " and TypKontaktuID=" & cTyp & " ORDER by isnull(Je_Hlavni,0) desc", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rst.EOF Then
-                KONTAKTY_GetTelefon = Trim(CStr(rst.Fields("ObsahKontaktu").Value & ""))
+                KONTAKTY_GetTelefon = Trim(rst.Fields("ObsahKontaktu").Value & "")
             Else
                 KONTAKTY_GetTelefon = ""
             End If
@@ -280,7 +280,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
         cTyp = 422
         rst.Open("SELECT * from SYSTEM_Kontakty_SeznamKontaktu where KontaktID=" & cKontaktID & " and TypKontaktuID=" & cTyp & " ORDER by isnull(Je_Hlavni,0) desc", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rst.EOF Then
-            KONTAKTY_GetFax = Trim(CStr(rst.Fields("ObsahKontaktu").Value & ""))
+            KONTAKTY_GetFax = Trim(rst.Fields("ObsahKontaktu").Value & "")
         Else
             KONTAKTY_GetFax = ""
         End If
@@ -296,7 +296,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
         cTyp = 423
         rst.Open("SELECT * from SYSTEM_Kontakty_SeznamKontaktu where KontaktID=" & cKontaktID & " and TypKontaktuID=" & cTyp & " ORDER by isnull(Je_Hlavni,0) desc", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rst.EOF Then
-            KONTAKTY_GetMobil = Trim(CStr(rst.Fields("ObsahKontaktu").Value & ""))
+            KONTAKTY_GetMobil = Trim(rst.Fields("ObsahKontaktu").Value & "")
         Else
             KONTAKTY_GetMobil = ""
         End If
@@ -312,7 +312,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
         cTyp = 424
         rst.Open("SELECT * from SYSTEM_Kontakty_SeznamKontaktu where KontaktID=" & cKontaktID & " and TypKontaktuID=" & cTyp & " ORDER by isnull(Je_Hlavni,0) desc", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rst.EOF Then
-            KONTAKTY_GetEmail = Trim(CStr(rst.Fields("ObsahKontaktu").Value & ""))
+            KONTAKTY_GetEmail = Trim(rst.Fields("ObsahKontaktu").Value & "")
         Else
             KONTAKTY_GetEmail = ""
         End If
@@ -327,7 +327,7 @@ Optional ByVal SortOrder As enums_CntrSortOrder = enums_CntrSortOrder.Order_Asc)
         cTyp = 426
         rst.Open("SELECT * from SYSTEM_Kontakty_SeznamKontaktu where KontaktID=" & cKontaktID & " and TypKontaktuID=" & cTyp & " ORDER by isnull(Je_Hlavni,0) desc", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rst.EOF Then
-            KONTAKTY_GetWww = Trim(CStr(rst.Fields("ObsahKontaktu").Value & ""))
+            KONTAKTY_GetWww = Trim(rst.Fields("ObsahKontaktu").Value & "")
         Else
             KONTAKTY_GetWww = ""
         End If
