@@ -111,8 +111,7 @@ Partial Public Class CoreOld
         ' the group ID through get_IDSkupina again.
         Dim IDProdukt As Integer = NETCore.Produkty.Produkt.IDSkupina(IDPodProdukt)
         Dim IDDodavatel As Integer = NETCore.Produkty.Produkt.IDDodavatel(IDPodProdukt)
-        Dim cena As NakupniCena = PRODUKTY_GetCenaNakupni(IDProdukt, IDDodavatel)
-        Return cena
+        Return PRODUKTY_GetCenaNakupni(IDProdukt, IDDodavatel)
     End Function
 
     Public Function PRODUKTY_AddProdukt(ByVal Cislo As String, ByVal Nazev As String) As Integer

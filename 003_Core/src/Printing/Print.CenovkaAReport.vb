@@ -400,7 +400,6 @@ Namespace Printing
 
             Dim Pismeno1, Pismeno2, Mesic, Pismeno3 As String
             Dim Prvek As Integer
-            Dim strResult As String
             Dim Cislo As Integer
 
             Mesic = Format(datum, "MM")
@@ -443,9 +442,7 @@ Namespace Printing
                 End If
             Loop
 
-            strResult = Pismeno1 & Pismeno2 & Mesic & Cislo & Pismeno3
-
-            GenerateLabelCode = strResult
+            GenerateLabelCode = Pismeno1 & Pismeno2 & Mesic & Cislo & Pismeno3
 
         End Function
 
