@@ -108,7 +108,7 @@ Partial Public Class CoreOld
 
     Public Function PRODUKTY_GetCenaNakupni(ByVal IDPodProdukt As Integer) As NakupniCena
         ' Resolves the group and supplier from the sub-product. The other overload then maps
-        ' the group ID through get_IDSkupina again.
+        ' the group ID through IDSkupina again.
         Dim IDProdukt As Integer = NETCore.Produkty.Produkt.IDSkupina(IDPodProdukt)
         Dim IDDodavatel As Integer = NETCore.Produkty.Produkt.IDDodavatel(IDPodProdukt)
         Return PRODUKTY_GetCenaNakupni(IDProdukt, IDDodavatel)
