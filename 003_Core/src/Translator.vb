@@ -6,7 +6,6 @@ Partial Public Class Translator
 	''' </summary>
 	Public Shared ReadOnly Property LocalizedStringByKey(ByVal IDString As String) As String
 		Get
-			'Bug5476-Customer Feedback Produced errors in getting tool tip
 			Dim stringid As Integer = Val(Replace(Replace(IDString, "<LS:", ""), "#>", ""))
 			Return IIf(Trim(LocalizedString(stringid) & "").Length > 0, LocalizedString(stringid), "<nolabel:" & NETCore.Localization.Translator.CurrentLanguage.ToString & ">")
 
