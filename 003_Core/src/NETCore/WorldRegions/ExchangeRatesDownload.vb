@@ -45,11 +45,11 @@ Public Class ExchangeRatesDownload
         Next Row
       Else
         '--- nejsou kurzy
-        Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, Translator.LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.LocalizedStringByKey("<LS:2577#>"))
+        Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, Translator.LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.LocalizedStringByKey("<LS:2577#>"))
         Exit Sub
       End If
       ' This is logged even when some rows failed.
-      Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, Translator.LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.LocalizedStringByKey("<LS:2578#>"))
+      Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, Translator.LocalizedStringByKey("<LS:2576#>") & " " & CType(Datum, String) & " " & Translator.LocalizedStringByKey("<LS:2578#>"))
 
     Catch
       Core.NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)

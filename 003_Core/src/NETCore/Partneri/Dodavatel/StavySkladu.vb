@@ -1689,7 +1689,7 @@ Uklid:
 
                 Database.Close(dr, tcmd2)
 
-                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, "Seznam dodavatelů pro přepočet vytvořen, Celkem " & Dodavatele.Count & " dodavatelů (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
+                NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Seznam dodavatelů pro přepočet vytvořen, Celkem " & Dodavatele.Count & " dodavatelů (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
 
                 Dim i As Integer = 1
                 ' Per supplier the order is: product cards first, then the reset of fixed purchase
@@ -1699,15 +1699,15 @@ Uklid:
 
                     '// Vytvoření karet produktů
                     NETCore.Ceny.Prodejni.Produktove.VytvoritKartyProduktu(Dodavatele(i), False)
-                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, "Vytváření karet produktů pro dodavatele " & Dodavatele(i) & " (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
+                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Vytváření karet produktů pro dodavatele " & Dodavatele(i) & " (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
 
                     '// Vynulování cen
-                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, "Reset cen pro dodavatele " & Dodavatele(i) & " (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
+                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Reset cen pro dodavatele " & Dodavatele(i) & " (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
                     Cenik.VynulovatPevneNakupniCeny(Dodavatele(i))
 
                     '// Přepočet nákupních cen kurzem
                     Cenik.PrepocetProduktu(Dodavatele(i), NETCore.WorldRegions.ExchangeRates.GetExchnageRate(Partner.IDCurrencyPriceList(Dodavatele(i))).KurzZaklad, True, False)
-                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(-2, "Přepočet nákupních cen kurzem pro dodavatele " & Dodavatele(i) & " (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
+                    NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Přepočet nákupních cen kurzem pro dodavatele " & Dodavatele(i) & " (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
                 Next
 
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Přepočety dodavatelů dokončeny (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
