@@ -194,7 +194,7 @@ Public Class Get_Nazev
 
     Private Sub Add()
         'kontrola prav
-        If Not Core.Uzivatele.Opravneni.OveritOpravneni(207) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.SKLAD_ProduktoveNazvy_Novy) Then Exit Sub
 
         ' The new record's ID is obtained before the dialog opens.
         Dim A As New Add_Nazev(Database.NewID("SKLAD_CIS_Nazvy"), True)
@@ -207,7 +207,7 @@ Public Class Get_Nazev
 
     Private Sub Edit()
         'kontrola prav
-        If Not Core.Uzivatele.Opravneni.OveritOpravneni(208) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.SKLAD_ProduktoveNazvy_Uprava) Then Exit Sub
 
         ' This reads the first selected row. It depends on Set_Tlacitka disabling Edit when
         ' nothing is selected.
@@ -221,7 +221,7 @@ Public Class Get_Nazev
 
     Private Sub Delete()
         'kontrola prav
-        If Not Core.Uzivatele.Opravneni.OveritOpravneni(209) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.SKLAD_ProduktoveNazvy_Smazani) Then Exit Sub
 
         If MsgBox(Translator.LocalizedStringByKey("<LS:2697#>"), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
 

@@ -175,7 +175,7 @@ Public Class ctlNazvy
     Private Sub Add()
         ' Returns without change when the permission check fails; the list reloads only when the
         ' dialog returns OK.
-        If Not Core.Uzivatele.Opravneni.OveritOpravneni(207) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.SKLAD_ProduktoveNazvy_Novy) Then Exit Sub
 
         Dim frm As New Add_Nazev(Database.NewID("SKLAD_CIS_Nazvy"), True)
 
@@ -186,7 +186,7 @@ Public Class ctlNazvy
     End Sub
 
     Private Sub Edit()
-        If Not Core.Uzivatele.Opravneni.OveritOpravneni(208) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.SKLAD_ProduktoveNazvy_Uprava) Then Exit Sub
 
         ' Edit reads only the first selected row; Set_Tlacitka keeps Edit disabled when nothing is
         ' selected. Val gives 0 for a non-numeric ID.
@@ -200,7 +200,7 @@ Public Class ctlNazvy
 
     Private Sub Delete()
 
-        If Not Core.Uzivatele.Opravneni.OveritOpravneni(209) Then Exit Sub
+        If Not Core.Uzivatele.Opravneni.OveritOpravneni(Core.Enums.Opravneni.SKLAD_ProduktoveNazvy_Smazani) Then Exit Sub
 
         ' One confirmation covers every selected row; the list reloads once after all deletions.
         If MsgBox(Translator.LocalizedStringByKey("<LS:2645#>"), vbYesNo) <> vbYes Then Exit Sub
