@@ -18,8 +18,7 @@ Public Class Polozka
             ' NULL; appending "" turns both into "", so callers cannot tell a missing item from an
             ' empty field.
             Try
-                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-                Return vratit
+                Return Trim(SQL.ExecuteScalar & "")
             Finally
                 Database.Close(SQL)
             End Try
@@ -40,8 +39,7 @@ Public Class Polozka
         Get
             Dim SQL As New SqlCommand("SELECT CustomerInfo2 FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
             Try
-                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-                Return vratit
+                Return Trim(SQL.ExecuteScalar & "")
             Finally
                 Database.Close(SQL)
             End Try
@@ -60,8 +58,7 @@ Public Class Polozka
         Get
             Dim SQL As New SqlCommand("SELECT CustomerInfo3 FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
             Try
-                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-                Return vratit
+                Return Trim(SQL.ExecuteScalar & "")
             Finally
                 Database.Close(SQL)
             End Try
@@ -80,8 +77,7 @@ Public Class Polozka
         Get
             Dim SQL As New SqlCommand("SELECT CustomerCode FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
             Try
-                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-                Return vratit
+                Return Trim(SQL.ExecuteScalar & "")
             Finally
                 Database.Close(SQL)
             End Try
@@ -100,8 +96,7 @@ Public Class Polozka
         Get
             Dim SQL As New SqlCommand("SELECT CustomerCodeBrand FROM OBJEDNAVKY_Polozky with (nolock) WHERE ID=" & IDPolozka, Database.Connection)
             Try
-                Dim vratit As String = Trim(SQL.ExecuteScalar & "")
-                Return vratit
+                Return Trim(SQL.ExecuteScalar & "")
             Finally
                 Database.Close(SQL)
             End Try
