@@ -25,20 +25,20 @@ Public Class BarCodes
         Try
             ' Both counts come from SYSTEM_Kontakty. An unknown supplier gives 0 for each, so the
             ' barcode passes through unchanged.
-            Dim A1 As Single = Me.NeplatneZnaky_Pocatek(IDDodavatel)
-            Dim A2 As Single = Me.NeplatneZnaky_Konec(IDDodavatel)
+            Dim Pocatek As Single = Me.NeplatneZnaky_Pocatek(IDDodavatel)
+            Dim Konec As Single = Me.NeplatneZnaky_Konec(IDDodavatel)
 
-            If A1 = 0 And A2 = 0 Then
+            If Pocatek = 0 And Konec = 0 Then
                 UpravitKod = BarCode : Exit Function
             End If
             ' A barcode no longer than both counts together is returned unchanged rather than
             ' emptied.
-            If Len(BarCode) <= A1 + A2 Then
+            If Len(BarCode) <= Pocatek + Konec Then
                 UpravitKod = BarCode : Exit Function
             End If
             ' Example: with 2 leading and 1 trailing characters, "AB12345X" (length 8) gives
             ' Mid(code, 3, 5) = "12345".
-            UpravitKod = Mid(BarCode, A1 + 1, BarCode.Length - (A2 + A1))
+            UpravitKod = Mid(BarCode, Pocatek + 1, BarCode.Length - (Konec + Pocatek))
         Catch
             RaiseErr(Err.Description, System.Reflection.MethodBase.GetCurrentMethod, False)
             ' On error the caller gets an empty string, not the original barcode.
