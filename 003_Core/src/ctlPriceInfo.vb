@@ -150,7 +150,7 @@ Public Class ctlPriceInfo
                 .Group = lstPriceInfo.Groups("akce")
                 .Value = ("Akční cena")
                 If p.CenaAkcniNastavena Then
-                    .SubItems("info").Value = Format(p.CenaAkcni, "#0.00") & " " & WorldRegions.Currency.aa.Zkratka
+                    .SubItems("info").Value = Format(p.CenaAkcni, "#0.00") & " " & WorldRegions.Currency.Nativni.Zkratka
                     .SubItems("info").Appearance.TextHAlign = HAlign.Right
                     ' This branch runs only when the flag is True, so this column always reads ANO
                     ' here.
@@ -185,7 +185,7 @@ Public Class ctlPriceInfo
                     With b
                         .Group = lstPriceInfo.Groups("procenta")
                         .Value = "    Celková marže"
-                        .SubItems("info").Value = Format(p.CelkovaMarzeCastka, "#0.00") & " " & WorldRegions.Currency.aa.Zkratka
+                        .SubItems("info").Value = Format(p.CelkovaMarzeCastka, "#0.00") & " " & WorldRegions.Currency.Nativni.Zkratka
                     End With
                     b = New UltraListViewItem()
                     lstPriceInfo.Items.Add(b)

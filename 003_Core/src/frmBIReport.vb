@@ -60,7 +60,7 @@ Public Class frmBIReport
         ' Finally block, so the list repaints even after an error.
         Me.lstReport.BeginUpdate()
         Try
-            Dim MenaZkratka As String = Currency.aa.Zkratka
+            Dim MenaZkratka As String = Currency.Nativni.Zkratka
             ' The year, month and day come from the local clock at the moment of loading. The
             ' report always covers the current year, month and day.
             Dim iYear As Integer = Now.Year
@@ -241,7 +241,7 @@ Public Class frmBIReport
         Me.lstReport.BeginUpdate()
 
         Try
-            Dim MenaZkratka As String = Currency.aa.Zkratka
+            Dim MenaZkratka As String = Currency.Nativni.Zkratka
             ' The year, month and day come from the local clock at refresh time, so every refresh
             ' reports the current year, month and day.
             Dim iYear As Integer = Now.Year

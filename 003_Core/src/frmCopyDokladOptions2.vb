@@ -68,7 +68,7 @@ Public Class frmCopyDokladOptions2
         ' The checkbox is hidden but still carries the caller's stock flag.
         chkVyskladnit.Checked = PrijmoutNaSklad
         SetCaption()
-        Me.lblMena.Text = NETCore.WorldRegions.Currency.aa.Zkratka
+        Me.lblMena.Text = NETCore.WorldRegions.Currency.Nativni.Zkratka
         Nacist()
 
         RecountSopped = False

@@ -11,14 +11,5 @@ Partial Public Class Currency
 			Return CzechCurrency
 		End Get
 	End Property
-
-	''' <summary>
-	''' The same home currency, under the name the price and report screens use.
-	''' </summary>
-	Public Shared ReadOnly Property aa() As CurrencyInfo
-		Get
-			Return Nativni
-		End Get
-	End Property
 End Class
 End Namespace
