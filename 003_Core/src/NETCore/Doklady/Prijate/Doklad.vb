@@ -268,7 +268,7 @@ Public Class Doklad
                     & "Cislo_Interni='" & CisloRada & "' , " _
                     & "ID_DruhDokladu=" & _Druh_Dokladu & ", " _
                     & "ID_TypDanovy=" & 1 & ", " _
-                    & "ID_TypDokladu=" & 1 & ", " _
+                    & "ID_TypDokladu=" & Core.Doklady.Enums.Typy.Prijaty & ", " _
                     & "ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", " _
                     & "ID_Kontakt=" & _KodDodavatele & ", " _
                     & "Datum_Vytvoreni=getdate(), " _
@@ -298,7 +298,7 @@ Public Class Doklad
                     & "Cislo_Interni='" & CisloRada & "' , " _
                     & "ID_DruhDokladu=" & _Druh_Dokladu & ", " _
                     & "ID_TypDanovy=" & 2 & ", " _
-                    & "ID_TypDokladu=" & 1 & ", " _
+                    & "ID_TypDokladu=" & Core.Doklady.Enums.Typy.Prijaty & ", " _
                     & "ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", " _
                     & "ID_Kontakt=" & _KodDodavatele & ", " _
                     & "Datum_Vytvoreni=getdate(), " _
@@ -327,7 +327,7 @@ Public Class Doklad
                    & "Cislo_Interni='" & CisloRada & "' , " _
                    & "ID_DruhDokladu=" & _Druh_Dokladu & ", " _
                    & "ID_TypDanovy=" & 3 & ", " _
-                   & "ID_TypDokladu=" & 1 & ", " _
+                   & "ID_TypDokladu=" & Core.Doklady.Enums.Typy.Prijaty & ", " _
                    & "ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", " _
                    & "ID_Kontakt=" & _KodDodavatele & ", " _
                    & "Datum_Vytvoreni=getdate(), " _
