@@ -202,7 +202,7 @@ Namespace NETCore.Doklady.Vydane
 
                 ' Only a stored 1 reads as True. NULL, a missing row or any other value reads as
                 ' False. This holds for every Boolean getter below that uses the same expression.
-                StornoDocumentSimple = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) = 1, True, False))
+                StornoDocumentSimple = CBool(IIf(Val(cmd.ExecuteScalar & "") = 1, True, False))
 
                 Database.Close(cmd)
 
@@ -269,7 +269,7 @@ Namespace NETCore.Doklady.Vydane
                 ' the new document, and HasStorno finds documents with this flag.
                 Dim cmd As New SqlCommand("SELECT StornoDoklad FROM DOKLADY with (nolock) WHERE ID=" & CStr(ID), Database.Connection)
 
-                StornoDocument = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) = 1, True, False))
+                StornoDocument = CBool(IIf(Val(cmd.ExecuteScalar & "") = 1, True, False))
 
                 Database.Close(cmd)
 
@@ -339,7 +339,7 @@ Namespace NETCore.Doklady.Vydane
                                          " WHERE  DOKLADY.ID_DruhDokladu=" & CStr(Core.Doklady.Enums.Druhy.Dobropis) & " AND DOKLADY_Polozky.ID_OriginItem=" & CStr(IDPolozka), _
                                          Database.Connection)
 
-                HasDobropisItem = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) > 0, True, False))
+                HasDobropisItem = CBool(IIf(Val(cmd.ExecuteScalar & "") > 0, True, False))
                 Database.Close(cmd)
 
             End Get
@@ -367,7 +367,7 @@ Namespace NETCore.Doklady.Vydane
                                             " WHERE      DOKLADY.ID_DruhDokladu=" & CStr(Core.Doklady.Enums.Druhy.Dobropis) & _
                                             "             ) Result ", Database.Connection)
 
-                HasDobropis = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) > 0, True, False))
+                HasDobropis = CBool(IIf(Val(cmd.ExecuteScalar & "") > 0, True, False))
                 Database.Close(cmd)
 
             End Get
@@ -393,7 +393,7 @@ Namespace NETCore.Doklady.Vydane
                                             " WHERE      DOKLADY.StornoDoklad=1" & _
                                             "             ) Result ", Database.Connection)
 
-                HasStorno = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) > 0, True, False))
+                HasStorno = CBool(IIf(Val(cmd.ExecuteScalar & "") > 0, True, False))
                 Database.Close(cmd)
 
             End Get
@@ -442,7 +442,7 @@ Namespace NETCore.Doklady.Vydane
                 TisknutoFM = Nothing
 
                 Dim cmd As New SqlCommand("SELECT PrintedOnFiskal FROM DOKLADY WHERE ID=" & CStr(ID), Database.Connection)
-                TisknutoFM = CBool(IIf(CType(Val(cmd.ExecuteScalar() & ""), Double) = 1, True, False))
+                TisknutoFM = CBool(IIf(Val(cmd.ExecuteScalar() & "") = 1, True, False))
                 Database.Close(cmd)
 
             End Get
@@ -518,7 +518,7 @@ Namespace NETCore.Doklady.Vydane
 
                 Dim cmd As New SqlCommand("SELECT Rozvoz FROM DOKLADY with (nolock) WHERE ID=" & CStr(ID), Database.Connection)
 
-                Rozvoz = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) = 1, True, False))
+                Rozvoz = CBool(IIf(Val(cmd.ExecuteScalar & "") = 1, True, False))
 
                 Database.Close(cmd)
 
@@ -835,7 +835,7 @@ Namespace NETCore.Doklady.Vydane
 
                 Dim cmd As New SqlCommand("SELECT Printed FROM DOKLADY with (nolock) WHERE ID=" & CStr(ID), Database.Connection)
 
-                Tisknuto = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) = 1, True, False))
+                Tisknuto = CBool(IIf(Val(cmd.ExecuteScalar & "") = 1, True, False))
 
                 Database.Close(cmd)
 
@@ -989,7 +989,7 @@ Namespace NETCore.Doklady.Vydane
                 BonusPointsEnabled = Nothing
 
                 Dim cmd As New SqlCommand("SELECT BonusPointsEnabled FROM DOKLADY with (nolock) WHERE ID=" & CStr(ID), Database.Connection)
-                BonusPointsEnabled = CBool(IIf(CType(Val(cmd.ExecuteScalar & ""), Double) = 1, True, False))
+                BonusPointsEnabled = CBool(IIf(Val(cmd.ExecuteScalar & "") = 1, True, False))
                 Database.Close(cmd)
             End Get
 
