@@ -39,8 +39,8 @@ Namespace NETCore.Doklady.Prijate
         ''' </summary>
         Public Shared Function ConnectToInvoice(IDDodaciList As Integer, IDDoklad As Integer) As Boolean
             Dim Cmd As New SqlCommand("UPDATE     DOKLADY_VAZBY_DodaciListy " & _
-                                      "SET        ID_Doklad=" & CInt(IDDoklad) & _
-                                      ",            ID_DodaciList=" & CInt(IDDodaciList) & _
+                                      "SET        ID_Doklad=" & IDDoklad & _
+                                      ",            ID_DodaciList=" & IDDodaciList & _
                                       ",            Datum=GetDate() " & _
                                       ",            Poznamka='' " & _
                                       "WHERE      ID=" & Database.NewID("DOKLADY_VAZBY_DodaciListy"), Database.Connection)
@@ -49,7 +49,7 @@ Namespace NETCore.Doklady.Prijate
 
             ' All items of this note move to the invoice as well, so a note links at item level as
             ' well as through the link row.
-            Cmd = New SqlCommand("UPDATE DOKLADY_Polozky SET ID_Doklad=" & CInt(IDDoklad) & " WHERE ID_DodaciList=" & IDDodaciList, Database.Connection)
+            Cmd = New SqlCommand("UPDATE DOKLADY_Polozky SET ID_Doklad=" & IDDoklad & " WHERE ID_DodaciList=" & IDDodaciList, Database.Connection)
             Cmd.ExecuteNonQuery()
             Database.Close(Cmd)
             Return True

@@ -1413,7 +1413,7 @@ Namespace NETCore.Doklady.Vydane
                 "           " & "ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", " & _
                 "           " & "ID_Doprava=" & Dopravy.Doprava.DopravakDopravniSluzbe(IDDoprava, CType(IDFormaUhrady, Core.Enums.FormyUhrady)) & ", " & _
                 "           " & "ID_Provereni=" & Partner.Approving(IDPartner) & ", " & _
-                "           " & "ID_FormaUhrady=" & IIf(DruhDokladu <> Core.Doklady.Enums.Druhy.Paragon, df.DOKLADY_ZpusobPlatby(CType(IDFormaUhrady, Core.Enums.FormyUhrady), CInt(IDDoprava)), df.DOKLADY_ZpusobPlatby(Core.Enums.FormyUhrady.Uhrada_Hotove, CInt(IDDoprava))) & ", " & _
+                "           " & "ID_FormaUhrady=" & IIf(DruhDokladu <> Core.Doklady.Enums.Druhy.Paragon, df.DOKLADY_ZpusobPlatby(CType(IDFormaUhrady, Core.Enums.FormyUhrady), IDDoprava), df.DOKLADY_ZpusobPlatby(Core.Enums.FormyUhrady.Uhrada_Hotove, IDDoprava)) & ", " & _
                 "           " & "VariabilniSymbol=" & Val(df.STRING_ExtractNumbers(Druh, False)) & ", " & _
                 "           " & "Datum_Vytvoreni=GetDate(), " & _
                 "           " & "ID_Sklad=" & CurrentConnection.mdCurrent.IDSklad & ", " & _
