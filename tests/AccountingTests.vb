@@ -20,7 +20,7 @@ Namespace Tests
             CoreTests.Connect()
             SyncLock Lock
                 If Connected Then Return
-                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Console, New Collection)
+                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Events, New Collection)
                 Connected = True
             End SyncLock
         End Sub

@@ -29,7 +29,7 @@ Namespace Tests
                 Dim AdoFiles As New ADODB.Connection
                 AdoFiles.Open("Provider=SQLOLEDB;Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd)
                 CurrentConnection.mdCurrent.SetConnectionFiles(AdoFiles, New SqlClient.SqlConnection("Data Source=" & Server & ";Initial Catalog=" & Db & ";User ID=" & User & ";Password=" & Pwd))
-                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Console, New Collection)
+                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 1, 1, "admin", "admin", True, "", 0, 10, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Events, New Collection)
                 Directory.CreateDirectory(Work)
                 Environment.SetEnvironmentVariable("CRYSTAL_PRINT_FOLDER", Path.Combine(Work, "printed"))
                 Environment.SetEnvironmentVariable("CHILKAT_MAIL_OUTBOX", Path.Combine(Work, "outbox"))

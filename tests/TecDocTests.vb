@@ -87,7 +87,7 @@ Namespace Tests
             ' of a host without windows (ES2) gets the error as a private event instead of a message box.
             Dim usr = CurrentConnection.mdCurrent.User
             Try
-                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.ES2, New Microsoft.VisualBasic.Collection)
+                CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Events, New Microsoft.VisualBasic.Collection)
                 SettingForTecDoc.Lang = "xx"
                 Assert.Null(t.getVehicleModels2(74, 2, False))
             Finally

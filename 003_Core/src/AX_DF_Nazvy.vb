@@ -132,7 +132,7 @@ Public Class AX_DF_Nazvy
         Catch ex As Exception
             ' In console mode there is no user to close a message box, so the error goes to the
             ' event list instead.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

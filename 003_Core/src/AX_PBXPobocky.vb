@@ -56,7 +56,7 @@ Public Class AX_PBXPobocky
 
             ' Errors are only reported, never rethrown: to the event list under the NETCOM
             ' interface, otherwise in a message box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.NETCOM Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

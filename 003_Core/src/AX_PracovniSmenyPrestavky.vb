@@ -33,7 +33,7 @@ Public Class AX_PracovniSmenyPrestavky
 
         Catch ex As Exception
 
-            If mdCurrent.User.InterfaceType = InterfaceTypes.Newcode Then
+            If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

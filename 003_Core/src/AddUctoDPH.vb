@@ -99,7 +99,7 @@ Public Class AddUctoDPH
         Catch ex As Exception
             ' Errors are reported but not rethrown, so the dialog still opens with whatever was
             ' loaded.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Console Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod.ToString + " " + ex.ToString)
             Else
                 MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod.ToString + " " + ex.ToString, MsgBoxStyle.Exclamation)

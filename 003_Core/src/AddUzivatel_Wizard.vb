@@ -97,7 +97,7 @@ Public Class AddUzivatel_Wizard
 
 
                 Catch Exc As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Quido Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString, MsgBoxStyle.Exclamation)
@@ -147,7 +147,7 @@ Public Class AddUzivatel_Wizard
             Return TmpRC
 
         Catch Exc As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Quido Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString, MsgBoxStyle.Exclamation)
@@ -169,7 +169,7 @@ Public Class AddUzivatel_Wizard
             adoCmd.Connection = NETCore.Database.Connection
             adoCmd.ExecuteNonQuery()
         Catch Exc As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Quido Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString, MsgBoxStyle.Exclamation)

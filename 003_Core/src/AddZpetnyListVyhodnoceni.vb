@@ -105,7 +105,7 @@ Public Class AddZpetnyListVyhodnoceni
             SQLCommand.ExecuteNonQuery()
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.NewInterface Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -43,7 +43,7 @@ Public Class Add_Doprava
         Catch ex As Exception
             ' CS_PRIVATE users get the error in the private event log instead of a message
             ' box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CS_PRIVATE Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
@@ -88,7 +88,7 @@ Public Class Add_Doprava
             cmd.ExecuteNonQuery()
             UlozitOK = True
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CS_PRIVATE Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
@@ -157,7 +157,7 @@ Public Class Add_Doprava
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.CS_PRIVATE Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)

@@ -143,7 +143,7 @@ Public Class Add_Doprava_Polozka
             End If
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -279,7 +279,7 @@ Public Class Add_Doprava_Polozka
         Catch ex As Exception
             ' Errors are reported here and not rethrown. The closing handler then keeps the dialog
             ' open and does not save the print settings.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -70,7 +70,7 @@ Public Class Add_Nazev
                 Me.CboSortiment.Enabled = True
             End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.UserFriendly Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -107,7 +107,7 @@ Public Class Add_Nazev
 
         Catch ex As Exception
             SaveFailed = True
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.UserFriendly Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

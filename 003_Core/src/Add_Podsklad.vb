@@ -61,7 +61,7 @@ Public Class Add_Podsklad
         Catch ex As Exception
             ' Errors are reported but not rethrown, so the dialog stays usable with whatever was
             ' loaded.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._private Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -102,7 +102,7 @@ Public Class Add_Podsklad
             bUlozeno = True
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._private Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

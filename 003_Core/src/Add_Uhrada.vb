@@ -219,7 +219,7 @@ Public Class Add_Uhrada
             Me.SetTlacitka()
         Catch ex As Exception
             If Command IsNot Nothing Then NETCore.Database.Close(Reader, Command)
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.DEBUG Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -261,7 +261,7 @@ Public Class Add_Uhrada
             AddNewMode = False
             iUlozeno = True
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.DEBUG Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -643,7 +643,7 @@ Public Class Add_Uhrada
             Next i
             Me.CboMena.SelectedIndex = 0
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.DEBUG Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " + Reflection.MethodBase.GetCurrentMethod.ToString + " " & ex.ToString, MsgBoxStyle.Exclamation)

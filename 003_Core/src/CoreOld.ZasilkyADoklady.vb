@@ -568,7 +568,7 @@ konec:
 
             ' For the UserNETFenralix interface the error becomes an event, otherwise it is shown
             ' as a message box. In both cases the list stays as far as it was filled.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.UserNETFenralix Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
 
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo,
                                                                      "Chyba v : " & GetCurrentMethod.ToString & " " & ex.ToString)

@@ -28,7 +28,7 @@ Public Class DPHSazby
 
         Catch ex As Exception
             ' Text-only interfaces get the error as an event instead of a message box.
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TextOnly Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

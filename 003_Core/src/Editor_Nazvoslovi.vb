@@ -38,7 +38,7 @@ Public Class Editor_Nazvoslovi
                 AX_DF_Nazvy1.Nacist()
             End If
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._WindowsFormsBetaUI Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

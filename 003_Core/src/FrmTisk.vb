@@ -233,7 +233,7 @@ Public Class FrmTisk
         Catch ex As Exception
             ' Users of the private interface get the error as a logged event instead of a message
             ' box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.uPrivate Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 Call NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString() & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString() & " " & ex.ToString(), MsgBoxStyle.Exclamation)
@@ -251,7 +251,7 @@ Public Class FrmTisk
             Print.NahledTisk(CboDokument.SelectedItem.DataValue, iQry, iQry2, iQry3, iQry4, iQry5, CboTiskarna.SelectedItem.DisplayText, Printing.Enums.QryType.Cislo, iDocName)
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.uPrivate Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 Call NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString() & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString() & " " & ex.ToString(), MsgBoxStyle.Exclamation)

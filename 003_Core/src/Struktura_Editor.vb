@@ -217,7 +217,7 @@ Public Class Struktura_Editor
             Grd.ResumeLayout()
 
             ' In the Services interface type the error is only logged, so no modal box is shown.
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Services) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -481,7 +481,7 @@ Public Class Struktura_Editor
 
         Catch ex As Exception
 
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Services) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -530,7 +530,7 @@ Public Class Struktura_Editor
 
         Catch ex As Exception
 
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Services) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -49,7 +49,7 @@ Public Class Synaptic
         Catch ex As Exception
             ' Errors never leave this method. Phone users get them in the event feed and everyone
             ' else gets a message box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Phone Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
             Else
                 MsgBox("Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString, MsgBoxStyle.Exclamation)

@@ -176,7 +176,7 @@ Public Class Synaptic_Doklady_Uhrady
         Catch ex As System.Exception
             ' With the text-info interface the error is logged as an event instead of shown in a
             ' modal box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes._textinfo Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -274,7 +274,7 @@ Public Class Synaptic_Doklady_Uhrady
             End If
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes._textinfo Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -377,7 +377,7 @@ Public Class Synaptic_Doklady_Uhrady
             If iTypZobrazeni = TypZobrazeni.ZeStranyDokladu Then Uhrada.DorovnatSouvisejici(iIDDoklad)
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes._textinfo Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

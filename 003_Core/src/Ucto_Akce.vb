@@ -65,7 +65,7 @@ Public Class Ucto_Akce
     Catch ex As Exception
       ' Load errors never propagate. They go to the event log in the console interface and to a
       ' message box otherwise.
-      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Konzolova Then
+      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
       Else
         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, 48)

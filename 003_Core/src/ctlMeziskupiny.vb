@@ -29,7 +29,7 @@ Public Class ctlMeziskupiny
 
         Catch ex As Exception
             ' In the Debug interface, errors go to the event list instead of a message box.
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -53,7 +53,7 @@ Public Class ctlMeziskupiny
             End If
 
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -71,7 +71,7 @@ Public Class ctlMeziskupiny
             End If
 
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -157,7 +157,7 @@ Public Class ctlMeziskupiny
                     Nacist()
             End Select
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

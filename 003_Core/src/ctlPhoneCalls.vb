@@ -111,7 +111,7 @@ Public Class ctlPhoneCalls
             RaiseEvent event_NewCalls(Grd.Rows.Count)
         Catch ex As Exception
             ' The HTML5 interface gets the error as an event instead of a modal message box.
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.HTML5) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString(), MsgBoxStyle.Exclamation)

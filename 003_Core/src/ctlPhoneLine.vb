@@ -192,7 +192,7 @@ Public Class ctlPhoneLine
                     End If
                 Catch ex As Exception
                     ' TS_GUI users get the error as a private event instead of a message box.
-                    If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TS_GUI Then
+                    If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
                     Else
                         MsgBox("Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString, MsgBoxStyle.Exclamation)
@@ -227,7 +227,7 @@ Public Class ctlPhoneLine
                 LblLinka.Text = "(není)"
             End If
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TS_GUI Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
             Else
                 MsgBox("Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString, MsgBoxStyle.Exclamation)
@@ -352,7 +352,7 @@ Public Class ctlPhoneLine
             End If
 
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TS_GUI Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
             Else
                 MsgBox("Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString, MsgBoxStyle.Exclamation)

@@ -41,7 +41,7 @@ Public Class ctlViewExRate
          Loop
       Catch ex As Exception
          ' Text-interface users get the error as an event, everyone else as a message box.
-         If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Text Then
+         If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
             EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
          Else
             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString(), MsgBoxStyle.Exclamation)

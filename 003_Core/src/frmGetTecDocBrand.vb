@@ -102,7 +102,7 @@ Public Class frmGetTecDocBrand
       End If
     Catch ex As Exception
       ' The smart-client interface logs the error as an event instead of showing a message box.
-      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TSCoreSmartClient Then
+      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else
         MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -153,7 +153,7 @@ Public Class frmGetTecDocBrand
       End If
 
     Catch ex As Exception
-      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TSCoreSmartClient Then
+      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else
         MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -56,7 +56,7 @@ Public Class frmListCenoveOblasti
             Next i
 
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -50,7 +50,7 @@ Public Class frmVzhled_Copy
             End While
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Core Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -135,7 +135,7 @@ Public Class frmVzhled_Copy
 
         Catch ex As Exception
             bChyba = True
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Core Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -55,10 +55,10 @@ Public Class Database
                 If Attempt < 3 Then
                     Return Connection(Attempt + 1)
                 Else
-                    If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.WSbased Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
                     Else
-                        If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.WSbased Then
+                        If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                             Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
                         Else
                             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString(), MsgBoxStyle.Exclamation)
@@ -82,7 +82,7 @@ Public Class Database
                 cn.Open()
                 Return cn
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.WSbased Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString(), MsgBoxStyle.Exclamation)

@@ -34,7 +34,7 @@ Public Class UI
                 ' If the query throws, the getter ends without a Return and yields 0, not -1.
                 ' Android interfaces get the error as a private text event, and other interfaces
                 ' get a message box.
-                If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Android Then
+                If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -65,7 +65,7 @@ Public Class UI
                 'Vyvolame event
                 NETCore.EventsWatcher.UI.AddEvent(NETCore.EventsWatcher.Enums.Events.NETPHONE_LineChangeUser)
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Android Then
+                If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -86,7 +86,7 @@ Public Class UI
             cmd.Connection = NETCore.Database.Connection
             Return Trim(cmd.ExecuteScalar & "")
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Android Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -417,7 +417,7 @@ Public Class UI
                 End If
 
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Android Then
+                If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -95,7 +95,7 @@ Namespace Printing
             Catch ex As Exception
                 ' With a PDA interface the error goes to the private event list instead of a
                 ' message box; the handlers below do the same.
-                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.PDA Then
+                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -130,7 +130,7 @@ Namespace Printing
                 SaveReport = True
             Catch ex As Exception
                 FileClose(1)
-                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.PDA Then
+                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -170,7 +170,7 @@ Namespace Printing
                 NETCore.Database.Close(cmd)
 
             Catch ex As Exception
-                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.PDA Then
+                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -212,7 +212,7 @@ Namespace Printing
                 NETCore.Database.Close(cmd)
 
             Catch ex As Exception
-                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.PDA Then
+                If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

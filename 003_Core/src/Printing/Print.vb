@@ -49,7 +49,7 @@ Namespace Printing
                 If se IsNot Nothing Then se.Close()
                 ' BlackBox users get no message box. The error is recorded as a private event, so
                 ' nothing waits on user input.
-                If (Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.BlackBox) Then
+                If (Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -49,7 +49,7 @@ Public Class UI
                 Return Translator.LocalizedStringByKey("<LS:1007#>")
             End If
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -82,7 +82,7 @@ Public Class UI
                 Return ""
             End If
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -224,7 +224,7 @@ Public Class UI
                 Cbo.SelectedIndex = 0
             End If
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -313,7 +313,7 @@ Public Class UI
                 Cbo.SelectedIndex = 0
             End If
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -367,7 +367,7 @@ Public Class UI
                 Cbo.SelectedIndex = 0
             End If
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -95,7 +95,7 @@ Public Class Uhrada
         Catch ex As Exception
             ' Errors are reported and not rethrown. The Windows interface gets an event, and any
             ' other gets a message box.
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Windows Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -172,7 +172,7 @@ Public Class Uhrada
             SQL.ExecuteNonQuery()
 
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Windows Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

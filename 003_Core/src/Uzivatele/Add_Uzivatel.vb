@@ -104,12 +104,12 @@ Public Class Add_Uzivatel
                     ' The enum value is the item's DataValue and is written back to
                     ' set_UsedInterface on save. The order of adding fixes the indexes 0 and 1
                     ' used below.
-                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Normal_Typical, "Základní")
-                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Normal_SimpleA101, "Zjednodušené v.A")
+                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Events, "Základní")
+                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Events, "Zjednodušené v.A")
                     Select Case CType(Val(rdr("set_UsedInterface") & ""), Login.Enums.InterfaceTypes)
-                        Case Login.Enums.InterfaceTypes.Normal_Typical
+                        Case Login.Enums.InterfaceTypes.Events
                             Me.cboInterface.SelectedIndex = 0
-                        Case Login.Enums.InterfaceTypes.Normal_SimpleA101
+                        Case Login.Enums.InterfaceTypes.Events
                             Me.cboInterface.SelectedIndex = 1
                         ' An unknown stored value is shown as the first item, so saving stores
                         ' Normal_Typical in its place.
@@ -122,7 +122,7 @@ Public Class Add_Uzivatel
             Catch ex As Exception
                 ' Under the Debug_Typical interface, errors go to the event list instead of a
                 ' message box.
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug_Typical Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -143,7 +143,7 @@ Public Class Add_Uzivatel
             chkViewDoklady_VsechnaStrediska.Checked = Uzivatel.ZobrazitVsechnaStrediska(iID)
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug_Typical Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -219,7 +219,7 @@ Public Class Add_Uzivatel
 
         Catch ex As Exception
             UlozitChyba = True
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug_Typical Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -338,7 +338,7 @@ Public Class Add_Uzivatel
             Return True
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Debug_Typical Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -279,7 +279,7 @@ Namespace Uzivatele
 				' 0 comes from a NULL column or a missing user, and both fall back to
 				' _TraditionalButton.
 				If Temp = 0 Then
-					Return Login.Enums.InterfaceTypes._TraditionalButton
+					Return Login.Enums.InterfaceTypes.Events
 				Else
 					Return Temp
 				End If

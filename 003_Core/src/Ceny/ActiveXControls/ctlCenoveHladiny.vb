@@ -54,7 +54,7 @@ Partial Public Class ctlCenoveHladiny
   ''' instead of a message box.
   ''' </summary>
   Private Sub ZobrazitChybu(ByVal Metoda As String, ByVal ex As Exception)
-    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.ActiveX Then
+    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
       NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + Metoda + " " + ex.ToString())
     Else
       MsgBox("Chyba v : " + Metoda + " " + ex.ToString(), MsgBoxStyle.Exclamation)

@@ -59,7 +59,7 @@ Public Class ctlCenoveOblasti
     ''' event instead of shown in a message box.
     ''' </summary>
     Private Sub ZobrazitChybu(ByVal Metoda As String, ByVal ex As Exception)
-        If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ActiveX Then
+        If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Metoda & " " & ex.ToString)
         Else
             MsgBox("Chyba v : " & Metoda & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -194,7 +194,7 @@ Namespace NETCore.BI
                 Catch ex As Exception
                     ' Errors are shown rather than rethrown. The web interface gets an event, and
                     ' any other interface gets a message box.
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -273,7 +273,7 @@ Namespace NETCore.BI
                     End While
                     Return List
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -325,7 +325,7 @@ Namespace NETCore.BI
                     End While
                     Return List
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -397,7 +397,7 @@ Namespace NETCore.BI
                     Return List
 
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -455,7 +455,7 @@ Namespace NETCore.BI
                     End While
                     Return List
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -22,7 +22,7 @@ Namespace NETCore.BonusSystem
                 Catch ex As Exception
                     ' Errors go to the event feed under MetroUI and to a message box otherwise;
                     ' every member repeats this and none rethrows.
-                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -119,7 +119,7 @@ Namespace NETCore.BonusSystem
             Catch ex As Exception
                 ' Errors are shown but not rethrown, so callers cannot tell a failed recount from
                 ' a completed one.
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -135,7 +135,7 @@ Namespace NETCore.BonusSystem
             Try
                 myCmd.ExecuteNonQuery()
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -204,7 +204,7 @@ Namespace NETCore.BonusSystem
                     Loop
                     Database.Close(myReader, myCmd)
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -230,7 +230,7 @@ Namespace NETCore.BonusSystem
                 mysqlcmd.ExecuteNonQuery()
                 Database.Close(mysqlcmd)
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -244,7 +244,7 @@ Namespace NETCore.BonusSystem
                 mysqlcmd.ExecuteNonQuery()
                 Database.Close(mysqlcmd)
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -257,7 +257,7 @@ Namespace NETCore.BonusSystem
                 mysqlcmd.ExecuteNonQuery()
                 Database.Close(mysqlcmd)
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -276,7 +276,7 @@ Namespace NETCore.BonusSystem
                     HasDocumentConnection = CBool(IIf(Val(MyCmd.ExecuteScalar & "") > 0.0, True, False))
                     Database.Close(MyCmd)
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -295,7 +295,7 @@ Namespace NETCore.BonusSystem
                     DocumentConnectionID = CInt(Val(MyCmd.ExecuteScalar & ""))
                     Database.Close(MyCmd)
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.MetroUI Then
+                    If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

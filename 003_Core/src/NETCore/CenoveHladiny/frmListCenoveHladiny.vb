@@ -78,7 +78,7 @@ Public Class Hladina
             Catch ex As Exception
                 ' A non-interactive session has no one to close a dialog, so the error goes out as
                 ' a _textinfo event instead of a message box.
-                If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.NonInteractive Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -97,7 +97,7 @@ Public Class Hladina
                 RabatProcenta = Database.cSysnum(cmd.ExecuteScalar & "")
                 Database.Close(cmd)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.NonInteractive Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -118,7 +118,7 @@ Public Class Hladina
                 IDHladinaReferencni = Val(cmd.ExecuteScalar & "")
                 If IDHladinaReferencni = 0 Then IDHladinaReferencni = -1
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.NonInteractive Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

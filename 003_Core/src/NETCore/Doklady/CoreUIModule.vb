@@ -263,7 +263,7 @@ Namespace NETCore.Doklady
 
                     ' In the private interface type the error is logged as an event. Otherwise a
                     ' modal message box blocks until it is closed.
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & e.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & e.ToString, MsgBoxStyle.Exclamation)
@@ -444,7 +444,7 @@ Namespace NETCore.Doklady
                     Return _list
 
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

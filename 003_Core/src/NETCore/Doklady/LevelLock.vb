@@ -57,7 +57,7 @@ Public Class LevelLock
             Catch ex As Exception
                 ' For this interface type the error goes to the event log instead of a message
                 ' box. Either way the property returns True, so a failed query reads as locked.
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.naIvice Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString, MsgBoxStyle.Exclamation)

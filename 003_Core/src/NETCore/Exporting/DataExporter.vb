@@ -62,7 +62,7 @@ Namespace NETCore.Exporting
             Catch ex As Exception
                 ' Text-interface users get the error as an event; everyone else gets a message
                 ' box.
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.UserTextInterface Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -83,7 +83,7 @@ Namespace NETCore.Exporting
 
                 ExpRowIndex += 1
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.UserTextInterface Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -304,7 +304,7 @@ Namespace NETCore.Exporting
                 Core.NETCore.UserInterface.UI.TaskHide()
 
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.UserTextInterface Then
+                If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -155,7 +155,7 @@ Public Class UI
             FindBySupplierShortcut = Val(oCMD.ExecuteScalar & "")
             If FindBySupplierShortcut = 0 Then FindBySupplierShortcut = -1
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString & "")
             Else
                 MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString & "", MsgBoxStyle.Exclamation)

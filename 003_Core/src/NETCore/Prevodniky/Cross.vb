@@ -64,7 +64,7 @@ Namespace NETCore.Prevodniky
                 Else
                     ' Extended-interface users get the error in the event panel. Everyone else
                     ' gets a message box. The same rule is repeated in every handler below.
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & excep.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & excep.ToString, MsgBoxStyle.Exclamation)
@@ -92,7 +92,7 @@ Namespace NETCore.Prevodniky
                 Return True
             Catch exc As Exception
                 If command IsNot Nothing Then Database.Close(command)
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -161,7 +161,7 @@ Namespace NETCore.Prevodniky
                 Return ID
             Catch exc As Exception
                 If command IsNot Nothing Then Database.Close(command)
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -194,7 +194,7 @@ Namespace NETCore.Prevodniky
                 End If
             Catch exc As Exception
                 If command IsNot Nothing Then Database.Close(command)
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -225,7 +225,7 @@ Namespace NETCore.Prevodniky
                 End If
             Catch exc As Exception
                 If command IsNot Nothing Then Database.Close(command)
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -272,7 +272,7 @@ Namespace NETCore.Prevodniky
                 command.Connection = Database.Connection
                 command.ExecuteNonQuery()
             Catch exc As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -302,7 +302,7 @@ Namespace NETCore.Prevodniky
                 command.Connection = Database.Connection
                 command.ExecuteNonQuery()
             Catch exc As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -326,7 +326,7 @@ Namespace NETCore.Prevodniky
                     command.Connection = Database.Connection
                     command.ExecuteNonQuery()
                 Catch exc As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)
@@ -346,7 +346,7 @@ Namespace NETCore.Prevodniky
                 command.Connection = Database.Connection
                 command.ExecuteNonQuery()
             Catch exc As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Extended Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & exc.ToString, MsgBoxStyle.Exclamation)

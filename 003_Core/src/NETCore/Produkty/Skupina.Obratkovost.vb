@@ -89,7 +89,7 @@ Namespace NETCore.Produkty
             Catch ex As Exception
                 If GenerateEvents Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Výpočet identifikátorů obrátkovosti selhal: " & ex.Message)
-                ElseIf CurrentConnection.mdCurrent.User IsNot Nothing AndAlso CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
+                ElseIf CurrentConnection.mdCurrent.User IsNot Nothing AndAlso CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -48,7 +48,7 @@ Namespace NETCore.Reklamace
             Catch ex As Exception
                 ' Silent interfaces get an event instead of a message box. Either way the claim
                 ' stays and False is returned.
-                If (CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes._Silent) Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
+                If (CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events) Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 Return False
             Finally
                 Database.Close(cmd)

@@ -114,7 +114,7 @@ Public Class Prijemka
         Catch ex As Exception
             ' Without a user interface the error is logged through AddEvent, otherwise it is shown
             ' in a message box. Either way -1 is returned.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.NoInterface Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 AddEvent(_textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -183,7 +183,7 @@ Partial Public Class Currency
 			Return retID
 		Catch ex As Exception
 			' Errors are reported, not thrown, so the caller only sees -1.
-			If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes._Private Then
+			If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
 				Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
 			Else
 				MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

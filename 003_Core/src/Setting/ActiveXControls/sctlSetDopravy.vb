@@ -66,7 +66,7 @@ Public Class sctlSetDopravy
         Catch ex As Exception
             ' With the private interface type the error is logged as an event instead of being
             ' shown in a message box.
-            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Private Then
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

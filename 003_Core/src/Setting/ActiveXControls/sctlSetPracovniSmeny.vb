@@ -78,7 +78,7 @@ Public Class sctlSetPracovniSmeny
             ' With the Windows interface type the error goes to the event list; every other
             ' interface type shows a message box.
             Select Case CurrentConnection.mdCurrent.User.InterfaceType
-                Case Login.Enums.InterfaceTypes.Windows
+                Case Login.Enums.InterfaceTypes.Events
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
                 Case Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

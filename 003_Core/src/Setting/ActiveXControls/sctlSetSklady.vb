@@ -28,7 +28,7 @@ Public Class sctlSetSklady
 
     Catch ex As Exception
       ' Private-interface users get the error as an event instead of a message box.
-      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TypePrivateUI Then
+      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else
         MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -53,7 +53,7 @@ Public Class sctlSetSklady
       SettingForProvozovnyStrediskaSklady.NabizetPrevodChybvDodavce = Me.chkPrevodChyb.Checked
 
     Catch ex As Exception
-      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.TypePrivateUI Then
+      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else
         MsgBox("Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

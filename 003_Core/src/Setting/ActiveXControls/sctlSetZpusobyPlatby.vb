@@ -77,7 +77,7 @@ Public Class sctlSetZpusobyPlatby
       Set_Tlacitka()
       RaiseEvent OnLoadItems(Grd.Rows.Count)
     Catch ex As Exception
-      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.GUI Then
+      If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else
         MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -125,7 +125,7 @@ Public Class sctlVSRedirect
 
         Catch ex As Exception
             ' In the Config interface the error is logged as an event and no message box is shown.
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Config Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -130,7 +130,7 @@ Namespace NETCore.Ceny.Nakupni
                     Return New RefferencePriceRule
 
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
@@ -193,7 +193,7 @@ Namespace NETCore.Ceny.Nakupni
                 If GenerateEvents Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, ex.Message.ToString)
                 Else
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
@@ -894,7 +894,7 @@ Namespace NETCore.Ceny.Nakupni
                 comm.CommandTimeout = 600000
                 Return cSysnum(comm.ExecuteScalar & "")
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
@@ -1039,7 +1039,7 @@ Namespace NETCore.Ceny.Nakupni
                         Next
                     End If
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.WCF Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)

@@ -72,7 +72,7 @@ Public Class Produktove
                 ' counter price back from the table.
                 PrepocitatCeny(IDProdukt, IDArea)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -135,7 +135,7 @@ Public Class Produktove
 
                 PrepocitatCeny(IDProdukt, IDArea)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -167,7 +167,7 @@ Public Class Produktove
                 CMD.ExecuteNonQuery()
                 Database.Close(CMD)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -228,7 +228,7 @@ Public Class Produktove
                 CMD.ExecuteNonQuery()
                 Database.Close(CMD)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -288,7 +288,7 @@ Public Class Produktove
                 End If
                 Database.Close(CMD)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -349,7 +349,7 @@ Public Class Produktove
                 End If
                 Database.Close(CMD)
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -384,7 +384,7 @@ Public Class Produktove
             Loop
             Database.Close(RS, CMD)
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -418,7 +418,7 @@ Public Class Produktove
             Loop
             Database.Close(RS, CMD)
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -454,7 +454,7 @@ Public Class Produktove
                 End If
             Loop
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -626,7 +626,7 @@ Public Class Produktove
             WCMD.ExecuteNonQuery()
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -710,7 +710,7 @@ Public Class Produktove
                 WCMD.ExecuteNonQuery()
             End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -738,7 +738,7 @@ Public Class Produktove
                 PultovaMarze(IDskupina, IDArea) = 100 / CenaNakupni * (PultovaCena(IDskupina, IDArea) - CenaNakupni)
             End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -983,7 +983,7 @@ Public Class Produktove
 
             MainForm.GetNew.RaiseProgress()
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1029,7 +1029,7 @@ Public Class Produktove
             Dim CMD As SqlClient.SqlCommand
 
             ' The web interface gets progress as UI events instead of the progress bar.
-            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Web Then MainForm.GetNew.RaiseProgress(3, 1, Translator.LocalizedStringByKey("<LS:880#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(880))
+            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MainForm.GetNew.RaiseProgress(3, 1, Translator.LocalizedStringByKey("<LS:880#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(880))
 
             SQL &= "DELETE    SKLAD_Produkty_Ceny "
             SQL &= "FROM       SKLAD_Produkty_Ceny "
@@ -1062,7 +1062,7 @@ Public Class Produktove
 
             Database.Close(CMD)
 
-            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Web Then MainForm.GetNew.RaiseProgress(3, 2, Translator.LocalizedStringByKey("<LS:881#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(881))
+            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MainForm.GetNew.RaiseProgress(3, 2, Translator.LocalizedStringByKey("<LS:881#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(881))
 
             SQL = ""
             SQL &= "DECLARE        @Ceny1 Table (ID int identity(1,1), ID_Produkt int, ID_Hladina int, Rabat_Procenta Decimal(19,5)) "
@@ -1124,7 +1124,7 @@ Public Class Produktove
             CMD.ExecuteNonQuery()
 
             Database.Close(CMD)
-            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Web Then MainForm.GetNew.RaiseProgress(3, 3, Translator.LocalizedStringByKey("<LS:882#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(882))
+            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MainForm.GetNew.RaiseProgress(3, 3, Translator.LocalizedStringByKey("<LS:882#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(882))
             SQL = ""
             SQL &= "               UPDATE SKLAD_Produkty_Ceny "
             SQL &= "SET		    SKLAD_Produkty_Ceny.Cena_Prodejni = CASE WHEN isnull(CenaPult.Cena,0.0) <> 0.0 THEN CenaPult.Cena - ((CenaPult.Cena / 100) * SKLAD_Produkty_Ceny.Rabat_Procenta) ELSE 0.0 END, "
@@ -1170,8 +1170,8 @@ Public Class Produktove
         Catch ex As Exception
             ' Outside the web interface the error is shown. On the web it propagates to the
             ' caller, unlike in the other methods here.
-            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Web Then
-                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1180,7 +1180,7 @@ Public Class Produktove
                 Throw ex
             End If
         Finally
-            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Web Then MainForm.GetNew.RaiseProgress()
+            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MainForm.GetNew.RaiseProgress()
         End Try
 
     End Sub
@@ -1309,7 +1309,7 @@ Public Class Produktove
             CMD.CommandTimeout = 100000
             CMD.ExecuteNonQuery()
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1416,7 +1416,7 @@ Public Class Produktove
             CMD.CommandTimeout = 100000
             CMD.ExecuteNonQuery()
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1510,7 +1510,7 @@ Public Class Produktove
 
             Return OUT
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1601,7 +1601,7 @@ Public Class Produktove
             End If
             Database.Close(RS, CMD)
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1687,7 +1687,7 @@ Public Class Produktove
 
             Return 0
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1769,7 +1769,7 @@ Public Class Produktove
             End If
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1839,7 +1839,7 @@ Public Class Produktove
 
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Web Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._TextInfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

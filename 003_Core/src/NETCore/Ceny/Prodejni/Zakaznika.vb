@@ -1597,7 +1597,7 @@ Namespace NETCore.Ceny.Prodejni
             Catch ex As Exception
                 ' Any error is reported, as an event in Automat mode or a message box otherwise,
                 ' and 0 is returned, the same value as no discount.
-                If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Automat Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1625,7 +1625,7 @@ Namespace NETCore.Ceny.Prodejni
                 Database.Close(cmd)
                 Return Rabat
             Catch ex As Exception
-                If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Automat Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1665,7 +1665,7 @@ Namespace NETCore.Ceny.Prodejni
                     Database.Close(cmd)
                     Return Price
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Automat Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -1764,7 +1764,7 @@ Namespace NETCore.Ceny.Prodejni
                     Database.Close(dbResult, cmd)
 
                 Catch ex As Exception
-                    If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Automat Then
+                    If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -74,7 +74,7 @@ Public Class Objednavka
             Database.Close(cmd)
             Return ID
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.SilentProgramNoWindows Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             ' Nothing converts to 0 for an Integer, so callers see 0 on failure, not -1 as in the
             ' item overload.
             Return Nothing
@@ -93,7 +93,7 @@ Public Class Objednavka
             Database.Close(cmd)
             Return ID
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.SilentProgramNoWindows Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             Return Nothing
         End Try
     End Function
@@ -176,7 +176,7 @@ Public Class Objednavka
 
             Return ID
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.SilentProgramNoWindows Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             Return -1
         End Try
     End Function
@@ -222,7 +222,7 @@ Public Class Objednavka
             End If
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.SilentProgramNoWindows Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
             Return False
         End Try
     End Function
@@ -289,7 +289,7 @@ Public Class Objednavka
             Database.Close(UZT)
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.SilentProgramNoWindows Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         Finally
 
             ' Runs after both success and failure, so the table never stays without triggers if an

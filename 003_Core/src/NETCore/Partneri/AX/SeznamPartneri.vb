@@ -261,7 +261,7 @@ Public Class SeznamPartneri
         Catch ex As Exception
             ' Errors go to the event list for PrivateSpolecnik users and to a message box for
             ' everyone else. Nacist never passes an exception to its caller.
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PrivateSpolecnik) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -502,7 +502,7 @@ Public Class SeznamPartneri
             MsgBox(Translator.LocalizedStringByKey("<LS:963#>") & vbNewLine & MdCore.df.KONTAKTY_GetPocetDokladu(Grd.Selected.Rows(0).Cells("ID").Value) & Translator.LocalizedStringByKey("<LS:964#>") & vbNewLine & MdCore.df.KONTAKTY_GetPocetProduktu(Grd.Selected.Rows(0).Cells("ID").Value) & Translator.LocalizedStringByKey("<LS:965#>") & vbNewLine & Translator.LocalizedStringByKey("<LS:966#>"), MsgBoxStyle.Information)
 
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PrivateSpolecnik) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -534,7 +534,7 @@ Public Class SeznamPartneri
             End Select
 
         Catch ex As Exception
-            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.PrivateSpolecnik) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

@@ -26,7 +26,7 @@ Public Class Cenik
             cmd.CommandText = "DELETE  SYSTEM_Kontakty_Cenik  WHERE  ID_Kontakt=" & IDDodavatel
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = InterfaceTypes.UltraInterface Then
+            If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -103,7 +103,7 @@ Public Class Cenik
 
             End If
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = InterfaceTypes.UltraInterface Then
+            If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -130,7 +130,7 @@ Public Class Cenik
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = InterfaceTypes.UltraInterface Then
+            If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -206,7 +206,7 @@ Public Class Cenik
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
         Catch ex As Exception
-            If mdCurrent.User.InterfaceType = InterfaceTypes.UltraInterface Then
+            If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -241,7 +241,7 @@ Public Class Cenik
                 Database.Close(cmd)
                 Return result
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = InterfaceTypes.UltraInterface Then
+                If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

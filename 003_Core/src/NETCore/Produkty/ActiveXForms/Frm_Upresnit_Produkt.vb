@@ -156,7 +156,7 @@ Public Class Frm_Upresnit_Produkt
 
             ' The error is logged or shown, then the row count decides the result. A query that
             ' fails on a new form leaves no rows and returns -2.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.ActiveXForms Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
 
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & e.ToString)
 

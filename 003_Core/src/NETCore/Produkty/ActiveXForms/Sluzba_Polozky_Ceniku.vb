@@ -110,7 +110,7 @@ Public Class Sluzba_Polozky_Ceniku
         Catch ex As Exception
             ' With the ServiceNew interface the error is sent to the UI as an event; otherwise it
             ' is shown in a message box.
-            If (CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.ServiceNew) Then
+            If (CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events) Then
                 EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

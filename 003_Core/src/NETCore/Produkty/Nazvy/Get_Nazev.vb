@@ -86,8 +86,8 @@ Public Class Get_Nazev
         Catch Ex As Exception
             ' The Mobi interface logs the error as an event; every other interface shows a message
             ' box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Mobi Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, ("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & Ex.ToString))
-            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Mobi Then MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & Ex.ToString, MsgBoxStyle.Exclamation)
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, ("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & Ex.ToString))
+            If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & Ex.ToString, MsgBoxStyle.Exclamation)
         End Try
         ' An exception is caught above, so the cursors are reset even when the load fails.
         Application.DoEvents()

@@ -82,7 +82,7 @@ Namespace NETCore.Sklad.SkladoveKarty
             Catch ex As Exception
                 ' In the text interface errors go to the private event list instead of a message
                 ' box. The same two-way report is used throughout this class.
-                If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -180,7 +180,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                 SQLcmd.ExecuteNonQuery()
                 Close(SQLcmd)
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -308,7 +308,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                 Close(SQLoReader, SQLcmd)
 
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -338,7 +338,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                 Try
                     Return Val(SQLcmd.ExecuteScalar & "")
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -482,7 +482,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                 End If
                 Exit Function
             Catch ex As Exception
-                If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -507,7 +507,7 @@ Namespace NETCore.Sklad.SkladoveKarty
 
                     MJSkladem = cSysnum(SQLcmd.ExecuteScalar & "")
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -536,7 +536,7 @@ Namespace NETCore.Sklad.SkladoveKarty
 
                     MJSklademOstatniSklady = cSysnum(SQLcmd.ExecuteScalar & "")
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -589,7 +589,7 @@ Namespace NETCore.Sklad.SkladoveKarty
 
 
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -640,7 +640,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                     MJExpedice += cSysnum(SQLcmd.ExecuteScalar & "")
                     Close(SQLcmd)
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -705,7 +705,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                     Close(SQLcmd)
 
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -730,7 +730,7 @@ Namespace NETCore.Sklad.SkladoveKarty
                     Close(SQLcmd)
 
                 Catch ex As Exception
-                    If mdCurrent.User.InterfaceType = InterfaceTypes.TextUI Then
+                    If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                         UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
                     Else
                         MsgBox("Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
