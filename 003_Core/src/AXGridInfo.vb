@@ -1,4 +1,4 @@
-' Written from its callers (designers in 003 and 005 that put it under a grid): a status strip
+' Used by its callers (designers in 003 and 005 that put it under a grid): a status strip
 ' that shows the row counts of the grid it is given (Grid): total rows, rows left visible by
 ' the filters, rows hidden by them, selected rows, and the time the rows were last loaded.
 ' ViewTotal/ViewVisible/ViewHidden/ViewSelected/ViewTimer choose what is shown.

@@ -1,4 +1,4 @@
-' Written from its caller (frmNastaveni, section of the Solsarel licence assignment): shows the Solsarel licence
+' Used by its caller (frmNastaveni, section of the Solsarel licence assignment): shows the Solsarel licence
 ' kept for this installation (Setting.SettingForSolsarel). Licences are assigned and verified by the Solsarel
 ' service only; this panel changes nothing and passes no check.
 Public Class AX_SolsarelLic

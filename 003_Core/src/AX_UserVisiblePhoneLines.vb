@@ -1,4 +1,4 @@
-' Written from its caller (Uzivatele.PersonalSetting frmNastaveni: Nacist(ID of the user), ExtensionsSettings):
+' Used by its caller (Uzivatele.PersonalSetting frmNastaveni: Nacist(ID of the user), ExtensionsSettings):
 ' the PBX extensions (NETCOM_PhoneLines) a user sees in the line list, with their order; stored through
 ' Settings.User.PBX.VisiblePhoneExtensions.
 Imports System.Data.SqlClient

@@ -1,4 +1,4 @@
-' Written from its caller (Uzivatele.PersonalSetting frmNastaveni: Nacist(ID of the user), RingGroupsSettings):
+' Used by its caller (Uzivatele.PersonalSetting frmNastaveni: Nacist(ID of the user), RingGroupsSettings):
 ' the PBX hunting groups a user sees, with their order; stored through Settings.User.PBX.VisibleRingGroups.
 Public Class AX_UserVisibleRingGroupLines
     Inherits AX_UserVisiblePhoneLines

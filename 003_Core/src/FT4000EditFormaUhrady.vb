@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Written from its caller (Setting sctlSetFT4000): assigns the FT4000 module's payment kind to one
+''' Used by its caller (Setting sctlSetFT4000): assigns the FT4000 module's payment kind to one
 ''' payment method (DOKLADY_CIS_FormyUhrady.FiskalFormaUhrady). OK saves and closes with OK.
 ''' </summary>
 Public Class FT4000EditFormaUhrady

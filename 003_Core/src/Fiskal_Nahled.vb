@@ -1,5 +1,5 @@
 ''' <summary>
-''' Written from its caller (Printing.Print.Preview*OnFiskal_FM520): shows a fiscal receipt as the
+''' Used by its caller (Printing.Print.Preview*OnFiskal_FM520): shows a fiscal receipt as the
 ''' fiscal printer would print it, i.e. the preview text in a fixed-width font.
 ''' </summary>
 Public Class Fiskal_Nahled

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Written from its caller (CoreOld.HELP_ShowFormInfo): a help note. Tag holds the note's ID; Nacist
+''' Used by its caller (CoreOld.HELP_ShowFormInfo): a help note. Tag holds the note's ID; Nacist
 ''' shows its title and text from HELP_Info (a missing note says so).
 ''' </summary>
 Public Class FrmInfo

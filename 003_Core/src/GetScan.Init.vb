@@ -1,5 +1,5 @@
 ''' <summary>
-''' Written from its callers (the GetScan constructors): fills the scanner, resolution and colour
+''' Used by its callers (the GetScan constructors): fills the scanner, resolution and colour
 ''' choices. The first scanner item is the "choose a scanner" prompt that BtnStart checks for.
 ''' </summary>
 Partial Class GetScan

@@ -1,4 +1,4 @@
-' Written from its caller IxleZaGrid (InfoPanel): the panel laid over an empty grid. It tells
+' Used by its caller IxleZaGrid (InfoPanel): the panel laid over an empty grid. It tells
 ' that there are no rows (NoItemsLabel), offers "clear filters" when filters hide every row and
 ' an optional add button; the buttons raise OnClearFilters and OnAddClick.
 Public Class IxleZaGridInfo

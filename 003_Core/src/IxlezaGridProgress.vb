@@ -1,4 +1,4 @@
-' Written from its caller IxleZaGrid (GridProgress): the overlay shown over the grid while
+' Used by its caller IxleZaGrid (GridProgress): the overlay shown over the grid while
 ' LoadDataAsync runs; StartIndicator/StopIndicator, the cancel button and OnCancelClick.
 Public Class IxlezaGridProgress
     Inherits System.Windows.Forms.UserControl

@@ -1,5 +1,5 @@
-' Texts looked up by a name key, ls(LSCore.X) (Synaptic_Kurzy_Ochranne): missing from the project, written from
-' its caller. Each key is a caption or message of that screen; the text is Czech, the only language whose
+' Texts looked up by a name key, ls(LSCore.X) (Synaptic_Kurzy_Ochranne), used by
+' that screen. Each key is a caption or message of that screen; the text is Czech, the only language whose
 ' texts the project carries (Translator.LocalizedString2).
 Public Enum LSCore
     KurzyOchran_Mena_Nazev

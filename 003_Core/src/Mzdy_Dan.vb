@@ -1,4 +1,4 @@
-' Written from its callers (Add_Mzdy_Nastaveni.vb, Add_Mzdy_Nastaveni.Designer.vb): the list of income-tax bands
+' Used by its callers (Add_Mzdy_Nastaveni.vb, Add_Mzdy_Nastaveni.Designer.vb): the list of income-tax bands
 ' (GLOBAL_PERSONALISTIKA_MZDY_Nastaveni_Dane) of one payroll settings record, edited row by row with Add_Mzdy_Dan.
 Imports ADODB
 Imports Core.CurrentConnection

@@ -1,4 +1,4 @@
-' Written from its callers (Setting sctlSetUcto: Nacist()): the default postings of payments per payment form
+' Used by its callers (Setting sctlSetUcto: Nacist()): the default postings of payments per payment form
 ' (UCTO_SET_Predkontace_Uhrady, the rows Add_Predkontace_Uhrada edits).
 Public Class Nastaveni_Predkontace_Uhrada
     Inherits Global.Core.Setting.ActiveXControls.sctlTabulkaNastaveni

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Written from its caller (Printing.Print.NahledTisk): the print preview window, a report viewer
+''' Used by its caller (Printing.Print.NahledTisk): the print preview window, a report viewer
 ''' filling the form; the caller sets the title and the viewer's report.
 ''' </summary>
 Public Class Tisk_Nahled

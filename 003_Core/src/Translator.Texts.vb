@@ -1,5 +1,5 @@
-' The text table behind Translator.LocalizedString (LocalizedString2), missing from the project:
-' written from its caller. The texts come from the data file Translator.texts.tsv (embedded in
+' The text table behind Translator.LocalizedString (LocalizedString2), used by
+' its caller. The texts come from the data file Translator.texts.tsv (embedded in
 ' the assembly), built from the designers' own pairs: a control whose Tag is "<LS:n#>" and whose
 ' Text is set gives text n in Czech. An id without such a pair has no text, so LocalizedString
 ' answers its placeholder.

@@ -1,4 +1,4 @@
-' Written from its callers (CoreOld.Kontakty.vb, CoreOld.Produkty.vb, AddSortimentUmisteni.vb, frmListCenoveOblasti.vb,
+' Used by its callers (CoreOld.Kontakty.vb, CoreOld.Produkty.vb, AddSortimentUmisteni.vb, frmListCenoveOblasti.vb,
 ' Frm_Upresnit_Minicross.vb): Translate/TranslateLabel take either a "<LS:n#>" tag, which is looked up
 ' in the text table like LocalizedStringByKey, or plain (Czech) text, optionally marked with a leading
 ' "<T>", which is shown as it is.

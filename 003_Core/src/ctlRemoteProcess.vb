@@ -1,6 +1,6 @@
 Imports Core.NETCore.ThreadProcessing
 ''' <summary>
-''' Written from its caller (ctlProcessManagerRemote): one running process of another station,
+''' Used by its caller (ctlProcessManagerRemote): one running process of another station,
 ''' with its name, level, start, user and station, and a cancel request when the process allows it.
 ''' </summary>
 Public Class ctlRemoteProcess

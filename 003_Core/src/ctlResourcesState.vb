@@ -1,6 +1,6 @@
 Imports Core.NETCore
 ''' <summary>
-''' Written from its caller (frmProcessManager): a one-line strip showing this program's resources,
+''' Used by its caller (frmProcessManager): a one-line strip showing this program's resources,
 ''' i.e. open database connections and memory in use, refreshed every two seconds.
 ''' </summary>
 Public Class ctlResourcesState

@@ -1,5 +1,5 @@
-' Build-variant flags (def.FlagCCSP, NETCore/BI/CompanyBussinesInfo): missing from the project, written from the
-' caller. FlagCCSP marks the customer variant whose stock receipts name the paying contact
+' Build-variant flags (def.FlagCCSP, NETCore/BI/CompanyBussinesInfo), used by
+' that caller. FlagCCSP marks the customer variant whose stock receipts name the paying contact
 ' (DOKLADY_Prijemky.ID_KontaktPlatce) instead of the supplier (ID_Dodavatel); this is the standard build, whose
 ' receipts carry ID_Dodavatel (db/parts/30-documents.sql).
 Public NotInheritable Class def

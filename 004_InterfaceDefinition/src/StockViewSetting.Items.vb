@@ -1,6 +1,5 @@
 ' The list form of the warehouses a customer may see in the e-shop, filled by 003's
 ' NETCore.Sklad.Sklady.EshopStockConfiguration from PROVOZOVNY_CIS_SKLADY (EshopView=1).
-' Written from that caller.
 Partial Public Class StockViewSetting
     Private iItems As New List(Of StockItem)
     ''' <summary>

@@ -1,4 +1,4 @@
-' Written from its caller (CoreOld.TASK_ImportBankovnichVypisuGemini, the scheduled task
+' Used by its caller (CoreOld.TASK_ImportBankovnichVypisuGemini, the scheduled task
 ' "IMPBANKVPGEM": New Core.Banky.Importer().Import_Gemini(Params, False)): imports bank statements
 ' in the "Gemini" format into the statement lines, BANKA_Vypisy_Polozky (read by Banky.UI.Sparovat,
 ' Banka.BankovniDoklad, Banky.MovementValidator, Ucty and Add_Uhrada), then lets the bank's pairing

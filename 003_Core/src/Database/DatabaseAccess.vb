@@ -1,4 +1,4 @@
-' Written from its callers: code in Core's root and most namespaces writes Database.Connection,
+' Used by its callers: code in Core's root and most namespaces writes Database.Connection,
 ' Database.Close, Database.NewID, Database.cSQLnum... Outside Core.NETCore the name Database
 ' means this namespace (it holds RecordControl), so its members are the data-access helpers of
 ' Core.NETCore.Database, handed on unchanged.

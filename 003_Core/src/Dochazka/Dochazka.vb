@@ -1,4 +1,4 @@
-' Written from its caller DateTime.mdDateTime (attendance time rounding): the settings of a
+' Used by its caller DateTime.mdDateTime (attendance time rounding): the settings of a
 ' terminal action (DOCHAZKA_Terminal_Akce: rounding type and interval, as AddAkce stores them)
 ' and of a work shift (DOCHAZKA_CIS_PracovniSmeny: start and end, as Add_PracovniSmena stores them).
 Imports System.Data.SqlClient

@@ -1,6 +1,6 @@
 Namespace Enums
 ''' <summary>
-''' Written from its callers (NETCore.Sklad.SkladoveKarty.Skupina): OBJEDNAVKY.ID_Typ, as the order classes
+''' Used by its callers (NETCore.Sklad.SkladoveKarty.Skupina): OBJEDNAVKY.ID_Typ, as the order classes
 ''' write it (customer orders 1, supplier orders 2).
 ''' </summary>
 Public Enum ObjednavkaType

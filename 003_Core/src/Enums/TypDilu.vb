@@ -1,4 +1,4 @@
-' Written from its caller (Vyroba/UI.vb GetList_TypyDilu): the kind of a part of a manufactured
+' Used by its caller (Vyroba/UI.vb GetList_TypyDilu): the kind of a part of a manufactured
 ' card; the numbers are those of the card types (NETCore.Produkty.Enums.TypKarty).
 Namespace Enums
     Public Enum TypDilu As Integer

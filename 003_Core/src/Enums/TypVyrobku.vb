@@ -1,4 +1,4 @@
-' Written from its caller (Vyroba/UI.vb GetList_TypyVyrobku): the kind of a manufactured card.
+' Used by its caller (Vyroba/UI.vb GetList_TypyVyrobku): the kind of a manufactured card.
 Namespace Enums
     Public Enum TypVyrobku As Integer
         Vyrobek = 1

@@ -1,4 +1,4 @@
-' Written from its callers (ImageView, ImageViewProducts): image sizing for the picture viewers.
+' Used by its callers (ImageView, ImageViewProducts): image sizing for the picture viewers.
 Namespace Images
 
     Public Class ImagesFunctions

@@ -1,5 +1,5 @@
 ' The rest of class Mzdy.Vyplata (Mzdy/Vyplata.vb): the proposal for one employment that its other overload of
-' NavrhnoutVyplatu forwards to. Written from the callers and from the item settings that
+' NavrhnoutVyplatu forwards to. Used by the callers and from the item settings that
 ' Setting/ActiveXControls/EditForms/addMzdaPolozka stores in MZDY_CIS_Skupiny_Polozky.
 Namespace Mzdy
 Partial Public Class Vyplata

@@ -1,4 +1,4 @@
-' Written from its callers (Setting sctlSetTisk, Printing.UI.GetList_AvailableDocs(ID_Skupina, ...)): the report
+' Used by its callers (Setting sctlSetTisk, Printing.UI.GetList_AvailableDocs(ID_Skupina, ...)): the report
 ' group (PRINT_Report.ID_Skupina) a document kind is printed from.
 Namespace Printing
     Public Enum TypTiskopisu As Integer

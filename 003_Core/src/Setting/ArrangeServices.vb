@@ -1,4 +1,4 @@
-' Written from its callers (Setting.SettingForBankaPokladnaUhrady): turns a value read from the database into
+' Used by its callers (Setting.SettingForBankaPokladnaUhrady): turns a value read from the database into
 ' text; DBNull and Nothing give "".
 Namespace Setting
     Public Class ArrangeServices

@@ -1,4 +1,4 @@
-' Written from its callers (SettingForProvozovnyStrediskaSklady, SettingForPrint, SettingForBankaPokladnaUhrady,
+' Used by its callers (SettingForProvozovnyStrediskaSklady, SettingForPrint, SettingForBankaPokladnaUhrady,
 ' Doprava.Exporter, FrmTisk, Printing.Print): the value records the settings properties hand back.
 Namespace Setting.Structures
 

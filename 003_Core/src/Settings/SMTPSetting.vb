@@ -1,4 +1,4 @@
-' Written from its callers (Settings.System.Email, Settings.User.Email, EmailMessage, MailServices,
+' Used by its callers (Settings.System.Email, Settings.User.Email, EmailMessage, MailServices,
 ' setUzivatelEmailovyUcet, 005 CONFIG_System): the outgoing mail server settings handed around as one value.
 Namespace Settings
     Public Structure SMTPSetting

@@ -1,4 +1,4 @@
-' Written from its callers (Ucto/Nastaveni/Predkontace.vb, Ucto/Zamek.vb, Ucto/DPH/Zamek.vb, FrmUctoLikvidace.vb,
+' Used by its callers (Ucto/Nastaveni/Predkontace.vb, Ucto/Zamek.vb, Ucto/DPH/Zamek.vb, FrmUctoLikvidace.vb,
 ' AddUctoLikvidace.vb, Ucto_Denik_*.vb): the side of an account, what a journal entry is linked to, and the lock state.
 Namespace Ucto.Enums
 

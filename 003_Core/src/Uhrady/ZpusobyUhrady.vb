@@ -1,4 +1,4 @@
-' Written from its callers (Uhrady/Uhrada.vb, Add_Uhrada.vb, Synaptic_Doklady_Uhrady.vb, Banky/UI.vb,
+' Used by its callers (Uhrady/Uhrada.vb, Add_Uhrada.vb, Synaptic_Doklady_Uhrady.vb, Banky/UI.vb,
 ' Ucto/Nastaveni/Predkontace.vb): the kind of record that pays a document, stored as DOKLADY_Uhrady.ID_Uhrada_Typ
 ' (a row of DOKLADY_Uhrady_Typy). Receipts and expense documents are the codes 2 and 20
 ' (Synaptic_Doklady_Uhrady.vb lists both together).

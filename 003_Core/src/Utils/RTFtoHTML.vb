@@ -1,4 +1,4 @@
-' Written from its caller (ctlRTFEditor.HTML): turns rich text into HTML. Set rtf, read html; the text
+' Used by its caller (ctlRTFEditor.HTML): turns rich text into HTML. Set rtf, read html; the text
 ' keeps its bold, italic and underlined runs, its colours and its line breaks.
 Namespace Utils
 Public Class RTFtoHTML

@@ -1,4 +1,4 @@
-' Written from its callers (Uzivatele.UI.List/GetList, VyberUzivatele, ctlUzivatel, PersonalSetting frmNastaveni,
+' Used by its callers (Uzivatele.UI.List/GetList, VyberUzivatele, ctlUzivatel, PersonalSetting frmNastaveni,
 ' sctlUzivatele): which people a user list shows, and the rights (UZIVATELE_Opravneni.ID_Opravneni) that guard
 ' the buttons of the users panel.
 Namespace Uzivatele.Enums

@@ -1,4 +1,4 @@
-' Written from its caller (Uzivatele.Add_Uzivatel "Pokladny", right 262): the cash desks a user may work at.
+' Used by its caller (Uzivatele.Add_Uzivatel "Pokladny", right 262): the cash desks a user may work at.
 ' A cash desk is a user flagged UZIVATELE.Is_Pokladna=1; the user's choice is kept in UZIVATELE_Pokladny
 ' (ID_Uzivatel, ID_Pokladna), one row per allowed cash desk.
 Imports System.Data.SqlClient

@@ -1,4 +1,4 @@
-' Written from its callers (Uzivatele.Add_Ucet "Čipové karty", sctlUzivatele "Karty"): the ID media (chip cards)
+' Used by its callers (Uzivatele.Add_Ucet "Čipové karty", sctlUzivatele "Karty"): the ID media (chip cards)
 ' of one user account, kept in Uzivatele_IDMedia. New cards are added and opened with Add_IDMedia.
 Imports System.Data.SqlClient
 

@@ -1,4 +1,4 @@
-' Written from its callers (Mzdy/Vyplata.vb, Uzivatele/Add_Uzivatel.vb,
+' Used by its callers (Mzdy/Vyplata.vb, Uzivatele/Add_Uzivatel.vb,
 ' Setting/ActiveXControls/EditForms/addMzdaPolozka): an employee is a user (UZIVATELE) with an employment
 ' (PERSONALISTIKA_PracovniPomer, ID_Zamestnanec = user ID); the employment names the wage group (MZDY_CIS_Skupiny).
 Namespace Zamestnanci

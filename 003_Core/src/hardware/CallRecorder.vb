@@ -1,4 +1,4 @@
-' Written from its callers (Setting.SettingForCallRecorder, sctlSetCallRecorder): the call recorders the
+' Used by its callers (Setting.SettingForCallRecorder, sctlSetCallRecorder): the call recorders the
 ' telephony records can be taken from, and the combo that offers them.
 Namespace hardware
     Public Class CallRecorder

@@ -1,4 +1,4 @@
-' Written from its callers (hardware/FM520Control, Setting sctlSetFM520): the FM520 receipt template
+' Used by its callers (hardware/FM520Control, Setting sctlSetFM520): the FM520 receipt template
 ' (header, item line, VAT summary, total, footer, as text with the <tags> of the legend and as RTF for
 ' the editor) and the filling of the tags with a receipt's data.
 Namespace hardware

@@ -1,4 +1,4 @@
-' Written from their callers (hardware/FT4000Control, Setting sctlSetFT4000): the FT4000 module's
+' Used by their callers (hardware/FT4000Control, Setting sctlSetFT4000): the FT4000 module's
 ' settings of a workstation (module name, shown payment kinds, extra payment kinds PL6-PL10 with their
 ' currency) and its templates (sale and storno receipts, cash deposit and withdrawal, invoice payment),
 ' kept per workstation in FISKALNIMODUL_Navrh, and the filling of the templates' <tags>.

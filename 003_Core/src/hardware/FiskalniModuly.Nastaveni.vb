@@ -1,4 +1,4 @@
-' Written from its caller (Setting sctlSetFiskalniModul): whether this workstation uses a fiscal module
+' Used by its caller (Setting sctlSetFiskalniModul): whether this workstation uses a fiscal module
 ' and which kind, kept per workstation in FISKALNIMODUL_Navrh (key FISKAL|COMPUTER).
 Namespace hardware
     Partial Public Class FiskalniModuly

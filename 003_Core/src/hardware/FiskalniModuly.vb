@@ -1,4 +1,4 @@
-' Written from its callers (EventsWatcher.SyseventsUsers, Uzivatele.Uzivatel, Printing.Print,
+' Used by its callers (EventsWatcher.SyseventsUsers, Uzivatele.Uzivatel, Printing.Print,
 ' sctlSetFM520/sctlSetFT4000): which station the fiscal modules and printers belong to. In a
 ' terminal (RDP) session the station is the client computer, otherwise this computer.
 Namespace hardware

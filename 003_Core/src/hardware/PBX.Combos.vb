@@ -1,4 +1,4 @@
-' Written from its callers (Setting sctlSetPBX, Setting.Forms.set_NexSpan): fill a combo with the exchange kinds
+' Used by its callers (Setting sctlSetPBX, Setting.Forms.set_NexSpan): fill a combo with the exchange kinds
 ' and select the stored one.
 Namespace hardware
     Partial Public Class PBX

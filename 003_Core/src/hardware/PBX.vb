@@ -1,4 +1,4 @@
-' Written from its callers (SettingForPBX, Partneri.UI, Phone.UI, settings panels): the telephone
+' Used by its callers (SettingForPBX, Partneri.UI, Phone.UI, settings panels): the telephone
 ' exchange (PBX) kinds the phone features work with, and the kinds of exchange lines.
 Namespace hardware
     Partial Public Class PBX

@@ -1,4 +1,4 @@
-' Written from its caller (set_Quido): the Papouch Quido relay board that opens the cash drawer. Its
+' Used by its caller (set_Quido): the Papouch Quido relay board that opens the cash drawer. Its
 ' settings are kept per workstation in FISKALNIMODUL_Navrh (key QUIDO|COMPUTER). Control talks Spinel 97
 ' over the serial port named in the connection string ("provider=SERIAL_PORT;comport=3;baudrate=115200").
 Imports System.IO.Ports

@@ -1,4 +1,4 @@
-' Written from its caller (hardware/SerialPortCtecka: the card reader's settings file): AES text
+' Used by its caller (hardware/SerialPortCtecka: the card reader's settings file): AES text
 ' encryption with a pass phrase. The key is the first KeySize bits of SHA-256 of the pass phrase, the
 ' IV the MD5 of it; the cipher text is Base64 (AES-CBC, PKCS7).
 Imports System.Security.Cryptography

@@ -1,5 +1,5 @@
 ' The discount type of a price rule, as stored in SYSTEM_Kontakty_Ceny_Marze.TypSlevy and read by
-' 003's pricing (Ceny.Prodejni.Zakaznika) and ctlPriceInfo. Written from those callers; the stored
+' 003's pricing (Ceny.Prodejni.Zakaznika) and ctlPriceInfo. Used by those callers; the stored
 ' numbers match 003's NETCore.Ceny.Prodejni.Enums.TypSlevy (_Standardni = 0, _PomerMOCMarze = 1).
 Namespace Enums
     Public Enum TypSlevy

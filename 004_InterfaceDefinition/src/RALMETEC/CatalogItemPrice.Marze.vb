@@ -1,5 +1,5 @@
 ' The margin members of CatalogItemPrice that 003's customer pricing (Ceny.Prodejni.Zakaznika.Cena)
-' fills and ctlPriceInfo shows. Written from those callers.
+' fills and ctlPriceInfo shows.
 Namespace RALMETEC
     Partial Public Class CatalogItemPrice
         ''' <summary>

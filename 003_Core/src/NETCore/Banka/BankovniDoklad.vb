@@ -1,4 +1,4 @@
-' Written from its callers (Add_Uhrada.vb) and its interface (IxlezaInterface_BankovniDoklad, Periody/Enums/Core.vb),
+' Used by its callers (Add_Uhrada.vb) and its interface (IxlezaInterface_BankovniDoklad, Periody/Enums/Core.vb),
 ' in the pattern of NETCore/Pokladna/PokladniDoklad.vb: a bank document is a line of a bank statement
 ' (BANKA_Vypisy_Polozky, as read by Banky/UI.vb). Add, Open, Import and the partner view are the host's, handed in
 ' with SetNew; the amounts, currency and date are read here.

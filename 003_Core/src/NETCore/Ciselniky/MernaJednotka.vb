@@ -1,4 +1,4 @@
-' Written from its caller (CoreOld.ZasilkyADoklady.vb: CType(Ciselnik.GetItem(IDMernaJednotka), Ciselniky.MernaJednotka).ToString):
+' Used by its caller (CoreOld.ZasilkyADoklady.vb: CType(Ciselnik.GetItem(IDMernaJednotka), Ciselniky.MernaJednotka).ToString):
 ' a unit of measure of the a_Ciselnik code list, made from the unit's text as Ciselnik.GetItem returns it.
 Namespace NETCore.Ciselniky
     Public Class MernaJednotka

@@ -1,4 +1,4 @@
-' Written from its callers (CoreOld.System.vb TASK_Run "IMPSKUPINY", IxlezaSyncManager.RunSyncManager):
+' Used by its callers (CoreOld.System.vb TASK_Run "IMPSKUPINY", IxlezaSyncManager.RunSyncManager):
 ' makes the product groups (SKLAD_Produkty rows with ID_Level=1) for the rows of an import in the
 ' differential database (IMPORT_KartySkupin) that match no group yet, so Import.Produkty can then
 ' make the supplier's products under them; and, for the central catalogue sync, brings the groups

@@ -1,4 +1,4 @@
-' Written from its callers (Ceny.Prodejni.Zakaznika, ctlPriceInfo): a customer's pricing
+' Used by its callers (Ceny.Prodejni.Zakaznika, ctlPriceInfo): a customer's pricing
 ' settings on SYSTEM_Kontakty: price level (CenovaSkupina → GLOBAL_Cenovehladiny), price area
 ' (ID_Area → GLOBAL_PriceAreas) and pricing regime (CenovyRezim). The rest of Partner is in Partner.vb.
 Imports System.Data.SqlClient

@@ -1,4 +1,4 @@
-' Written from its callers (NETCore/Doklady/Vydane/Doklad.vb, Doklady/Prijate/Doklad.vb,
+' Used by its callers (NETCore/Doklady/Vydane/Doklad.vb, Doklady/Prijate/Doklad.vb,
 ' Objednavky/*/Objednavka.vb, Nabidky/Odberatele/Nabidka.vb, Sklad/Vydejka.vb, Doprava/Exporter.vb):
 ' what a document takes over from its partner in SYSTEM_Kontakty - currency, approval level,
 ' region, VAT payer flag, default payment form, and the address block copied onto the document.

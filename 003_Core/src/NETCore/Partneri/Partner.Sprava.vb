@@ -1,4 +1,4 @@
-' Written from its callers (Partneri.AX.SeznamPartneri, Partneri.Kredit, ctlProductGroup): the supplier
+' Used by its callers (Partneri.AX.SeznamPartneri, Partneri.Kredit, ctlProductGroup): the supplier
 ' shortcut, the credit limits and deleting a partner of SYSTEM_Kontakty.
 Imports System.Data.SqlClient
 

@@ -1,4 +1,4 @@
-' Written from its callers (frmCopyDokladOptions2.vb, NETCore/Partneri/AX/SeznamPartneri.vb,
+' Used by its callers (frmCopyDokladOptions2.vb, NETCore/Partneri/AX/SeznamPartneri.vb,
 ' Setting/Forms/SetDorvonia.vb, Setting/Forms/SetAutoPartner.vb, frmCopyPriceSetting.vb, ctlPhoneLine.vb,
 ' Synaptic_Phone_LineDetail.vb): Partner.GetNew gives an object whose Add/Open/List/ShowPriceSetting
 ' forward to the partner screens the program plugs in with SetNew (IxlezaInterfaceClass_Partner.iInterfaceClass),

@@ -1,4 +1,4 @@
-' Written from its callers (Partneri.UI, Doprava.Exporter, NakladoveListy, sctlSetDopravyVyjimky...):
+' Used by its callers (Partneri.UI, Doprava.Exporter, NakladoveListy, sctlSetDopravyVyjimky...):
 ' a business partner in SYSTEM_Kontakty. A branch (Je_Provozovna = 1) belongs to its head office
 ' (ID_Centraly).
 Imports System.Data.SqlClient

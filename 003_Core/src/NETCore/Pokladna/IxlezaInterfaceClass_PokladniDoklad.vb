@@ -1,4 +1,4 @@
-' Written from its caller (NETCore/Pokladna/PokladniDoklad.vb), like the sibling
+' Used by its caller (NETCore/Pokladna/PokladniDoklad.vb), like the sibling
 ' NETCore/PohledavkyBaliky/IxlezaInterfaceClass_BalikPohledavek.vb: the host's cash-document handler, handed in with
 ' PokladniDoklad.SetNew.
 Namespace NETCore.Pokladna

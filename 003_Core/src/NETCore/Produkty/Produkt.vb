@@ -1,4 +1,4 @@
-' Written from its callers (Ceny.Prodejni.Zakaznika/Produktove, Produkty.Slucovani/IxlezaUI,
+' Used by its callers (Ceny.Prodejni.Zakaznika/Produktove, Produkty.Slucovani/IxlezaUI,
 ' ctlProductGroup, Polozka_Produkt, Sklad.Vydejka, Doklady.Vydane.Polozka, Printing.Print...):
 ' a product is a row of SKLAD_Produkty with ID_Level=2, one per product group (ID_Parent, a row
 ' with ID_Level=1) and supplier (ID_Dodavatel). Host screens come through SetNew.

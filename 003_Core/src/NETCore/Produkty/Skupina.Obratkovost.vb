@@ -1,4 +1,4 @@
-' Written from its caller (CoreOld.System.vb TASK_Run "VYPOBRATIDENT"): the rest of class
+' Used by its caller (CoreOld.System.vb TASK_Run "VYPOBRATIDENT"): the rest of class
 ' NETCore.Produkty.Skupina (Skupina.vb): the turnover identifier of the product groups.
 ' A group (SKLAD_Produkty, ID_Level=1) carries three identifiers, IdentifA/B/C (Skupina.IdentA/B/C,
 ' matched by the return-slip rules in ZpetneListy.ZpetnyList.GetAutoSolution). The central catalogue

@@ -1,4 +1,4 @@
-' Written from its callers (Ceny.Prodejni.Zakaznika/Produktove, Ceny.Nakupni, Produkty.Struktura,
+' Used by its callers (Ceny.Prodejni.Zakaznika/Produktove, Ceny.Nakupni, Produkty.Struktura,
 ' Prevodniky, GetZarazeni, ctlProductGroup, Sklad.Vydejka, Doklady, Printing.Print...): a product
 ' group is a row of SKLAD_Produkty with ID_Level=1 (the card shared by every supplier's product).
 ' It is classified by its name (ID_Nazev → SKLAD_CIS_Nazvy.ID_Sortiment → SKLAD_CIS_Sortimenty.ID_Skupina

@@ -1,4 +1,4 @@
-' Written from its callers (ctlPriceInfo, frmCopyDokladOptions2, sctlPartneri, frmBIReport,
+' Used by its callers (ctlPriceInfo, frmCopyDokladOptions2, sctlPartneri, frmBIReport,
 ' Sklad.Vydejka): the home currency, in which prices and documents are kept unless another is
 ' chosen. The rest of Currency is in WorldRegions.vb.
 Namespace NETCore.WorldRegions

@@ -1,4 +1,4 @@
-' Written from its callers (NETCore/Doklady/Vydane/Doklad.vb, Objednavky/Dodavatele/Objednavka.vb,
+' Used by its callers (NETCore/Doklady/Vydane/Doklad.vb, Objednavky/Dodavatele/Objednavka.vb,
 ' Doklady/Importy/ImportZavazekPohledavka.vb): the company's own country and its main trading currency (Setting.SettingForMenaKurz.HlavniObchodniMena), as the currency record
 ' of WorldRegions.Currency. The other halves of both classes are in WorldRegions.vb.
 Namespace NETCore.WorldRegions

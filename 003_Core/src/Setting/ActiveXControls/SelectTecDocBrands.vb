@@ -1,4 +1,4 @@
-' Written from its caller (sctlSetTecDoc "brand filter"): picks the TecDoc brands (TECDOC_Brands) that the
+' Used by its caller (sctlSetTecDoc "brand filter"): picks the TecDoc brands (TECDOC_Brands) that the
 ' catalogue shows when the brand filter is on; the choice is kept in TecDoc_BrandsFilter through
 ' NETCore.TecDoc.BrandsFilter.
 Imports System.Data.SqlClient

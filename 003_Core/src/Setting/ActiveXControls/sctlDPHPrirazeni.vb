@@ -1,4 +1,4 @@
-' Written from its callers (sctlSetUctoDPH): the VAT assignments (UCTO_SET_DPH, the rows AddDPHPrirazeni edits).
+' Used by its callers (sctlSetUctoDPH): the VAT assignments (UCTO_SET_DPH, the rows AddDPHPrirazeni edits).
 Namespace Setting.ActiveXControls
     Public Class sctlDPHPrirazeni
         Inherits Global.Core.Setting.ActiveXControls.sctlTabulkaNastaveni

@@ -1,4 +1,4 @@
-' Written from its callers (sctlSetEshop): the e-shop's blocked IP addresses (SHOP_BlackList, as NETCore.Eshop.BlackList keeps them).
+' Used by its callers (sctlSetEshop): the e-shop's blocked IP addresses (SHOP_BlackList, as NETCore.Eshop.BlackList keeps them).
 Namespace Setting.ActiveXControls
     Public Class sctlSetEshop_IPAdresy
         Inherits Global.Core.Setting.ActiveXControls.sctlTabulkaNastaveni

@@ -1,6 +1,6 @@
 Namespace Setting.ActiveXControls
     ''' <summary>
-    ''' Written from its caller (Setting frmNastaveni, "SetPokladniSystemy"): the cash-system panel. It says
+    ''' Used by its caller (Setting frmNastaveni, "SetPokladniSystemy"): the cash-system panel. It says
     ''' whether this workstation opens the cash drawer through a Papouch Quido relay, shows the relay
     ''' settings and opens their dialog (set_Quido). The flag is kept per workstation (QUIDO_USE|COMPUTER).
     ''' </summary>

@@ -1,4 +1,4 @@
-' Written from its callers (Setting.UI.ShowSetting and the settings panels, EventsPrivate's global
+' Used by its callers (Setting.UI.ShowSetting and the settings panels, EventsPrivate's global
 ' setting change event): the section of the global settings window. Order as Setting.UI.ShowSetting lists them.
 Namespace Setting.Enums
     Public Enum SectionList As Integer

@@ -1,4 +1,4 @@
-' Written from its callers (Add_BankUcet writes GLOBAL_BankovniUcty.VolbaTisku, SettingForBankaPokladnaUhrady
+' Used by its callers (Add_BankUcet writes GLOBAL_BankovniUcty.VolbaTisku, SettingForBankaPokladnaUhrady
 ' reads it back): what a document prints for the bank account.
 Namespace Setting.Enums
     Public Enum VolbyTiskuBankovnihoUctu As Integer

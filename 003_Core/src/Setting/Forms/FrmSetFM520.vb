@@ -1,6 +1,6 @@
 Namespace Setting.Forms
     ''' <summary>
-    ''' Written from its caller (Setting sctlSetFiskalniModul): the FM520 fiscal module's settings of this
+    ''' Used by its caller (Setting sctlSetFiskalniModul): the FM520 fiscal module's settings of this
     ''' workstation in a dialog, i.e. the sctlSetFM520 panel in FrmSetFiskalniModul.
     ''' </summary>
     Public Class FrmSetFM520

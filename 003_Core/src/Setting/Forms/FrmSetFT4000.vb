@@ -1,6 +1,6 @@
 Namespace Setting.Forms
     ''' <summary>
-    ''' Written from its caller (Setting sctlSetFiskalniModul): the FT4000 fiscal module's settings of this
+    ''' Used by its caller (Setting sctlSetFiskalniModul): the FT4000 fiscal module's settings of this
     ''' workstation in a dialog, i.e. the sctlSetFT4000 panel in FrmSetFiskalniModul.
     ''' </summary>
     Public Class FrmSetFT4000

@@ -1,6 +1,6 @@
 Namespace Setting.Forms
     ''' <summary>
-    ''' Written from its caller (Setting sctlSetFiskalniModul, through FrmSetFM520 and FrmSetFT4000): a fiscal
+    ''' Used by its caller (Setting sctlSetFiskalniModul, through FrmSetFM520 and FrmSetFT4000): a fiscal
     ''' module's settings panel of this workstation in a dialog, with Uložit (saves, closes with OK) and Storno.
     ''' The panel is late-bound: both modules' panels have LoadSetting and SaveSetting.
     ''' </summary>

@@ -1,4 +1,4 @@
-' Written from its caller (sctlNastaveniImportuStavuSkladu, supplier GORECKI): the settings of the Gorecki
+' Used by its caller (sctlNastaveniImportuStavuSkladu, supplier GORECKI): the settings of the Gorecki
 ' stock-level import, kept by NETCore.Partneri.Dodavatel.StavySkladu.Gorecki (SET_ID 810-812).
 Namespace Setting.Forms
     Public Class SetGorecki

@@ -1,4 +1,4 @@
-' Written from its callers (Settings.User.UserInterface): the SET_ID numbers of the per-user settings kept in
+' Used by its callers (Settings.User.UserInterface): the SET_ID numbers of the per-user settings kept in
 ' GLOBAL_Setting_User (one row per SET_ID and SET_IDUser).
 Namespace Settings.User
     Public Class Setting_User

@@ -1,4 +1,4 @@
-' Written from its caller (Sklad/Prijem.vb Create): the kind of a stock receipt, stored in
+' Used by its caller (Sklad/Prijem.vb Create): the kind of a stock receipt, stored in
 ' DOKLADY_Prijemky.ID_DruhPrijmu (chosen in frmDruhPrijmu; -1 when none is chosen), in the style of
 ' DruhVydeje.
 Namespace Sklad.Enums

@@ -1,4 +1,4 @@
-' Written from its callers (NETCore/Sklad/Vydejka.vb, NETCore/Doklady/Prijate/Doklad.vb): the kind of
+' Used by its callers (NETCore/Sklad/Vydejka.vb, NETCore/Doklady/Prijate/Doklad.vb): the kind of
 ' a stock issue slip, stored in DOKLADY_Prijemky.ID_DruhVydeje (the rows of DOKLADY_CIS_Druh_Vydeje).
 Namespace Sklad.Enums
 

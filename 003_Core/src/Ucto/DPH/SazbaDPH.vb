@@ -1,4 +1,4 @@
-' Written from its callers (NETCore/Sklad/Vydejka.vb, NETCore/Doklady/Vydane/Polozka.vb, Printing.Print):
+' Used by its callers (NETCore/Sklad/Vydejka.vb, NETCore/Doklady/Vydane/Polozka.vb, Printing.Print):
 ' a VAT rate as the product group hands it out: the row of the rate table and its percentage.
 Namespace Ucto.DPH
 

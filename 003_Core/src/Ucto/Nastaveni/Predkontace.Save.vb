@@ -1,4 +1,4 @@
-' Written from its caller (Setting sctlSetUcto.SaveSetting: "Predkontace.DefaultInstance.Save()" after all the
+' Used by its caller (Setting sctlSetUcto.SaveSetting: "Predkontace.DefaultInstance.Save()" after all the
 ' assignments). Every property of Predkontace writes its row at once, so Save has nothing left to write: it
 ' tells the other open windows that the default postings changed (the global-setting change event).
 Namespace Ucto.Nastaveni

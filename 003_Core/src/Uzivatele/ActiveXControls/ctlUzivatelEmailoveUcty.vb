@@ -1,4 +1,4 @@
-' Written from its callers (Uzivatele.PersonalSetting frmNastaveni: Nacist(ID of the user)): the user's e-mail accounts (UZIVATELE_EmailoveUcty, the rows setUzivatelEmailovyUcet edits).
+' Used by its callers (Uzivatele.PersonalSetting frmNastaveni: Nacist(ID of the user)): the user's e-mail accounts (UZIVATELE_EmailoveUcty, the rows setUzivatelEmailovyUcet edits).
 Namespace Uzivatele.ActiveXControls
     Public Class ctlUzivatelEmailoveUcty
         Inherits Global.Core.Setting.ActiveXControls.sctlTabulkaNastaveni

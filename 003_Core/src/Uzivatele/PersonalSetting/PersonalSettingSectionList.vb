@@ -1,4 +1,4 @@
-' Written from its callers (Uzivatele.PersonalSetting.UI, Foms.frmNastaveni, 005 frmPersonalSetting
+' Used by its callers (Uzivatele.PersonalSetting.UI, Foms.frmNastaveni, 005 frmPersonalSetting
 ' and frmSettingGlobal): the section the personal settings window opens on.
 Namespace Uzivatele.PersonalSetting
     Public Enum PersonalSettingSectionList As Integer

@@ -1,4 +1,4 @@
-' Written from its caller (Ceny.Prodejni.Zakaznika): the structure level a price or margin rule
+' Used by its caller (Ceny.Prodejni.Zakaznika): the structure level a price or margin rule
 ' is set on, as stored in ID_Skupina_Typ (SYSTEM_Kontakty_Ceny_Marze, SYSTEM_Kontakty_Slevy...).
 ' The numbers are those Ceny.Prodejni.Produktove.GetTypSlevy writes literally.
 Namespace NETCore.Ceny.Prodejni

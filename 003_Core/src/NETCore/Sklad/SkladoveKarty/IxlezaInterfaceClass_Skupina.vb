@@ -1,4 +1,4 @@
-' Written from its caller (NETCore/Sklad/SkladoveKarty/Skupina.vb): the host's stock-group
+' Used by its caller (NETCore/Sklad/SkladoveKarty/Skupina.vb): the host's stock-group
 ' screens, set through Skupina.SetNew, in the style of IxlezaInterfaceClass_Karta.
 Namespace NETCore.Sklad.SkladoveKarty
 Public Module IxlezaInterfaceClass_Skupina

@@ -1,4 +1,4 @@
-' Written from its callers (addMzdaSkupina: Nacist(ID of the wage group)): the evaluation (bonus) rules of one wage group.
+' Used by its callers (addMzdaSkupina: Nacist(ID of the wage group)): the evaluation (bonus) rules of one wage group.
 Namespace Setting.ActiveXControls.EditForms
     Public Class sctlMzdaHodnoceni
         Inherits Global.Core.Setting.ActiveXControls.sctlTabulkaNastaveni
