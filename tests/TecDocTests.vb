@@ -84,7 +84,7 @@ Namespace Tests
             Assert.Equal("SPRINTER 3,5-t (906)", r.data.array(0).modelname)
 
             ' A language the catalogue does not know: the service refuses it, and the job gives Nothing. The user
-            ' of a host without windows (ES2) gets the error as a private event instead of a message box.
+            ' of a host without windows (Events) gets the error as a private event instead of a message box.
             Dim usr = CurrentConnection.mdCurrent.User
             Try
                 CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Events, New Microsoft.VisualBasic.Collection)

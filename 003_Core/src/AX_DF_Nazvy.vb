@@ -130,8 +130,8 @@ Public Class AX_DF_Nazvy
             Grd.Rows.Refresh(RefreshRow.FireInitializeRow)
 
         Catch ex As Exception
-            ' In console mode there is no user to close a message box, so the error goes to the
-            ' event list instead.
+            ' With the Events interface (a host without windows) no one can close a message box, so
+            ' the error goes to the event list instead.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

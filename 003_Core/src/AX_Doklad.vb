@@ -305,7 +305,7 @@ Public Class AX_Doklad
 
             End If
         Catch ex As Exception
-            ' Dev users get the error written to the private event log instead of a message box.
+            ' The Events interface gets the error in the private event log instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -54,7 +54,7 @@ Public Class AX_PBXPobocky
 
         Catch ex As Exception
 
-            ' Errors are only reported, never rethrown: to the event list under the NETCOM
+            ' Errors are only reported, never rethrown: to the event list under the Events
             ' interface, otherwise in a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -41,7 +41,7 @@ Public Class Add_Doprava
 
 
         Catch ex As Exception
-            ' CS_PRIVATE users get the error in the private event log instead of a message
+            ' The Events interface gets the error in the private event log instead of a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)

@@ -45,7 +45,7 @@ Public Class Add_Skupina
             NETCore.Database.Close(SQLReader, SQLCmd)
         Catch ex As Exception
             bChybaNacteni = True
-            ' Errors go to the event log in a single-PC interface and to a message box otherwise;
+            ' Errors go to the event log in the Events interface and to a message box otherwise;
             ' the form keeps running either way.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -566,7 +566,7 @@ konec:
 
         Catch ex As Exception
 
-            ' For the UserNETFenralix interface the error becomes an event, otherwise it is shown
+            ' For the Events interface the error becomes an event, otherwise it is shown
             ' as a message box. In both cases the list stays as far as it was filled.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
 

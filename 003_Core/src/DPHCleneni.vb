@@ -35,7 +35,7 @@ Public Class DPHCleneni
 
 
         Catch ex As Exception
-            ' Full-graphics clients get an event entry, others a message box.
+            ' The Events interface gets an event entry, others a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -27,7 +27,7 @@ Public Class DPHSazby
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Text-only interfaces get the error as an event instead of a message box.
+            ' The Events interface gets the error as an event instead of a message box.
             If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

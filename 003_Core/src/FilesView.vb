@@ -88,7 +88,7 @@ Public Class FilesView
             LstFiles.SubItemColumns.Add("Velikost")
 
         Catch ex As Exception
-            ' Commander users get the error in the event log instead of a message box.
+            ' The Events interface gets the error in the event log instead of a message box.
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

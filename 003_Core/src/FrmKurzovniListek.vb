@@ -58,7 +58,7 @@ Public Class FrmKurzovniListek
             ' The handlers were suppressed while filling, so the grid is loaded once here.
             Nacist()
         Catch ex As Exception
-            ' Users of the textual interface get the error as an event, others get a message box;
+            ' Users of the Events interface get the error as an event, others get a message box;
             ' Nacist reports the same way.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -89,7 +89,7 @@ Public Class FrmPrintLibrary
             Call Set_Tlacitka()
 
         Catch ex As Exception
-            ' For the SModalities interface the error goes to the event log instead of a message
+            ' For the Events interface the error goes to the event log instead of a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, vbExclamation)
         End Try

@@ -122,7 +122,7 @@ Public Class FrmSkupinykNazvu
             SetTlacitka()
 
         Catch ex As Exception
-            ' Technology interface users get the error logged as an event instead of a message
+            ' Events-interface users get the error logged as an event instead of a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

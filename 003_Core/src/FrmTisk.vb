@@ -231,7 +231,7 @@ Public Class FrmTisk
                 Me.Close()
             End If
         Catch ex As Exception
-            ' Users of the private interface get the error as a logged event instead of a message
+            ' Users of the Events interface get the error as a logged event instead of a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 Call NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString() & " " & ex.ToString)

@@ -119,7 +119,7 @@ Public Class FrmUctoLikvidace
             NETCore.UserInterface.MainForm.GetNew.RaiseProgress()
 
         Catch ex As Exception
-            ' When the interface is hidden, the error is logged as an event instead of showing a
+            ' With the Events interface, the error is logged as an event instead of showing a
             ' modal box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

@@ -63,7 +63,7 @@ Public Class Frm_Upresnit_Minicross
 
         Catch ex As Exception
 
-            ' In private view the error is logged as an event instead of shown in a message box.
+            ' In the Events interface the error is logged as an event instead of shown in a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else

@@ -106,7 +106,7 @@ Public Class GetSerialNumsOut
             RS = Nothing
 
         Catch eEx As Exception
-            ' In the Public interface the error is logged instead of shown. Rows read before the
+            ' In the Events interface the error is logged instead of shown. Rows read before the
             ' failure stay in the list.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & eEx.ToString)

@@ -33,7 +33,7 @@ Public Class GetZarazeni
             Me.Loaded = True
 
         Catch ex As Exception
-            ' Desktop users get the error as a private event, others as a message box.
+            ' Users of the Events interface get the error as a private event, others a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

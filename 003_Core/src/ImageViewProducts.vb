@@ -72,7 +72,7 @@ Public Class ImageViewProducts
 
             Catch ex As Exception
 
-                ' In the Classic interface, errors go to the event log instead of a message box.
+                ' In the Events interface, errors go to the event log instead of a message box.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
                 Else

@@ -46,7 +46,7 @@ Partial Public Class IxleZaGrid
     End Sub
     ''' <summary>
     ''' Called on every load start. Appearances that already exist are kept; errors are logged in
-    ''' production and shown as a message box otherwise.
+    ''' the Events interface and shown as a message box otherwise.
     ''' </summary>
     Private Sub CreateApprovingAppearances() 'ak niekedy nema datasource a cell sa nevie kreslit
         Try

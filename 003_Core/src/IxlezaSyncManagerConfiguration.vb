@@ -282,7 +282,7 @@ Public Class IxlezaSyncManagerConfiguration
             Cmd.Connection = NETCore.Database.Connection
             Cmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are only shown, either as an event under the TS interface or as a message
+            ' Errors are only shown, either as an event under the Events interface or as a message
             ' box. Callers cannot tell whether the save succeeded.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

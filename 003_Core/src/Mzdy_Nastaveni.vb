@@ -35,7 +35,7 @@ Public Class Mzdy_Nastaveni
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Users with the Kontrola interface get a logged event instead of a message box.
+            ' Users with the Events interface get a logged event instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString)
             Else

@@ -43,7 +43,7 @@ Public Class Nastaveni_Predkontace_Banka
 
             Set_Tlacitka()
         Catch ex As Exception
-            ' Internet-service sessions log the error as an event instead of showing a modal
+            ' Events-interface sessions log the error as an event instead of showing a modal
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

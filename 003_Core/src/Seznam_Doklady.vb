@@ -388,7 +388,7 @@ Public Class Seznam_Doklady
         Catch ex As Exception
 
             ' Errors are reported, not rethrown, so the cursor restore below always runs. In
-            ' tree-menu mode the error goes to the event log instead of a message box.
+            ' the Events interface the error goes to the event log instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -216,7 +216,7 @@ Public Class Struktura_Editor
         Catch ex As Exception
             Grd.ResumeLayout()
 
-            ' In the Services interface type the error is only logged, so no modal box is shown.
+            ' In the Events interface type the error is only logged, so no modal box is shown.
             If (CurrentConnection.mdCurrent.User.InterfaceType = Login.enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else

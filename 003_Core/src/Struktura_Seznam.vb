@@ -86,7 +86,7 @@ Public Class Struktura_Seznam
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Users of the PrivateEvent interface get the error logged as an event instead of a
+            ' Users of the Events interface get the error logged as an event instead of a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)

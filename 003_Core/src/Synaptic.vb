@@ -47,8 +47,8 @@ Public Class Synaptic
 
             grd.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
         Catch ex As Exception
-            ' Errors never leave this method. Phone users get them in the event feed and everyone
-            ' else gets a message box.
+            ' Errors never leave this method. Events-interface users get them in the event feed and
+            ' everyone else gets a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
             Else

@@ -232,7 +232,7 @@ Public Class Synaptic_Doklady_Seznam_2
 
 
         Catch ex As Exception
-            ' On the XP interface the error is logged as an event. Otherwise it is shown to the
+            ' On the Events interface the error is logged as an event. Otherwise it is shown to the
             ' user.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

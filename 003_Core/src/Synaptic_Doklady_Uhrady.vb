@@ -174,7 +174,7 @@ Public Class Synaptic_Doklady_Uhrady
             Set_Tlacitka()
 
         Catch ex As System.Exception
-            ' With the text-info interface the error is logged as an event instead of shown in a
+            ' With the Events interface the error is logged as an event instead of shown in a
             ' modal box.
             If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -51,7 +51,7 @@ Public Class Synaptic_Kurzy
             Close(stavajici_daneAdapter1)
 
         Catch ex As Exception
-            ' Basic users get the error written to the event log. Everyone else sees a message
+            ' Events-interface users get the error written to the event log. Everyone else sees a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

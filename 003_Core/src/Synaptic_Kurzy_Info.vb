@@ -53,7 +53,7 @@ Public Class Synaptic_Kurzy_Info
             Grd.SetDataBinding(FDataSet, "Tbl")
             NETCore.Database.Close(MySqlDataAdapter)
         Catch ex As Exception
-            ' In the Synaptic interface the error is logged rather than shown in a message box.
+            ' In the Events interface the error is logged rather than shown in a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString)
             Else

@@ -34,7 +34,7 @@ Public Class Synaptic_Kurzy_Ochranne
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Segment interfaces log the error instead of showing a message box.
+            ' The Events interface logs the error instead of showing a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -107,7 +107,7 @@ Public Class Synaptic_Kurzy_Platne
 
     Catch ex As Exception
 
-      ' Errors are not rethrown. The private interface logs them to the event list and other
+      ' Errors are not rethrown. The Events interface logs them to the event list and other
       ' interfaces show a message box. Either way the grid keeps its previous binding.
       If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

@@ -126,7 +126,7 @@ Public Class Synaptic_Phone_Calls
             RaiseEvent event_NewCalls(Me.Grd.Rows.Count)
 
         Catch ex As Exception
-            ' TextInfo users get the error as a private event; all other users get a message box.
+            ' Users of the Events interface get the error as a private event; others get a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Call NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

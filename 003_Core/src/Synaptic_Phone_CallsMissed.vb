@@ -135,7 +135,7 @@ Public Class Synaptic_Phone_CallsMissed
             Loaded = True
         Catch ex As Exception
 
-            ' In the development interface the error goes to the event log list instead of a
+            ' In the Events interface the error goes to the event log list instead of a
             ' blocking message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -318,7 +318,7 @@ Public Class Synaptic_Phone_LineList
             ' recomputed last.
             SetTlacitka()
         Catch ex As Exception
-            ' Users on the experimental interface get the error in the private event list.
+            ' Users on the Events interface get the error in the private event list.
             ' Everyone else gets a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

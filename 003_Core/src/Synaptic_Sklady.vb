@@ -101,7 +101,7 @@ Public Class Synaptic_Sklady
             ' rebound.
             Set_Tlacitka()
         Catch ex As Exception
-            ' Users with the Uzivatel interface type get the error as an event entry. Everyone
+            ' Users with the Events interface type get the error as an event entry. Everyone
             ' else gets a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

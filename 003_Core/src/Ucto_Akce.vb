@@ -63,7 +63,7 @@ Public Class Ucto_Akce
       ' Reports the loaded row count, 0 for an empty result. It is not raised when loading throws.
       RaiseEvent OnLoadItems(Grd.Rows.Count)
     Catch ex As Exception
-      ' Load errors never propagate. They go to the event log in the console interface and to a
+      ' Load errors never propagate. They go to the event log in the Events interface and to a
       ' message box otherwise.
       If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

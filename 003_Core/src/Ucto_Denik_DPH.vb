@@ -121,7 +121,7 @@ FROM   UCTO_DPH  with (nolock)
 
         Catch ex As Exception
 
-            ' Administration-level users get the error as an event. Everyone else gets a message
+            ' Events-interface users get the error as an event. Everyone else gets a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -118,7 +118,7 @@ Public Class Ucto_Denik_Likvidace
             ' record.
             Set_Tlacitka()
         Catch ex As Exception
-            ' Technical interface users get the error in the event list instead of a message box.
+            ' Events-interface users get the error in the event list instead of a message box.
             ' Either way the exception stops here.
             If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

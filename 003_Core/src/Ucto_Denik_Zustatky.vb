@@ -76,7 +76,7 @@ Public Class Ucto_Denik_Zustatky
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' The desktop interface logs the error to the event list. Other interfaces show a
+            ' The Events interface logs the error to the event list. Other interfaces show a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

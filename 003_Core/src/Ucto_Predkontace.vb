@@ -79,7 +79,7 @@ Public Class Ucto_Predkontace
             RaiseEvent OnLoadItems(Grd.Rows.Count)
 
         Catch ex As Exception
-            ' Online sessions log the error as an event. Other sessions show a message box.
+            ' Events-interface sessions log the error as an event. Other sessions show a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -99,7 +99,7 @@ Public Class Ucto_Predkontace_Editor
             End Try
 
         Catch ex As Exception
-            ' The Quido interface logs the error as an event instead of showing a message box.
+            ' The Events interface logs the error as an event instead of showing a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -48,7 +48,7 @@ Public Class addSezona
                 nmToDen.Text = Val(dr("ToDay") & "")
             End If
         Catch ex As Exception
-            ' For the Audit_1 interface the error is logged as an event instead of shown in a
+            ' For the Events interface the error is logged as an event instead of shown in a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -160,7 +160,7 @@ Public Class ctlDataSource
                 End If
             End If
         Catch ex As Exception
-            ' For the MailServer interface type the error is recorded as an event instead of being
+            ' For the Events interface type the error is recorded as an event instead of being
             ' shown in a message box.
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

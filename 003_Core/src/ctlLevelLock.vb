@@ -332,7 +332,7 @@ Public Class ctlLevelLock
             NETCore.Database.Close(Tabulka, Prikaz)
             End Try
         Catch ex As Exception
-            ' In the private interface type the error is logged as an event. In any other
+            ' In the Events interface type the error is logged as an event. In any other
             ' interface type it is shown to the user in a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)

@@ -28,7 +28,7 @@ Public Class ctlMeziskupiny
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' In the Debug interface, errors go to the event list instead of a message box.
+            ' In the Events interface, errors go to the event list instead of a message box.
             If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

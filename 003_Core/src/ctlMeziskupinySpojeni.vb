@@ -88,7 +88,7 @@ Public Class ctlMeziskupinySpojeni
 
             End While
         Catch ex As Exception
-            ' The Windows interface logs the error as an event; any other interface shows a modal
+            ' The Events interface logs the error as an event; any other interface shows a modal
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

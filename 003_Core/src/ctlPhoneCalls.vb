@@ -110,7 +110,7 @@ Public Class ctlPhoneCalls
             ' limit.
             RaiseEvent event_NewCalls(Grd.Rows.Count)
         Catch ex As Exception
-            ' The HTML5 interface gets the error as an event instead of a modal message box.
+            ' The Events interface gets the error as an event instead of a modal message box.
             If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
             Else

@@ -191,7 +191,7 @@ Public Class ctlPhoneLine
                         btnConnect.Text = "Přihlásit "
                     End If
                 Catch ex As Exception
-                    ' TS_GUI users get the error as a private event instead of a message box.
+                    ' Events-interface users get the error as a private event instead of a message box.
                     If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodInfo.GetCurrentMethod.ToString + " " + ex.ToString)
                     Else

@@ -8,7 +8,7 @@ Imports System.Data.SqlClient
 Public Class ctlPrehledImportu
 
     ''' <summary>
-    ''' Reloads the import list into the grid. Errors go to the event list for the XPA interface and
+    ''' Reloads the import list into the grid. Errors go to the event list for the Events interface and
     ''' to a message box otherwise. The cursor is restored either way, since the Catch does not
     ''' rethrow.
     ''' </summary>

@@ -40,7 +40,7 @@ Public Class ctlViewExRate
 
          Loop
       Catch ex As Exception
-         ' Text-interface users get the error as an event, everyone else as a message box.
+         ' Events-interface users get the error as an event, everyone else as a message box.
          If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
             EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
          Else

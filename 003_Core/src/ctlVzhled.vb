@@ -178,7 +178,7 @@ Public Class ctlVzhled
             End If
 
         Catch ex As Exception
-            ' Error reporting rule used throughout: development interfaces log an event, while all
+            ' Error reporting rule used throughout: the Events interface logs an event, while all
             ' others show a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

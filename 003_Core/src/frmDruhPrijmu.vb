@@ -51,7 +51,7 @@ Public Class frmDruhPrijmu
                 NETCore.Database.Close(sSQLReader, sSQLCommand)
             End Try
         Catch ex As Exception
-            ' For the van interface type the error is logged as an event instead of a message box.
+            ' For the Events interface type the error is logged as an event instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

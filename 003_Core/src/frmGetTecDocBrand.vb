@@ -101,7 +101,7 @@ Public Class frmGetTecDocBrand
         Next
       End If
     Catch ex As Exception
-      ' The smart-client interface logs the error as an event instead of showing a message box.
+      ' The Events interface logs the error as an event instead of showing a message box.
       If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else

@@ -57,7 +57,7 @@ Public Class frmItemHistoryInfo
                 it.SubItems("CenaMJ").Appearance.TextHAlign = Infragistics.Win.HAlign.Right
             End While
         Catch ex As Exception
-            ' The touch interface logs the error as an event instead of showing a modal box.
+            ' The Events interface logs the error as an event instead of showing a modal box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

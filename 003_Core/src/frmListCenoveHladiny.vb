@@ -67,7 +67,7 @@ Public Class frmListCenoveHladiny
             Next
 
         Catch ex As Exception
-            ' With the CLI interface type the error is logged as an event instead of shown in a
+            ' With the Events interface type the error is logged as an event instead of shown in a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

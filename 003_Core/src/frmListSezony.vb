@@ -40,7 +40,7 @@ Public Class frmListSezony
             Me.Set_Tlacitka()
 
         Catch ex As Exception
-            ' The desktop interface logs the error as an event, and other interfaces show it in an
+            ' The Events interface logs the error as an event, and other interfaces show it in an
             ' exclamation message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

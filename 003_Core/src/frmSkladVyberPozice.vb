@@ -86,7 +86,7 @@ Public Class frmSkladVyberPozice
 
             Exit Sub
         Catch ex As Exception
-            ' WebUI users get an event instead of a modal message box.
+            ' Events-interface users get an event instead of a modal message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -51,7 +51,7 @@ Public Class frmSlectPhoneLine
                 item.SubItems.Item("name").Value = Trim(rd!Line_Name & "")
             Loop
         Catch ex As Exception
-            ' svcIF users get the error as an event instead of a message box.
+            ' Events-interface users get the error as an event instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

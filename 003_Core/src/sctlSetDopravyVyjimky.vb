@@ -52,7 +52,7 @@ Public Class sctlSetDopravyVyjimky
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Errors are not rethrown; WinSE users get a private event, everyone else a message
+            ' Errors are not rethrown; under Events a private event is added, otherwise a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -64,7 +64,7 @@ Public Class BinaryImagesProducts
             SQLCommand.Connection = Database.Connection
             SQLCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' Expert users get the error as an event entry and everyone else gets a message box.
+            ' The Events interface gets the error as an event entry and every other one a message box.
             ' The error is not rethrown, so callers cannot tell that the delete failed.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod.ToString + " " + ex.ToString)

@@ -75,7 +75,7 @@ Public Class UserAdvancedRights
             End If
             Return vr
         Catch ex As Exception
-            ' In the extended interface the error is only logged and the function returns its
+            ' In the Events interface the error is only logged and the function returns its
             ' default False without a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString) : Exit Function
             MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation, Nothing) : Return False

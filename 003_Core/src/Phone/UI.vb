@@ -32,7 +32,7 @@ Public Class UI
                 Return intID
             Catch ex As Exception
                 ' If the query throws, the getter ends without a Return and yields 0, not -1.
-                ' Android interfaces get the error as a private text event, and other interfaces
+                ' The Events interface gets the error as a private text event, and other interfaces
                 ' get a message box.
                 If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -93,7 +93,7 @@ Namespace Printing
 
 
             Catch ex As Exception
-                ' With a PDA interface the error goes to the private event list instead of a
+                ' With the Events interface the error goes to the private event list instead of a
                 ' message box; the handlers below do the same.
                 If currentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

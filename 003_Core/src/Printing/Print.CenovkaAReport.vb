@@ -219,7 +219,7 @@ Namespace Printing
                 MainForm.GetNew.RaiseProgress()
 
             Catch ex As Exception
-                ' With a text-only interface the error goes to the event list instead of a message
+                ' With the Events interface the error goes to the event list instead of a message
                 ' box, so no dialog is shown in that mode.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -40,8 +40,8 @@ Partial Public Class Print
                 NETCore.Database.Close(l_cmd2)
             End If
         Catch ex As Exception
-            ' Console sessions get the error as a private event, because a message box would block
-            ' with nobody to close it. Other sessions get a message box.
+            ' Events-interface sessions get the error as a private event, because a message box
+            ' would block with nobody to close it. Other sessions get a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -47,7 +47,7 @@ Namespace Printing
 
             Catch ex As Exception
                 If se IsNot Nothing Then se.Close()
-                ' BlackBox users get no message box. The error is recorded as a private event, so
+                ' Events-interface users get no message box. The error is recorded as a private event, so
                 ' nothing waits on user input.
                 If (Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString() & " " & ex.ToString)

@@ -478,7 +478,7 @@ Namespace Printing
                     cBoxInfrag.SelectedIndex = 0
                 End If
             Catch ex As Exception
-                ' In the console interface the error is written as a private event instead of a
+                ' In the Events interface the error is written as a private event instead of a
                 ' message box, so no dialog waits for a user.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() + " " + ex.ToString())

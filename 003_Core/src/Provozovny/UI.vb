@@ -41,7 +41,7 @@ Public Class UI
                 Cbo.SelectedIndex = 0
             End If
         Catch ex As Exception
-            ' Developers get the error logged as a private event, other users see a message box.
+            ' Events-interface users get the error logged as a private event, others see a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else

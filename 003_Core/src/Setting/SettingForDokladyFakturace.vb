@@ -504,7 +504,7 @@ Namespace Setting
                     DnesniDUZP = IIf(Val(cmd.ExecuteScalar & "") = 1, True, False)
                     Exit Property
                 Catch ex As Exception
-                    ' The error is added as a private event when the user's interface type is GUI,
+                    ' The error is added as a private event when the user's interface type is Events,
                     ' and shown in a message box for any other type. Either way the flag reads
                     ' False.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
@@ -531,7 +531,7 @@ Namespace Setting
                     Kredit_BlokovatVydejky = IIf(Val(cmd.ExecuteScalar & "") = 1, True, False)
                     Exit Property
                 Catch ex As Exception
-                    ' Same error handling as DnesniDUZP: the event goes to the log for GUI users
+                    ' Same error handling as DnesniDUZP: the event goes to the log under Events
                     ' and to a message box otherwise, and the flag reads False.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
@@ -557,7 +557,7 @@ Namespace Setting
                     Kredit_BlokovatFaktury = IIf(Val(cmd.ExecuteScalar & "") = 1, True, False)
                     Exit Property
                 Catch ex As Exception
-                    ' Same error handling as DnesniDUZP: the event goes to the log for GUI users
+                    ' Same error handling as DnesniDUZP: the event goes to the log under Events
                     ' and to a message box otherwise, and the flag reads False.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

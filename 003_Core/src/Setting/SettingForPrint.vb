@@ -62,7 +62,7 @@ Public Class SettingForPrint
                 vrDocSetings.ReportQry = ""
                 vrDocSetings.DocName = ""
                 vrDocSetings.Orientation = ""
-                ' A console-type interface reports the error through the private event channel.
+                ' The Events interface reports the error through the private event channel.
                 ' Every other interface shows a message box.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

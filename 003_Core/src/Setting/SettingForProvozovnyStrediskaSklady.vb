@@ -230,7 +230,7 @@ Namespace Setting
                     End If
 
                 Catch ex As Exception
-                    ' On a tablet interface the error goes to the private event list. Otherwise it
+                    ' On the Events interface the error goes to the private event list. Otherwise it
                     ' is shown in a message box.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -66,7 +66,7 @@ Public Class Prevod
             Return ID_Prevod
 
         Catch ex As Exception
-            ' The Winer interface logs the error as an event, and any other interface shows a
+            ' The Events interface logs the error as an event, and any other interface shows a
             ' message box. The caller gets -1 in both cases.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

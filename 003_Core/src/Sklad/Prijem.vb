@@ -62,7 +62,7 @@ Public Class Prijem
 
             Return iID
         Catch ex As Exception
-            ' Handheld terminals log to the event list instead of showing a dialog.
+            ' The Events interface logs to the event list instead of showing a dialog.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, _
                     "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -28,8 +28,8 @@ Public Class Uctovani
     End Property
 
     ''' <summary>
-    ''' Re-posts one document item. Errors are not rethrown: power users get an event entry, others
-    ''' a message box. The command is closed in either case.
+    ''' Re-posts one document item. Errors are not rethrown: the Events interface gets an event
+    ''' entry, others a message box. The command is closed in either case.
     ''' </summary>
     Public Shared Sub PreuctovatPolozku(ByVal IDPolozka As Integer)
         Dim cmd As SqlClient.SqlCommand

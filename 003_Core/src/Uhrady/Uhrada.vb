@@ -93,7 +93,7 @@ Public Class Uhrada
             SQL.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' Errors are reported and not rethrown. The Windows interface gets an event, and any
+            ' Errors are reported and not rethrown. The Events interface gets an event, and any
             ' other gets a message box.
             If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

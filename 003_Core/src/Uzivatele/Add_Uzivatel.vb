@@ -112,7 +112,7 @@ Public Class Add_Uzivatel
                         Case Login.Enums.InterfaceTypes.Events
                             Me.cboInterface.SelectedIndex = 1
                         ' An unknown stored value is shown as the first item, so saving stores
-                        ' Normal_Typical in its place.
+                        ' the first item's value in its place.
                         Case Else
                             Me.cboInterface.SelectedIndex = 0
                     End Select
@@ -120,7 +120,7 @@ Public Class Add_Uzivatel
                 End If
 
             Catch ex As Exception
-                ' Under the Debug_Typical interface, errors go to the event list instead of a
+                ' Under the Events interface, errors go to the event list instead of a
                 ' message box.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

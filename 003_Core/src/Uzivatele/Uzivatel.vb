@@ -277,7 +277,7 @@ Namespace Uzivatele
 				Dim Temp As Login.Enums.InterfaceTypes = Val(cmd.ExecuteScalar & "")
 				Database.Close(cmd)
 				' 0 comes from a NULL column or a missing user, and both fall back to
-				' _TraditionalButton.
+				' InterfaceTypes.Events.
 				If Temp = 0 Then
 					Return Login.Enums.InterfaceTypes.Events
 				Else

@@ -50,7 +50,7 @@ Partial Public Class ctlCenoveHladiny
   End Sub
 
   ''' <summary>
-  ''' Reports an error caught in Metoda. Under the ActiveX interface the error goes to the event list
+  ''' Reports an error caught in Metoda. Under the Events interface the error goes to the event list
   ''' instead of a message box.
   ''' </summary>
   Private Sub ZobrazitChybu(ByVal Metoda As String, ByVal ex As Exception)

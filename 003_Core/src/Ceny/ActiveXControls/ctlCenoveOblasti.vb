@@ -55,7 +55,7 @@ Public Class ctlCenoveOblasti
     End Sub
 
     ''' <summary>
-    ''' Reports an error caught in Metoda. Under the ActiveX interface the error is logged as an
+    ''' Reports an error caught in Metoda. Under the Events interface the error is logged as an
     ''' event instead of shown in a message box.
     ''' </summary>
     Private Sub ZobrazitChybu(ByVal Metoda As String, ByVal ex As Exception)

@@ -192,7 +192,7 @@ Namespace NETCore.BI
                         Return New TurnoverInfo(0, 0)
                     End If
                 Catch ex As Exception
-                    ' Errors are shown rather than rethrown. The web interface gets an event, and
+                    ' Errors are shown rather than rethrown. The Events interface gets an event, and
                     ' any other interface gets a message box.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -20,7 +20,7 @@ Namespace NETCore.BonusSystem
                     AvailablePoints = cSysnum(CStr(myCmd.ExecuteScalar & ""))
                     Database.Close(myCmd)
                 Catch ex As Exception
-                    ' Errors go to the event feed under MetroUI and to a message box otherwise;
+                    ' Errors go to the event feed under Events and to a message box otherwise;
                     ' every member repeats this and none rethrows.
                     If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

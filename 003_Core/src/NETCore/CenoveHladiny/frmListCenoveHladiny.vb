@@ -76,7 +76,7 @@ Public Class Hladina
                 Nazev = Microsoft.VisualBasic.Trim(cmd.ExecuteScalar & "")
                 Database.Close(cmd)
             Catch ex As Exception
-                ' A non-interactive session has no one to close a dialog, so the error goes out as
+                ' The Events interface has no one to close a dialog, so the error goes out as
                 ' a _textinfo event instead of a message box.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)

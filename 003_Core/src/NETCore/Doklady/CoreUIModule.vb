@@ -261,7 +261,7 @@ Namespace NETCore.Doklady
 
                 Catch e As Exception
 
-                    ' In the private interface type the error is logged as an event. Otherwise a
+                    ' In the Events interface type the error is logged as an event. Otherwise a
                     ' modal message box blocks until it is closed.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & e.ToString)

@@ -60,7 +60,7 @@ Namespace NETCore.Exporting
                 ' without the main window.
                 If Core.NETCore.UserInterface.MainForm.GetNew() Is Nothing = False Then Core.NETCore.UserInterface.MainForm.GetNew.RaiseProgress()
             Catch ex As Exception
-                ' Text-interface users get the error as an event; everyone else gets a message
+                ' Events-interface users get the error as an event; everyone else gets a message
                 ' box.
                 If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -28,7 +28,7 @@ Public Class ImportSessions
             Database.Close(ExeCom)
             Return NewID
         Catch ex As Exception
-            ' Under the ProgramP interface the error is logged as an event instead of shown in a
+            ' Under the Events interface the error is logged as an event instead of shown in a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

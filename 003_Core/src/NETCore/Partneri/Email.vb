@@ -257,7 +257,7 @@ Public Class Email
             Return _Collection
 
         Catch ex As Exception
-            ' In the Private interface the error goes to the event list instead of a message box.
+            ' In the Events interface the error goes to the event list instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

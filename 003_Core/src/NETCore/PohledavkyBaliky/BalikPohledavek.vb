@@ -68,7 +68,7 @@ Namespace NETCore.PohledavkyBaliky
                     Database.Close(SQLDataReader1, SQLCommand)
                 End Try
             Catch ex As Exception
-                ' Errors go to the event log for command-line users and to a message box
+                ' Errors go to the event log for Events-interface users and to a message box
                 ' otherwise. The method then returns normally, so one failure here ends the loop
                 ' over the remaining customers.
                 If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then

@@ -185,7 +185,7 @@ Public Class PokladniDoklad
                 Return -1
             End If
         Catch ex As Exception
-            ' Errors go to the private event list in the grid interface and to a message box
+            ' Errors go to the private event list in the Events interface and to a message box
             ' otherwise. They are not rethrown.
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

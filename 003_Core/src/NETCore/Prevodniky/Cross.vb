@@ -62,7 +62,7 @@ Namespace NETCore.Prevodniky
                 If Database.isSQLErr(excep.ToString) Then
                     MsgBox("DATABASE LEVEL ERROR:" & vbNewLine & Database.SQLErrToText(excep.ToString), MsgBoxStyle.Exclamation)
                 Else
-                    ' Extended-interface users get the error in the event panel. Everyone else
+                    ' Events-interface users get the error in the event panel. Everyone else
                     ' gets a message box. The same rule is repeated in every handler below.
                     If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & excep.ToString)

@@ -107,7 +107,7 @@ Public Class Nazev
                 If dr Is Nothing Then Database.Close(cmd) Else Database.Close(dr, cmd)
             End Try
         Catch ex As Exception
-            ' In the service interface the error goes to the event log instead of a message box.
+            ' In the Events interface the error goes to the event log instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

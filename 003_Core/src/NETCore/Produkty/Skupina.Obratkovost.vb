@@ -22,7 +22,7 @@ Namespace NETCore.Produkty
         ''' <summary>
         ''' Computes the turnover identifier of every active group and stores it in IdentifC (see the
         ''' file's header). GenerateEvents: the start, the end and a failure go to the event log (the
-        ''' scheduled task); otherwise a failure is shown (or logged under the WCF interface), as in
+        ''' scheduled task); otherwise a failure is shown (or logged under the Events interface), as in
         ''' Ceny.Nakupni.Skupinove.UpdateRefferencePrices. Returns the number of groups classified,
         ''' -1 on failure.
         ''' </summary>

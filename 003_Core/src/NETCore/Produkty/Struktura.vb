@@ -556,7 +556,7 @@ Public Class Struktura
             mCommand.ExecuteNonQuery()
         Catch ex As Exception
             mError = ex
-            ' Errors are reported, not rethrown: as a private event in the modern interface,
+            ' Errors are reported, not rethrown: as a private event in the Events interface,
             ' otherwise as a message box.
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & mError.ToString)

@@ -46,7 +46,7 @@ Namespace NETCore.Reklamace
                 cmd.ExecuteNonQuery()
                 Return True
             Catch ex As Exception
-                ' Silent interfaces get an event instead of a message box. Either way the claim
+                ' The Events interface gets an event instead of a message box. Either way the claim
                 ' stays and False is returned.
                 If (CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events) Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString) Else MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 Return False

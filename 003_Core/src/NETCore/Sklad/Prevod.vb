@@ -54,7 +54,7 @@ Namespace NETCore.Sklad
         ''' <summary>
         ''' Works on the database directly, without going through the implementation. It returns
         ''' True once the batch runs and False after any exception. Errors are reported as an event
-        ''' in service sessions and shown in a message box otherwise.
+        ''' under the Events interface and shown in a message box otherwise.
         ''' </summary>
         Public Shared Function DeleteItemOverride(ByVal ID As Integer) As Boolean
             Try

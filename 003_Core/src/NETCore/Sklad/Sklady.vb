@@ -1,7 +1,7 @@
 Imports InterfaceDefinition
 Namespace NETCore.Sklad
     ''' <summary>
-    ''' Shared helpers that read store records. Each reports an error by event in the WPF interface
+    ''' Shared helpers that read store records. Each reports an error by event in the Events interface
     ''' or by message box otherwise, then returns a fallback value.
     ''' </summary>
     Public Class Sklady

@@ -3,7 +3,7 @@ Imports Core.Global
 Namespace NETCore.Strediska
     ''' <summary>
     ''' Lookups on PROVOZOVNY_CIS_Strediska by branch ID. Except Nazev, each catches its own errors
-    ''' and returns a fallback. Silent interfaces get an event, others a message box.
+    ''' and returns a fallback. The Events interface gets an event, others a message box.
     ''' </summary>
     Public Class Stredisko
         ''' <summary>

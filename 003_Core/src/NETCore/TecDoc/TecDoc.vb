@@ -46,7 +46,7 @@ Public Class TecDoc
 
             getVehicleModels2 = t.getVehicleModels2(VehicleModels)
         Catch ex As Exception
-            ' ES2 users get the error written to the private event log instead of a message box.
+            ' The Events interface gets the error in the private event log instead of a message box.
             ' In both cases the caller receives Nothing and has to check for it.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

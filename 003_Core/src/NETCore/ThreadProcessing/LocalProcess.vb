@@ -251,7 +251,7 @@ DoAgain:
 
 
         Catch ex As Exception
-            ' Web sessions log the error as an event instead of showing a modal message box.
+            ' Events-interface sessions log the error as an event instead of showing a modal message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

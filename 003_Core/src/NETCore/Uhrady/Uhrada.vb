@@ -27,7 +27,7 @@ Namespace NETCore.Uhrady
           cmdDelete.ExecuteNonQuery()
           Return True
         Catch ex As Exception
-          ' Network-interface sessions log the error as an event instead of showing a message box.
+          ' Events-interface sessions log the error as an event instead of showing a message box.
           If Core.CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
             Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
           Else

@@ -252,7 +252,7 @@ Namespace NETCore.UserInterface
                     ctl.Dispose()
                 End If
             Catch ex As Exception
-                ' A console interface has no window for a message box, so the error goes to the
+                ' The Events interface has no window for a message box, so the error goes to the
                 ' event log instead.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)

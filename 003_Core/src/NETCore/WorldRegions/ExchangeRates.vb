@@ -379,7 +379,7 @@ Namespace NETCore.WorldRegions
                 End If
 
             Catch ex As Exception
-                ' Web sessions get the error logged as an event instead of a message box.
+                ' Events-interface sessions get the error logged as an event instead of a message box.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else

@@ -25,7 +25,7 @@ Namespace NETCore.ZpetneListy
 
                 Return True
             Catch ex As Exception
-                ' Private clients get the error as an event instead of a message box; either way
+                ' The Events interface gets the error as an event instead of a message box; either way
                 ' the caller only sees False.
                 If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

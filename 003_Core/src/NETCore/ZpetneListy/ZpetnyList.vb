@@ -119,7 +119,7 @@ Public Class ZpetnyList
 
             Return True
         Catch ex As Exception
-            ' Users of the Private interface type get an event entry instead of a message box.
+            ' Users of the Events interface type get an event entry instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -63,7 +63,7 @@ Public Class sctlAutomatickePolozky
             NETCore.Database.Close(da)
             Set_Tlacitka()
         Catch ex As Exception
-            ' In the console interface the error is logged as an event instead of opening a
+            ' In the Events interface the error is logged as an event instead of opening a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

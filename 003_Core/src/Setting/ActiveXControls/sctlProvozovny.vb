@@ -42,7 +42,7 @@ Public Class sctlProvozovny
             ' selection.
             Set_Tlacitka()
         Catch e As Exception
-            ' In the Refresh_Control interface, errors are logged as an event instead of raising a
+            ' In the Events interface, errors are logged as an event instead of raising a
             ' modal box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & e.ToString)

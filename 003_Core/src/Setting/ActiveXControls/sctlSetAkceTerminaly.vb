@@ -81,7 +81,7 @@ Public Class sctlSetAkceTerminaly
             NETCore.Database.Close(adp)
         Catch ex As Exception
 
-            ' In the Service interface, errors are logged instead of shown in a message box.
+            ' In the Events interface, errors are logged instead of shown in a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString() & " " & ex.ToString())
             Else

@@ -102,7 +102,7 @@ Public Class sctlSetBankovniUcty
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' In the web interface the error goes out as an event instead of a message box.
+            ' In the Events interface the error goes out as an event instead of a message box.
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else

@@ -64,7 +64,7 @@ Public Class sctlSetDopravy
             Set_Tlacitka()
             RaiseEvent OnLoadItems(Grd.Rows.Count)
         Catch ex As Exception
-            ' With the private interface type the error is logged as an event instead of being
+            ' With the Events interface type the error is logged as an event instead of being
             ' shown in a message box.
             If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

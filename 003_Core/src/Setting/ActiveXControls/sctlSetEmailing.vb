@@ -87,7 +87,7 @@ Public Class sctlSetEmailing
 
             Set_Tlacitka()
         Catch ex As Exception
-            ' In the mixed interface the error is logged as an event instead of a modal message
+            ' In the Events interface the error is logged as an event instead of a modal message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

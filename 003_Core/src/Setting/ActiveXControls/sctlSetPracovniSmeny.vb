@@ -75,7 +75,7 @@ Public Class sctlSetPracovniSmeny
             NETCore.Database.Close(da)
 
         Catch ex As Exception
-            ' With the Windows interface type the error goes to the event list; every other
+            ' With the Events interface type the error goes to the event list; every other
             ' interface type shows a message box.
             Select Case CurrentConnection.mdCurrent.User.InterfaceType
                 Case Login.Enums.InterfaceTypes.Events

@@ -27,7 +27,7 @@ Public Class sctlSetSklady
       Me.chkPrevodChyb.Checked = SettingForProvozovnyStrediskaSklady.NabizetPrevodChybvDodavce
 
     Catch ex As Exception
-      ' Private-interface users get the error as an event instead of a message box.
+      ' Events-interface users get the error as an event instead of a message box.
       If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
         NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
       Else

@@ -108,7 +108,7 @@ Public Class sctlSetVazbaDopravaUhrada
             RaiseEvent OnLoadItems(Grd.Rows.Count)
 
         Catch Excp As Exception
-            ' In the Light interface the error goes to the private event list. Otherwise it is
+            ' In the Events interface the error goes to the private event list. Otherwise it is
             ' shown in a message box.
             If mdCurrent.User.InterfaceType = Core.Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & Excp.ToString)

@@ -50,8 +50,8 @@ Public Class sctlSetZpusobyPlatby
 
   ''' <summary>
   ''' Reloads the whole grid, newest ID first, then resets the buttons and reports the row count. On
-  ''' failure the grid keeps its previous rows and the error goes to the event list in GUI mode,
-  ''' otherwise to a message box.
+  ''' failure the grid keeps its previous rows and the error goes to the event list in the Events
+  ''' interface, otherwise to a message box.
   ''' </summary>
   Private Sub Nacist()
     Try

@@ -61,7 +61,7 @@ Public Class sctlStrediska
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' In the MODERN interface the error goes to the event list; otherwise it is shown in a
+            ' In the Events interface the error goes to the event list; otherwise it is shown in a
             ' message box.
             If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

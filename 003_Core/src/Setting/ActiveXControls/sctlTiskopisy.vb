@@ -98,7 +98,7 @@ Public Class sctlTiskopisy
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' For the Assistant interface the error is logged as an event instead of shown. Both
+            ' For the Events interface the error is logged as an event instead of shown. Both
             ' paths include the method name and the full exception text.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -124,7 +124,7 @@ Public Class sctlVSRedirect
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' In the Config interface the error is logged as an event and no message box is shown.
+            ' In the Events interface the error is logged as an event and no message box is shown.
             If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                 UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -167,7 +167,7 @@ Public Class set_Dochazka
     End Sub
     ''' <summary>
     ''' As with shifts, ID is the assignment row's ID, which DeleteOpravneniAkce deletes by. Errors
-    ''' go to the private event log for the Priore interface and to a message box otherwise.
+    ''' go to the private event log for the Events interface and to a message box otherwise.
     ''' </summary>
     Private Sub NacistAkceOpravneni()
         Try

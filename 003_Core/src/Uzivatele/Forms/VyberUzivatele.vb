@@ -93,7 +93,7 @@ Public Class VyberUzivatele
                 End If
             Next
         Catch ex As Exception
-            ' Errors go to the event log for the old Windows interface and to a message box
+            ' Errors go to the event log for the Events interface and to a message box
             ' otherwise. The cursor is reset below either way.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

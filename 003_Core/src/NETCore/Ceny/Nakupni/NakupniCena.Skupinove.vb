@@ -189,7 +189,7 @@ Namespace NETCore.Ceny.Nakupni
                 End Select
             Catch ex As Exception
                 ' With GenerateEvents, only the message goes to the event log. Otherwise the full
-                ' exception is logged under WCF or shown in a message box.
+                ' exception is logged under Events or shown in a message box.
                 If GenerateEvents Then
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, ex.Message.ToString)
                 Else

@@ -12,8 +12,8 @@ Namespace NETCore.Ceny.Prodejni
 ''' area. ID_Hladina 0 holds the counter price and margin. Every level in GLOBAL_CenoveHladiny with
 ''' ID above 0 holds a sale price derived from the counter price by a discount. Every lookup
 ''' compares isnull(ID_Area,-1), so area -1 also matches rows whose ID_Area is NULL. Errors are
-''' shown as a MsgBox, or posted as a UI event for the web interface, and are not passed to the
-''' caller. The one exception is NavrhnoutProdejniCenikSkupin on the web.
+''' shown as a MsgBox, or posted as a UI event for the Events interface, and are not passed to the
+''' caller. The one exception is NavrhnoutProdejniCenikSkupin under Events.
 ''' </summary>
 Public Class Produktove
 
@@ -1028,7 +1028,7 @@ Public Class Produktove
 
             Dim CMD As SqlClient.SqlCommand
 
-            ' The web interface gets progress as UI events instead of the progress bar.
+            ' The Events interface gets progress as UI events instead of the progress bar.
             If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MainForm.GetNew.RaiseProgress(3, 1, Translator.LocalizedStringByKey("<LS:880#>")) Else UIPrivate.AddEvent(PrivateEvent._TextInfo, Translator.LocalizedString(880))
 
             SQL &= "DELETE    SKLAD_Produkty_Ceny "
@@ -1168,7 +1168,7 @@ Public Class Produktove
             Database.Close(CMD)
 
         Catch ex As Exception
-            ' Outside the web interface the error is shown. On the web it propagates to the
+            ' Outside the Events interface the error is shown. Under Events it propagates to the
             ' caller, unlike in the other methods here.
             If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then

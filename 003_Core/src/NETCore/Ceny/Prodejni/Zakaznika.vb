@@ -1595,7 +1595,7 @@ Namespace NETCore.Ceny.Prodejni
                 End If
                 Return Rabat
             Catch ex As Exception
-                ' Any error is reported, as an event in Automat mode or a message box otherwise,
+                ' Any error is reported, as an event in the Events interface or a message box otherwise,
                 ' and 0 is returned, the same value as no discount.
                 If CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -169,7 +169,7 @@ Namespace NETCore.Doklady.Vydane
                 End If
 
             Catch ex As Exception
-                ' In the Ultimate interface, errors go to the private event log instead of a
+                ' In the Events interface, errors go to the private event log instead of a
                 ' message box. The same pattern repeats throughout this class.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -77,7 +77,7 @@ Public Class Objednavka
             cmd.ExecuteNonQuery()
             Return True
         Catch ex As Exception
-            ' Under the Application interface type the error is logged as a private event; under
+            ' Under the Events interface type the error is logged as a private event; under
             ' any other type a message box is shown. Either way the exception stops here and False
             ' is returned.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
@@ -199,7 +199,7 @@ Public Class Objednavka
         Catch ex As Exception
             ' If the exception comes before the result is assigned, the function returns 0 rather
             ' than -1; once assigned, newID is kept. Errors here always go to a message box,
-            ' without the Application-interface branch used in Delete.
+            ' without the Events-interface branch used in Delete.
             MsgBox(Translator.LocalizedStringByKey("<LS:2594#>") & ex.ToString, MsgBoxStyle.Exclamation)
         End Try
     End Function

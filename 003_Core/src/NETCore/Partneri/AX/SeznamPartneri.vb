@@ -259,7 +259,7 @@ Public Class SeznamPartneri
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Errors go to the event list for PrivateSpolecnik users and to a message box for
+            ' Errors go to the event list for Events-interface users and to a message box for
             ' everyone else. Nacist never passes an exception to its caller.
             If (CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events) Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -8,7 +8,7 @@ Public Class StavySkladu
 
     ''' <summary>
     ''' Inserts one stock row. ID_Produkt and ID_Skupina are filled later by UpdateItems_ProduktIDs.
-    ''' Errors are not rethrown: under Quido_Server they go to the event log, otherwise a MsgBox
+    ''' Errors are not rethrown: under Events they go to the event log, otherwise a MsgBox
     ''' opens.
     ''' </summary>
     Public Shared Sub CreateItem(ByVal IDDodavatel As Integer, _

@@ -232,7 +232,7 @@ Public Class Polozka_Sluzba
                 MsgBox(Translator.LocalizedStringByKey("<LS:2748#>"), MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-            ' A console interface has no one to dismiss a message box, so the error is logged as
+            ' The Events interface has no one to dismiss a message box, so the error is logged as
             ' an event there.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

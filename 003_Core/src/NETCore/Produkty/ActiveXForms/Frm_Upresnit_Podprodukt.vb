@@ -124,7 +124,7 @@ Public Class Frm_Upresnit_Podprodukt
 
             Grd.Focus()
         Catch ex As Exception
-            ' In the ACTIVEX interface the error goes to the event log instead of a message box;
+            ' In the Events interface the error goes to the event log instead of a message box;
             ' the grid then stays empty.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

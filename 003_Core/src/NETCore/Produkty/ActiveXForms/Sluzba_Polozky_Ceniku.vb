@@ -108,7 +108,7 @@ Public Class Sluzba_Polozky_Ceniku
             Grd.DisplayLayout.Bands(0).Columns("Cena_MJ").Format = "# ### ##0.00"
 
         Catch ex As Exception
-            ' With the ServiceNew interface the error is sent to the UI as an event; otherwise it
+            ' With the Events interface the error is sent to the UI as an event; otherwise it
             ' is shown in a message box.
             If (CurrentConnection.mdCurrent.User.InterfaceType = InterfaceTypes.Events) Then
                 EventsPrivate.UI.UIPrivate.AddEvent(PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)

@@ -84,7 +84,7 @@ Public Class Get_Nazev
             ' the selected rows.
             Set_Tlacitka()
         Catch Ex As Exception
-            ' The Mobi interface logs the error as an event; every other interface shows a message
+            ' The Events interface logs the error as an event; every other interface shows a message
             ' box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then NETCore.EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, ("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & Ex.ToString))
             If CurrentConnection.mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & Ex.ToString, MsgBoxStyle.Exclamation)

@@ -85,7 +85,7 @@ Public Class ctlNazvy
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' With the invisible interface type, errors are logged as events instead of showing a
+            ' With the Events interface type, errors are logged as events instead of showing a
             ' message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & (System.Reflection.MethodInfo.GetCurrentMethod.ToString) & " " & ex.ToString)

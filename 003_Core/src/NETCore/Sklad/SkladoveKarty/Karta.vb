@@ -80,7 +80,7 @@ Namespace NETCore.Sklad.SkladoveKarty
             Try
                 SQLcmd.ExecuteNonQuery()
             Catch ex As Exception
-                ' In the text interface errors go to the private event list instead of a message
+                ' In the Events interface errors go to the private event list instead of a message
                 ' box. The same two-way report is used throughout this class.
                 If mdCurrent.User.InterfaceType = InterfaceTypes.Events Then
                     UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)

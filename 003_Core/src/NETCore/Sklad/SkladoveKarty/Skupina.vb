@@ -96,7 +96,7 @@ Public Class Skupina
                 Return zustatek
 
             Catch ex As Exception
-                ' In a web-service session, the error goes out as a UI event instead of a modal
+                ' In the Events interface, the error goes out as a UI event instead of a modal
                 ' MsgBox. All handlers in this class follow the same split.
                 If CurrentConnection.mdCurrent.User.InterfaceType = Global.Core.Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Private_Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)

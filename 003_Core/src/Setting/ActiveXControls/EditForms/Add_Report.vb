@@ -246,7 +246,7 @@ Public Class Add_Report
             Grd.SetDataBinding(dataset, "Tbl")
             Core.NETCore.Database.Close(adapter)
         Catch exc As Exception
-            ' Errors go to the event list for web users and to a message box for all others.
+            ' Errors go to the event list for Events-interface users and to a message box for all others.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & exc.ToString)
             Else

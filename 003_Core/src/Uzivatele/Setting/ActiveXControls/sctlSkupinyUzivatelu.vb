@@ -34,7 +34,7 @@ Public Class sctlSkupinyUzivatelu
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' Priv interfaces log the error to the event list instead of showing a message box.
+            ' The Events interface logs the error to the event list instead of showing a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
             Else

@@ -56,7 +56,7 @@ Public Class sctlUctyUzivatele
             Set_Tlacitka()
 
         Catch ex As Exception
-            ' In GUI mode the error goes to the event list instead of a message box.
+            ' In the Events interface the error goes to the event list instead of a message box.
             If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._TextInfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString)
             Else
