@@ -3,8 +3,8 @@ Namespace Enums
     ''' <summary>
     ''' Interface (front end) the user logs in with. The login dialog offers the first six. Events
     ''' is a host without a window of its own: Core tests it only to post an event to the private
-    ''' event list instead of showing a message box. It has the value 3, the same value Core
-    ''' compares with (InterfaceType = 3) and ActiveUser.enumInterfaces.enumEvents.
+    ''' event list instead of showing a message box. It has the value 3, the same value as
+    ''' ActiveUser.enumInterfaces.enumEvents, which Core also compares with.
     ''' </summary>
     Public Enum InterfaceTypes
         Standard = 1

@@ -368,9 +368,9 @@ Public Class ctlLevelLock2
             End Try
 
         Catch ex As Exception
-            ' For interface type 3 the error goes to the private event list instead of a blocking
+            ' For the Events interface the error goes to the private event list instead of a blocking
             ' message box.
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -565,7 +565,7 @@ Public Class ctlLevelLock2
             rsInserter.Update()
         End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

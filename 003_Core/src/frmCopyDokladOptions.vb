@@ -252,8 +252,8 @@ Public Class frmCopyDokladOptions
             End If
 
         Catch ex As Exception
-            ' With InterfaceType 3 the error is logged as an event and no message box is shown.
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            ' With the Events interface the error is logged as an event and no message box is shown.
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
             Else
                 MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)
@@ -366,7 +366,7 @@ Public Class frmCopyDokladOptions
 
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString())
             Else
                 MsgBox("Chyba v : " + System.Reflection.MethodBase.GetCurrentMethod().ToString() + " " + ex.ToString(), MsgBoxStyle.Exclamation)

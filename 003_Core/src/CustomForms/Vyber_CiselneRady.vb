@@ -54,9 +54,9 @@ Public Class Vyber_CiselneRady
                 Grd.Rows(0).Activate()
             End If
         Catch e As Exception ' Chyba
-            ' With InterfaceType 3 the error goes to the private event list instead of a modal
+            ' With the Events interface the error goes to the private event list instead of a modal
             ' message box.
-            If CurrentConnection.User.InterfaceType = 3 Then
+            If CurrentConnection.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & e.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & e.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)

@@ -54,10 +54,10 @@ Public Class sctlSetExportyDopravcu
             RaiseEvent OnLoadItems(Grd.Rows.Count)
 
         Catch ex As Exception
-            ' Exactly one of these two runs. Interface type 3 logs the error as an event, and
+            ' Exactly one of these two runs. The Events interface logs the error as an event, and
             ' every other type shows a message box.
-            If mdCurrent.User.InterfaceType = 3 Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
-            If mdCurrent.User.InterfaceType <> 3 Then MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            If mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then EventsPrivate.UI.UIPrivate.AddEvent(EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString)
+            If mdCurrent.User.InterfaceType <> Login.Enums.InterfaceTypes.Events Then MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Private Sub Grd_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grd.InitializeLayout

@@ -555,7 +555,7 @@ Public Class Doklad
 
     ''' <summary>
     ''' Copies the supplier's current name, address, registration numbers, contacts and bank account
-    ''' onto the document header, each cut to its column width. With InterfaceType 3, errors go to
+    ''' onto the document header, each cut to its column width. With the Events interface, errors go to
     ''' the private event log instead of a message box, as in the other handlers here.
     ''' </summary>
     Public Shared Sub ImportInfoDodavatel(ByVal ID As Integer, ByVal IDDodavatel As Integer, ByVal IDMena As Integer)
@@ -566,7 +566,7 @@ Public Class Doklad
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -669,7 +669,7 @@ Public Class Doklad
                 Return -1
             End If
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -744,7 +744,7 @@ Public Class Doklad
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -777,7 +777,7 @@ Public Class Doklad
                 ZaplaceneZalohy.Castka = 0
                 ZaplaceneZalohy.CastkaCizi = 0
 
-                If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+                If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -940,7 +940,7 @@ lebl1:
 
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
@@ -965,7 +965,7 @@ lebl1:
             Return IIf(Val(cmd.ExecuteScalar & "") > 0, True, False)
 
         Catch ex As Exception
-            If CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString)
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)

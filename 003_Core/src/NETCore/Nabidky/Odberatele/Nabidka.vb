@@ -335,10 +335,10 @@ Namespace NETCore.Nabidky.Odberatele
 
             Catch Exc As Exception
 
-                ' With InterfaceType 3 the error is added as a private event; otherwise a message
+                ' With the Events interface the error is added as a private event; otherwise a message
                 ' box is shown. Either way the exception is swallowed, so the caller gets no
                 ' signal and these columns keep their previous values.
-                If Core.CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+                If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString, MsgBoxStyle.Exclamation)
@@ -389,7 +389,7 @@ Namespace NETCore.Nabidky.Odberatele
             Catch Exc As Exception
 
                 ' Reported as in ImportInfoDodavatel; the caller is not told of the failure.
-                If Core.CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+                If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString, MsgBoxStyle.Exclamation)
@@ -442,7 +442,7 @@ Namespace NETCore.Nabidky.Odberatele
             Catch Exc As Exception
 
                 ' Reported as in ImportInfoDodavatel; the caller is not told of the failure.
-                If Core.CurrentConnection.mdCurrent.User.InterfaceType = 3 Then
+                If Core.CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                     Core.NETCore.EventsPrivate.UI.UIPrivate.AddEvent(Core.NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString)
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & Exc.ToString, MsgBoxStyle.Exclamation)
