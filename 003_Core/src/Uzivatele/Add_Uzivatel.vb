@@ -104,12 +104,12 @@ Public Class Add_Uzivatel
                     ' The enum value is the item's DataValue and is written back to
                     ' set_UsedInterface on save. The order of adding fixes the indexes 0 and 1
                     ' used below.
-                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Events, "Základní")
-                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Events, "Zjednodušené v.A")
+                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.Standard, "Základní")
+                    Me.cboInterface.Items.Add(Login.Enums.InterfaceTypes.ExternalSimpleInterfaceA, "Zjednodušené v.A")
                     Select Case CType(Val(rdr("set_UsedInterface") & ""), Login.Enums.InterfaceTypes)
-                        Case Login.Enums.InterfaceTypes.Events
+                        Case Login.Enums.InterfaceTypes.Standard
                             Me.cboInterface.SelectedIndex = 0
-                        Case Login.Enums.InterfaceTypes.Events
+                        Case Login.Enums.InterfaceTypes.ExternalSimpleInterfaceA
                             Me.cboInterface.SelectedIndex = 1
                         ' An unknown stored value is shown as the first item, so saving stores
                         ' the first item's value in its place.

@@ -277,9 +277,9 @@ Namespace Uzivatele
 				Dim Temp As Login.Enums.InterfaceTypes = Val(cmd.ExecuteScalar & "")
 				Database.Close(cmd)
 				' 0 comes from a NULL column or a missing user, and both fall back to
-				' InterfaceTypes.Events.
+				' InterfaceTypes.Standard.
 				If Temp = 0 Then
-					Return Login.Enums.InterfaceTypes.Events
+					Return Login.Enums.InterfaceTypes.Standard
 				Else
 					Return Temp
 				End If
