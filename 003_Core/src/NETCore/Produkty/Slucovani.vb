@@ -33,7 +33,7 @@ Public Class Slucovani
                 If Not SloucitProdukty(IDProdukt2, IDProdukt, Preuctovat, ShowProgress) Then Err = True
             Loop
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -82,7 +82,7 @@ Public Class Slucovani
                 If Not SloucitKarty(IDKarta2, IDKarta, Preuctovat, ShowProgress) Then Err = True
             Loop
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -226,7 +226,7 @@ Public Class Slucovani
 
 
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -270,7 +270,7 @@ Public Class Slucovani
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -288,7 +288,7 @@ Public Class Slucovani
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -379,7 +379,7 @@ Public Class Slucovani
             End If
 
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -408,7 +408,7 @@ Public Class Slucovani
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -453,7 +453,7 @@ Public Class Slucovani
             End If
 
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -526,7 +526,7 @@ Public Class Slucovani
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
@@ -583,7 +583,7 @@ Public Class Slucovani
             cmd.ExecuteNonQuery()
             Database.Close(cmd)
         Catch ex As Exception
-            If CType(CurrentConnection.mdCurrent.User.InterfaceType, Login.Enums.InterfaceTypes) = Login.Enums.InterfaceTypes.Events Then
+            If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString())
             Else
                 MsgBox("Chyba v : " & System.Reflection.MethodInfo.GetCurrentMethod().ToString & " " & ex.ToString(), vbExclamation)
