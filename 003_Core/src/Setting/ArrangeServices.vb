@@ -3,13 +3,9 @@
 Namespace Setting
     Public Class ArrangeServices
 
-        Public Shared Function Str1(ByVal Value As Object) As String
+        Public Shared Function DatabaseValueToString(ByVal Value As Object) As String
             If Value Is Nothing OrElse IsDBNull(Value) Then Return ""
             Return CStr(Value).Trim
-        End Function
-
-        Public Shared Function DatabaseValueToString(ByVal Value As Object) As String
-            Return Str1(Value)
         End Function
 
     End Class

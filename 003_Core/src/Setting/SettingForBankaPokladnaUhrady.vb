@@ -117,9 +117,9 @@ Public Class SettingForBankaPokladnaUhrady
 
                         Ucet.Ucet_Predcisli = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Predcisli"))
                         Ucet.Ucet_Cislo = ArrangeServices.DatabaseValueToString(dr("CisloUctu_Text"))
-                        ' Format is prefix, space, number, slash, bank code. If Str1 gives 19,
+                        ' Format is prefix, space, number, slash, bank code. If DatabaseValueToString gives 19,
                         ' 123456 and 0100, the result is "19 123456/0100".
-                        Ucet.Ucet_Kompletni = Trim(ArrangeServices.Str1(Ucet.Ucet_Predcisli) & " " & ArrangeServices.Str1(Ucet.Ucet_Cislo) & "/" & ArrangeServices.Str1(Ucet.KodBanky))
+                        Ucet.Ucet_Kompletni = Trim(ArrangeServices.DatabaseValueToString(Ucet.Ucet_Predcisli) & " " & ArrangeServices.DatabaseValueToString(Ucet.Ucet_Cislo) & "/" & ArrangeServices.DatabaseValueToString(Ucet.KodBanky))
                         Ucet.SystemoveCisloUctu = ArrangeServices.DatabaseValueToString(dr("CisloUctu_System"))
 
                         Ucet.ID_Mena = Val(dr("ID_Mena"))
@@ -128,7 +128,7 @@ Public Class SettingForBankaPokladnaUhrady
                         Ucet.VolbyTisku = Val(dr("VolbaTisku"))
 
                         Ucet.num_BLZ = ArrangeServices.DatabaseValueToString(dr("BLZ"))
-                        Ucet.num_IBAN = ArrangeServices.Str1(dr("IBAN"))
+                        Ucet.num_IBAN = ArrangeServices.DatabaseValueToString(dr("IBAN"))
                         Ucet.num_Swift = ArrangeServices.DatabaseValueToString(dr("Swift"))
 
                         ' Only a stored value of exactly 1 counts as main. Any other number reads
