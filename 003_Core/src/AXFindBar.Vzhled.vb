@@ -235,6 +235,8 @@ Partial Public Class AXFindBar
             ' restore the grid's original look.
             DefaultLayout = Grid.DisplayLayout.Clone(Infragistics.Win.UltraWinGrid.PropertyCategories.All)
             Me.UltraToolbarsManager1.Tools("Vzhled").SharedProps.Enabled = True
+            ' A grid without a saved default starts on the default look, not on the last grid's layout.
+            iVzhled = -1
             If GetDefaultSeting() <> -1 Then
                 LoadVzhled(GetDefaultSeting(), Grid.DisplayLayout)
             End If
