@@ -35,7 +35,7 @@ Public Class AX_Zamek_Editor
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         For lIndex As Integer = 0 To Me.ListBox2.Items.Count - 1
-            Me.iCtrl.SetValue(New String(CType(Me.ListBox2.Items(lIndex), Char())), Me.iCtrl.Length)
+            Me.iCtrl.SetValue(New String(CType(Me.ListBox2.Items(lIndex), Char())), lIndex)
         Next
         Me.Close()
     End Sub
