@@ -32,9 +32,7 @@ Public Class Add_Mzdy_Dan
          nm_MzdaOd.Text = Format(NETCore.Database.cSysnum(pRecordset.Fields("MZDA_Od").Value & ""), "# ### ##0.00")
          nm_MzdaDo.Text = Format(NETCore.Database.cSysnum(pRecordset.Fields("MZDA_Do").Value & ""), "# ### ##0.00")
          nm_Zaloha.Text = Format(NETCore.Database.cSysnum(pRecordset.Fields("Zaloha").Value & ""), "# ### ##0.00")
-         ' "#0" rounds to a whole number, so 15.6 shows as 16. That rounded value is what gets
-         ' saved back.
-         nm_Zaloha_Procenta.Text = Format(NETCore.Database.cSysnum(pRecordset.Fields("Zaloha_Procenta").Value & ""), "#0")
+         nm_Zaloha_Procenta.Text = Format(NETCore.Database.cSysnum(pRecordset.Fields("Zaloha_Procenta").Value & ""), "#0.00")
       End If
       pRecordset.Close()
       pRecordset = Nothing
