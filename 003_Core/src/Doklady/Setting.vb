@@ -30,10 +30,9 @@ Public Class Setting
 	Public Property BarcodeAcceptedSound As System.IO.Stream
 		Get
 			Dim rec As New Recordset
-			' The row key is the text of the running accessor's MethodInfo, such as
-			' "System.IO.Stream get_BarcodeAcceptedSound()". Getter and setter therefore look up
-			' different rows, and renaming the property or changing its type changes the keys.
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+			' The row key is the property's name, such as "BarcodeAcceptedSound", read from the running
+			' accessor's name without its get_ or set_ prefix, so getter and setter use the same row.
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 			If Not rec.EOF Then
 				BarcodeAcceptedSound = IO.Converter.ByteToStream(rec.Fields("Data").Value)
 			Else
@@ -45,7 +44,7 @@ Public Class Setting
 		Set(ByVal value As System.IO.Stream)
 			Dim rec As New Recordset
 			' If no row matches this setter's key, nothing is stored and no error is raised.
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 			If Not rec.EOF Then
 				rec.Fields("Data").Value = IO.Converter.StreamToByte(value)
 				rec.Update()
@@ -58,7 +57,7 @@ Public Class Setting
 	Public Property BarcodeErrorSound As System.IO.Stream
 		Get
 			Dim rec As New Recordset
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 			If Not rec.EOF Then
 				Dim result As System.IO.Stream = IO.Converter.ByteToStream(rec.Fields("Data").Value)
 				rec.Close()
@@ -72,7 +71,7 @@ Public Class Setting
 		End Get
 		Set(ByVal value As System.IO.Stream)
 			Dim rec As New Recordset
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 			If Not rec.EOF Then
 				rec.Fields("Data").Value = IO.Converter.StreamToByte(value)
 				rec.Update()
@@ -85,9 +84,8 @@ Public Class Setting
 	Public Property BarcodeAcceptedSound(ByVal Destination As String) As String
 		Get
 			Dim rec As New Recordset
-			' This also keys on the accessor's signature, which includes the String parameter, so
-			' these rows are separate from the stream variant's rows.
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+			' This keys on the property's name too, so it reads and writes the stream variant's row.
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 			If Not rec.EOF Then
 				BarcodeAcceptedSound = IO.Converter.ByteToFile(rec.Fields("Data").Value, Destination)
 			Else
@@ -99,7 +97,7 @@ Public Class Setting
 		End Get
 		Set(ByVal value As String)
 			Dim rec As New Recordset
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 			If Not rec.EOF Then
 				rec.Fields("Data").Value = IO.Converter.FileToByte(value)
 				rec.Update()
@@ -113,7 +111,7 @@ Public Class Setting
 	Public Property BarcodeErrorSound(ByVal Destination As String) As String
 		Get
 			Dim rec As New Recordset
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 			If Not rec.EOF Then
 				BarcodeErrorSound = IO.Converter.ByteToFile(rec.Fields("Data").Value, Destination)
 			Else
@@ -124,7 +122,7 @@ Public Class Setting
 		End Get
 		Set(ByVal value As String)
 			Dim rec As New Recordset
-			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.ToString & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+			rec.Open("SELECT * FROM GLOBAL_Setting_Binarydata WHERE PropertyName Like '" & System.Reflection.MethodInfo.GetCurrentMethod.Name.Substring(4) & "'", ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 			If Not rec.EOF Then
 				rec.Fields("Data").Value = IO.Converter.FileToByte(value)
 				rec.Update()
