@@ -18,6 +18,8 @@ Public Class MessageBox
 
         Typ = TypZpravy
         Me.Tlacitka = Tlacitka
+        Label1.Text = Nadpis
+        LblZprava.Text = Text
 
         Select Case TypZpravy
 
