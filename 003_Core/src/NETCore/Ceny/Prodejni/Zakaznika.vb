@@ -910,7 +910,7 @@ Namespace NETCore.Ceny.Prodejni
                         objCena.CelkovaMarzeCastka = objCena.CenaPultova - zCena_ProdukuNaOstro 'castka pultovniho navyseni vuci nakupni cene
 
                     Else
-                        objCena.RabatDodatecny = IIf(UseEshopDiscount = False, objCena.RabatDodatecny, objCena.RabatDodatecny)
+                        objCena.RabatDodatecny = IIf(UseEshopDiscount = False, objCena.RabatDodatecny, objCena.RabatDodatecny + EshopDiscount)
                         ' Outside the catalogue branch, discounts add up and come off the list
                         ' price. Example: list 200, base 10 and additional 5 give RabatCelkem 15
                         ' and CenaProdejni 170.
