@@ -125,7 +125,7 @@ Namespace NETCore.Doklady
                 Return _value
             End Get
             Set(value As Boolean)
-                Dim _cmd As New SqlClient.SqlCommand("UPDATE DOKLADY SET ID_Zarazeni=5 WHERE ID=" & ID,
+                Dim _cmd As New SqlClient.SqlCommand("UPDATE DOKLADY SET ID_Zarazeni=" & IIf(value, 5, -1) & " WHERE ID=" & ID,
                                                        Database.Connection)
                 _cmd.ExecuteNonQuery()
                 Database.Close(_cmd)
