@@ -25,7 +25,7 @@ Public Class Zameny
  vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT JOIN (SELECT ID, Kod_Zbozi as Kod, TecDoc_BrandName as Vyrobce , ID_Level FROM SKLAD_Produkty with (nolock) ) Skupiny2 ON IMPORT_KartySkupin.Kod_Objednaci=Skupiny2.Kod  AND IMPORT_KartySkupin.ObjednaciZnacka=Skupiny2.Vyrobce  " &
  vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT JOIN SKLAD_Produkty_Nahrady N1 ON N1.ID_Produkt = Skupiny1.ID AND N1.ID_Nahrada = Skupiny2.ID  " &
  vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT JOIN SKLAD_Produkty_Nahrady N2 ON N2.ID_Nahrada  = Skupiny1.ID AND N2.ID_Produkt = Skupiny2.ID  " &
- "WHERE" & vbTab & vbTab & "Skupiny1.ID_Level=1 AND Skupiny1.ID is not null and Skupiny2.ID_Level=1 AND Skupiny2.ID is not null and n1.ID is null and n2.ID is null "
+ "WHERE" & vbTab & vbTab & "IMPORT_KartySkupin.ID_Import=" & IDImport & " AND Skupiny1.ID_Level=1 AND Skupiny1.ID is not null and Skupiny2.ID_Level=1 AND Skupiny2.ID is not null and n1.ID is null and n2.ID is null "
 
             CreateByImportDifferentialDatabase.RowsAffected = S.ExecuteNonQuery
             CreateByImportDifferentialDatabase.OK = True
