@@ -410,6 +410,7 @@ Public Class StavySkladu
                 cmd.CommandTimeout = 600000
                 cmd.ExecuteNonQuery()
                 Database.Close(cmd)
+                Return True
             Catch
                 MsgBox(Err.Description)
             Finally
@@ -681,6 +682,7 @@ Public Class StavySkladu
                 cmd.CommandTimeout = 600000
                 cmd.ExecuteNonQuery()
                 Database.Close(cmd)
+                Return True
             Catch
                 MsgBox(Err.Description)
             Finally
@@ -954,6 +956,7 @@ Public Class StavySkladu
                 cmd.CommandTimeout = 600000
                 cmd.ExecuteNonQuery()
                 Database.Close(cmd)
+                Return True
             Catch
                 MsgBox(Err.Description)
             Finally
