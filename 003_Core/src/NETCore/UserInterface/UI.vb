@@ -268,8 +268,7 @@ Namespace NETCore.UserInterface
             Try
                 Dim ctl As ctlContainerProgress = CType(Container.Controls("ctlContainerProgress"), ctlContainerProgress)
                 If ctl IsNot Nothing Then
-                    Container.Controls.Remove(ctl)
-                    ctl.Dispose()
+                    ctl.lblOpDescription.Text = "Zpracování požadavku...(" & Percent & "%)"
                 End If
             Catch ex As Exception
                 If CurrentConnection.mdCurrent.User.InterfaceType = Login.Enums.InterfaceTypes.Events Then
