@@ -117,7 +117,7 @@ Namespace Enums
         NETPRINT_DocumnetSpooled = 201
         NETPRINT_DocumnetPrinted = 202
         NETPRINT_PrintServiceBeginRestarting = 203
-        NETPRINT_PrintServiceEndRestarting = 203
+        NETPRINT_PrintServiceEndRestarting = 208
         NETPRINT_PrintServiceEndRestartingError = 204
         NETPRINT_AttmeptToRestartPrintServices = 205
         NETPRINT_DocumnetBeginPrint = 206

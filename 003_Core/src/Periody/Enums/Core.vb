@@ -1037,7 +1037,7 @@ End Namespace
 Namespace NETCore.EventsWatcher.Enums
     ''' <summary>
     ''' The negative members are the offline, online, error and unknown markers. The other events
-    ''' sit in numeric blocks by prefix: USER 1 to 3, NETCOM 101 to 103, NETPRINT 201 to 207,
+    ''' sit in numeric blocks by prefix: USER 1 to 3, NETCOM 101 to 103, NETPRINT 201 to 208,
     ''' NETPHONE 301 to 311, ESHOP 1001 to 1006, and so on. No member is 0. The type is Integer, and
     ''' the largest value, 600000001, is still below Int32.MaxValue.
     ''' </summary>
@@ -1061,7 +1061,7 @@ Namespace NETCore.EventsWatcher.Enums
         NETPRINT_DocumnetSpooled = 201
         NETPRINT_DocumnetPrinted = 202
         NETPRINT_PrintServiceBeginRestarting = 203
-        NETPRINT_PrintServiceEndRestarting = 203
+        NETPRINT_PrintServiceEndRestarting = 208
         NETPRINT_PrintServiceEndRestartingError = 204
         NETPRINT_AttmeptToRestartPrintServices = 205
         NETPRINT_DocumnetBeginPrint = 206
