@@ -5,7 +5,7 @@ Public Class Enums
         AgentLogIn = 1
         AgentLogOut = 2
         MakeCall = 3
-        ListenCall = 5
+        ListenCall = 4
         BargeInCall = 5
 
     End Enum
