@@ -251,6 +251,7 @@ Public Class Tester
             Case enums_AutomatickaPolozkaAkce.Nezauctovat
                 Exit Sub
             Case enums_AutomatickaPolozkaAkce.Zauctovat_CenazKarty
+                CenaMJ = NETCore.Ceny.Prodejni.Zakaznika.Cena(Val(TextBox1.Text), ID_Produkt).CenaProdejni
                 sleva = 0
                 Add_PolozkaDokladu_Sluzba(ID_Doklad, ID_Produkt, df.PRODUKTY_GetIDMernaJednotka_Zakladni(ID_Produkt), 1, Translator.LocalizedStringByKey("<LS:1310#>"), CenaMJ, sleva)
             Case enums_AutomatickaPolozkaAkce.Zauctovat_JinaCena
@@ -258,6 +259,7 @@ Public Class Tester
                 sleva = 0
                 Add_PolozkaDokladu_Sluzba(ID_Doklad, ID_Produkt, df.PRODUKTY_GetIDMernaJednotka_Zakladni(ID_Produkt), 1, Translator.LocalizedStringByKey("<LS:1310#>"), CenaMJ, sleva)
             Case enums_AutomatickaPolozkaAkce.Zauctovat_PridatSlevu
+                CenaMJ = NETCore.Ceny.Prodejni.Zakaznika.Cena(Val(TextBox1.Text), ID_Produkt).CenaPultova
                 sleva = PevnaSleva
                 ' Percentage reduction. For example, 200 with sleva 15 gives 200 - 2 * 15 = 170.
                 ' The rate is still passed on, so the stored line carries both the reduced price
