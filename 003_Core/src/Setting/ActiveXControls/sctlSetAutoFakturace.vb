@@ -20,7 +20,7 @@ Public Class sctlSetAutoFakturace
 
     End Sub
 
-    Private Sub SaveSetting()
+    Public Sub SaveSetting()
 
     End Sub
 End Class

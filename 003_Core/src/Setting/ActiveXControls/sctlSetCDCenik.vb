@@ -24,7 +24,7 @@ Public Class sctlSetCDCenik
 
   End Sub
 
-  Private Sub SaveSetting()
+  Public Sub SaveSetting()
 
     ' The text is stored exactly as typed, even when empty.
     SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku = TxtDBAktCeniku.Text

@@ -42,7 +42,7 @@ Public Class sctlSetProduktoveKarty
                             CoreOld.enums_CntrSortOrder.Order_Asc)
     End Sub
 
-    Private Sub SaveSetting()
+    Public Sub SaveSetting()
         ' Each combo needs a selected item whose DataValue converts to Integer. SelectedItem is
         ' Nothing when none is chosen, and this read then throws.
         SettingForSkladProdukty.KartaProduktuDPHSazba = CInt(Cbo_DPH_Produkt.SelectedItem.DataValue)
