@@ -146,7 +146,7 @@ Public Class sctlSetExportyDopravcu
         ' Each selected ID is deleted by its own statement, so the rows are not removed as one
         ' unit. CInt makes sure only an integer is put into the SQL text.
         For i As Integer = 0 To Grd.Selected.Rows.Count - 1
-            Q.Open("DELETE DOPRAVA_CIS_SkupinyDoprav WHERE ID=" & CInt(Grd.Selected.Rows(i).Cells.Item("ID").Value), mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+            Q.Open("DELETE DOPRAVA_CIS_Dopravci WHERE ID=" & CInt(Grd.Selected.Rows(i).Cells.Item("ID").Value), mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         Next
 
 
