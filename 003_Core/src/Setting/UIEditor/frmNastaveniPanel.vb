@@ -28,8 +28,9 @@ Public Class frmNastaveniPanel
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Try
 
-            ' Relies on the hosted panel being the only child, added in New.
-            Dim ctl As Core.Setting.ISettingControl = CType(pnCurrentSetting.Controls(0), Core.Setting.ISettingControl)
+            ' Relies on the hosted panel being the only child, added in New. Its members are late-bound,
+            ' as in New, so a panel need not implement ISettingControl.
+            Dim ctl As Object = pnCurrentSetting.Controls(0)
 
             If ctl.AllowSave Then
                 ctl.SaveSetting()
