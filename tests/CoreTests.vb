@@ -1,5 +1,6 @@
-' Tests of 003 Core's foundation: data access (Database), texts (Translator) and the grid
-' (IxleZaGrid), through Core's own code against the SQL Server stand-in (env IXLEZA_SQL,
+' Tests of 003 Core's foundation: data access (Database), texts (Translator), the grid
+' (IxleZaGrid) and the find bar's saved layouts, and small windows (message box, lock editor,
+' progress overlay), through Core's own code against the SQL Server stand-in (env IXLEZA_SQL,
 ' IXLEZA_SQL_DB; login from IXLEZA_SQL_USER / IXLEZA_SQL_PWD, default sa / sa).
 Imports Xunit
 Imports Core
@@ -176,6 +177,88 @@ Namespace Tests
                 Assert.Equal("row0", CStr(g.Rows(0).Cells("UsersDestination").Value))
             End Using
             Execute("DELETE FROM _Sysevents WHERE ID_Event BETWEEN " & Base & " AND " & (Base + 9))
+        End Sub
+
+        <Fact>
+        Public Sub FindBarSavingAGridWithoutALayoutKeepsThePreviousGridsLayout()
+            Connect()
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
+            Dim GuidA As String = "test-A-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Dim GuidB As String = "test-B-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Using f As New System.Windows.Forms.Form
+                Dim gA As New IxleZaGrid, gB As New IxleZaGrid
+                f.Controls.Add(gA)
+                f.Controls.Add(gB)
+                gA.LoadData("SELECT ID_Event, UsersDestination FROM _Sysevents WHERE ID_Event = -1", True)
+                gB.LoadData("SELECT ID_Event, Datum FROM _Sysevents WHERE ID_Event = -1", True)
+                ' grid A has its saved default layout, grid B has none
+                Dim ms As New System.IO.MemoryStream
+                gA.DisplayLayout.SaveAsXml(ms)
+                Dim IDA As Integer = Database.NewID("GLOBAL_Seting_User")
+                Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Seting_User SET ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", GUID='" & GuidA & "', Nazev='A', Nastaveni=@N, IsDefault=1 WHERE ID=" & IDA, Database.Connection)
+                cmd.Parameters.Add("@N", SqlDbType.VarBinary, -1).Value = ms.ToArray()
+                cmd.ExecuteNonQuery()
+                Database.Close(cmd)
+                Try
+                    Dim fb As New AXFindBar
+                    f.Controls.Add(fb)
+                    f.Show()
+                    fb.LoadVzhled(gA, GuidA)
+                    fb.LoadVzhled(gB, GuidB)
+                    ' grid B's look saved; the name asked for is left empty
+                    ProjectTests.WithDialogsAnswered(f, Sub(d) d.Close(), Sub() fb.SaveVzhled(gB.DisplayLayout))
+                    Assert.Equal(GuidA, CStr(Scalar("SELECT GUID FROM GLOBAL_Seting_User WHERE ID=" & IDA)))
+                    Assert.Equal(ms.ToArray(), CType(Scalar("SELECT Nastaveni FROM GLOBAL_Seting_User WHERE ID=" & IDA), Byte()))
+                    Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_Seting_User WHERE GUID='" & GuidB & "' AND IsDefault=1")))
+                Finally
+                    f.Close()
+                    Execute("DELETE FROM GLOBAL_Seting_User WHERE GUID IN ('" & GuidA & "', '" & GuidB & "')")
+                End Try
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub LockEditorHandsTheChosenControlNamesBackInTheCallersArray()
+            Using f As New System.Windows.Forms.Form
+                f.Controls.Add(New System.Windows.Forms.TextBox With {.Name = "TxtNazev"})
+                f.Controls.Add(New System.Windows.Forms.TextBox With {.Name = "TxtCena"})
+                Dim Bag(2) As String
+                Using ed As New AX_Zamek_Editor(f, Bag)
+                    ed.Show()
+                    ed.ListBox1.SetSelected(ed.ListBox1.Items.IndexOf("TxtCena"), True)
+                    ed.BtnAdd.PerformClick()
+                    ed.BtnOK.PerformClick()
+                End Using
+                Assert.Equal({"TxtCena", Nothing, Nothing}, Bag)
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub CoreMessageBoxShowsItsHeadingAndText()
+            Dim Shown As String = ""
+            Dim Odpoved As Core.Enums.MSGResponse
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(d)
+                                                          Dim m = TryCast(d, Core.MessageBox)
+                                                          If m Is Nothing Then d.Close() : Return
+                                                          Shown = m.Label1.Text & "|" & m.LblZprava.Text
+                                                          m.BtnOK.PerformClick()
+                                                      End Sub, Sub() Odpoved = MdCore.df.MSG(Core.Enums.MSGType.Otazka, Core.Enums.MSGButon.AnoNe, "Smazat záznam", "Opravdu smazat?"))
+            Assert.Equal("Smazat záznam|Opravdu smazat?", Shown)
+            Assert.Equal(Core.Enums.MSGResponse.Ano, Odpoved)
+        End Sub
+
+        <Fact>
+        Public Sub InsideProgressShowsThePercentAndStaysOverThePanel()
+            Using f As New System.Windows.Forms.Form, p As New System.Windows.Forms.Panel
+                f.Controls.Add(p)
+                NETCore.UserInterface.UI.InsideProgressShow(p)
+                NETCore.UserInterface.UI.InsideProgressCustomize(p, 40)
+                Dim ctl = TryCast(p.Controls("ctlContainerProgress"), ctlContainerProgress)
+                Assert.NotNull(ctl)
+                Assert.Equal("Zpracování požadavku...(40%)", ctl.lblOpDescription.Text)
+                NETCore.UserInterface.UI.InsideProgressHide(p)
+                Assert.Empty(p.Controls)
+            End Using
         End Sub
 
     End Class

@@ -1,6 +1,6 @@
 ' The settings and users jobs that run through a dialog: a branch (Add_Provozovna) refused without its
 ' number and kept open for the fix, and the password change (FrmZmenaHesel) refusing a wrong old
-' password and a mismatched confirmation before it stores the new one. The connection and the test
+' password and a mismatched confirmation before it stores the new one, and the settings window (frmNastaveni) saving its panel. The connection and the test
 ' account come from SettingsUsersTests.vb; message boxes are answered by ProjectTests.WithDialogsAnswered.
 Imports System.Windows.Forms
 Imports Xunit
@@ -118,6 +118,30 @@ Namespace Tests
             ' the blank login is told and the old one stays
             Assert.Equal(1, Zpravy)
             Assert.Equal("test" & IDUcet, CStr(Scalar("SELECT Login FROM UZIVATELE_Ucty WHERE ID=" & IDUcet)))
+        End Sub
+
+        <Fact>
+        Public Sub SettingsWindowSavesTheEditedCdPriceListFolder()
+            Connect()
+            Dim Puvodni As String = Setting.SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku
+            Dim Nova As String = "C:\Ceniky\" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Try
+                Using f As New Setting.frmNastaveni
+                    f.Show()
+                    ' the panel as the window's OS_CDCenik case hosts it, with its save strip shown
+                    Dim p As New Setting.ActiveXControls.sctlSetCDCenik
+                    p.LoadSetting()
+                    p.Dock = DockStyle.Fill
+                    f.pnCurrentSetting.Controls.Add(p)
+                    f.gbSaving.Visible = True
+                    p.TxtDBAktCeniku.Text = Nova
+                    f.BtnOK.PerformClick()
+                    Assert.Empty(f.pnCurrentSetting.Controls)
+                End Using
+                Assert.Equal(Nova, Setting.SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku)
+            Finally
+                Setting.SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku = Puvodni
+            End Try
         End Sub
 
     End Class

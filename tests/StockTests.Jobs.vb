@@ -1,6 +1,6 @@
 ' The StockTests of the area's jobs that run through its screens and classes
 ' (Sklad/Prevod.vb, NETCore/Sklad/Vydejka.vb, NETCore/Sklad/SkladoveKarty/Karta.vb, CoreOld.ForDelete_SKLAD_PrepocetKarty,
-' NETCore/Produkty/Struktura.vb, frmMergeStructureGroup, frmSkladVyberPozice, sctlSetDopravyVyjimky):
+' NETCore/Produkty/Struktura.vb, frmMergeStructureGroup, frmSkladVyberPozice, sctlSetDopravyVyjimky, sctlSetExportyDopravcu):
 ' a receipt and an issue on a stock card, a structure merge through its dialog, a card's stock
 ' positions, the partner list with branches, and the warehouse checks the delete makes.
 Imports System.IO
@@ -439,6 +439,35 @@ Namespace Tests
             GetType(Dopravy.Doprava).GetMethods().First(Function(m) m.Name = "ListOfDopravniSluzby" AndAlso m.GetParameters()(0).ParameterType Is c.GetType()) _
                 .Invoke(Nothing, New Object() {c, -1, True, False, False, Core.Enums.FormyUhrady.Uhrada_Hotove})
             Assert.Contains("Doprava " & t, c.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DisplayText))
+        End Sub
+
+        <Fact>
+        Public Sub CarrierDeletedInTheCarrierExportsListLeavesTheTransportGroupOfTheSameID()
+            Connect()
+            Dim t As String = Tag()
+            ' a carrier and a transport group that happen to share an ID
+            Dim ID As Integer = Math.Max(NextID("DOPRAVA_CIS_Dopravci"), NextID("DOPRAVA_CIS_SkupinyDoprav"))
+            Execute("INSERT INTO DOPRAVA_CIS_Dopravci (ID, Nazev, Odeslat, OdeslatFTP, OdeslatWebService) VALUES (" & ID & ", 'Dopravce " & t & "', 0, 0, 0)")
+            Execute("INSERT INTO DOPRAVA_CIS_SkupinyDoprav (ID, NazevDopravy) VALUES (" & ID & ", 'Skupina " & t & "')")
+            Try
+                ' settings > carrier exports: the carrier picked, Delete, the question answered Yes
+                Using Host As New Form, p As New Setting.ActiveXControls.sctlSetExportyDopravcu
+                    Host.Controls.Add(p)
+                    Host.Show()
+                    p.LoadSetting()
+                    p.Grd.Selected.Rows.Clear()
+                    p.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CInt(r.Cells("ID").Value) = ID).Selected = True
+                    ProjectTests.WithDialogsAnswered(Host, Sub(f)
+                                                               Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
+                                                               If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
+                                                           End Sub, Sub() p.UltraToolbarsManager1.Tools("Delete").PerformClick())
+                End Using
+                Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM DOPRAVA_CIS_Dopravci WHERE ID=" & ID)))
+                Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOPRAVA_CIS_SkupinyDoprav WHERE ID=" & ID)))
+            Finally
+                Execute("DELETE FROM DOPRAVA_CIS_Dopravci WHERE ID=" & ID)
+                Execute("DELETE FROM DOPRAVA_CIS_SkupinyDoprav WHERE ID=" & ID)
+            End Try
         End Sub
 
     End Class
