@@ -1,7 +1,7 @@
 ' Tests of 003 Core's accounting jobs, one a job, through Core's own screens and classes against the SQL
 ' Server stand-in (connection as in AccountingTests.vb): the chart of accounts edited in FrmUcet, default postings kept
-' per cost centre (Ucto.Nastaveni.Predkontace), the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika) and a
-' daily rate edited in Add_Kurz.
+' per cost centre (Ucto.Nastaveni.Predkontace), the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika), a
+' daily rate edited in Add_Kurz and an income-tax band confirmed in Add_Mzdy_Dan.
 Imports Xunit
 Imports Core
 Imports Core.NETCore
@@ -130,6 +130,18 @@ Namespace Tests
             Press(frm2, "BtnStorno_Click", frm2.BtnStorno)
             Assert.Equal(25.125, CDbl(Scalar("SELECT Kurz FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)), 3)
             Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)))
+        End Sub
+
+        <Fact>
+        Public Sub TaxBandConfirmedUnchangedKeepsItsFractionalAdvancePercentage()
+            Connect()
+            Dim ID As Integer = Core.NETCore.Database.NewID("GLOBAL_PERSONALISTIKA_MZDY_Nastaveni_Dane")
+            Execute("UPDATE GLOBAL_PERSONALISTIKA_MZDY_Nastaveni_Dane SET MZDA_Od=0, MZDA_Do=10000, Zaloha=0, Zaloha_Procenta=15.5 WHERE ID=@p0", ID)
+            ' An existing band (not add mode), opened and confirmed with OK as it is: 15,5 % is not rounded to 16.
+            Dim frm As New Add_Mzdy_Dan(ID, -1, False)
+            frm.Show()
+            Press(frm, "BtnOK_Click", frm.BtnOK)
+            Assert.Equal(15.5, CDbl(Scalar("SELECT Zaloha_Procenta FROM GLOBAL_PERSONALISTIKA_MZDY_Nastaveni_Dane WHERE ID=@p0", ID)), 3)
         End Sub
 
     End Class

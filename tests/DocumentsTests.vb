@@ -1,9 +1,10 @@
 ' Tests of 003 Core's documents and orders, one a job, through Core's own entry points
 ' against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB): an issued invoice's totals and
 ' rounding line, its VAT line on the fiscal receipt preview, copying it with a chosen set of items,
-' its storno, a received document put into stock, a customer and a supplier order finished, and
-' signing a document level. The windows that Core opens on the way (copy options, receipt check,
-' receipt kind, password, message boxes) are answered by a Robot as a user would answer them.
+' its storno, a received document put into stock, a customer and a supplier order finished,
+' signing a document level, the outside-the-system mark and a barcode sound setting. The windows
+' that Core opens on the way (copy options, receipt check, receipt kind, password, message boxes)
+' are answered by a Robot as a user would answer them.
 ' Partner and product rows are plain SQL.
 Imports System.Windows.Forms
 Imports Xunit
@@ -548,6 +549,34 @@ Namespace Tests
             Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM NABIDKY_Polozky WHERE ID_Nabidka=" & Nabidka)))
             r.Dispose()
             Assert.Empty(r.Messages)
+        End Sub
+
+        <Fact>
+        Public Sub DocumentMarkedOutsideTheSystemCanBeUnmarked()
+            Connect()
+            Dim Doc As Integer = Database.NewID("DOKLADY")
+            NETCore.Doklady.UniversalController.JePohledavkaZavazekMimoIS(Doc) = True
+            Assert.True(NETCore.Doklady.UniversalController.JePohledavkaZavazekMimoIS(Doc))
+            ' Unmarking writes -1, as a received document not outside the system has.
+            NETCore.Doklady.UniversalController.JePohledavkaZavazekMimoIS(Doc) = False
+            Assert.False(NETCore.Doklady.UniversalController.JePohledavkaZavazekMimoIS(Doc))
+            Assert.Equal(-1, CInt(Scalar("SELECT ID_Zarazeni FROM DOKLADY WHERE ID=" & Doc)))
+        End Sub
+
+        <Fact>
+        Public Sub BarcodeSoundWrittenIsReadBack()
+            Connect()
+            ' The table is not in the schema: made here, with the sound's row (keyed by the property's name).
+            If CInt(Scalar("SELECT count(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME='GLOBAL_Setting_Binarydata'")) = 0 Then
+                Execute("CREATE TABLE GLOBAL_Setting_Binarydata (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, PropertyName nvarchar(255) NULL, Data varbinary(max) NULL)")
+            End If
+            Execute("DELETE FROM GLOBAL_Setting_Binarydata WHERE PropertyName='BarcodeAcceptedSound'")
+            AccountingTests.Execute("INSERT INTO GLOBAL_Setting_Binarydata (PropertyName, Data) VALUES ('BarcodeAcceptedSound', @p0)", New Byte() {})
+            Dim Sound As Byte() = {82, 73, 70, 70, 4, 0, 255}
+            Core.Doklady.Setting.DefaultInstance.BarcodeAcceptedSound = New System.IO.MemoryStream(Sound)
+            Dim Read = Core.Doklady.Setting.DefaultInstance.BarcodeAcceptedSound
+            Assert.NotNull(Read)
+            Assert.Equal(Sound, DirectCast(Read, System.IO.MemoryStream).ToArray())
         End Sub
 
     End Class
