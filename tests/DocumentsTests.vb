@@ -510,6 +510,30 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub AutomaticItemsTesterBooksTheCardPrice()
+            Connect()
+            Dim IDPartner As Integer = NewPartner()
+            Dim IDProdukt As Integer = Produkty.Produkt.GetID(NewGroup("A"), -1, True)
+            Execute("INSERT INTO SKLAD_Produkty_Ceny (ID, ID_Produkt, ID_Hladina, Cena_Prodejni, Rabat_Procenta, ID_Area) VALUES (" &
+                    StockTests.NextID("SKLAD_Produkty_Ceny") & ", " & IDProdukt & ", 0, 250, 0, -1)")
+            ' the rule: for this partner, book the product at its card price, any carrier, country and amount
+            Dim IDRule As Integer = StockTests.NextID("AUTOMAT")
+            Execute("INSERT INTO AUTOMAT (ID, ID_Kontakt, ID_Produkt, Pod_ID_Doprava, Pod_ID_Stat, Pod_CastkaOd, Pod_CastkaDo, ID_Akce, RS_PevnaCena, RS_Sleva) VALUES (" &
+                    IDRule & ", " & IDPartner & ", " & IDProdukt & ", -1, -1, 0, 1000, " & CInt(CoreOld.enums_AutomatickaPolozkaAkce.Zauctovat_CenazKarty) & ", 0, 0)")
+            Dim Doc As Integer = Doklady.Vydane.Doklad.Create(Core.Doklady.Enums.Druhy.Faktura, IDPartner, IDPartner, False, "")
+            Try
+                ' the tester of the automatic items, with the partner typed in
+                Using f As New Setting.ActiveXControls.EditForms.Tester
+                    f.TextBox1.Text = CStr(IDPartner)
+                    f.AUTOMAT_AddAutomatickePolozky(Doc, -1, -1, 100)
+                End Using
+                Assert.Equal(250, CDbl(Scalar("SELECT Cena_MJ FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND ID_Produkt=" & IDProdukt)), 2)
+            Finally
+                Execute("DELETE FROM AUTOMAT WHERE ID=" & IDRule)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub CustomerOfferKeepsItsTwoLinesAndAddresses()
             Connect()
             Dim r As New Robot()

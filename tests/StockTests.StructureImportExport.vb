@@ -119,6 +119,29 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReplacementsFromAnImportTakeOnlyThatImportsRows()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDNazev As Integer = Produkty.Struktura.Add("Náhrady " & t, "Kotouče " & t, "Přední " & t, "Kotouč " & t)
+            Dim a1 As Integer = AddGroupCard("NA1" & t, "BOSCH", IDNazev)
+            Dim a2 As Integer = AddGroupCard("NA2" & t, "BOSCH", IDNazev)
+            Dim b1 As Integer = AddGroupCard("NB1" & t, "BOSCH", IDNazev)
+            Dim b2 As Integer = AddGroupCard("NB2" & t, "BOSCH", IDNazev)
+            ' two imports, each pairing a code with an order code of the same brand
+            Dim IDImportA As Integer = Import.ImportSessions.CreateSession("Náhrady A " & t, "test", "nahrady.csv")
+            Dim IDImportB As Integer = Import.ImportSessions.CreateSession("Náhrady B " & t, "test", "nahrady.csv")
+            Execute("INSERT INTO IMPORT_KartySkupin (ID_Import, Kod_Zbozi, Znacka, Kod_Objednaci, ObjednaciZnacka) VALUES (" & IDImportA & ", 'NA1" & t & "', 'BOSCH', 'NA2" & t & "', 'BOSCH')")
+            Execute("INSERT INTO IMPORT_KartySkupin (ID_Import, Kod_Zbozi, Znacka, Kod_Objednaci, ObjednaciZnacka) VALUES (" & IDImportB & ", 'NB1" & t & "', 'BOSCH', 'NB2" & t & "', 'BOSCH')")
+
+            ' only import A's pair becomes a replacement
+            Dim r As Import.ImportResult = Import.Zameny.CreateByImportDifferentialDatabase(IDImportA, False)
+            Assert.True(r.OK, r.ErrText)
+            Assert.Equal(1, r.RowsAffected)
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM SKLAD_Produkty_Nahrady WHERE ID_Produkt=" & a1 & " AND ID_Nahrada=" & a2 & " AND ID_Import=" & IDImportA)))
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM SKLAD_Produkty_Nahrady WHERE ID_Produkt IN (" & b1 & ", " & b2 & ") OR ID_Nahrada IN (" & b1 & ", " & b2 & ")")))
+        End Sub
+
+        <Fact>
         Public Sub CarrierExportWritesPplLines()
             Connect()
             Dim t As New DataTable
