@@ -237,12 +237,16 @@ Namespace Tests
         Public Sub CoreMessageBoxShowsItsHeadingAndText()
             Dim Shown As String = ""
             Dim Odpoved As Core.Enums.MSGResponse
-            ProjectTests.WithDialogsAnswered(Nothing, Sub(d)
-                                                          Dim m = TryCast(d, Core.MessageBox)
-                                                          If m Is Nothing Then d.Close() : Return
-                                                          Shown = m.Label1.Text & "|" & m.LblZprava.Text
-                                                          m.BtnOK.PerformClick()
-                                                      End Sub, Sub() Odpoved = MdCore.df.MSG(Core.Enums.MSGType.Otazka, Core.Enums.MSGButon.AnoNe, "Smazat záznam", "Opravdu smazat?"))
+            Using r As New Robot(Function(f As System.Windows.Forms.Form)
+                                     Dim m = TryCast(f, Core.MessageBox)
+                                     If m Is Nothing Then Return False
+                                     Shown = m.Label1.Text & "|" & m.LblZprava.Text
+                                     Robot.Later(m, AddressOf m.BtnOK.PerformClick)
+                                     Return True
+                                 End Function)
+                Odpoved = MdCore.df.MSG(Core.Enums.MSGType.Otazka, Core.Enums.MSGButon.AnoNe, "Smazat záznam", "Opravdu smazat?")
+                r.AssertDone()
+            End Using
             Assert.Equal("Smazat záznam|Opravdu smazat?", Shown)
             Assert.Equal(Core.Enums.MSGResponse.Ano, Odpoved)
         End Sub

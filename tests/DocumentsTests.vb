@@ -617,8 +617,11 @@ Namespace Tests
         Private WithEvents Timer As New System.Windows.Forms.Timer With {.Interval = 150}
         Private Waited As Integer = 0
         Public ReadOnly Messages As New List(Of String)
+        ''' <summary>The newest robot; one an earlier test left running answers nothing more.</summary>
+        Private Shared Active As Robot
 
         Public Sub New(ParamArray Steps() As Func(Of Form, Boolean))
+            Active = Me
             Expect(Steps)
             Timer.Start()
         End Sub
@@ -631,6 +634,7 @@ Namespace Tests
         End Sub
 
         Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
+            If Active IsNot Me Then Return
             ' Only the window on top (the last one opened) takes input.
             For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                 If Not f.Visible OrElse Not f.Modal Then Continue For

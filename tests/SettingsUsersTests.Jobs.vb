@@ -126,17 +126,16 @@ Namespace Tests
             Dim Puvodni As String = Setting.SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku
             Dim Nova As String = "C:\Ceniky\" & Guid.NewGuid.ToString("N").Substring(0, 8)
             Try
-                Using f As New Setting.frmNastaveni
-                    f.Show()
-                    ' the panel as the window's OS_CDCenik case hosts it, with its save strip shown
-                    Dim p As New Setting.ActiveXControls.sctlSetCDCenik
-                    p.LoadSetting()
-                    p.Dock = DockStyle.Fill
-                    f.pnCurrentSetting.Controls.Add(p)
-                    f.gbSaving.Visible = True
-                    p.TxtDBAktCeniku.Text = Nova
-                    f.BtnOK.PerformClick()
-                    Assert.Empty(f.pnCurrentSetting.Controls)
+                ' the panel as the program opens it (Setting.UI.ShowSetting), edited and confirmed with OK
+                Using r As New Robot(Function(f As Form)
+                                         Dim w = TryCast(f, Setting.UIEditor.frmNastaveniPanel)
+                                         If w Is Nothing Then Return False
+                                         CType(w.pnCurrentSetting.Controls(0), Setting.ActiveXControls.sctlSetCDCenik).TxtDBAktCeniku.Text = Nova
+                                         Robot.Later(w, AddressOf w.BtnOK.PerformClick)
+                                         Return True
+                                     End Function)
+                    Setting.UI.ShowSetting(Setting.Enums.SectionList.OS_CenikCD, True)
+                    r.AssertDone()
                 End Using
                 Assert.Equal(Nova, Setting.SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku)
             Finally
