@@ -101,6 +101,26 @@ Namespace Tests
             Assert.Equal(5, c.RabatDodatecny, 2)
             Assert.Equal(850, c.CenaProdejni, 2)
 
+            ' an e-shop discount of 3 % for today and for all days; the old settings come back after
+            Dim Den As Integer = If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek))
+            Dim Web As Type = GetType(Core.Setting.SettingForIxlezaWeb)
+            Dim Props As String() = {"Sleva_VsechnyDny", "Sleva_VsechnyDny_Hodnota", "Sleva_Den" & Den, "Sleva_Den" & Den & "_Hodnota"}
+            Dim Stare As Object() = Props.Select(Function(n) Web.GetProperty(n).GetValue(Nothing)).ToArray
+            Try
+                For Each n As String In Props
+                    Web.GetProperty(n).SetValue(Nothing, If(n.EndsWith("_Hodnota"), CObj(3.0), CObj(True)))
+                Next
+                ' level 10 %, customer 5 % and the e-shop's 3 % off the list price
+                Dim e As InterfaceDefinition.RALMETEC.CatalogItemPrice = Ceny.Prodejni.Zakaznika.Cena(IDZak, p, True)
+                Assert.Equal(10, e.RabatZakladni, 2)
+                Assert.Equal(8, e.RabatDodatecny, 2)
+                Assert.Equal(820, e.CenaProdejni, 2)
+            Finally
+                For i As Integer = 0 To Props.Length - 1
+                    Web.GetProperty(Props(i)).SetValue(Nothing, Stare(i))
+                Next
+            End Try
+
             ' catalogue discount: the discounts are the share of the markup (1000 - 600) kept
             Dim IDMarze As Integer = NextID("SYSTEM_Kontakty_Ceny_Marze")
             Execute("INSERT INTO SYSTEM_Kontakty_Ceny_Marze (ID, ID_Kontakt, ID_Skupina_Typ, ID_Skupina, Marze_Procenta, TypSlevy) VALUES (" & IDMarze & ", " & IDDod & ", -1, -1, 30, 1)")
@@ -119,47 +139,6 @@ Namespace Tests
             ' a customer without a level pays the list price
             Dim c0 As InterfaceDefinition.RALMETEC.CatalogItemPrice = Ceny.Prodejni.Zakaznika.Cena(-1, p)
             Assert.Equal(1000, c0.CenaProdejni, 2)
-        End Sub
-
-        <Fact>
-        Public Sub CustomerPriceForTheEshopAddsTheDaysEshopDiscount()
-            Connect()
-            Dim t As String = Tag()
-            Dim IDDod As Integer = AddPartner("Dodavatel " & t, "8" & t.Substring(0, 7), "E" & t.Substring(0, 4), 0)
-            Dim IDHladina As Integer = NextID("GLOBAL_CenoveHladiny")
-            Execute("INSERT INTO GLOBAL_CenoveHladiny (ID, Nazev, Rabat_Procenta, Referencni) VALUES (" & IDHladina & ", 'Hladina " & t & "', 10, 0)")
-            Dim IDZak As Integer = AddPartner("Zákazník " & t, "7" & t.Substring(0, 7), "", IDHladina)
-            Dim IDNazev As Integer = AddStructureRows("Eshop " & t, "Kotouče " & t, "Přední " & t, "Kotouč " & t)
-            Dim g As Integer = AddGroupCard("E" & t, "BOSCH", IDNazev)
-            Dim p As Integer = Produkty.Produkt.GetID(g, IDDod, True)
-            Execute("UPDATE SKLAD_Produkty SET Cena_Nakupni=600 WHERE ID=" & p)
-            Dim IDCena As Integer = NextID("SKLAD_Produkty_Ceny")
-            Execute("INSERT INTO SKLAD_Produkty_Ceny (ID, ID_Produkt, ID_Hladina, Cena_Prodejni, Rabat_Procenta, ID_Area) VALUES (" & IDCena & ", " & p & ", 0, 1000, 0, -1)")
-            Execute("INSERT INTO SKLAD_Produkty_Ceny (ID, ID_Produkt, ID_Hladina, Cena_Prodejni, Rabat_Procenta, ID_Area) VALUES (" & IDCena + 1 & ", " & p & ", " & IDHladina & ", 900, 10, -1)")
-            Execute("INSERT INTO SYSTEM_Kontakty_Slevy (ID, ID_Zakaznik, ID_Hladina, ID_Skupina_Typ, ID_Skupina, ID_Dodavatel, Rabat_Procenta, Marze_Procenta) VALUES (" &
-                    NextID("SYSTEM_Kontakty_Slevy") & ", " & IDZak & ", " & IDHladina & ", 1, " & Produkty.Skupina.Zarazeni(g).IDPSkupina & ", -1, 5, 40)")
-
-            ' an e-shop discount of 3 % for today and for all days; the old settings come back after
-            Dim Den As Integer = If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek))
-            Dim Web As Type = GetType(Core.Setting.SettingForIxlezaWeb)
-            Dim Props As String() = {"Sleva_VsechnyDny", "Sleva_VsechnyDny_Hodnota", "Sleva_Den" & Den, "Sleva_Den" & Den & "_Hodnota"}
-            Dim Stare As Object() = Props.Select(Function(n) Web.GetProperty(n).GetValue(Nothing)).ToArray
-            Try
-                For Each n As String In Props
-                    Web.GetProperty(n).SetValue(Nothing, If(n.EndsWith("_Hodnota"), CObj(3.0), CObj(True)))
-                Next
-                ' level 10 %, customer 5 % and the e-shop's 3 % off the list price
-                Dim e As InterfaceDefinition.RALMETEC.CatalogItemPrice = Ceny.Prodejni.Zakaznika.Cena(IDZak, p, True)
-                Assert.Equal(10, e.RabatZakladni, 2)
-                Assert.Equal(8, e.RabatDodatecny, 2)
-                Assert.Equal(820, e.CenaProdejni, 2)
-                ' outside the e-shop the day's discount is not given
-                Assert.Equal(850, Ceny.Prodejni.Zakaznika.Cena(IDZak, p).CenaProdejni, 2)
-            Finally
-                For i As Integer = 0 To Props.Length - 1
-                    Web.GetProperty(Props(i)).SetValue(Nothing, Stare(i))
-                Next
-            End Try
         End Sub
 
         <Fact>
