@@ -115,6 +115,21 @@ Namespace Tests
             Return NETCore.Sklad.SkladoveKarty.Karta.GetID(IDProdukt, s.Sklad, True)
         End Function
 
+        ''' <summary>In a settings list: the row of ID picked, the tool clicked and the question answered Yes.</summary>
+        Private Shared Sub ClickToolOnRowAnsweringYes(ByVal Host As Form, ByVal Grd As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal ID As Integer, ByVal Tool As Infragistics.Win.UltraWinToolbars.ToolBase)
+            Grd.Selected.Rows.Clear()
+            Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CInt(r.Cells("ID").Value) = ID).Selected = True
+            ClickToolAnsweringYes(Host, Tool)
+        End Sub
+
+        ''' <summary>In a settings list: the tool clicked and its question answered Yes (any other window closed).</summary>
+        Private Shared Sub ClickToolAnsweringYes(ByVal Host As Form, ByVal Tool As Infragistics.Win.UltraWinToolbars.ToolBase)
+            ProjectTests.WithDialogsAnswered(Host, Sub(f)
+                                                       Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
+                                                       If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
+                                                   End Sub, Sub() Tool.PerformClick())
+        End Sub
+
         <Fact>
         Public Sub ProductLookupsShowWhatIsOnHand()
             Connect()
@@ -226,12 +241,7 @@ Namespace Tests
                 Host.Controls.Add(p)
                 Host.Show()
                 p.LoadSetting()
-                p.Grd.Selected.Rows.Clear()
-                p.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CInt(r.Cells("ID").Value) = IDExport).Selected = True
-                ProjectTests.WithDialogsAnswered(Host, Sub(f)
-                                                           Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
-                                                           If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
-                                                       End Sub, Sub() p.UltraToolbarsManager1.Tools("RunExport").PerformClick())
+                ClickToolOnRowAnsweringYes(Host, p.Grd, IDExport, p.UltraToolbarsManager1.Tools("RunExport"))
             End Using
             Assert.Equal({s.Produkt & ";K" & t & ";3"}, File.ReadAllLines(Path.Combine(Folder, "dorvonia.csv")))
             ' NSG: one line a group, the free pieces' FIFO price (620) plus 10 %
@@ -411,10 +421,7 @@ Namespace Tests
             Using Host As New Form, p As New Setting.ActiveXControls.sctlSetDopravy
                 Host.Controls.Add(p)
                 Host.Show()
-                ProjectTests.WithDialogsAnswered(Host, Sub(f)
-                                                           Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
-                                                           If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
-                                                       End Sub, Sub() p.UltraToolbarsManager1.Tools("ImportDPD").PerformClick())
+                ClickToolAnsweringYes(Host, p.UltraToolbarsManager1.Tools("ImportDPD"))
             End Using
             Assert.Equal("A1", CStr(Scalar("SELECT Trasa FROM DOPRAVA_Routen_Trasy WHERE ID=" & ID)))
         End Sub
@@ -455,12 +462,7 @@ Namespace Tests
                     Host.Controls.Add(p)
                     Host.Show()
                     p.LoadSetting()
-                    p.Grd.Selected.Rows.Clear()
-                    p.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CInt(r.Cells("ID").Value) = ID).Selected = True
-                    ProjectTests.WithDialogsAnswered(Host, Sub(f)
-                                                               Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
-                                                               If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
-                                                           End Sub, Sub() p.UltraToolbarsManager1.Tools("Delete").PerformClick())
+                    ClickToolOnRowAnsweringYes(Host, p.Grd, ID, p.UltraToolbarsManager1.Tools("Delete"))
                 End Using
                 Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM DOPRAVA_CIS_Dopravci WHERE ID=" & ID)))
                 Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM DOPRAVA_CIS_SkupinyDoprav WHERE ID=" & ID)))
