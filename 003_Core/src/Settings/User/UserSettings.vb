@@ -131,7 +131,7 @@ Namespace Settings.User
                 Return Result
             End Get
             Set(ByVal Value As Boolean)
-                Setting.Service.VerifySetID(909910306, "0")
+                Setting.Service.VerifySetID(909910306, IDUzivatel, "0")
                 ' Stores '1' for True and '0' for False, which is the only pair the getter reads
                 ' back as True and False.
                 Dim Command As New SqlClient.SqlCommand("UPDATE GLOBAL_Setting_User SET SET_VALUE='" & IIf(Value, 1, 0) & "' where SET_ID=909910306 AND SET_IDUser=" & IDUzivatel, NETCore.Database.Connection)
