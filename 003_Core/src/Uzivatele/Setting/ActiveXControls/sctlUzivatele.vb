@@ -40,7 +40,7 @@ Public Class sctlUzivatele
             ' including NULL, gives 1. Each name part is wrapped in isnull, so a NULL title still
             ' yields a name, e.g. " Jan Novák " with a leading and trailing space. Only rows with
             ' Je_Uzivatel=1 and SystemHidden NULL or 0 are listed.
-            Dim sSQL As String = "SELECT  UZIVATELE.ID,                UZIVATELE.Date_Valid,                 UZIVATELE.Je_Uzivatel,                 CASE WHEN UZIVATELE.Je_Uzivatel_Aktivni=1 THEN 0 ELSE 1 END as Je_Archivovan,                 UZIVATELE.Je_Zamestnanec,                UZIVATELE.Je_Supervisor,                isnull(UZIVATELE.Titul_Pred,'') + ' ' + isnull(UZIVATELE.Jmeno,'') + ' ' + isnull(UZIVATELE.Prijmeni,'') + ' ' + isnull(UZIVATELE.Titul_Za,'') as Uzivatel ,                 CASE WHEN UZIVATELE.Je_Uzivatel_Aktivni=1 THEN 'Aktivní' ELSE 'Archivován' END as Status,                 UZIVATELE_CIS_Provereni.Nazev as Provereni ,                UZIVATELE_CIS_Provereni.Popis as TypProvereni  FROM     UZIVATELE with (nolock)                LEFT JOIN                UZIVATELE_CIS_Provereni with (nolock) ON UZIVATELE_CIS_Provereni.ID=UZIVATELE .ID_Provereni WHERE   UZIVATELE.Je_Uzivatel=1 AND                isnull(UZIVATELE.SystemHidden,0)=0 "
+            Dim sSQL As String = "SELECT  UZIVATELE.ID,                UZIVATELE.Date_Valid,                 UZIVATELE.Je_Uzivatel,                 CASE WHEN UZIVATELE.Je_Uzivatel_Aktivni=1 THEN 0 ELSE 1 END as Je_Archivovan,                 UZIVATELE.Je_Zamestnanec,                UZIVATELE.Je_Supervisor,                isnull(UZIVATELE.Titul_Pred,'') + ' ' + isnull(UZIVATELE.Jmeno,'') + ' ' + isnull(UZIVATELE.Prijmeni,'') + ' ' + isnull(UZIVATELE.Titul_Za,'') as Uzivatel ,                isnull(UZIVATELE.Titul_Pred,'') + ' ' + isnull(UZIVATELE.Jmeno,'') + ' ' + isnull(UZIVATELE.Prijmeni,'') + ' ' + isnull(UZIVATELE.Titul_Za,'') as Uzivatel_T ,                 CASE WHEN UZIVATELE.Je_Uzivatel_Aktivni=1 THEN 'Aktivní' ELSE 'Archivován' END as Status,                 UZIVATELE_CIS_Provereni.Nazev as Provereni ,                UZIVATELE_CIS_Provereni.Popis as TypProvereni  FROM     UZIVATELE with (nolock)                LEFT JOIN                UZIVATELE_CIS_Provereni with (nolock) ON UZIVATELE_CIS_Provereni.ID=UZIVATELE .ID_Provereni WHERE   UZIVATELE.Je_Uzivatel=1 AND                isnull(UZIVATELE.SystemHidden,0)=0 "
             ' The query is wrapped in a derived table so the Je_Archivovan alias can be filtered.
             ' With the toggle unchecked, only active users are listed.
             If Not UltraToolbarsManager1.Tools("Archivace").Checked Then sSQL = "SELECT * from (" & sSQL & ") DTBL WHERE Je_Archivovan=0 "
@@ -109,6 +109,7 @@ Public Class sctlUzivatele
             Me.Grd.DisplayLayout.Bands(0).Columns(3).Hidden = True
             Me.Grd.DisplayLayout.Bands(0).Columns(4).Hidden = True
             Me.Grd.DisplayLayout.Bands(0).Columns(5).Hidden = True
+            e.Layout.Bands(0).Columns("Uzivatel_T").Hidden = True
 
             e.Layout.Bands(0).Columns("Uzivatel").Header.Caption = Translator.LocalizedStringByKey(2095)
             e.Layout.Bands(0).Columns("Provereni").Header.Caption = Translator.LocalizedStringByKey(2096)
