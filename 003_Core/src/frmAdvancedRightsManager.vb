@@ -45,8 +45,9 @@ Public Class frmAdvancedRightsManager
         chkExport.Visible = IIf(ViewAllowExport = True, True, False)
         chkDelegate.Visible = IIf(ViewAllowDelegate = True, True, False)
 
-        ' The restriction date cannot be set earlier than the moment the dialog was opened.
-        dtRestriction.MinDate = Now
+        ' The restriction date cannot be set earlier than the day the dialog was opened. The editor
+        ' holds only the day (the time is on the spinners), so a limit later today keeps its date.
+        dtRestriction.MinDate = Today
     End Sub
 
     Private Sub Nacist()
