@@ -9,6 +9,8 @@ Public Class frmAdvancedRightsManager
     Dim iRightGUID As String = ""
     Dim iName As String = ""
     Dim iDesc As String = ""
+    ' Allow_Delete as loaded, by item key. The dialog has no column for it, and Save writes it back.
+    Dim iAllowDelete As New Dictionary(Of String, Integer)
 
     ''' <summary>
     ''' The ViewAllow flags hide the matching list column and check box. Hidden rights keep their
@@ -99,6 +101,7 @@ Public Class frmAdvancedRightsManager
             itm.Tag = sql_reader.Item("ID")
             itm.Value = CStr(sql_reader.Item("Uzivatel"))
             lstUsers.Items.Add(itm)
+            iAllowDelete(itm.Key) = Val(sql_reader.Item("Allow_Delete") & "")
 
             itm.Group = Me.lstUsers.Groups("USERS")
 
@@ -178,6 +181,7 @@ Public Class frmAdvancedRightsManager
             itm.Tag = sql_reader.Item("ID")
             itm.Value = CStr(sql_reader.Item("Nazev"))
             lstUsers.Items.Add(itm)
+            iAllowDelete(itm.Key) = Val(sql_reader.Item("Allow_Delete") & "")
 
             itm.Group = Me.lstUsers.Groups("GROUPS")
 
@@ -379,12 +383,12 @@ Public Class frmAdvancedRightsManager
 
         'pokud je vybráno nějaké oprávnění, tak přidám oprávnění tomuto uživateli
         For Each itm As Infragistics.Win.UltraWinListView.UltraListViewItem In lstUsers.Items
-            ' A row is written only if at least one of the four rights is 1. A date limit on an
+            ' A row is written only if at least one of the five rights is 1. A date limit on an
             ' item with no right is not kept.
-            If Val(itm.SubItems("Open").Tag & "") <> 0 Or Val(itm.SubItems("Edit").Tag & "") <> 0 Or Val(itm.SubItems("Export").Tag & "") <> 0 Or Val(itm.SubItems("Delegate").Tag & "") <> 0 Then
+            If Val(itm.SubItems("Open").Tag & "") <> 0 Or Val(itm.SubItems("Edit").Tag & "") <> 0 Or Val(itm.SubItems("Export").Tag & "") <> 0 Or Val(itm.SubItems("Delegate").Tag & "") <> 0 Or iAllowDelete(itm.Key) <> 0 Then
                 ' The ID column of the other kind of row gets -1. The row kind is read from the
                 ' key prefix, so the "U_" and "G_" keys set in Nacist must not change.
-                ' Allow_Delete is always written as 0.
+                ' Allow_Delete is written back as it was loaded.
                 sql_comm = New SqlClient.SqlCommand("INSERT INTO" & _
                                                     "    UZIVATELE_AdvancedRights" & _
                                                     "                (" & _
@@ -411,7 +415,7 @@ Public Class frmAdvancedRightsManager
                                                     "               " & Val(itm.SubItems("Edit").Tag & "") & " , " & _
                                                     "               " & Val(itm.SubItems("Export").Tag & "") & " , " & _
                                                     "               " & Val(itm.SubItems("Delegate").Tag & "") & " , " & _
-                                                    "               " & 0 & " , " & _
+                                                    "               " & iAllowDelete(itm.Key) & " , " & _
                                                     "               " & IIf(Trim(itm.SubItems("Date").Tag & "").Length > 0, 1, 0) & " , " & _
                                                     "               " & IIf(Trim(itm.SubItems("Date").Tag & "").Length > 0, NETCore.Database.cSQLDat(itm.SubItems("Date").Tag), "NULL") & " " & _
                                                     "", NETCore.Database.Connection)
