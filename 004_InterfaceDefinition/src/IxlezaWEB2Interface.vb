@@ -70,13 +70,13 @@ Public Interface IxlezaWEB2Interface
         Public Enum LoginResponse
             _NA = -1
             ''' <summary>
-            ''' Success is OK (1) only. The failure codes are 2, 3 and 9 and the unset value is
+            ''' Success is OK (1) only. The failure codes are 2, 3, 4 and 9 and the unset value is
             ''' -1, so test Response = OK rather than for a non-zero value.
             ''' </summary>
             OK = 1
             USER_NOTEXISTS = 2
             USER_ARCHIVED = 3
-            USER_BLOCKED = 2
+            USER_BLOCKED = 4
             ERR = 9
         End Enum
         ''' <summary>
