@@ -23,15 +23,15 @@ Namespace RALMETEC
                 ' Keyed by Item.ID, which is "KEY_" plus the group ID. An item whose key is
                 ' already present is skipped, so the first one added wins.
                 If Not iList.Contains(Item.ID) Then iList.Add(Item, Item.ID)
-                ' Every item is filed under the one group name "Sortiment", so GroupCount is 0
-                ' while the list is empty and 1 after any Add.
-                If Not iListGroups.Contains("Sortiment") Then iListGroups.Add("Sortiment", "Sortiment")
+                ' Each item is filed under its Group, the first word of its name, which is what
+                ' Group(Index) compares.
+                If Not iListGroups.Contains(Item.Group) Then iListGroups.Add(Item.Group, Item.Group)
             End Sub
 
             Public Sub Add(ByVal SortimentGroupID As Integer, ByVal SortimentGroupName As String, ByVal ImageUrl As String, ByVal ThumbnailUrl As String, ByVal ChildrenCount As Integer, ByVal ItemsCount As Integer)
                 Dim I As New SortimentGroupSelectorListItem(SortimentGroupID, SortimentGroupName, ImageUrl, ThumbnailUrl, ChildrenCount, ItemsCount)
                 If Not iList.Contains(I.ID) Then iList.Add(I, I.ID)
-                If Not iListGroups.Contains("Sortiment") Then iListGroups.Add("Sortiment", "Sortiment")
+                If Not iListGroups.Contains(I.Group) Then iListGroups.Add(I.Group, I.Group)
             End Sub
 
             Public ReadOnly Property Count() As Integer
