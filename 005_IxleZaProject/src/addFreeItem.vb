@@ -642,9 +642,11 @@ Public Class addFreeItem
     End Sub
 
     Private Sub btnToProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnToProject.Click
-        ' Closing here does not set DialogResult, so FormClosing runs its non-OK branch.
+        ' Closing here does not set DialogResult, so FormClosing runs its non-OK branch. A new item
+        ' now belongs to the project, so iNewMode is cleared and that branch keeps its row.
         Dim addMove As New frmMoveFreeTaskToProject(iID)
         If addMove.ShowDialog = Windows.Forms.DialogResult.OK Then
+            iNewMode = False
             Me.Close()
         End If
     End Sub
