@@ -169,8 +169,8 @@ Public Class sctlSetZpusobyPlatby
     If MsgBox(LocalizedStringByKey("<LS:1301#>"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
       Dim rs As New ADODB.Recordset, i As Integer
-      ' Each row gets its own statement. If one fails, the earlier rows stay deleted and Nacist is
-      ' skipped, so the grid shows stale rows until the next load.
+      ' Each row gets its own statement. If one fails, the earlier rows stay deleted, and the
+      ' toolbar handler reports the error and reloads the grid.
       For i = 0 To Grd.Selected.Rows.Count - 1
 
         rs.Open("DELETE DOKLADY_CIS_FormyUhrady WHERE ID=" & CInt(Grd.Selected.Rows(i).Cells("ID").Value), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -184,8 +184,8 @@ Public Class sctlSetZpusobyPlatby
     Try
 
 
-      ' Toolbar and popup buttons share these keys, so both reach the same action. Any exception
-      ' is swallowed.
+      ' Toolbar and popup buttons share these keys, so both reach the same action. An exception
+      ' is reported and the list is read again, as a delete may have stopped part way.
       Select Case e.Tool.Key
 
         Case "Add"
@@ -203,6 +203,8 @@ Public Class sctlSetZpusobyPlatby
 
       End Select
     Catch
+      NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+      Nacist()
     End Try
   End Sub
 
