@@ -49,7 +49,7 @@ Public Class setUzivatelEmailovyUcet
         End Try
     End Sub
 
-    Private Sub Ulozit()
+    Private Function Ulozit() As Boolean
         Dim cmd As New SqlClient.SqlCommand
         Try
             cmd.CommandText = "UPDATE UZIVATELE_EmailoveUcty SET " & _
@@ -69,11 +69,15 @@ Public Class setUzivatelEmailovyUcet
             cmd.Parameters.AddWithValue("@SMTPMailFrom", txtMailFrom.Text)
             cmd.Connection = Database.Connection
             cmd.ExecuteNonQuery()
-        Catch
+            Return True
+        Catch ex As Exception
+            ' A failed save is reported and the dialog stays open.
+            MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod.ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
+            Return False
         Finally
             Database.Close(cmd)
         End Try
-    End Sub
+    End Function
 
     Private Function Verify() As Boolean
         If Trim(Me.txtNazev.Text).Length = 0 Then
@@ -100,8 +104,7 @@ Public Class setUzivatelEmailovyUcet
     End Sub
 
     Private Sub BtnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOk.Click
-        If Verify() = True Then
-            Ulozit()
+        If Verify() = True AndAlso Ulozit() Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
