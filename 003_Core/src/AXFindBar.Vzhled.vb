@@ -256,8 +256,8 @@ Partial Public Class AXFindBar
             Dim Cmd As New SqlClient.SqlCommand("SELECT Nastaveni from GLOBAL_Seting_User WHERE ID=" & ID, Core.NETCore.Database.Connection)
             b = Cmd.ExecuteScalar
             Core.NETCore.Database.Close(Cmd)
-            ' An empty stored layout leaves iVzhled and the grid unchanged.
-            If b.Length > 0 Then
+            ' An empty or missing stored layout leaves iVzhled and the grid unchanged.
+            If b IsNot Nothing AndAlso b.Length > 0 Then
                 Dim ms As MemoryStream = New MemoryStream(b)
                 Layout.LoadFromXml(ms, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
                 iVzhled = ID
