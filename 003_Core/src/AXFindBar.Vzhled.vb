@@ -275,6 +275,8 @@ Partial Public Class AXFindBar
                 SaveVzhledAs(Grid.DisplayLayout)
             Case "Delete"
                 Delete(iVzhled)
+                ' The deleted layout is no longer the one loaded, so Delete is offered no more.
+                iVzhled = -1
             Case "mn_DT_Dnes"
                 dt_FromDokl.Value = mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime()
                 dt_ToDokl.Value = mdDateTime.ServerDateTime.DefaultInstance.GetServerDateTime()
