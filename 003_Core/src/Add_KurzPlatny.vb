@@ -181,6 +181,20 @@ Public Class Add_KurzPlatny
             End If
             rs.Close()
         End If
+        If optTydenni.Checked Then
+            Dim cmd As New SqlClient.SqlCommand("SELECT count(ID) FROM GLOBAL_KurzyMen_Platne where ID<>@ID AND W=@W AND R=@R AND ID_TypObdobi=@Typ AND ID_Mena=@Mena", NETCore.Database.Connection)
+            cmd.Parameters.AddWithValue("@ID", Me.iID)
+            cmd.Parameters.AddWithValue("@W", CInt(nm_Tyden_Tyden.Value))
+            cmd.Parameters.AddWithValue("@R", CInt(nm_Tyden_Rok.Value))
+            cmd.Parameters.AddWithValue("@Typ", CInt(Periody.Enums.Perioda.Tyden))
+            cmd.Parameters.AddWithValue("@Mena", CInt(CboMena.SelectedItem.DataValue))
+            Dim Pocet As Integer = cmd.ExecuteScalar
+            NETCore.Database.Close(cmd)
+            If Pocet > 0 Then
+                MsgBox(Translator.LocalizedStringByKey("<LS:617#>"), MsgBoxStyle.Information)
+                Return False
+            End If
+        End If
         Return True
     End Function
 #End Region
