@@ -218,11 +218,13 @@ Partial Public Class CoreOld
 
     ''' <summary>
     ''' Merges a duplicate contact into the correct one. Every shown reference to IDKontaktSpatny is
-    ''' repointed to IDKontaktSpravny, and then the duplicate contact row is deleted. Each statement
-    ''' runs on its own: if one fails, the ones before it stay applied and the rest are skipped.
+    ''' repointed to IDKontaktSpravny, and then the duplicate contact row is deleted. All statements
+    ''' run in one transaction: if one fails, the ones before it are rolled back and the rest are
+    ''' skipped.
     ''' </summary>
     Sub KONTAKTY_SjednotitKontakty(ByVal IDKontaktSpravny As Integer, ByVal IDKontaktSpatny As Integer)
         Dim rs As New ADODB.Recordset
+        CurrentConnection.mdCurrent.ADO.BeginTrans()
         Try
             ' The column names differ by table (ID_Kontakt, KontaktID, ID_Zakaznik, ID_Dodavatel,
             ' ID_Prijemce, ID_Objednatel), so a new table must use its own column here.
@@ -266,7 +268,9 @@ Partial Public Class CoreOld
             rs.Open("UPDATE ZASILKY SET ID_Kontakt=" & IDKontaktSpravny & " WHERE ID_Kontakt=" & IDKontaktSpatny, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
             ' The contact row goes last, once no shown table still points at it.
             rs.Open("DELETE SYSTEM_Kontakty WHERE ID=" & IDKontaktSpatny, CurrentConnection.mdCurrent.ADO, adOpenDynamic, adLockOptimistic)
+            CurrentConnection.mdCurrent.ADO.CommitTrans()
         Catch
+            CurrentConnection.mdCurrent.ADO.RollbackTrans()
             ' Any failure is reported with the ADO error text appended.
             NETCore.UserInterface.UI.RaiseErr(Translator.TranslateLabel("Problém ve funkci: CoreOld.KONTAKTY_SjednotitKontakty()") & Err.Description, System.Reflection.MethodBase.GetCurrentMethod)
         End Try
