@@ -101,8 +101,8 @@ Partial Public Class CoreOld
    End Function
 
    ''' <summary>
-   ''' Same as the overload above. Here only the first count and the ID lookup after it filter by
-   ''' Datum, from the start of that day to 23:59:59.
+   ''' Same as the overload above, except that every lookup, the general-series fallback
+   ''' included, filters by Datum, from the start of that day to 23:59:59.
    ''' </summary>
    Public Shared Function CislenaRada_Konecna(ByVal DruhDokladuID As enums_DokladyDruhy, ByVal Datum As Date) As String
       Dim mRC As String = ""
@@ -141,16 +141,20 @@ Partial Public Class CoreOld
             End Using
          ElseIf cCount = 0 Then
             cCm = New SqlCommand("SELECT Count(ID) from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND" &
-                        "        Datum_Od<=GetDate() AND" &
-                        "        Datum_Do>=GetDate() AND" &
+                        "        Datum_Od<=@DatumOd AND" &
+                        "        Datum_Do>=@DatumDo AND" &
                         "        ID_Stredisko=-1", NETCore.Database.Connection)
+            cCm.Parameters.AddWithValue("@DatumOd", DateSerial(Datum.Year, Datum.Month, Datum.Day))
+            cCm.Parameters.AddWithValue("@DatumDo", DateSerial(Datum.Year, Datum.Month, Datum.Day).Add(New TimeSpan(23, 59, 59)))
             cCount = Val(cCm.ExecuteScalar & "")
             NETCore.Database.Close(cCm)
             If cCount = 1 Then
                cCm = New SqlCommand("SELECT ID from GLOBAL_CiselneRady WHERE  ID_Typ=" & DruhDokladuID & " AND" &
-                                     "        Datum_Od<=GetDate() AND" &
-                                     "        Datum_Do>=GetDate() AND" &
+                                     "        Datum_Od<=@DatumOd AND" &
+                                     "        Datum_Do>=@DatumDo AND" &
                                      "        ID_Stredisko=-1 ", NETCore.Database.Connection)
+               cCm.Parameters.AddWithValue("@DatumOd", DateSerial(Datum.Year, Datum.Month, Datum.Day))
+               cCm.Parameters.AddWithValue("@DatumDo", DateSerial(Datum.Year, Datum.Month, Datum.Day).Add(New TimeSpan(23, 59, 59)))
                cID = Val(cCm.ExecuteScalar & "")
                NETCore.Database.Close(cCm)
             ElseIf cCount > 1 Then
