@@ -137,17 +137,17 @@ Namespace IO.Folders
                             ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
             RS = Nothing
-            DeleteSubFolders(ID, Permanent)
+            DeleteSubFolders(ID, Permanent, WithFiles)
             Return True
         End Function
-        Private Shared Sub DeleteSubFolders(ByVal IDParent As Integer, ByVal Permanent As Boolean)
+        Private Shared Sub DeleteSubFolders(ByVal IDParent As Integer, ByVal Permanent As Boolean, ByVal WithFiles As Boolean)
             Dim RS As ADODB.Recordset = New ADODB.Recordset
             RS.Open("SELECT * FROM FILES_Slozky WHERE ID_Parent=" & IDParent, CurrentConnection.mdCurrent.ADO, _
                      ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not RS.EOF
-                ' Files of all descendants are deleted whether or not WithFiles was set.
-                If Permanent = True Then DeleteFiles(RS("ID").Value)
-                If Permanent = True Then DeleteSubFolders(RS("ID").Value, Permanent)
+                ' Files of the descendants are deleted only when WithFiles was set, as for the folder itself.
+                If Permanent = True And WithFiles = True Then DeleteFiles(RS("ID").Value)
+                If Permanent = True Then DeleteSubFolders(RS("ID").Value, Permanent, WithFiles)
                 RS.MoveNext()
             Loop
             RS.Close()
