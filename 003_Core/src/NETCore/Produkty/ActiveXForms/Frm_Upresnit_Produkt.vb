@@ -69,13 +69,14 @@ Public Class Frm_Upresnit_Produkt
                         FieldCondition = " Kod_Zbozi_Find Like @Source OR  TecDoc_Kod_Pair Like @Source OR Kod_Zbozi_Find Like @FindNumber OR  TecDoc_Kod_Pair Like @FindNumber "
 
                     Case Enums.FindOptions.ProductName
-                        FieldCondition = " Nazev_Find Like @Source "
+                        ' Names keep their spaces, so they also match the typed text.
+                        FieldCondition = " Nazev_Find Like @Source OR Nazev_Find Like @FindNumber "
 
                     Case Enums.FindOptions.ProductBrand
                         FieldCondition = " Znacka_Find Like @Source "
 
                     Case Enums.FindOptions.All
-                        FieldCondition = " Kod_Zbozi_Find Like @Source OR  Nazev_Find Like @Source OR Znacka_Find Like @Source "
+                        FieldCondition = " Kod_Zbozi_Find Like @Source OR  Nazev_Find Like @Source OR Znacka_Find Like @Source OR Nazev_Find Like @FindNumber "
 
                 End Select
 
