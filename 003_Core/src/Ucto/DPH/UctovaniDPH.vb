@@ -25,8 +25,8 @@ Namespace Ucto.DPH
             Application.DoEvents()
 
             Try
-                ' Every VAT row of the document is deleted first. Rows are then rebuilt only for
-                ' the items the loop reaches, so stopping early leaves the rest without VAT rows.
+                ' Every VAT row of the document is deleted first and then rebuilt item by item, so
+                ' the progress offers no cancel: stopping early would leave the rest without VAT rows.
                 cmd = New SqlClient.SqlCommand("DELETE UCTO_DPH " & _
                                                "WHERE ID_Doklad=" & IDDoklad, NETCore.Database.Connection)
                 cmd.ExecuteNonQuery()
@@ -50,7 +50,7 @@ Namespace Ucto.DPH
 
                     PolozkyPC += 1
                     Dim Break As Boolean = False
-                    NETCore.UserInterface.MainForm.GetNew.RaiseProgress(PolozkyCelkem, PolozkyPC, "Zaúčtování DPH dokladu...", Break, True)
+                    NETCore.UserInterface.MainForm.GetNew.RaiseProgress(PolozkyCelkem, PolozkyPC, "Zaúčtování DPH dokladu...", Break, False)
                     ' When Break comes back True, the loop stops and the remaining items are not
                     ' reposted.
                     If Break = True Then
