@@ -323,7 +323,7 @@ Namespace NETCore.Exporting
 
         ''' <summary>
         ''' Non-interactive variant for a fixed path and format. It shows no dialogs, prompts or
-        ''' task indicator, and its Catch shows nothing.
+        ''' task indicator, and its Catch hands the error on to the caller.
         ''' </summary>
         Private Sub Export(ByVal Grd As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal OutputFile As String, ByVal ExportFormat As ExportType, ByVal Obsah As Enums.ExportVyber)
 
@@ -420,7 +420,7 @@ Namespace NETCore.Exporting
 
                 End Select
             Catch ex As Exception
-
+                Throw
             Finally
                 ' Unhides only the columns this export hid. Columns hidden beforehand stay hidden.
                 For Each Item As String In HiddenColumns
