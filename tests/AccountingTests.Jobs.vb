@@ -1,7 +1,8 @@
 ' Tests of 003 Core's accounting jobs, one a job, through Core's own screens and classes against the SQL
 ' Server stand-in (connection as in AccountingTests.vb): the chart of accounts edited in FrmUcet, default postings kept
 ' per cost centre (Ucto.Nastaveni.Predkontace), the receivables overview (CoreOld.POHLEDAVKY_InfoZakaznika), a
-' daily rate edited in Add_Kurz and an income-tax band confirmed in Add_Mzdy_Dan.
+' daily rate edited in Add_Kurz, a second weekly valid rate for the same week refused by Add_KurzPlatny and an
+' income-tax band confirmed in Add_Mzdy_Dan.
 Imports Xunit
 Imports Core
 Imports Core.NETCore
@@ -130,6 +131,31 @@ Namespace Tests
             Press(frm2, "BtnStorno_Click", frm2.BtnStorno)
             Assert.Equal(25.125, CDbl(Scalar("SELECT Kurz FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)), 3)
             Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_KurzyMen WHERE ID=@p0", ID)))
+        End Sub
+
+        <Fact>
+        Public Sub ASecondWeeklyValidRateForTheSameWeekIsRefused()
+            Connect()
+            EnsureCurrency(1902, "EUR")
+            Execute("DELETE FROM GLOBAL_KurzyMen_Platne WHERE ID_Mena=1902 AND ID_TypObdobi=@p0 AND R=2031 AND W=7", CInt(Periody.Enums.Perioda.Tyden))
+            Dim Stavajici As Integer = Core.NETCore.Database.NewID("GLOBAL_KurzyMen_Platne")
+            Execute("UPDATE GLOBAL_KurzyMen_Platne SET ID_Mena=1902, Kurz=25, Kurz_Obchodni=25, Kurz_Mnozstvi=1, ID_TypObdobi=@p0, R=2031, W=7 WHERE ID=@p1", CInt(Periody.Enums.Perioda.Tyden), Stavajici)
+            ' A new weekly rate for the same currency, year and week, opened as Synaptic_Kurzy_Platne's Add does.
+            Dim ID As Integer = Core.NETCore.Database.NewID("GLOBAL_KurzyMen_Platne")
+            Dim frm As New Add_KurzPlatny(ID, True, Periody.Enums.Perioda.Tyden, -1, -1, -1, 2031, 7)
+            frm.Show()
+            frm.CboMena.Value = 1902
+            frm.nm_Kurz_CNB.Value = 25.5
+            frm.nm_Kurz_Obchodni.Value = 25.6
+            Using r As New Robot()
+                ' OK is refused with the "rate exists" message (LS:617) and the dialog stays open.
+                Press(frm, "BtnOK_Click", frm.BtnOK)
+                Assert.True(r.Messages.Count = 1 AndAlso r.Messages(0).Contains("Add_KurzPlatny.ValidateForm"), String.Join(" | ", r.Messages))
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_KurzyMen_Platne WHERE ID_Mena=1902 AND ID_TypObdobi=@p0 AND R=2031 AND W=7", CInt(Periody.Enums.Perioda.Tyden))))
+            ' Storno then takes back the row made for the new rate.
+            Press(frm, "BtnStorno_Click", frm.BtnStorno)
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM GLOBAL_KurzyMen_Platne WHERE ID=@p0", ID)))
         End Sub
 
         <Fact>
