@@ -2,6 +2,7 @@
 ' against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB): an issued invoice's totals and
 ' rounding line, its VAT line on the fiscal receipt preview, copying it with a chosen set of items,
 ' its storno, a received document put into stock, a customer and a supplier order finished,
+' a number from the series valid on a past date,
 ' signing a document level, the outside-the-system mark and a barcode sound setting. The windows
 ' that Core opens on the way (copy options, receipt check, receipt kind, password, message boxes)
 ' are answered by a Robot as a user would answer them.
@@ -402,6 +403,28 @@ Namespace Tests
             r.Dispose()
             Assert.Empty(r.Messages)
             Assert.Equal("VP0007", Cislo)
+        End Sub
+
+        <Fact>
+        Public Sub NumberForAPastDateFallsBackToTheGeneralSeriesValidThen()
+            Connect()
+            ' the user works in cost centre 7, which has no series of this kind; the general one (centre -1)
+            ' ran through 2021 and has ended
+            Dim Druh = CoreOld.enums_DokladyDruhy.VyuctVymahaniPohledevek
+            Execute("DELETE FROM GLOBAL_CiselneRady WHERE ID_Typ=" & CInt(Druh))
+            Execute("UPDATE GLOBAL_CiselneRady SET ID_Typ=" & CInt(Druh) & ", ID_Stredisko=-1, Nazev='Obecna 2021', Prefix='VG', Sufix='', NCount=4, ID_Aktual=3, Datum_Od='2021-01-01', Datum_Do='2021-12-31' WHERE ID=" & Database.NewID("GLOBAL_CiselneRady"))
+            Dim Stredisko As Integer = CurrentConnection.mdCurrent.iIDStredisko
+            CurrentConnection.mdCurrent.iIDStredisko = 7
+            Dim r As New Robot()
+            Dim Cislo As String
+            Try
+                Cislo = CoreOld.CislenaRada_Konecna(Druh, New Date(2021, 6, 15))
+            Finally
+                r.Dispose()
+                CurrentConnection.mdCurrent.iIDStredisko = Stredisko
+            End Try
+            Assert.Empty(r.Messages)
+            Assert.Equal("VG0003", Cislo)
         End Sub
 
         <Fact>
