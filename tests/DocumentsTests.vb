@@ -2,7 +2,7 @@
 ' against the SQL Server stand-in (env IXLEZA_SQL, IXLEZA_SQL_DB): an issued invoice's totals and
 ' rounding line, its VAT line on the fiscal receipt preview, copying it with a chosen set of items,
 ' its storno, a received document put into stock, a customer and a supplier order finished,
-' a number from the series valid on a past date,
+' a number from the series valid on a past date, a contact merge undone when it fails,
 ' signing a document level, the outside-the-system mark and a barcode sound setting. The windows
 ' that Core opens on the way (copy options, receipt check, receipt kind, password, message boxes)
 ' are answered by a Robot as a user would answer them.
@@ -425,6 +425,25 @@ Namespace Tests
             End Try
             Assert.Empty(r.Messages)
             Assert.Equal("VG0003", Cislo)
+        End Sub
+
+        <Fact>
+        Public Sub MergingContactsIsUndoneWhenALaterStatementFails()
+            Connect()
+            Dim Spravny As Integer = NewPartner()
+            Dim Spatny As Integer = NewPartner()
+            Dim Doc As Integer = Database.NewID("DOKLADY")
+            Execute("UPDATE DOKLADY SET ID_Kontakt=" & Spatny & " WHERE ID=" & Doc)
+            ' The merge repoints DOKLADY first; its ninth statement updates BANKA_Prikazy_Polozky, a table the
+            ' test database lacks, so that statement fails.
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME='BANKA_Prikazy_Polozky'")))
+            Using r As New Robot()
+                MdCore.df.KONTAKTY_SjednotitKontakty(Spravny, Spatny)
+                Assert.True(r.Messages.Count = 1 AndAlso r.Messages(0).Contains("KONTAKTY_SjednotitKontakty"), String.Join(" | ", r.Messages))
+            End Using
+            ' Nothing of the merge stays: the document still points at the duplicate, which is kept.
+            Assert.Equal(Spatny, CInt(Scalar("SELECT ID_Kontakt FROM DOKLADY WHERE ID=" & Doc)))
+            Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM SYSTEM_Kontakty WHERE ID=" & Spatny)))
         End Sub
 
         <Fact>
