@@ -236,6 +236,21 @@ Namespace Tests
             Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM FILES WHERE ID_Folder=@p0", Leden)))
         End Sub
 
+        <Fact>
+        Public Sub FolderDeletedForGoodWithoutItsFiles_KeepsTheChildFoldersFiles()
+            Connect()
+            Dim Archiv As Integer = IO.Folders.Folder.AddNew("Archiv C17 bez souborů", 1)
+            Dim Rok As Integer = IO.Folders.Folder.AddNew("Rok 2025", Archiv)
+            Dim Src As String = Path.Combine(Work, "c17-rok2025.txt")
+            File.WriteAllText(Src, "Faktury za rok 2025")
+            Dim Files As New IO.Files.File
+            Files.Insert(Src, Rok, False)
+            ' deleted for good, but without the files
+            IO.Folders.Folder.DeleteFolder(Archiv, False, True)
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM FILES_Slozky WHERE ID IN (@p0, @p1)", Archiv, Rok)))
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM FILES WHERE ID_Folder=@p0", Rok)))
+        End Sub
+
     End Class
 
 End Namespace
