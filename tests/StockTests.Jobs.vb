@@ -176,6 +176,20 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ProductLookupByNameFindsANameWithSpacesWhenCharactersAreStripped()
+            Connect()
+            Dim t As String = Tag()
+            Dim g As Integer = AddGroupCard("N" & t, "BOSCH", AddStructureRows("Sklad " & t, "Kotouče " & t, "Přední " & t, "Brzdový kotouč " & t))
+            Core.NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            ' the name as typed, with , . - space / stripped from the pattern, by name and in all fields
+            For Each Kde As Produkty.Enums.FindOptions In {Produkty.Enums.FindOptions.ProductName, Produkty.Enums.FindOptions.All}
+                Dim Found As Integer
+                ProjectTests.WithDialogsAnswered(Nothing, Sub(f) f.Close(), Sub() Found = New Produkty.ActiveXForms.Frm_Upresnit_Produkt().GetID("Brzdový kotouč " & t, Core.Enums.MetodaHledani.ZacatekPole, Kde, True, False, -1))
+                Assert.True(g = Found, Kde.ToString & ": " & Found)
+            Next
+        End Sub
+
+        <Fact>
         Public Sub IssuedLineHistoryShowsTheReceiptsItTook()
             Connect()
             Dim s As StockScene = ReceiptAndIssue(Tag())
