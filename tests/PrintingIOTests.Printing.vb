@@ -61,6 +61,17 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ExportedItemsOfAnInvoice_NoFileNameWhenTheFileCannotBeWritten()
+            Connect()
+            Dim t As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+            ' the items of an invoice exported to CSV in the temp folder
+            Dim Csv As String = Core.Printing.Print.CreateExportItems(NewInvoice("FV-C17-" & t), Core.Printing.Print.ExportItemsType.VydaneDoklady, NETCore.Exporting.DataExporter.ExportType.CSVSemiColonDelimiter, False)
+            Assert.True(File.Exists(Csv), Csv)
+            ' a number with slashes puts the file into folders that are not there: no file, no name
+            Assert.Equal("", Core.Printing.Print.CreateExportItems(NewInvoice("FV/C17/" & t), Core.Printing.Print.ExportItemsType.VydaneDoklady, NETCore.Exporting.DataExporter.ExportType.CSVSemiColonDelimiter, False))
+        End Sub
+
+        <Fact>
         Public Sub MissedCall_GetsARemark()
             Connect()
             Dim IDLine As Integer = Database.NewID("NETCOM_PhoneLines")
