@@ -217,6 +217,109 @@ Namespace Tests
             End Using
         End Sub
 
+        ''' <summary>
+        ''' The find bar's "Vzhled" menu opened on its toolbar as a click opens it (the bar sets up its
+        ''' items then); returns the menu's "Delete" item.
+        ''' </summary>
+        Private Shared Function OpenLayoutMenu(ByVal fb As AXFindBar) As System.Windows.Forms.ToolStripItem
+            Dim Strips As New List(Of System.Windows.Forms.ToolStrip)
+            Dim Walk As Action(Of System.Windows.Forms.Control) = Nothing
+            Walk = Sub(c)
+                       If TypeOf c Is System.Windows.Forms.ToolStrip Then Strips.Add(DirectCast(c, System.Windows.Forms.ToolStrip))
+                       For Each x As System.Windows.Forms.Control In c.Controls
+                           Walk(x)
+                       Next
+                   End Sub
+            Walk(fb)
+            Dim Menu = Strips.SelectMany(Function(st) st.Items.OfType(Of System.Windows.Forms.ToolStripDropDownItem)()).First(Function(i) i.Text = fb.UltraToolbarsManager1.Tools("Vzhled").SharedProps.Caption)
+            Menu.ShowDropDown()
+            Dim Delete = Menu.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)().First(Function(i) i.Text = fb.UltraToolbarsManager1.Tools("Delete").SharedProps.Caption)
+            Menu.HideDropDown()
+            Return Delete
+        End Function
+
+        <Fact>
+        Public Sub FindBarDeletingTheLoadedLayoutLeavesNoLayoutToReloadOrDelete()
+            Connect()
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
+            Dim GuidD As String = "test-D-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Using f As New System.Windows.Forms.Form
+                Dim g As New IxleZaGrid
+                f.Controls.Add(g)
+                g.LoadData("SELECT ID_Event, UsersDestination FROM _Sysevents WHERE ID_Event = -1", True)
+                Try
+                    Dim fb As New AXFindBar
+                    f.Controls.Add(fb)
+                    f.Show()
+                    fb.LoadVzhled(g, GuidD)
+                    ' the look saved from the menu; the name asked for is left empty
+                    ProjectTests.WithDialogsAnswered(f, Sub(d) d.Close(), Sub() fb.UltraToolbarsManager1.Tools("mn_SaveDesign").PerformClick())
+                    Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM GLOBAL_Seting_User WHERE GUID='" & GuidD & "'")))
+                    Using r As New Robot()
+                        ' deleted from the menu, then the grid's data reloaded (the bar reapplies its layout)
+                        Dim Delete = OpenLayoutMenu(fb)
+                        Assert.True(Delete.Enabled)
+                        Delete.PerformClick()
+                        Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM GLOBAL_Seting_User WHERE GUID='" & GuidD & "'")))
+                        fb.LoadVzhled(g, GuidD)
+                        Assert.Empty(r.Messages)
+                    End Using
+                    ' nothing is left to delete
+                    Assert.False(OpenLayoutMenu(fb).Enabled)
+                Finally
+                    f.Close()
+                    Execute("DELETE FROM GLOBAL_Seting_User WHERE GUID='" & GuidD & "'")
+                End Try
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub FindBarLayoutDeletedInAnotherWindowIsReportedOnReloadAndTheGridKeepsItsLook()
+            Connect()
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "admin", 0, 99, Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard, New Microsoft.VisualBasic.Collection)
+            Dim GuidW As String = "test-W-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Using fA As New System.Windows.Forms.Form, fB As New System.Windows.Forms.Form
+                Dim gA As New IxleZaGrid, gB As New IxleZaGrid
+                fA.Controls.Add(gA)
+                fB.Controls.Add(gB)
+                gA.LoadData("SELECT ID_Event, UsersDestination FROM _Sysevents WHERE ID_Event = -1", True)
+                gB.LoadData("SELECT ID_Event, UsersDestination FROM _Sysevents WHERE ID_Event = -1", True)
+                ' the user's saved default look of this list hides UsersDestination
+                Dim ms As New System.IO.MemoryStream
+                gA.DisplayLayout.Bands(0).Columns("UsersDestination").Hidden = True
+                gA.DisplayLayout.SaveAsXml(ms)
+                gA.DisplayLayout.Bands(0).Columns("UsersDestination").Hidden = False
+                Dim ID As Integer = Database.NewID("GLOBAL_Seting_User")
+                Dim cmd As New SqlClient.SqlCommand("UPDATE GLOBAL_Seting_User SET ID_Uzivatel=" & CurrentConnection.mdCurrent.User.ID & ", GUID='" & GuidW & "', Nazev='W', Nastaveni=@N, IsDefault=1 WHERE ID=" & ID, Database.Connection)
+                cmd.Parameters.Add("@N", SqlDbType.VarBinary, -1).Value = ms.ToArray()
+                cmd.ExecuteNonQuery()
+                Database.Close(cmd)
+                Try
+                    ' the same list open in two windows, both on the saved look
+                    Dim fbA As New AXFindBar, fbB As New AXFindBar
+                    fA.Controls.Add(fbA)
+                    fB.Controls.Add(fbB)
+                    fA.Show()
+                    fB.Show()
+                    fbA.LoadVzhled(gA, GuidW)
+                    fbB.LoadVzhled(gB, GuidW)
+                    Assert.True(gA.DisplayLayout.Bands(0).Columns("UsersDestination").Hidden)
+                    ' window B deletes the look from its menu, then window A's data is reloaded
+                    OpenLayoutMenu(fbB).PerformClick()
+                    Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM GLOBAL_Seting_User WHERE ID=" & ID)))
+                    Using r As New Robot()
+                        fbA.LoadVzhled(gA, GuidW)
+                        Assert.True(r.Messages.Count = 1 AndAlso r.Messages(0).Contains(Translator.LocalizedStringByKey("<LS:1325#>")), String.Join(" | ", r.Messages))
+                    End Using
+                    Assert.True(gA.DisplayLayout.Bands(0).Columns("UsersDestination").Hidden)
+                Finally
+                    fA.Close()
+                    fB.Close()
+                    Execute("DELETE FROM GLOBAL_Seting_User WHERE GUID='" & GuidW & "'")
+                End Try
+            End Using
+        End Sub
+
         <Fact>
         Public Sub LockEditorHandsTheChosenControlNamesBackInTheCallersArray()
             Using f As New System.Windows.Forms.Form
