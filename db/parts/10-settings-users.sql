@@ -91,9 +91,10 @@ CREATE TABLE UZIVATELE_Opravneni_Pristupy (
 GO
 -- per-record advanced rights (NETCore UserPaths, frmAdvancedRight*)
 CREATE TABLE UZIVATELE_AdvancedRights (
-    ID int NOT NULL PRIMARY KEY,
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     GUID nvarchar(100) NULL,
     Nazev nvarchar(255) NULL,
+    Popis nvarchar(255) NULL,
     ID_Skupina int NULL,
     ID_Uzivatel int NULL,
     Allow_View int NULL DEFAULT (0),
@@ -142,15 +143,14 @@ GO
 -- a user's e-mail accounts (personal settings, setUzivatelEmailovyUcet)
 CREATE TABLE UZIVATELE_EmailoveUcty (
     ID int NOT NULL PRIMARY KEY,
-    ID_Uzivatel int NULL,
+    IDUzivatel int NULL,
     Nazev nvarchar(100) NULL,
-    Email nvarchar(150) NULL,
-    SMTP_Server nvarchar(150) NULL,
-    SMTP_Port int NULL DEFAULT (25),
-    SMTP_Login nvarchar(100) NULL,
-    SMTP_Heslo nvarchar(100) NULL,
-    SMTP_SSL int NULL DEFAULT (0),
-    Je_Vychozi int NULL DEFAULT (0)
+    SMTPServer nvarchar(150) NULL,
+    SMTPPort int NULL DEFAULT (25),
+    SMTPLogin nvarchar(100) NULL,
+    SMTPPass nvarchar(100) NULL,
+    SMTPMailFrom nvarchar(150) NULL,
+    SMTPUseSSL int NULL DEFAULT (0)
 )
 GO
 

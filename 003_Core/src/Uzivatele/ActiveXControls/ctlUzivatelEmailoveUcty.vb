@@ -5,7 +5,7 @@ Namespace Uzivatele.ActiveXControls
 
         Public Sub New()
             MyBase.New()
-            Nastav("UZIVATELE_EmailoveUcty", "ID_Uzivatel")
+            Nastav("UZIVATELE_EmailoveUcty", "IDUzivatel")
         End Sub
     End Class
 End Namespace
