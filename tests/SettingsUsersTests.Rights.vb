@@ -1,5 +1,8 @@
 ' The right check of 003 Core (Uzivatele.Opravneni.OveritOpravneni) for an account with and without the
-' right; the connection and the test user come from SettingsUsersTests.vb.
+' right, and the advanced-rights dialog (frmAdvancedRightsManager) keeping a time limit on its day; the
+' connection and the test user come from SettingsUsersTests.vb, the dialog is answered by the Robot
+' (DocumentsTests.vb).
+Imports System.Windows.Forms
 Imports Xunit
 Imports Core
 
@@ -34,6 +37,42 @@ Namespace Tests
 
             ' every check is logged with its outcome
             Assert.True(CInt(Scalar("SELECT count(*) FROM UZIVATELE_Opravneni_Pristupy WHERE ID_Uzivatel=" & IDUzivatel & " AND Authorized=1")) >= 2)
+        End Sub
+
+        <Fact>
+        Public Sub AdvancedRightLimitedToLateTodayKeepsItsDayWhenItsMinuteIsChanged()
+            Connect()
+            ' an active user holding the right until 23:30 today
+            Dim IDSkupina, IDUzivatel As Integer
+            NovyUcet(IDSkupina, IDUzivatel)
+            Execute("UPDATE UZIVATELE SET Je_Uzivatel=1, Je_Uzivatel_Aktivni=1, SystemHidden=0 WHERE ID=@p0", IDUzivatel)
+            Dim Pravo As String = Guid.NewGuid.ToString
+            Execute("UPDATE UZIVATELE_AdvancedRights SET GUID=@p0, ID_Uzivatel=@p1, ID_Skupina=-1, Nazev='Test', Allow_View=1, DateRestriction=1, DateRestrictionTo=@p2 WHERE ID=@p3",
+                    Pravo, IDUzivatel, Today.AddHours(23).AddMinutes(30), NETCore.Database.NewID("UZIVATELE_AdvancedRights"))
+            Dim Omezeni As Object = Nothing
+            ' the right's dialog as UserAdvancedRights.ShowAdvancedManagement opens it; the user's item
+            ' activated (as the list raises it on Enter or a double-click), its minute moved on the spinner
+            Using r As New Robot(Function(f As Form)
+                                     Dim w = TryCast(f, frmAdvancedRightsManager)
+                                     If w Is Nothing Then Return False
+                                     Try
+                                         Dim Polozka = w.lstUsers.Items("U_" & IDUzivatel)
+                                         Polozka.Selected = True
+                                         w.lstUsers.ActiveItem = Polozka
+                                         GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.lstUsers, New Object() {EventArgs.Empty})
+                                         w.nmMinutes.Value = 45
+                                         Omezeni = Polozka.SubItems("Date").Tag
+                                     Finally
+                                         ' closed without saving
+                                         Robot.Later(w, AddressOf w.BtnStorno.PerformClick)
+                                     End Try
+                                     Return True
+                                 End Function)
+                NETCore.Uzivatele.UserAdvancedRights.ShowAdvancedManagement(Pravo, "Test", "Popis", True, True, True, True, True)
+                r.AssertDone()
+            End Using
+            ' the limit stays on its day, with the spinners' time
+            Assert.Equal(Today.AddHours(23).AddMinutes(45), CDate(Omezeni))
         End Sub
 
     End Class
