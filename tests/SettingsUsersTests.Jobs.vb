@@ -1,7 +1,10 @@
 ' The settings and users jobs that run through a dialog: a branch (Add_Provozovna) refused without its
 ' number and kept open for the fix, and the password change (FrmZmenaHesel) refusing a wrong old
-' password and a mismatched confirmation before it stores the new one, and the settings window (frmNastaveni) saving its panel. The connection and the test
-' account come from SettingsUsersTests.vb; message boxes are answered by ProjectTests.WithDialogsAnswered.
+' password and a mismatched confirmation before it stores the new one, and the settings window (frmNastaveni) saving its panel,
+' the personal settings (Uzivatele.PersonalSetting frmNastaveni) turning SSL on for a user, the user list
+' (sctlUzivatele) labelling a supervisor, and an e-mail account (setUzivatelEmailovyUcet) that cannot be saved
+' kept open. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
+' ProjectTests.WithDialogsAnswered or the Robot (DocumentsTests.vb).
 Imports System.Windows.Forms
 Imports Xunit
 Imports Core
@@ -141,6 +144,100 @@ Namespace Tests
             Finally
                 Setting.SettingForOther.seting_Inet_AdresarAktualizacniDBCeniku = Puvodni
             End Try
+        End Sub
+
+        ''' <summary>Logs in the seeded supervisor (admin), who holds every right.</summary>
+        Private Shared Sub PrihlasitSpravce()
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
+                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
+                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+        End Sub
+
+        <Fact>
+        Public Sub PersonalSettingsTurnSslOnForAUserWithoutAStoredSslRow()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
+            Prihlasit(IDUzivatel, IDUcet, IDSkupina)
+            ' a new user: no SSL row of their own yet
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM GLOBAL_Setting_User WHERE SET_ID=909910306 AND SET_IDUser=" & IDUzivatel)))
+            ' the licence as the program loads it at start (the dialog asks it about the phone server)
+            Dim Licence = CurrentConnection.mdCurrent.Licence
+            CurrentConnection.mdCurrent.SetLicence(NETCore.Licencing.Licence.LoadLicence())
+            Try
+                ' the personal settings as the menu opens them, SSL ticked and confirmed with OK
+                Using r As New Robot(Function(f As Form)
+                                         Dim w = TryCast(f, Uzivatele.PersonalSetting.Foms.frmNastaveni)
+                                         If w Is Nothing Then Return False
+                                         w.chkUseSSL.Checked = True
+                                         Robot.Later(w, AddressOf w.btnOK.PerformClick)
+                                         Return True
+                                     End Function)
+                    Uzivatele.PersonalSetting.UI.ShowPersonalSetting(Uzivatele.PersonalSetting.PersonalSettingSectionList.SettingForEmail)
+                    r.AssertDone()
+                End Using
+            Finally
+                CurrentConnection.mdCurrent.SetLicence(Licence)
+            End Try
+            Assert.True(Settings.User.Email.UseSMTPSSL(IDUzivatel))
+            Assert.True(Settings.User.Email.SMTPSetting(IDUzivatel).SMTPUseSSL)
+        End Sub
+
+        <Fact>
+        Public Sub UserListLabelsASupervisorInCrimson()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            NovyUcet(IDSkupina, IDUzivatel)
+            Execute("UPDATE UZIVATELE SET Je_Uzivatel=1, Je_Uzivatel_Aktivni=1, SystemHidden=0, Je_Supervisor=1 WHERE ID=@p0", IDUzivatel)
+            PrihlasitSpravce()
+            NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
+            Dim Jmeno As String = Nothing
+            Dim Barva As Drawing.Color
+            ' the user list as the settings open it (Setting.UI.ShowSetting UZ_Seznam), read and closed
+            Using r As New Robot(Function(f As Form)
+                                     Dim w = TryCast(f, Setting.UIEditor.frmNastaveniPanel)
+                                     If w Is Nothing Then Return False
+                                     Dim Seznam = CType(w.pnCurrentSetting.Controls(0), Uzivatele.Setting.ActiveXControls.sctlSetUzivateleSeznam).Synaptic_Uzivatele1
+                                     Dim Radek = Seznam.Grd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(x) CInt(x.Cells("ID").Value) = IDUzivatel)
+                                     Jmeno = CStr(Radek.Cells("Uzivatel").Value)
+                                     Barva = Radek.Cells("Uzivatel").Appearance.ForeColor
+                                     Robot.Later(w, AddressOf w.Close)
+                                     Return True
+                                 End Function)
+                Setting.UI.ShowSetting(Setting.Enums.SectionList.UZ_Seznam, True)
+                r.AssertDone()
+            End Using
+            Assert.Equal(" Test Uživatel" & IDUzivatel & "  " & Core.Translator.LocalizedStringByKey(2097), Jmeno)
+            Assert.Equal(Drawing.Color.Crimson, Barva)
+        End Sub
+
+        <Fact>
+        Public Sub EmailAccountThatCannotBeSavedIsToldAndItsDialogStaysOpen()
+            Connect()
+            Dim IDSkupina, IDUzivatel As Integer
+            NovyUcet(IDSkupina, IDUzivatel)
+            Dim ID As Integer = NETCore.Database.NewID("UZIVATELE_EmailoveUcty")
+            Execute("UPDATE UZIVATELE_EmailoveUcty SET ID_Uzivatel=@p0, Nazev=@p1 WHERE ID=@p2", IDUzivatel, "Účet", ID)
+            Dim OtevrenoPoOK As Boolean = False
+            Dim Zpravy As Integer
+            ' The account's dialog as its list opened it (the account's ID, its user, not new). The
+            ' stand-in's UZIVATELE_EmailoveUcty (db/parts/10-settings-users.sql) lacks the columns the
+            ' dialog writes (IDUzivatel, SMTPServer, SMTPMailFrom, ...), so its UPDATE fails.
+            Using f As New Uzivatele.PersonalSetting.Foms.setUzivatelEmailovyUcet(ID, IDUzivatel, False)
+                Dim Vysledek = Dialog(f, Sub()
+                                             f.txtNazev.Text = "Pracovní"
+                                             f.txtSMTPServer.Text = "smtp.example.com"
+                                             f.txtMailFrom.Text = "test@example.com"
+                                             Klik(f, "BtnOk")
+                                             Application.DoEvents()
+                                             OtevrenoPoOK = f.Visible
+                                             Klik(f, "BtnStorno")
+                                         End Sub, Zpravy)
+                Assert.Equal(DialogResult.Cancel, Vysledek)
+            End Using
+            ' the failed save is told, and the dialog stays open instead of closing with OK
+            Assert.Equal(1, Zpravy)
+            Assert.True(OtevrenoPoOK)
         End Sub
 
     End Class
