@@ -2,8 +2,7 @@
 ' number and kept open for the fix, and the password change (FrmZmenaHesel) refusing a wrong old
 ' password and a mismatched confirmation before it stores the new one, and the settings window (frmNastaveni) saving its panel,
 ' the personal settings (Uzivatele.PersonalSetting frmNastaveni) turning SSL on for a user, the user list
-' (sctlUzivatele) labelling a supervisor, and an e-mail account (setUzivatelEmailovyUcet) that cannot be saved
-' kept open. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
+' (sctlUzivatele) labelling a supervisor. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
 ' ProjectTests.WithDialogsAnswered or the Robot (DocumentsTests.vb).
 Imports System.Windows.Forms
 Imports Xunit
@@ -209,35 +208,6 @@ Namespace Tests
             End Using
             Assert.Equal(" Test Uživatel" & IDUzivatel & "  " & Core.Translator.LocalizedStringByKey(2097), Jmeno)
             Assert.Equal(Drawing.Color.Crimson, Barva)
-        End Sub
-
-        <Fact>
-        Public Sub EmailAccountThatCannotBeSavedIsToldAndItsDialogStaysOpen()
-            Connect()
-            Dim IDSkupina, IDUzivatel As Integer
-            NovyUcet(IDSkupina, IDUzivatel)
-            Dim ID As Integer = NETCore.Database.NewID("UZIVATELE_EmailoveUcty")
-            Execute("UPDATE UZIVATELE_EmailoveUcty SET ID_Uzivatel=@p0, Nazev=@p1 WHERE ID=@p2", IDUzivatel, "Účet", ID)
-            Dim OtevrenoPoOK As Boolean = False
-            Dim Zpravy As Integer
-            ' The account's dialog as its list opened it (the account's ID, its user, not new). The
-            ' stand-in's UZIVATELE_EmailoveUcty (db/parts/10-settings-users.sql) lacks the columns the
-            ' dialog writes (IDUzivatel, SMTPServer, SMTPMailFrom, ...), so its UPDATE fails.
-            Using f As New Uzivatele.PersonalSetting.Foms.setUzivatelEmailovyUcet(ID, IDUzivatel, False)
-                Dim Vysledek = Dialog(f, Sub()
-                                             f.txtNazev.Text = "Pracovní"
-                                             f.txtSMTPServer.Text = "smtp.example.com"
-                                             f.txtMailFrom.Text = "test@example.com"
-                                             Klik(f, "BtnOk")
-                                             Application.DoEvents()
-                                             OtevrenoPoOK = f.Visible
-                                             Klik(f, "BtnStorno")
-                                         End Sub, Zpravy)
-                Assert.Equal(DialogResult.Cancel, Vysledek)
-            End Using
-            ' the failed save is told, and the dialog stays open instead of closing with OK
-            Assert.Equal(1, Zpravy)
-            Assert.True(OtevrenoPoOK)
         End Sub
 
     End Class

@@ -1,7 +1,7 @@
 ' The right check of 003 Core (Uzivatele.Opravneni.OveritOpravneni) for an account with and without the
-' right, and the advanced-rights dialog (frmAdvancedRightsManager) keeping a time limit on its day; the
-' connection and the test user come from SettingsUsersTests.vb, the dialog is answered by the Robot
-' (DocumentsTests.vb).
+' right, and the advanced-rights dialog (frmAdvancedRightsManager) keeping a time limit on its day and the
+' delete right it does not show; the connection and the test user come from SettingsUsersTests.vb, the
+' dialog is answered by the Robot (DocumentsTests.vb).
 Imports System.Windows.Forms
 Imports Xunit
 Imports Core
@@ -73,6 +73,30 @@ Namespace Tests
             End Using
             ' the limit stays on its day, with the spinners' time
             Assert.Equal(Today.AddHours(23).AddMinutes(45), CDate(Omezeni))
+        End Sub
+
+        <Fact>
+        Public Sub AdvancedRightsSavedWithOKKeepTheDeleteRightTheDialogDoesNotShow()
+            Connect()
+            ' an active user holding the right to view and to delete
+            Dim IDSkupina, IDUzivatel As Integer
+            NovyUcet(IDSkupina, IDUzivatel)
+            Execute("UPDATE UZIVATELE SET Je_Uzivatel=1, Je_Uzivatel_Aktivni=1, SystemHidden=0 WHERE ID=@p0", IDUzivatel)
+            Dim Pravo As String = Guid.NewGuid.ToString
+            Execute("UPDATE UZIVATELE_AdvancedRights SET GUID=@p0, ID_Uzivatel=@p1, ID_Skupina=-1, Nazev='Test', Allow_View=1, Allow_Delete=1 WHERE ID=@p2",
+                    Pravo, IDUzivatel, NETCore.Database.NewID("UZIVATELE_AdvancedRights"))
+            ' the right's dialog as UserAdvancedRights.ShowAdvancedManagement opens it, confirmed with OK
+            Using r As New Robot(Function(f As Form)
+                                     Dim w = TryCast(f, frmAdvancedRightsManager)
+                                     If w Is Nothing Then Return False
+                                     Robot.Later(w, AddressOf w.BtnOK.PerformClick)
+                                     Return True
+                                 End Function)
+                NETCore.Uzivatele.UserAdvancedRights.ShowAdvancedManagement(Pravo, "Test", "Popis", True, True, True, True, True)
+                r.AssertDone()
+            End Using
+            ' the saved rows keep the delete right the dialog has no column for
+            Assert.Equal(1, CInt(Scalar("SELECT Allow_Delete FROM UZIVATELE_AdvancedRights WHERE GUID='" & Pravo & "' AND ID_Uzivatel=" & IDUzivatel)))
         End Sub
 
     End Class
