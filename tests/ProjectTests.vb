@@ -548,6 +548,48 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ANewTaskMovedToAProjectFromItsWindowKeepsItsRow()
+            SignIn()
+            Dim OldUrl As String = PointWSAtStandIn()
+            Dim IDP As Integer = Core.NETCore.Database.NewID("PROJECT")
+            Scalar("UPDATE PROJECT SET Name=@N, DateStart=GetDate() WHERE ID=@ID", "@N", "Projekt " & IDP, "@ID", IDP)
+            Dim ID As Integer = Core.NETCore.Database.NewID("PROJECT_Items")
+            Try
+                ' As ctlLastEvents' "Add" opens it: a new row, modal. Once its file list has loaded,
+                ' "Zařadit do projektu"; in the move dialog the project and OK. The robot runs from the
+                ' start, as the window's constructor already pumps messages.
+                Dim f As addFreeItem = Nothing
+                Dim Loaded As Boolean = False
+                Using r As New Robot(Function(o As System.Windows.Forms.Form)
+                                         If o IsNot f OrElse Not Loaded Then Return False
+                                         Robot.Later(f, AddressOf f.btnToProject.PerformClick)
+                                         Return True
+                                     End Function,
+                                     Function(o As System.Windows.Forms.Form)
+                                         Dim m = TryCast(o, frmMoveFreeTaskToProject)
+                                         If m Is Nothing Then Return False
+                                         For i As Integer = 0 To m.cboProjekt.Items.Count - 1
+                                             If CInt(m.cboProjekt.Items(i).DataValue) = IDP Then m.cboProjekt.SelectedIndex = i
+                                         Next
+                                         Robot.Later(m, AddressOf m.btnOK.PerformClick)
+                                         Return True
+                                     End Function)
+                    f = New addFreeItem(ID, -1, True)
+                    Using f
+                        AddHandler f.CtlFilesView1.OnFileCountChange, Sub(n) Loaded = True
+                        f.ShowDialog()
+                    End Using
+                    r.AssertDone()
+                End Using
+                Assert.Equal(IDP, CInt(Scalar("SELECT IDProject FROM PROJECT_Items WHERE ID=@ID", "@ID", ID)))
+            Finally
+                ProjectSetting.System.WebService.WebServiceURL = OldUrl
+                Scalar("DELETE PROJECT_Items WHERE ID=@ID", "@ID", ID)
+                Scalar("DELETE PROJECT WHERE ID=@ID", "@ID", IDP)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub MergingPartnersMovesTheirTasksToTheFirstAndDeletesTheOther()
             SignIn()
             Dim P1 As Integer = Core.NETCore.Database.NewID("PROJECT_Partners")
