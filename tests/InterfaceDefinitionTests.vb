@@ -37,6 +37,24 @@ Public Class InterfaceDefinitionTests
     End Sub
 
     <Fact>
+    Public Sub SortimentGroupsAreTheFirstWordsOfTheNames()
+        Dim l As New RALMETEC.SortimentGroupSelectorList
+        l.Add(1, "Brake Discs", "", "", 0, 0)
+        l.Add(2, "Brake Pads", "", "", 0, 0)
+        l.Add(3, "Filters", "", "", 0, 0)
+        Dim Groups As New List(Of String)
+        For i As Integer = 1 To l.GroupCount
+            Dim g = l.Group(i)
+            Dim Names As New List(Of String)
+            For j As Integer = 1 To g.Count
+                Names.Add(g(j).SortimentGroupName)
+            Next
+            Groups.Add(l.GroupName(i) & ":" & String.Join("+", Names))
+        Next
+        Assert.Equal("Brake:Brake Discs+Brake Pads|Filters:Filters", String.Join("|", Groups))
+    End Sub
+
+    <Fact>
     Public Sub EachItemOfADeliveryNoteKeepsItsOwnIDInTheXml()
         Dim d As New RALMETECInformation.DeliveryAdvice(7001, 1, "DL-7001", New Date(2026, 3, 2), "DL", "Osobně", "ACME", 100, 121, 0, 121, False, "CZK", "CZK", "Hotově")
         d.Items.Add("A", New RALMETECInformation.DeliveryAdviceItem With {.ID = 11, .KodProduktu = "P1"})
