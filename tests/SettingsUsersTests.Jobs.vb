@@ -145,13 +145,6 @@ Namespace Tests
             End Try
         End Sub
 
-        ''' <summary>Logs in the seeded supervisor (admin), who holds every right.</summary>
-        Private Shared Sub PrihlasitSpravce()
-            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
-                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
-                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
-        End Sub
-
         <Fact>
         Public Sub PersonalSettingsTurnSslOnForAUserWithoutAStoredSslRow()
             Connect()

@@ -54,6 +54,13 @@ Namespace Tests
             Return IDUcet
         End Function
 
+        ''' <summary>Logs in the seeded supervisor (admin), who holds every right.</summary>
+        Private Shared Sub PrihlasitSpravce()
+            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
+                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
+                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+        End Sub
+
         Private Shared Sub Prihlasit(ByVal IDUzivatel As Integer, ByVal IDUcet As Integer, ByVal IDSkupina As Integer)
             CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(IDUzivatel, IDUcet, IDSkupina, "Test", "Skupina", False, "", 0, 0,
                                                                         Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
@@ -182,9 +189,7 @@ Namespace Tests
             Dim IDSkupina, IDUzivatel As Integer
             Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
             ' the supervisor (seeded admin) gives the right; the tree reports its loading to the host's main window
-            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
-                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
-                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+            PrihlasitSpravce()
             NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
             Dim Editor As New Uzivatele.Setting.ActiveXControls.sctlEditorOpravneni
             Editor.Nacist(IDUcet, IDSkupina)
@@ -210,9 +215,7 @@ Namespace Tests
             Connect()
             Dim IDSkupina, IDUzivatel As Integer
             Dim IDUcet As Integer = NovyUcet(IDSkupina, IDUzivatel)
-            CurrentConnection.mdCurrent.User = New Core.Login.ActiveUser(1, 2, 1, "Správce", "Administratori", True, "", 0, 0,
-                                                                        Core.Login.Enums.LoginTypes.NamePassword, Core.Login.Enums.InterfaceTypes.Standard,
-                                                                        Core.Login.UserSetting.GetUserBlockedModules(""))
+            PrihlasitSpravce()
             NETCore.UserInterface.MainForm.SetNew(New ProgressHost)
             ' the account holds 258 until the end of 2031, and 259 (listed after it) without any dates
             Execute("UPDATE UZIVATELE_Opravneni SET ID_Uzivatel=@p0, ID_Opravneni=258, ID_Pridelil=1, OmezitPlatnost=1, PlatnostOd=@p1, PlatnostDo=@p2 WHERE ID=@p3",
