@@ -221,17 +221,17 @@ Public Class FilesView
                 Case Files.Enums.FileViewType.Standart
 
                     If iIDSlozka > 0 Then
-                        Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE ID_Parent=" & iIDSlozka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                        Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE isnull(Deleted,0)=0 AND ID_Parent=" & iIDSlozka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     ElseIf iIDSlozka = -4 Then
-                        Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE Nazev like '%" & Replace(iHledanyText, "'", "''") & "%'", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                        Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE isnull(Deleted,0)=0 AND Nazev like '%" & Replace(iHledanyText, "'", "''") & "%'", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     ElseIf iIDSlozka = -3 Then
                         Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE Deleted=1 ", CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     Else
-                        Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE ID_Parent=" & iIDSlozka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                        Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE isnull(Deleted,0)=0 AND ID_Parent=" & iIDSlozka, CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     End If
 
                 Case Files.Enums.FileViewType.Context
-                    Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE AttachID=" & iIDDokument & " AND AttachType=" & CInt(iIDTypDokumentu), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Rs.Open("SELECT ID, 2 as Typ , Nazev as Nazev, Popis as Popis, 'Složka souborů' as Velikost  FROM FILES_Slozky WHERE isnull(Deleted,0)=0 AND AttachID=" & iIDDokument & " AND AttachType=" & CInt(iIDTypDokumentu), CurrentConnection.mdCurrent.ADO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End Select
 
             While Rs.EOF = False
