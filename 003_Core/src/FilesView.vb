@@ -116,7 +116,8 @@ Public Class FilesView
 
     End Sub
     ''' <summary>
-    ''' Opens the items attached to a document. History records -1 for this view.
+    ''' Opens the items attached to a document. History records -1 for this view, and
+    ''' OpenedDocuments keeps the document under the same key.
     ''' </summary>
     Public Sub Nacist(ByVal IDDokument As Integer, ByVal TypDokumentu As Files.Enums.AttachDocType)
         ViewType = Files.Enums.FileViewType.Context
@@ -132,6 +133,7 @@ Public Class FilesView
 
         Nacist()
         AddOpenedFolder(-1)
+        OpenedDocuments.Add(New Object() {IDDokument, TypDokumentu}, CStr(OpenedFolders.Count))
 
         RaiseEvent OpenDokumentFolder(IDDokument, TypDokumentu)
         isInitialized = True
@@ -771,6 +773,7 @@ Public Class FilesView
     ''' </summary>
     Private CurrentOpendedFolder As Integer = 0
     Private OpenedFolders As New Collection
+    Private OpenedDocuments As New Collection
     ''' <summary>
     ''' Always appends and moves to the end, and entries after the current one are kept. Visiting A,
     ''' B and C, going back to B, then opening D gives A, B, C, D with position 4.
@@ -788,8 +791,10 @@ Public Class FilesView
         Else
             CurrentOpendedFolder -= 1
             ' Back and Forward set the folder id directly. They add no history entry, raise no
-            ' OpenFolder event and leave ViewType unchanged.
+            ' OpenFolder event and leave ViewType unchanged, except that a document entry brings
+            ' back the document view of that document.
             iIDSlozka = OpenedFolders(CStr(CurrentOpendedFolder))
+            If OpenedDocuments.Contains(CStr(CurrentOpendedFolder)) Then ViewType = Files.Enums.FileViewType.Context : iIDDokument = OpenedDocuments(CStr(CurrentOpendedFolder))(0) : iIDTypDokumentu = OpenedDocuments(CStr(CurrentOpendedFolder))(1)
             Nacist()
         End If
 
@@ -804,6 +809,7 @@ Public Class FilesView
             CurrentOpendedFolder += 1
             ' Same as Back: the id is set directly and the view reloads without a history entry.
             iIDSlozka = OpenedFolders(CStr(CurrentOpendedFolder))
+            If OpenedDocuments.Contains(CStr(CurrentOpendedFolder)) Then ViewType = Files.Enums.FileViewType.Context : iIDDokument = OpenedDocuments(CStr(CurrentOpendedFolder))(0) : iIDTypDokumentu = OpenedDocuments(CStr(CurrentOpendedFolder))(1)
             Nacist()
         End If
         SetTlacitka()
