@@ -1116,8 +1116,11 @@ Public Class File
             Case CryptoAlgorithm.DES_TripleDES
                 EncryptMethodProvider = New System.Security.Cryptography.TripleDESCryptoServiceProvider()
         End Select
+        ' A key of a size the algorithm does not take is cut or zero-filled to its default size; the IV is the first block of it.
+        If Not EncryptMethodProvider.ValidKeySize(passphraseBytes.Length * 8) Then ReDim Preserve passphraseBytes(EncryptMethodProvider.KeySize \ 8 - 1)
+        Dim ivBytes As Byte() = passphraseBytes.Clone : ReDim Preserve ivBytes(EncryptMethodProvider.BlockSize \ 8 - 1)
 
-        Dim encstream As New CryptoStream(mso, EncryptMethodProvider.CreateEncryptor(passphraseBytes, passphraseBytes), CryptoStreamMode.Write)
+        Dim encstream As New CryptoStream(mso, EncryptMethodProvider.CreateEncryptor(passphraseBytes, ivBytes), CryptoStreamMode.Write)
 
         Dim fromHere As Integer
         Dim _max As Integer = ms.Length
@@ -1164,7 +1167,10 @@ Public Class File
             Case CryptoAlgorithm.DES_TripleDES
                 EncryptMethodProvider = New System.Security.Cryptography.TripleDESCryptoServiceProvider()
         End Select
-        Dim encstream As New CryptoStream(mso, EncryptMethodProvider.CreateDecryptor(passphraseBytes, passphraseBytes), CryptoStreamMode.Write)
+        ' The key and IV are sized as in Encrypt.
+        If Not EncryptMethodProvider.ValidKeySize(passphraseBytes.Length * 8) Then ReDim Preserve passphraseBytes(EncryptMethodProvider.KeySize \ 8 - 1)
+        Dim ivBytes As Byte() = passphraseBytes.Clone : ReDim Preserve ivBytes(EncryptMethodProvider.BlockSize \ 8 - 1)
+        Dim encstream As New CryptoStream(mso, EncryptMethodProvider.CreateDecryptor(passphraseBytes, ivBytes), CryptoStreamMode.Write)
 
         Dim fromHere As Integer
         Dim _max As Integer = ms.Length
