@@ -176,6 +176,21 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub Folder_DeletedSubfolderIsNotListedInItsParent()
+            Connect()
+            Dim IDRodic As Integer = IO.Folders.Folder.AddNew("C17 rodič", 1)
+            IO.Folders.Folder.AddNew("C17 živá", IDRodic)
+            IO.Folders.Folder.DeleteFolder(IO.Folders.Folder.AddNew("C17 smazaná", IDRodic), False, False)
+            Using Host As New Form
+                Dim View As New FilesView
+                Host.Controls.Add(View)
+                View.Nacist(IDRodic)
+                Dim Lst = CType(View.Controls.Find("LstFiles", True)(0), Infragistics.Win.UltraWinListView.UltraListView)
+                Assert.Equal({"C17 živá"}, Lst.Items.Cast(Of Infragistics.Win.UltraWinListView.UltraListViewItem).Select(Function(x) x.Text).ToArray())
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub ProcessManager_ListsARunningProcessUntilItEnds()
             Connect()
             Dim Proc As New ThreadProcessing.LocalProcess("", 30, ThreadProcessing.LocalProcess.ResultTypes.JustDoWork, True, True, ThreadProcessing.Enums.ProcessExpensiveLevels.high, "Export C17")
