@@ -176,6 +176,28 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub Attachments_BackFromAFolderShowsTheDocumentsAttachmentsAgain()
+            Connect()
+            Dim IDDoklad As Integer = NewInvoice("FV-C17-Z")
+            Dim A As String = Path.Combine(Work, "c17-zpet.txt"), B As String = Path.Combine(Work, "c17-ve-slozce.txt")
+            File.WriteAllText(A, "Dodací list")
+            File.WriteAllText(B, "Ceník")
+            Call New IO.Files.File().Insert(A, -1, IO.Files.Enums.AttachDocType.DOKLAD, IDDoklad, False)
+            Call New IO.Files.File().Insert(B, 1, False)
+            Using Host As New Form
+                Dim View As New FilesView
+                Host.Controls.Add(View)
+                Host.Show()
+                View.Nacist(IDDoklad, IO.Files.Enums.AttachDocType.DOKLAD)
+                ' a folder opened from the document's view, then Back
+                View.Nacist(1)
+                View.UltraToolbarsManager1.Tools("GoBack").PerformClick()
+                Dim Lst = CType(View.Controls.Find("LstFiles", True)(0), Infragistics.Win.UltraWinListView.UltraListView)
+                Assert.Equal({"c17-zpet"}, Lst.Items.Cast(Of Infragistics.Win.UltraWinListView.UltraListViewItem).Select(Function(x) x.Text).ToArray())
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub Folder_DeletedSubfolderIsNotListedInItsParent()
             Connect()
             Dim IDRodic As Integer = IO.Folders.Folder.AddNew("C17 rodič", 1)
