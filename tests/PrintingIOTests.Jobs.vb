@@ -213,6 +213,39 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub File_EncryptedWithDesAndATenCharacterKey_DecryptsBack()
+            Connect()
+            Dim IDSlozka As Integer = IO.Folders.Folder.AddNew("C17 šifry", 1)
+            Dim Src As String = Path.Combine(Work, "c17-tajne.txt")
+            File.WriteAllText(Src, "Tajná smlouva 17")
+            Call New IO.Files.File().Insert(Src, IDSlozka, False)
+            Dim IDFile As Integer = CInt(Scalar("SELECT MAX(ID) FROM FILES WHERE ID_Folder=@p0", IDSlozka))
+            Using Host As New Form
+                Dim View As New FilesView
+                Host.Controls.Add(View)
+                Host.Show()
+                View.Nacist(IDSlozka)
+                CType(View.Controls.Find("LstFiles", True)(0), Infragistics.Win.UltraWinListView.UltraListView).Items(0).IsSelected = True
+                Settle()
+                WhenShown(Of FrmEncrypt)(Sub(d)
+                                             d.TxtKlic.Text = "desetiznak"
+                                             d.TxtKlic2.Text = "desetiznak"
+                                             d.CboAlgoritmus.SelectedIndex = 2 ' DES_CryptoService
+                                             d.BtnOK.PerformClick()
+                                         End Sub)
+                View.UltraToolbarsManager1.Tools("Encrypt").PerformClick()
+                Assert.Equal(1, CInt(Scalar("SELECT Encrypted FROM FILES WHERE ID=@p0", IDFile)))
+                Assert.NotEqual(File.ReadAllBytes(Src), CType(Scalar("SELECT Soubor FROM FILES WHERE ID=@p0", IDFile), Byte()))
+                WhenShown(Of FrmGetKey)(Sub(d)
+                                            d.TxtKlic.Text = "desetiznak"
+                                            d.BtnOK.PerformClick()
+                                        End Sub)
+                View.UltraToolbarsManager1.Tools("Decrypt").PerformClick()
+                Assert.Equal(File.ReadAllBytes(Src), CType(Scalar("SELECT Soubor FROM FILES WHERE ID=@p0", IDFile), Byte()))
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub ProcessManager_ListsARunningProcessUntilItEnds()
             Connect()
             Dim Proc As New ThreadProcessing.LocalProcess("", 30, ThreadProcessing.LocalProcess.ResultTypes.JustDoWork, True, True, ThreadProcessing.Enums.ProcessExpensiveLevels.high, "Export C17")
