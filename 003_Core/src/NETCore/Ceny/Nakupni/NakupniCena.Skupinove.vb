@@ -356,11 +356,11 @@ Namespace NETCore.Ceny.Nakupni
                 If SettedID = -1 Then
                     SettedID = ElseIDRule
                 End If
-                Return GetRefferencePrice(IDSkupina, SettedID)
+                Return GetRefferencePrice(IDSkupina, SettedID, IDSklad)
             Else
                 If ElseIDRule < 1 Then
                     Return 0
-                Else : Return GetRefferencePrice(IDSkupina, ElseIDRule)
+                Else : Return GetRefferencePrice(IDSkupina, ElseIDRule, IDSklad)
                 End If
             End If
         End Function
@@ -659,7 +659,7 @@ Namespace NETCore.Ceny.Nakupni
         ''' <summary>
         ''' Vypočte a vrátí referenční cenu pro zadanou skupinu zboží podle nastavého pravidla
         ''' </summary>
-        Private Shared Function GetRefferencePrice(ByVal IDSkupina As Integer, ByVal IDPravidlo As Integer) As Double
+        Private Shared Function GetRefferencePrice(ByVal IDSkupina As Integer, ByVal IDPravidlo As Integer, ByVal IDSklad As Integer) As Double
             ' Builds the same rule-driven price expression as SaveRefferencePricesPricesOnGroups,
             ' but selects it as FinalPrice for a single row instead of updating.
             Dim comm As New SqlClient.SqlCommand
@@ -842,25 +842,25 @@ Namespace NETCore.Ceny.Nakupni
             "				isnull(isnull(min(P3.Cena_Nakupni),min(P2.Cena_Nakupni)),min(P1.Cena_Nakupni)) as NC3, " &
             "				isnull(isnull(isnull(min(P4.Cena_Nakupni),min(P3.Cena_Nakupni)),min(P2.Cena_Nakupni)),min(P1.Cena_Nakupni)) as NC4 " &
             "FROM		(SELECT ID_Parent, " & sqlv1_opts & " FROM SKLAD_Produkty with (nolock) " &
-            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
+            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=@IDSklad) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
             "WHERE SYSTEM_Kontakty_Dodavatele_StavSkladu.MJ_Skladem > 0.0 " & IIf(sql_uk1_stock.Length > 0, " AND " & sql_uk1_stock, "") & ") P1  " &
             "				LEFT JOIN  " &
             "				(SELECT ID_Parent, " & sqlv2_opts & " FROM SKLAD_Produkty with (nolock) " &
-            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
+            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=@IDSklad) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
             "WHERE SYSTEM_Kontakty_Dodavatele_StavSkladu.MJ_Skladem > 0.0 " & IIf(sql_uk2_stock.Length > 0, " AND " & sql_uk2_stock, "") & ") P2  ON P1.ID_Parent = P2.ID_Parent AND P1.Cena_Nakupni<P2.Cena_Nakupni  " &
             "				LEFT JOIN  " &
             "				(SELECT ID_Parent, " & sqlv3_opts & " FROM SKLAD_Produkty with (nolock) " &
-            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
+            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=@IDSklad) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
             "WHERE SYSTEM_Kontakty_Dodavatele_StavSkladu.MJ_Skladem > 0.0 " & IIf(sql_uk3_stock.Length > 0, " AND " & sql_uk3_stock, "") & ") P3  ON P2.ID_Parent = P3.ID_Parent AND P2.Cena_Nakupni<P3.Cena_Nakupni  " &
             "				LEFT JOIN  " &
             "				(SELECT ID_Parent, Cena_Nakupni FROM SKLAD_Produkty with (nolock) " &
-            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=1) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
+            "LEFT JOIN (SELECT ID_Produkt, FIFO_Cena FROM SKLAD_Karty with (nolock) WHERE ID_Sklad=@IDSklad) SKLAD_Karty ON SKLAD_Karty.ID_Produkt = SKLAD_Produkty.ID " &
             "LEFT JOIN SYSTEM_Kontakty_Dodavatele_StavSkladu ON  SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Partner = SKLAD_Produkty.ID_Dodavatel " &
             "AND SYSTEM_Kontakty_Dodavatele_StavSkladu.ID_Produkt  = SKLAD_Produkty.ID " &
             "WHERE SYSTEM_Kontakty_Dodavatele_StavSkladu.MJ_Skladem > 0.0 " & IIf(sql_uk4_stock.Length > 0, " AND " & sql_uk4_stock, "") & ") P4  ON P3.ID_Parent = P4.ID_Parent AND P3.Cena_Nakupni<P4.Cena_Nakupni  " &
@@ -891,6 +891,7 @@ Namespace NETCore.Ceny.Nakupni
             "WHERE Produkty.ID=" & IDSkupina
 
                 comm.CommandText = sqlCommand
+                comm.Parameters.AddWithValue("@IDSklad", IDSklad)
                 comm.CommandTimeout = 600000
                 Return cSysnum(comm.ExecuteScalar & "")
             Catch ex As Exception
