@@ -433,7 +433,10 @@ CREATE TABLE SKLAD_Produkty_CIS_Meziskupiny (
 GO
 CREATE TABLE SKLAD_Produkty_Cena_RCRules (
     ID int NOT NULL PRIMARY KEY,
-    RuleName nvarchar(255) NULL
+    RuleName nvarchar(255) NULL,
+    RuleMode int NULL,
+    RulePercent float NULL,
+    RuleContent nvarchar(max) NULL
 );
 GO
 CREATE TABLE SKLAD_Produkty_Ceny (
