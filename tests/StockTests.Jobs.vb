@@ -267,6 +267,39 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub ReferencePriceRecountTakesTheStockPriceOfTheCurrentWarehouse()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDSklad As Integer = AddWarehouse("C" & t.Substring(0, 4), "Sklad " & t, -1)
+            Dim IDDod As Integer = AddPartner("Dodavatel " & t, "4" & t.Substring(0, 7), "C" & t.Substring(0, 4), 0)
+            Dim g As Integer = AddGroupCard("C" & t, "BOSCH", AddStructureRows("RC " & t, "Kotouče " & t, "Přední " & t, "Kotouč " & t))
+            Dim p As Integer = Produkty.Produkt.GetID(g, IDDod, True)
+            ' the supplier has the product in stock; its stock price is 620, in this warehouse only
+            Execute("INSERT INTO SYSTEM_Kontakty_Dodavatele_StavSkladu (ID_Partner, ID_Produkt, MJ_Skladem) VALUES (" & IDDod & ", " & p & ", 5)")
+            Execute("UPDATE SKLAD_Karty SET FIFO_Cena=620 WHERE ID=" & NETCore.Sklad.SkladoveKarty.Karta.GetID(p, IDSklad, True))
+            ' a rule: the best stock price (-210, price type 3) of what suppliers have, no markup
+            Dim IDRule As Integer = NextID("SKLAD_Produkty_Cena_RCRules")
+            Execute("INSERT INTO SKLAD_Produkty_Cena_RCRules (ID, RuleName, RuleMode, RulePercent, RuleContent) VALUES (" & IDRule & ", 'RC " & t & "', 1, 0, " &
+                    "'<Configuration><RuleItems><RuleItem RuleID=""-210"" RuleIndex=""0"" PriceType=""3""><DisallowSuppliers /></RuleItem></RuleItems></Configuration>')")
+            Dim Old As Integer = CurrentConnection.mdCurrent.IDSklad
+            CurrentConnection.mdCurrent.IDSklad(False) = IDSklad
+            Try
+                ' the recount of the selected card: the rule picked and forced, OK, "Hotovo" closed
+                Dim IDs As New Collection : IDs.Add(g)
+                ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                              Dim d As frmPrepocetRC = TryCast(f, frmPrepocetRC)
+                                                              If d Is Nothing Then f.Close() : Return
+                                                              d.cboZpusobVypoctu.SelectedItem = d.cboZpusobVypoctu.Items.Cast(Of Infragistics.Win.ValueListItem).First(Function(i) CInt(i.DataValue) = IDRule)
+                                                              d.chkPouzitVzdy.Checked = True
+                                                              d.BtnOK.PerformClick()
+                                                          End Sub, Sub() Ceny.UI.PrepocetReferencnichCeny(IDs))
+            Finally
+                CurrentConnection.mdCurrent.IDSklad(False) = Old
+            End Try
+            Assert.Equal(620, CDbl(Scalar("SELECT Cena_Nakupni FROM SKLAD_Produkty WHERE ID=" & g)), 2)
+        End Sub
+
+        <Fact>
         Public Sub StructureGroupMergesThroughItsDialog()
             Connect()
             Dim t As String = Tag()
