@@ -186,6 +186,11 @@ Public Class AddSortimentUmisteni
             rec.Close()
             Select Case Odpoved
                 Case MsgBoxResult.Yes
+                    Dim cmd As New SqlClient.SqlCommand("DELETE FROM SKLAD_CIS_Sortimenty_Umisteni WHERE ID_Sklad=@IDSklad AND ID_Sortiment=@IDSortiment AND ID<>@ID", Database.Connection)
+                    cmd.Parameters.AddWithValue("@IDSklad", CboSklad.SelectedItem.DataValue)
+                    cmd.Parameters.AddWithValue("@IDSortiment", CboSortiment.SelectedItem.DataValue)
+                    cmd.Parameters.AddWithValue("@ID", iID)
+                    cmd.ExecuteNonQuery() : Database.Close(cmd)
                     Return True
                 Case MsgBoxResult.No
                     Return False
