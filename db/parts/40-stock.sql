@@ -254,7 +254,8 @@ CREATE TABLE SKLAD_CIS_Sortimenty_Umisteni (
     ID int NOT NULL PRIMARY KEY,
     ID_Sklad int NULL,
     ID_Sortiment int NULL,
-    Poradi int NULL
+    Poradi int NULL,
+    ID_Patro int NULL
 );
 GO
 CREATE TABLE SKLAD_Karty (
