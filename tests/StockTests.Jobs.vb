@@ -330,6 +330,28 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub AssortmentPlacedAgainInAWarehouseLosesItsOldPlacementWhenTheUserSaysYes()
+            Connect()
+            Dim t As String = Tag()
+            Dim IDSklad As Integer = AddWarehouse("U" & t.Substring(0, 4), "Umístění " & t, -1)
+            Dim IDSortiment As Integer = Produkty.Struktura.IDSortiment(AddStructureRows("Umístění " & t, "P " & t, "S " & t, "N " & t))
+            If CInt(Scalar("SELECT count(*) FROM a_Ciselnik WHERE CiselnikID=33309")) = 0 Then Execute("INSERT INTO a_Ciselnik (ID, CiselnikID, Val_1) VALUES (" & NextID("a_Ciselnik") & ", 33309, 'Přízemí')")
+            ' the assortment already has a placement in the warehouse
+            Dim IDOld As Integer = Database.NewID("SKLAD_CIS_Sortimenty_Umisteni")
+            Execute("UPDATE SKLAD_CIS_Sortimenty_Umisteni SET ID_Sklad=" & IDSklad & ", ID_Sortiment=" & IDSortiment & ", Poradi=1 WHERE ID=" & IDOld)
+            ' a new placement of it at position 2, OK, and "remove the placement?" answered Yes
+            Dim IDNew As Integer = Database.NewID("SKLAD_CIS_Sortimenty_Umisteni")
+            ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
+                                                          Dim d As AddSortimentUmisteni = TryCast(f, AddSortimentUmisteni)
+                                                          If d IsNot Nothing Then d.nmPoradi.Text = "2" : d.BtnOK.PerformClick() : Return
+                                                          Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
+                                                          If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
+                                                      End Sub, Sub() Call New AddSortimentUmisteni(IDNew, IDSortiment, IDSklad, True).ShowDialog())
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM SKLAD_CIS_Sortimenty_Umisteni WHERE ID=" & IDOld)))
+            Assert.Equal(IDSortiment, CInt(Scalar("SELECT ID_Sortiment FROM SKLAD_CIS_Sortimenty_Umisteni WHERE ID=" & IDNew & " AND ID_Sklad=" & IDSklad & " AND Poradi=2")))
+        End Sub
+
+        <Fact>
         Public Sub StockCardTakesFreePositions()
             Connect()
             Dim t As String = Tag()
