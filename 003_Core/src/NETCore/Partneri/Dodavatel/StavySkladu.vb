@@ -1254,8 +1254,8 @@ Public Class StavySkladu
 
 
         ''' <summary>
-        ''' Fetches the file into a fresh work folder, optionally unzips it and re-encodes it into a
-        ''' second folder, and places schema.ini beside it. It then hands that folder to RunImport.
+        ''' Fetches the file into a fresh work folder, optionally unzips it, re-encodes or copies it
+        ''' into a second folder, and places schema.ini beside it. It then hands that folder to RunImport.
         ''' Every failure logs a "#ERR#" line, leaves vysledek False and jumps to Uklid, which
         ''' removes both folders.
         ''' </summary>
@@ -1272,8 +1272,8 @@ Public Class StavySkladu
             ' leftovers from earlier runs never share files. Both folders live under the
             ' application folder.
             Dim DocasnaSlozkaDownload As String = My.Application.Info.DirectoryPath & "\NSG_IMPORT_DOWNLOAD_" & System.Guid.NewGuid.ToString
-            ' RunImport reads PathToFile from this folder. In this method only the code page
-            ' conversion writes the data file here; schema.ini is copied here below.
+            ' RunImport reads PathToFile from this folder. The code page conversion writes the data
+            ' file here, or without it the file is copied here; schema.ini is copied here below.
             Dim DocasnaSlozkaToSQL As String = My.Application.Info.DirectoryPath & "\NSG_IMPORT_TOSQL_" & System.Guid.NewGuid.ToString
 
 
@@ -1476,6 +1476,8 @@ Public Class StavySkladu
                     fr.Dispose()
                     GC.Collect()
                     NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Konverze kodování souboru dokončena")
+                Else
+                    System.IO.File.Copy(DocasnaSlozkaDownload & "\" & PathToFile, DocasnaSlozkaToSQL & "\" & PathToFile)
                 End If
             Catch ex As Exception
                 vysledek = False
