@@ -1523,12 +1523,9 @@ Public Class StavySkladu
             End Try
 
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Provedení importu zahájeno")
-            ' Because RunImport logs and swallows its own errors, vysledek becomes True once it
-            ' returns, whatever the import did.
-            RunImport(DocasnaSlozkaToSQL & "\", PathToFile)
+            ' RunImport logs its own errors and tells whether the import succeeded.
+            vysledek = RunImport(DocasnaSlozkaToSQL & "\", PathToFile)
             NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Provedení importu dokončeno")
-
-            vysledek = True
 
 Uklid:
             ' Uklid runs on success and on every failure path. It waits five seconds, then deletes
@@ -1588,10 +1585,10 @@ Uklid:
         ''' <summary>
         ''' Runs the whole import for every supplier found in the CSV, then recreates product cards,
         ''' resets and recalculates purchase prices, and rebuilds indexes. Any exception is only
-        ''' logged with its message and is not rethrown. As a Sub it returns nothing, so the caller
-        ''' cannot tell whether the import succeeded.
+        ''' logged with its message and is not rethrown; the result is False then, and True when
+        ''' every step ran.
         ''' </summary>
-        Public Shared Sub RunImport(ByVal CSVFileFolder As String, ByVal CSVFileName As String)
+        Public Shared Function RunImport(ByVal CSVFileFolder As String, ByVal CSVFileName As String) As Boolean
             Dim sql, sql2 As String
             Dim tcmd2 As SqlClient.SqlCommand
             Dim tcmd3 As SqlClient.SqlCommand
@@ -1729,10 +1726,12 @@ Uklid:
                 tcmd3.ExecuteNonQuery()
                 Database.Close(tcmd3)
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "Ukončení reindexace (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ")")
+                Return True
             Catch ex As Exception
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "#ERR# Chyba při provádění úlohy (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ") - " & ex.Message.ToString)
+                Return False
             End Try
-        End Sub
+        End Function
 
 #End Region
 
