@@ -1652,10 +1652,10 @@ Uklid:
             ' The appended price-list part first deletes every SYSTEM_Kontakty_Cenik row of @IDDod
             ' and then inserts that supplier's rows from @NSGData. Because the delete runs first,
             ' the LEFT JOIN against CenikSystem excludes nothing for that supplier.
+            Dim comm As SqlClient.SqlCommand = Nothing
             Try
 
                 '{ Provedení vlastní aktualizace
-                Dim comm As SqlClient.SqlCommand
                 cnDatabase = Database.Connection
                 ' The batch for all suppliers runs in one transaction named "Import" and is
                 ' committed as a unit after ExecuteNonQuery returns. The later recalculation and
@@ -1729,6 +1729,8 @@ Uklid:
                 Return True
             Catch ex As Exception
                 NETCore.EventsPrivate.UI.UIPrivate.AddEvent(NETCore.EventsPrivate.Enums.PrivateEvent._textinfo, "#ERR# Chyba při provádění úlohy (" & Format(Now, "dd.MM.yyyy HH:mm:ss") & ") - " & ex.Message.ToString)
+                If comm IsNot Nothing AndAlso comm.Transaction IsNot Nothing Then comm.Transaction.Rollback()
+                If comm IsNot Nothing Then Database.Close(comm)
                 Return False
             End Try
         End Function
