@@ -300,6 +300,26 @@ Namespace Tests
         End Sub
 
         <Fact>
+        Public Sub NsgImportOfAFileTheServerCannotLoadReportsFailureAndHoldsNoLock()
+            Connect()
+            Dim t As String = Tag()
+            ' a stock file without NSG's columns, taken from a path, as is, beside the program's schema.ini
+            Dim Soubor As String = Path.Combine(Path.GetTempPath(), "nsg-" & t & ".csv")
+            File.WriteAllText(Soubor, "Kod;Mnozstvi" & vbCrLf & "N" & t & ";5" & vbCrLf)
+            Dim Schema As String = New Microsoft.VisualBasic.ApplicationServices.AssemblyInfo(If(Reflection.Assembly.GetEntryAssembly(), GetType(Database).Assembly)).DirectoryPath & "\schema.ini"
+            File.WriteAllText(Schema, "[" & Path.GetFileName(Soubor) & "]" & vbCrLf & "Format=Delimited(;)" & vbCrLf)
+            Partneri.Dodavatel.StavySkladu.NSG.TypDownloadu = Partneri.Dodavatel.StavySkladu.NSG.TypStahovani.File
+            Partneri.Dodavatel.StavySkladu.NSG.FileJmenoSouboruProImport = Soubor
+            Partneri.Dodavatel.StavySkladu.NSG.ChkUnzipFile = False
+            Partneri.Dodavatel.StavySkladu.NSG.ConvertCodePage = False
+            Assert.False(Partneri.Dodavatel.StavySkladu.NSG.Import_Procedure(False, ""))
+            File.Delete(Schema)
+            ' the failed batch left no transaction holding the supplier stock table
+            Execute("INSERT INTO SYSTEM_Kontakty_Dodavatele_StavSkladu (ID_Partner, Kod_Zbozi, MJ_Skladem) VALUES (-1, 'N" & t & "', 5)")
+            Execute("DELETE FROM SYSTEM_Kontakty_Dodavatele_StavSkladu WHERE Kod_Zbozi='N" & t & "'")
+        End Sub
+
+        <Fact>
         Public Sub StructureGroupMergesThroughItsDialog()
             Connect()
             Dim t As String = Tag()
