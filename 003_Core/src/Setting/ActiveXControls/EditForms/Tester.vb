@@ -52,8 +52,8 @@ Public Class Tester
                  "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                  "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                  "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                 "           Pod_CastkaOd<=" & Castka & " AND " & _
-                 "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                 "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                 "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs1.EOF = False Then
             ' A Null field becomes "" through the & "" and then 0 through Val, so a row with no
             ' ID_Akce still reaches AddItem.
@@ -68,8 +68,8 @@ Public Class Tester
                     "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                     "           Pod_ID_Doprava=-1  AND " & _
                     "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                    "           Pod_CastkaOd<=" & Castka & " AND " & _
-                    "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                    "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                    "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
@@ -83,8 +83,8 @@ Public Class Tester
                    "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                    "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                    "           Pod_ID_Stat=-1 AND " & _
-                   "           Pod_CastkaOd<=" & Castka & " AND " & _
-                   "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                   "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                   "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
@@ -112,8 +112,8 @@ Public Class Tester
                     "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=" & IDKontakt & " AND " & _
                     "           Pod_ID_Doprava=-1 AND " & _
                     "           Pod_ID_Stat=-1 AND " & _
-                    "           Pod_CastkaOd<=" & Castka & " AND " & _
-                    "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                    "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                    "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
@@ -155,8 +155,8 @@ Public Class Tester
                  "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                  "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                  "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                 "           Pod_CastkaOd<=" & Castka & " AND " & _
-                 "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                 "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                 "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
             rs1.Close()
@@ -167,8 +167,8 @@ Public Class Tester
                  "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                  "           Pod_ID_Doprava=-1  AND " & _
                  "           Pod_ID_Stat=" & ID_Stat & " AND " & _
-                 "           Pod_CastkaOd<=" & Castka & " AND " & _
-                 "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                 "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                 "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
             rs1.Close()
@@ -179,8 +179,8 @@ Public Class Tester
                  "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                  "           Pod_ID_Doprava=" & ID_Doprava & " AND " & _
                  "           Pod_ID_Stat=-1 AND " & _
-                 "           Pod_CastkaOd<=" & Castka & " AND " & _
-                 "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                 "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                 "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
             rs1.Close()
@@ -204,8 +204,8 @@ Public Class Tester
                  "     ID_Produkt=" & ID_Produkt & " AND ID_Kontakt=-1 AND " & _
                  "           Pod_ID_Doprava=-1 AND " & _
                  "           Pod_ID_Stat=-1 AND " & _
-                 "           Pod_CastkaOd<=" & Castka & " AND " & _
-                 "           Pod_CastkaDo>=" & Castka, ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                 "           Pod_CastkaOd<=" & cSQLnum(Castka) & " AND " & _
+                 "           Pod_CastkaDo>=" & cSQLnum(Castka), ADO, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs1.EOF = False Then
             AddItem(Val(rs1.Fields("ID_Akce").Value & ""), ID_Produkt, ID_Doklad, cSysnum(rs1.Fields("RS_PevnaCena").Value & ""), cSysnum(rs1.Fields("RS_Sleva").Value & ""))
             rs1.Close()
