@@ -568,8 +568,11 @@ Namespace Tests
                 Using f As New Setting.ActiveXControls.EditForms.Tester
                     f.TextBox1.Text = CStr(IDPartner)
                     f.AUTOMAT_AddAutomatickePolozky(Doc, -1, -1, 100)
+                    ' an amount with decimals ("999,5" in the Czech culture) books its line as well
+                    f.AUTOMAT_AddAutomatickePolozky(Doc, -1, -1, 999.5)
                 End Using
                 Assert.Equal(250, CDbl(Scalar("SELECT Cena_MJ FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND ID_Produkt=" & IDProdukt)), 2)
+                Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM DOKLADY_Polozky WHERE ID_Doklad=" & Doc & " AND ID_Produkt=" & IDProdukt)))
             Finally
                 Execute("DELETE FROM AUTOMAT WHERE ID=" & IDRule)
             End Try
