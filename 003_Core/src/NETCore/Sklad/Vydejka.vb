@@ -1911,10 +1911,16 @@ Namespace NETCore.Sklad
         End Function
         ''' <summary>
         ''' Removes line ID in three steps: first the lines chained to it, then the line itself,
-        ''' then its serial-number links. If either of the first two steps fails, history row ID is
-        ''' deleted instead.
+        ''' then its serial-number links. If either of the first two steps fails, the history row
+        ''' that DeleteByID wrote for this line during this call is deleted instead, if it wrote one.
         ''' </summary>
         Public Shared Function DeleteItem(ByVal ID As Integer) As Boolean
+            ' History rows written from here on get IDs above the highest one now.
+            Dim Historie As New SqlClient.SqlCommand("SELECT isnull(Max(ID),0) FROM DOKLADY_Polozky_Storno", Database.Connection)
+            Historie.Parameters.AddWithValue("@IDHistorie", Historie.ExecuteScalar)
+            Historie.Parameters.AddWithValue("@ID", ID)
+            Historie.Parameters.AddWithValue("@Akce", CInt(DeletedItemActions.Delete))
+            Historie.CommandText = "SELECT isnull(Max(ID),-1) FROM DOKLADY_Polozky_Storno WHERE ID>@IDHistorie AND ID_Origin=@ID AND Deleted_IDAction=@Akce"
             If RemoveChainedItem(Polozka.IDSkladovyDoklad(ID), ID) Then
                 If Core.NETCore.Doklady.Vydane.Polozka.DeleteByID(ID) = True Then
 
@@ -1931,13 +1937,15 @@ Namespace NETCore.Sklad
                     "", Database.Connection)
                     DCommand.ExecuteNonQuery()
                     Database.Close(DCommand)
+                    Database.Close(Historie)
                     Return True
                 Else
-                    DeleteItem_DeletedList(ID)
+                    DeleteItem_DeletedList(Historie.ExecuteScalar)
                 End If
             Else
-                DeleteItem_DeletedList(ID)
+                DeleteItem_DeletedList(Historie.ExecuteScalar)
             End If
+            Database.Close(Historie)
             Return False
         End Function
         ''' <summary>
