@@ -339,7 +339,7 @@ Public Class ctlDataSource
             RaiseEvent PopulateColumns(ColNames)
 
         Catch ex As Exception
-            ' With iFireFormsEvents off, errors are swallowed and nothing is reported.
+            ' With iFireFormsEvents off, nothing is reported here; the error goes on to the caller.
             If iFireFormsEvents Then
 
 
@@ -348,6 +348,8 @@ Public Class ctlDataSource
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
+            Else
+                Throw
             End If
         Finally
             If iFireFormsEvents Then
@@ -363,7 +365,8 @@ Public Class ctlDataSource
 
     ''' <summary>
     ''' Opens a known source without a dialog. _FireFormsEvents stays in force for all later events
-    ''' of this control, not just this call. ImportFileType is not updated.
+    ''' of this control, not just this call. ImportFileType is not updated. With _FireFormsEvents
+    ''' False a file that cannot be opened or read is not reported but thrown to the caller.
     ''' </summary>
     Public Sub SelectDataFile(ByVal _FilePath As String, ByVal _DatabaseName As String, ByVal _ImportType As ImportType, ByVal _FireFormsEvents As Boolean)
         Try
@@ -431,6 +434,8 @@ Public Class ctlDataSource
                 Else
                     MsgBox("Chyba v : " & System.Reflection.MethodBase.GetCurrentMethod().ToString & " " & ex.ToString, MsgBoxStyle.Exclamation)
                 End If
+            Else
+                Throw
             End If
         Finally
             If iFireFormsEvents Then
