@@ -368,6 +368,21 @@ Namespace Tests
             End Using
         End Sub
 
+        <Fact>
+        Public Sub DataSourceOpenedWithoutFormEventsThrowsForAMissingFile()
+            Dim Soubor As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "ds_" & Guid.NewGuid().ToString("N") & ".csv")
+            System.IO.File.WriteAllText(Soubor, "Nazev;Cena" & vbCrLf & "Kotouc;250" & vbCrLf)
+            Using ds As New ctlDataSource
+                ' a CSV file opened by a caller with form events off: its one row is read
+                ds.SelectDataFile(Soubor, System.IO.Path.GetFileName(Soubor), ctlDataSource.ImportType.CSVSemiColonDelimiter, False)
+                Assert.Equal(1, ds.DataRowsCount)
+                System.IO.File.Delete(Soubor)
+                ' a file that is not there reaches the caller as an error, not as the first file's rows
+                Dim Chybi As String = System.IO.Path.ChangeExtension(Soubor, ".chybi.csv")
+                Assert.ThrowsAny(Of Exception)(Sub() ds.SelectDataFile(Chybi, System.IO.Path.GetFileName(Chybi), ctlDataSource.ImportType.CSVSemiColonDelimiter, False))
+            End Using
+        End Sub
+
     End Class
 
 End Namespace
