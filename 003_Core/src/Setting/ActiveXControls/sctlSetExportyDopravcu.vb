@@ -172,6 +172,8 @@ Public Class sctlSetExportyDopravcu
 
 
         Catch
+            NETCore.UserInterface.UI.RaiseErr(Err.Description, System.Reflection.MethodInfo.GetCurrentMethod, True)
+            Nacist()
         End Try
 
     End Sub
