@@ -47,7 +47,7 @@ Public Class AddPobocka
 
     ''' <summary>
     ''' Fills the controls from the record. Val(x &amp; "") turns a DBNull into 0, so an empty flag
-    ''' loads unchecked. Line_Num also passes through Val, so "0123" is shown as 123.
+    ''' loads unchecked. Line_Num is loaded as text, so "0123" keeps its leading zero.
     ''' </summary>
     Private Sub Nacist()
         Dim sqq As New SqlCommand
@@ -62,7 +62,7 @@ Public Class AddPobocka
 
 
 
-                txtKlapka.Text = Val(RDR("Line_Num") & "")
+                txtKlapka.Text = Trim(RDR("Line_Num") & "")
                 txtPopis.Text = Trim(RDR("Line_Name") & "")
                 If Val(RDR("Is_Active") & "") = 1 Then
                     chkRegister.Checked = True
@@ -141,7 +141,7 @@ Public Class AddPobocka
         Dim sqq As New SqlCommand
         Try
             sqq.CommandText = "UPDATE NETCOM_PhoneLines SET " & _
-                                "Line_Num='" & Val(txtKlapka.Text & "") & "', " & _
+                                "Line_Num=@LineNum, " & _
                                 "Line_Name=@LineName , " & _
                                 "Is_Active=" & IIf(chkRegister.Checked, 1, 0) & ", " & _
                                 "Is_Controled=" & IIf(chkShowInManager.Checked, 1, 0) & ", " & _
@@ -150,6 +150,7 @@ Public Class AddPobocka
                                 "CannotLogoutFromGroup=" & IIf(chkCannotLogoutFromQueue.Checked, 1, 0) & ", " & _
                                 "PBXType=" & Val(ipbxtype) & ", " & _
                                 "ComputerName=@ComputerName WHERE ID=" & iID
+            sqq.Parameters.AddWithValue("@LineNum", Trim(txtKlapka.Text))
             sqq.Parameters.AddWithValue("@LineName", Trim(txtPopis.Text))
             sqq.Parameters.AddWithValue("@ComputerName", Trim(cboComputerName.Text))
 
