@@ -2,7 +2,7 @@
 ' number and kept open for the fix, and the password change (FrmZmenaHesel) refusing a wrong old
 ' password and a mismatched confirmation before it stores the new one, and the settings window (frmNastaveni) saving its panel,
 ' the personal settings (Uzivatele.PersonalSetting frmNastaveni) turning SSL on for a user, the user list
-' (sctlUzivatele) labelling a supervisor. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
+' (sctlUzivatele) labelling a supervisor, a phone line (AddPobocka from AX_PBXPobocky) keeping its extension's leading zero. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
 ' ProjectTests.WithDialogsAnswered or the Robot (DocumentsTests.vb).
 Imports System.Windows.Forms
 Imports Xunit
@@ -201,6 +201,37 @@ Namespace Tests
             End Using
             Assert.Equal(" Test Uživatel" & IDUzivatel & "  " & Core.Translator.LocalizedStringByKey(2097), Jmeno)
             Assert.Equal(Drawing.Color.Crimson, Barva)
+        End Sub
+
+        <Fact>
+        Public Sub PhoneLineKeepsTheLeadingZeroOfItsExtension()
+            Connect()
+            Dim Nazev As String = "Linka " & Guid.NewGuid.ToString("N").Substring(0, 8)
+            ' the NexSpan line list (set_NexSpan): Add, extension 0123 typed, saved
+            Using Host As New Form, p As New AX_PBXPobocky
+                Host.Controls.Add(p)
+                Host.Show()
+                p.Nacist(hardware.PBX.PBXInterfaceType.NexSpan)
+                ProjectTests.WithDialogsAnswered(Host, Sub(f)
+                                                           Dim d As AddPobocka = TryCast(f, AddPobocka)
+                                                           If d Is Nothing Then f.Close() : Return
+                                                           d.txtKlapka.Text = "0123"
+                                                           d.txtPopis.Text = Nazev
+                                                           d.BtnOk.PerformClick()
+                                                       End Sub, Sub() p.UltraToolbarsManager1.Tools("Add").PerformClick())
+            End Using
+            Dim ID As Integer = CInt(Scalar("SELECT ID FROM NETCOM_PhoneLines WHERE Line_Name='" & Nazev & "'"))
+            ' reopened as Edit opens it: the extension shows as typed
+            Dim Klapka As String = Nothing
+            Dim Zpravy As Integer
+            Using f As New AddPobocka(ID, False, hardware.PBX.PBXInterfaceType.NexSpan)
+                Dialog(f, Sub()
+                              Klapka = f.txtKlapka.Text
+                              Klik(f, "BtnStorno")
+                          End Sub, Zpravy)
+            End Using
+            Assert.Equal("0123", CStr(Scalar("SELECT Line_Num FROM NETCOM_PhoneLines WHERE ID=" & ID)))
+            Assert.Equal("0123", Klapka)
         End Sub
 
     End Class
