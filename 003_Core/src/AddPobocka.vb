@@ -82,8 +82,8 @@ Public Class AddPobocka
                     chk_AgentStateChange.Checked = False
                 End If
 
-                ' The literal 2 has to stay equal to the value Ulozit writes for
-                ' PBXExtensionType.HuntingGroup.
+                ' Ulozit writes 2 for a hunting group and 1 for an extension, as the line lists
+                ' read them.
                 If Val(RDR("ExtensionType") & "") = 2 Then
                     chkIsHountingGroup.Checked = True
                 Else
@@ -146,7 +146,7 @@ Public Class AddPobocka
                                 "Is_Active=" & IIf(chkRegister.Checked, 1, 0) & ", " & _
                                 "Is_Controled=" & IIf(chkShowInManager.Checked, 1, 0) & ", " & _
                                 "RegisterAgent=" & IIf(chk_AgentStateChange.Checked, 1, 0) & ", " & _
-                                "ExtensionType=" & IIf(chkIsHountingGroup.Checked, PBX.PBXExtensionType.HuntingGroup, PBX.PBXExtensionType.Extension) & ", " & _
+                                "ExtensionType=" & IIf(chkIsHountingGroup.Checked, 2, 1) & ", " & _
                                 "CannotLogoutFromGroup=" & IIf(chkCannotLogoutFromQueue.Checked, 1, 0) & ", " & _
                                 "PBXType=" & Val(ipbxtype) & ", " & _
                                 "ComputerName=@ComputerName WHERE ID=" & iID
