@@ -2,7 +2,7 @@
 ' number and kept open for the fix, and the password change (FrmZmenaHesel) refusing a wrong old
 ' password and a mismatched confirmation before it stores the new one, and the settings window (frmNastaveni) saving its panel,
 ' the personal settings (Uzivatele.PersonalSetting frmNastaveni) turning SSL on for a user, the user list
-' (sctlUzivatele) labelling a supervisor, a phone line (AddPobocka from AX_PBXPobocky) keeping its extension's leading zero. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
+' (sctlUzivatele) labelling a supervisor, a phone line (AddPobocka from AX_PBXPobocky) keeping its extension's leading zero and its hunting-group flag. The connection and the test account come from SettingsUsersTests.vb; message boxes are answered by
 ' ProjectTests.WithDialogsAnswered or the Robot (DocumentsTests.vb).
 Imports System.Windows.Forms
 Imports Xunit
@@ -204,7 +204,7 @@ Namespace Tests
         End Sub
 
         <Fact>
-        Public Sub PhoneLineKeepsTheLeadingZeroOfItsExtension()
+        Public Sub PhoneLineKeepsTheLeadingZeroOfItsExtensionAndItsHuntingGroupFlag()
             Connect()
             Dim Nazev As String = "Linka " & Guid.NewGuid.ToString("N").Substring(0, 8)
             ' the NexSpan line list (set_NexSpan): Add, extension 0123 typed, saved
@@ -216,6 +216,7 @@ Namespace Tests
                                                            Dim d As AddPobocka = TryCast(f, AddPobocka)
                                                            If d Is Nothing Then f.Close() : Return
                                                            d.txtKlapka.Text = "0123"
+                                                           d.chkIsHountingGroup.Checked = True
                                                            d.txtPopis.Text = Nazev
                                                            d.BtnOk.PerformClick()
                                                        End Sub, Sub() p.UltraToolbarsManager1.Tools("Add").PerformClick())
@@ -223,15 +224,18 @@ Namespace Tests
             Dim ID As Integer = CInt(Scalar("SELECT ID FROM NETCOM_PhoneLines WHERE Line_Name='" & Nazev & "'"))
             ' reopened as Edit opens it: the extension shows as typed
             Dim Klapka As String = Nothing
+            Dim Skupina As Boolean
             Dim Zpravy As Integer
             Using f As New AddPobocka(ID, False, hardware.PBX.PBXInterfaceType.NexSpan)
                 Dialog(f, Sub()
                               Klapka = f.txtKlapka.Text
+                              Skupina = f.chkIsHountingGroup.Checked
                               Klik(f, "BtnStorno")
                           End Sub, Zpravy)
             End Using
             Assert.Equal("0123", CStr(Scalar("SELECT Line_Num FROM NETCOM_PhoneLines WHERE ID=" & ID)))
             Assert.Equal("0123", Klapka)
+            Assert.True(Skupina)
         End Sub
 
     End Class
