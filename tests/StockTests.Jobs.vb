@@ -124,10 +124,13 @@ Namespace Tests
 
         ''' <summary>In a settings list: the tool clicked and its question answered Yes (any other window closed).</summary>
         Private Shared Sub ClickToolAnsweringYes(ByVal Host As Form, ByVal Tool As Infragistics.Win.UltraWinToolbars.ToolBase)
-            ProjectTests.WithDialogsAnswered(Host, Sub(f)
-                                                       Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
-                                                       If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
-                                                   End Sub, Sub() Tool.PerformClick())
+            ProjectTests.WithDialogsAnswered(Host, AddressOf AnswerYes, Sub() Tool.PerformClick())
+        End Sub
+
+        ''' <summary>A question answered Yes; any other window closed.</summary>
+        Private Shared Sub AnswerYes(ByVal f As Form)
+            Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
+            If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
         End Sub
 
         <Fact>
@@ -312,8 +315,11 @@ Namespace Tests
             Partneri.Dodavatel.StavySkladu.NSG.FileJmenoSouboruProImport = Soubor
             Partneri.Dodavatel.StavySkladu.NSG.ChkUnzipFile = False
             Partneri.Dodavatel.StavySkladu.NSG.ConvertCodePage = False
-            Assert.False(Partneri.Dodavatel.StavySkladu.NSG.Import_Procedure(False, ""))
-            File.Delete(Schema)
+            Try
+                Assert.False(Partneri.Dodavatel.StavySkladu.NSG.Import_Procedure(False, ""))
+            Finally
+                File.Delete(Schema)
+            End Try
             ' the failed batch left no transaction holding the supplier stock table
             Execute("INSERT INTO SYSTEM_Kontakty_Dodavatele_StavSkladu (ID_Partner, Kod_Zbozi, MJ_Skladem) VALUES (-1, 'N" & t & "', 5)")
             Execute("DELETE FROM SYSTEM_Kontakty_Dodavatele_StavSkladu WHERE Kod_Zbozi='N" & t & "'")
@@ -364,8 +370,7 @@ Namespace Tests
             ProjectTests.WithDialogsAnswered(Nothing, Sub(f)
                                                           Dim d As AddSortimentUmisteni = TryCast(f, AddSortimentUmisteni)
                                                           If d IsNot Nothing Then d.nmPoradi.Text = "2" : d.BtnOK.PerformClick() : Return
-                                                          Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"Yes", "Ano"}.Contains(b.Text.Replace("&", "")))
-                                                          If Yes IsNot Nothing Then Yes.PerformClick() Else f.Close()
+                                                          AnswerYes(f)
                                                       End Sub, Sub() Call New AddSortimentUmisteni(IDNew, IDSortiment, IDSklad, True).ShowDialog())
             Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM SKLAD_CIS_Sortimenty_Umisteni WHERE ID=" & IDOld)))
             Assert.Equal(IDSortiment, CInt(Scalar("SELECT ID_Sortiment FROM SKLAD_CIS_Sortimenty_Umisteni WHERE ID=" & IDNew & " AND ID_Sklad=" & IDSklad & " AND Poradi=2")))
